@@ -1,0 +1,51 @@
+Partial Class cntDTC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtVHF_15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtVHF_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUHF_1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblVhfComments As System.Windows.Forms.Label
+    Friend WithEvents lblUhfComments As System.Windows.Forms.Label
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents grpBullseye As System.Windows.Forms.GroupBox
+    Friend WithEvents grpDGFT_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents grpMSL_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents grpNAV_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents grpA_A_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents grpA_G_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCopyPptCtoM As System.Windows.Forms.Button
+    Friend WithEvents btnCopyStptCtoM As System.Windows.Forms.Button
+    Friend WithEvents btnCopyTgtCtoM As System.Windows.Forms.Button
+End Class

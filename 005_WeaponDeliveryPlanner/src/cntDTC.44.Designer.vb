@@ -1,0 +1,59 @@
+Partial Class cntDTC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents btnLoadPersonal As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents grpPptInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TgtNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TgtNorth As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TgtEast As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TgtElv As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TgtAction As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TgtDMPI As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnChangeLine40 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine39 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine38 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine37 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine36 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine35 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine34 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine33 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine32 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine31 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine45 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine44 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine43 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine42 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine41 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine50 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine49 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine48 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine47 As System.Windows.Forms.Button
+    Friend WithEvents btnChangeLine46 As System.Windows.Forms.Button
+    Friend WithEvents tabOpen As System.Windows.Forms.TabPage
+    Friend WithEvents tabHarpoon As System.Windows.Forms.TabPage
+    Friend WithEvents grpHpnControl As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCopyHpnCtoM As System.Windows.Forms.Button
+    Friend WithEvents btnHpnInfo As System.Windows.Forms.Button
+    Friend WithEvents btnCopyHpnMtoC As System.Windows.Forms.Button
+    Friend WithEvents btnClearHpn As System.Windows.Forms.Button
+    Friend WithEvents lblHpnCamp_TE As System.Windows.Forms.Label
+    Friend WithEvents btnHpnCampaign As System.Windows.Forms.Button
+    Friend WithEvents btnSaveDtcHpn As System.Windows.Forms.Button
+    Friend WithEvents btnHpnTE As System.Windows.Forms.Button
+    Friend WithEvents lblHpnCallsignName As System.Windows.Forms.Label
+    Friend WithEvents lblHpnMissionName As System.Windows.Forms.Label
+    Friend WithEvents pnlHpnMissionGreen As System.Windows.Forms.Panel
+    Friend WithEvents pnlHpnMissionRed As System.Windows.Forms.Panel
+    Friend WithEvents pnlHpnCallsignGreen As System.Windows.Forms.Panel
+    Friend WithEvents pnlHpnCallsignRed As System.Windows.Forms.Panel
+    Friend WithEvents grpHpnStpt As System.Windows.Forms.GroupBox
+    Friend WithEvents lblHpnAction10 As System.Windows.Forms.Label
+    Friend WithEvents lblHpnAction9 As System.Windows.Forms.Label
+    Friend WithEvents lblHpnAction8 As System.Windows.Forms.Label
+    Friend WithEvents lblHpnAction7 As System.Windows.Forms.Label
+    Friend WithEvents lblHpnAction6 As System.Windows.Forms.Label
+
+End Class

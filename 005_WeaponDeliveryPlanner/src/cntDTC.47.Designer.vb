@@ -1,0 +1,51 @@
+Partial Class cntDTC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents cboSJ1_Right As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ1_Center As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ1_Left As System.Windows.Forms.ComboBox
+    Friend WithEvents grpSJ_NI As System.Windows.Forms.GroupBox
+    Friend WithEvents chbSJ_MFD4_Right As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSJ_MFD4_Center As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSJ_MFD4_Left As System.Windows.Forms.CheckBox
+    Friend WithEvents cboSJ4_Right As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ4_Center As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ4_Left As System.Windows.Forms.ComboBox
+    Friend WithEvents chbSJ_MFD3_Right As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSJ_MFD3_Center As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSJ_MFD3_Left As System.Windows.Forms.CheckBox
+    Friend WithEvents cboSJ3_Right As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ3_Center As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSJ3_Left As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblMFD4 As System.Windows.Forms.Label
+    Friend WithEvents lblMFD3 As System.Windows.Forms.Label
+    Friend WithEvents tabHarm As System.Windows.Forms.TabPage
+    Friend WithEvents pnlHarmRed As System.Windows.Forms.Panel
+    Friend WithEvents btnSaveDtcHarm As System.Windows.Forms.Button
+    Friend WithEvents grpBackup_HARM As System.Windows.Forms.GroupBox
+    Friend WithEvents btnHarm_Load As System.Windows.Forms.Button
+    Friend WithEvents btnHarm_Save As System.Windows.Forms.Button
+    Friend WithEvents pnlHarmGreen As System.Windows.Forms.Panel
+    Friend WithEvents lblCallsignHARM As System.Windows.Forms.Label
+    Friend WithEvents grpHarm_Table3 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTbl3_Thr5 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl3_Thr5 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl3_Thr4 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl3_Thr4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl3_Thr3 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl3_Thr3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl3_Thr2 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl3_Thr2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl3_Thr1 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl3_Thr1 As System.Windows.Forms.ComboBox
+    Friend WithEvents numTbl3_Thr5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl3_Thr4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl3_Thr3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl3_Thr2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl3_Thr1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents grpHarm_Table2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTbl2_Thr5 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl2_Thr5 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl2_Thr4 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,63 @@
+Partial Class cntDTC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents cboTbl2_Thr4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl2_Thr3 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl2_Thr3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl2_Thr2 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl2_Thr2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl2_Thr1 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl2_Thr1 As System.Windows.Forms.ComboBox
+    Friend WithEvents numTbl2_Thr5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl2_Thr4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl2_Thr3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl2_Thr2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl2_Thr1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents grpHarm_Table1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTbl1_Thr5 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl1_Thr5 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl1_Thr4 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl1_Thr4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl1_Thr3 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl1_Thr3 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl1_Thr2 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl1_Thr2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTbl1_Thr1 As System.Windows.Forms.Label
+    Friend WithEvents cboTbl1_Thr1 As System.Windows.Forms.ComboBox
+    Friend WithEvents numTbl1_Thr5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl1_Thr4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl1_Thr3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl1_Thr2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTbl1_Thr1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lblSymbol3 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents lblSysName3 As System.Windows.Forms.Label
+    Friend WithEvents lblSymbol2 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents lblSysName2 As System.Windows.Forms.Label
+    Friend WithEvents lblSymbol1 As System.Windows.Forms.Label
+    Friend WithEvents lblCode1 As System.Windows.Forms.Label
+    Friend WithEvents lblSysName1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbnTbl0 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTbl3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTbl2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTbl1 As System.Windows.Forms.RadioButton
+    Friend WithEvents grpSubMode As System.Windows.Forms.GroupBox
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class cntDataCard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblAction2 As System.Windows.Forms.Label
+    Friend WithEvents lblAction1 As System.Windows.Forms.Label
+    Friend WithEvents txtLead_Lnd As System.Windows.Forms.TextBox
+    Friend WithEvents txtLead_TO As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing4_Lnd As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing4_TO As System.Windows.Forms.TextBox
+    Friend WithEvents txtElement_Lnd As System.Windows.Forms.TextBox
+    Friend WithEvents txtElement_TO As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing1_Lnd As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing1_TO As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormation1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_Space1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_Ripple1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_Fuse1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_BA1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLatLong_Sec As System.Windows.Forms.TextBox
+    Friend WithEvents txtDMPI_Sec As System.Windows.Forms.TextBox
+    Friend WithEvents txtTGT_Sec As System.Windows.Forms.TextBox
+    Friend WithEvents txtLatLong_Pri As System.Windows.Forms.TextBox
+    Friend WithEvents txtDMPI_Pri As System.Windows.Forms.TextBox
+    Friend WithEvents txtTGT_Pri As System.Windows.Forms.TextBox
+    Friend WithEvents lblRefusal As System.Windows.Forms.Label
+    Friend WithEvents lblSolderaP As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,59 @@
+Partial Class cntDataCard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents cboAltnRWY As System.Windows.Forms.ComboBox
+    Friend WithEvents cboArrRWY As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDepRWY As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSaveDTC As System.Windows.Forms.Button
+
+    Friend WithEvents txtWpn_SGLPAIR1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_AttackType As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_RelAngle1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWpn_SubMode1 As System.Windows.Forms.TextBox
+    Friend WithEvents cboSGL_PAIR1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboFuze1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSubMode1 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnFuse1 As System.Windows.Forms.Button
+    Friend WithEvents btnSGL_PAIR1 As System.Windows.Forms.Button
+    Friend WithEvents btnSubMode1 As System.Windows.Forms.Button
+    Friend WithEvents txtWpn_ArmDly1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtC5_VHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC4_VHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC3_VHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC2_VHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC1_VHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC5_UHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC4_UHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC3_UHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC2_UHF As System.Windows.Forms.TextBox
+    Friend WithEvents txtC1_UHF As System.Windows.Forms.TextBox
+    Friend WithEvents lblHdg24 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg23 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg22 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg21 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg20 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg19 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg18 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg17 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg16 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg15 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg14 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg13 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg12 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg11 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg10 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg9 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg8 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg7 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg6 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg5 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg4 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg3 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg2 As System.Windows.Forms.Label
+    Friend WithEvents lblHdg1 As System.Windows.Forms.Label
+    Public WithEvents tltOrdnance As System.Windows.Forms.ToolTip
+    Friend WithEvents btnLoadDataCard As System.Windows.Forms.Button
+    Friend WithEvents btnSaveDataCard As System.Windows.Forms.Button
+    Friend WithEvents txtLead_Lsr As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing4_Lsr As System.Windows.Forms.TextBox
+End Class

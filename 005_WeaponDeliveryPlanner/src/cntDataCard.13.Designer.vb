@@ -1,0 +1,49 @@
+Partial Class cntDataCard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtElement_lsr As System.Windows.Forms.TextBox
+    Friend WithEvents txtWing1_Lsr As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuel1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnNone As System.Windows.Forms.Button
+    Friend WithEvents btnTOSS As System.Windows.Forms.Button
+    Friend WithEvents btnHADB As System.Windows.Forms.Button
+    Friend WithEvents btnPopUp As System.Windows.Forms.Button
+    Friend WithEvents lblPackage1 As System.Windows.Forms.Label
+    Friend WithEvents lblPullHdg As System.Windows.Forms.Label
+    Friend WithEvents lblAtis2 As System.Windows.Forms.Label
+    Friend WithEvents lblDist24 As System.Windows.Forms.Label
+    Friend WithEvents lblDist23 As System.Windows.Forms.Label
+    Friend WithEvents lblDist22 As System.Windows.Forms.Label
+    Friend WithEvents lblDist21 As System.Windows.Forms.Label
+    Friend WithEvents lblDist20 As System.Windows.Forms.Label
+    Friend WithEvents lblDist19 As System.Windows.Forms.Label
+    Friend WithEvents lblDist18 As System.Windows.Forms.Label
+    Friend WithEvents lblDist17 As System.Windows.Forms.Label
+    Friend WithEvents lblDist16 As System.Windows.Forms.Label
+    Friend WithEvents lblDist15 As System.Windows.Forms.Label
+    Friend WithEvents lblDist14 As System.Windows.Forms.Label
+    Friend WithEvents lblDist13 As System.Windows.Forms.Label
+End Class

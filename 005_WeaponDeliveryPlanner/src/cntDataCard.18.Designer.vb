@@ -1,0 +1,57 @@
+Partial Class cntDataCard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtExtra3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExtra2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExtra1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoe5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoe4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoe3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoe2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRoe1 As System.Windows.Forms.TextBox
+    Friend WithEvents numRouteStpt1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt9 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt7 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numRouteStpt2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTaxi1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTaxi2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblRwyTaxiTime1 As Label
+    Friend WithEvents lblRwyTaxiTime2 As Label
+    Friend WithEvents btnSelDiffFlight As System.Windows.Forms.Button
+    Friend WithEvents btnViewSolderaCodes As System.Windows.Forms.Button
+    Friend WithEvents lblAtisType As System.Windows.Forms.Label
+    Friend WithEvents txtLaserCode1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaserLST1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblTOSpec As Label
+    Friend WithEvents cboAB As ComboBox
+    Friend WithEvents btnToSpecSel As Button
+    Friend WithEvents numPitch As NumericUpDown
+    Friend WithEvents lblLon As Label
+    Friend WithEvents lblLat As Label
+    Friend WithEvents picHoldingPlan As PictureBox
+    Friend WithEvents picIngressPlan As PictureBox
+    Friend WithEvents picTargetPlan As PictureBox
+    Friend WithEvents picReformPlan As PictureBox
+    Friend WithEvents txtWing4_Mode23 As TextBox
+    Friend WithEvents txtElement_Mode23 As TextBox
+    Friend WithEvents txtWing1_Mode23 As TextBox
+    Friend WithEvents txtLead_Mode23 As TextBox
+    Friend WithEvents txtHardDeck As TextBox
+    Friend WithEvents txtRedBlocks2 As TextBox
+    Friend WithEvents txtRedBlocks1 As TextBox
+    Friend WithEvents txtRedSafeArea As TextBox
+    Friend WithEvents txtBlueBlocks2 As TextBox
+    Friend WithEvents txtBlueBlocks1 As TextBox
+    Friend WithEvents txtBlueSafeArea As TextBox
+    Friend WithEvents txtCommHoldAlt5 As TextBox
+    Friend WithEvents txtCommHoldAlt4 As TextBox
+    Friend WithEvents txtCommHoldAlt3 As TextBox
+    Friend WithEvents txtCommHoldAlt2 As TextBox
+    Friend WithEvents txtCommHoldAlt1 As TextBox
+    Friend WithEvents txtCommHoldPt5 As TextBox
+End Class

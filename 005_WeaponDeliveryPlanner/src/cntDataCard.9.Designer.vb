@@ -1,0 +1,66 @@
+Partial Class cntDataCard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblAlt15 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt14 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt13 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt12 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt11 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt10 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt9 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt8 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt7 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt6 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt5 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt4 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt3 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt2 As System.Windows.Forms.Label
+    Friend WithEvents lblAlt1 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS24 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS23 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS22 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS21 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS20 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS19 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS18 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS17 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS16 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS15 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS14 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS13 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS12 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS11 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS10 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS9 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS8 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS7 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS6 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS5 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS4 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS3 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS2 As System.Windows.Forms.Label
+    Friend WithEvents lblTOS1 As System.Windows.Forms.Label
+    Friend WithEvents lblAction24 As System.Windows.Forms.Label
+    Friend WithEvents lblAction23 As System.Windows.Forms.Label
+    Friend WithEvents lblAction22 As System.Windows.Forms.Label
+    Friend WithEvents lblAction21 As System.Windows.Forms.Label
+    Friend WithEvents lblAction20 As System.Windows.Forms.Label
+    Friend WithEvents lblAction19 As System.Windows.Forms.Label
+    Friend WithEvents lblAction18 As System.Windows.Forms.Label
+    Friend WithEvents lblAction17 As System.Windows.Forms.Label
+    Friend WithEvents lblAction16 As System.Windows.Forms.Label
+    Friend WithEvents lblAction15 As System.Windows.Forms.Label
+    Friend WithEvents lblAction14 As System.Windows.Forms.Label
+    Friend WithEvents lblAction13 As System.Windows.Forms.Label
+    Friend WithEvents lblAction12 As System.Windows.Forms.Label
+    Friend WithEvents lblAction11 As System.Windows.Forms.Label
+    Friend WithEvents lblAction10 As System.Windows.Forms.Label
+    Friend WithEvents lblAction9 As System.Windows.Forms.Label
+    Friend WithEvents lblAction8 As System.Windows.Forms.Label
+    Friend WithEvents lblAction7 As System.Windows.Forms.Label
+    Friend WithEvents lblAction6 As System.Windows.Forms.Label
+    Friend WithEvents lblAction5 As System.Windows.Forms.Label
+    Friend WithEvents lblAction4 As System.Windows.Forms.Label
+    Friend WithEvents lblAction3 As System.Windows.Forms.Label
+
+End Class

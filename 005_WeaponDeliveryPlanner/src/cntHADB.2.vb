@@ -1,0 +1,5 @@
+Partial Public Class cntHADB
+
+    Inherits System.Windows.Forms.UserControl
+
+End Class

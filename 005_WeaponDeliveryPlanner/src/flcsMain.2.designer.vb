@@ -1,0 +1,66 @@
+Partial Class flcsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tscTheater As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbDTC As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMap As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPopUp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbHADB As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbTOSS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPerformance As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDataCard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbThreats As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbMunition As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PageSetupDialog As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents mnuOptions As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDTC As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSeperator1 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPopUp As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuHADB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTOSS As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSeperator2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPerformance As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSeperator3 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDataCard As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSeperator4 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuThreats As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuMunition As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSeperator5 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.MenuItem
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents grpMap As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnMapBuilding As System.Windows.Forms.Button
+    Friend WithEvents lblMap As System.Windows.Forms.Label
+    Friend WithEvents btnZoomOut As System.Windows.Forms.Button
+    Friend WithEvents btnZoomIn As System.Windows.Forms.Button
+    Friend WithEvents sfdMAP As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents btnSavePng As System.Windows.Forms.Button
+    Friend WithEvents mnuMAP As System.Windows.Forms.MenuItem
+    Friend WithEvents lblPos As System.Windows.Forms.Label
+    Friend WithEvents cntMap As WeaponDeliveryPlanner.cntImageControl
+    Friend WithEvents lblOrig As System.Windows.Forms.Label
+    Friend WithEvents lblOrigPos As System.Windows.Forms.Label
+    Friend WithEvents lblMouse As System.Windows.Forms.Label
+    Friend WithEvents lblMousePos As System.Windows.Forms.Label
+    Friend WithEvents lblZoom As System.Windows.Forms.Label
+    Friend WithEvents lblMapZoom As System.Windows.Forms.Label
+    Friend WithEvents lblCoordinates As System.Windows.Forms.Label
+    Friend WithEvents lblFeet As System.Windows.Forms.Label
+    Friend WithEvents lsbSelect As System.Windows.Forms.ListBox
+    Friend WithEvents grpLine As System.Windows.Forms.GroupBox
+    Friend WithEvents lblExplanation As System.Windows.Forms.Label
+    Friend WithEvents btnChangeArea As System.Windows.Forms.Button
+    Friend WithEvents lblLine_3 As System.Windows.Forms.Label
+    Friend WithEvents lblLine_2 As System.Windows.Forms.Label
+    Friend WithEvents lblLine_4 As System.Windows.Forms.Label
+
+End Class

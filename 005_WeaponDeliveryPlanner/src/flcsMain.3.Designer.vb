@@ -1,0 +1,54 @@
+Partial Class flcsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblLine_1 As System.Windows.Forms.Label
+    Friend WithEvents btnSaveDTC As System.Windows.Forms.Button
+    Friend WithEvents btnMeasure As System.Windows.Forms.Button
+    Friend WithEvents lblPoint1 As System.Windows.Forms.Label
+    Friend WithEvents lblPoint2 As System.Windows.Forms.Label
+    Friend WithEvents lblCoords2 As System.Windows.Forms.Label
+    Friend WithEvents lblCoords1 As System.Windows.Forms.Label
+    Friend WithEvents lblTrackDist As System.Windows.Forms.Label
+    Friend WithEvents chbWhiteMap As System.Windows.Forms.CheckBox
+    Friend WithEvents chbBullsEye As System.Windows.Forms.CheckBox
+    Friend WithEvents numTrkDist As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnSaveBullseye As System.Windows.Forms.Button
+    Friend WithEvents chbExtraLines As System.Windows.Forms.CheckBox
+    Friend WithEvents chbGrid As System.Windows.Forms.CheckBox
+    Friend WithEvents chbApt As System.Windows.Forms.CheckBox
+    Friend WithEvents chbAptName As System.Windows.Forms.CheckBox
+    Friend WithEvents chbPPT_Nr As System.Windows.Forms.CheckBox
+    Friend WithEvents chbPPT As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSTPT_Nr As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSTPT As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTrkDist As System.Windows.Forms.CheckBox
+    Friend WithEvents chbLine As System.Windows.Forms.CheckBox
+    Friend WithEvents grpSAM As System.Windows.Forms.GroupBox
+    Friend WithEvents chbSA6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA5 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnAutoPPT As System.Windows.Forms.Button
+    Friend WithEvents chbTankers As System.Windows.Forms.CheckBox
+    Friend WithEvents btnClearPPT As System.Windows.Forms.Button
+    Friend WithEvents chbIcao As System.Windows.Forms.CheckBox
+    Friend WithEvents chbIata As System.Windows.Forms.CheckBox
+    Friend WithEvents chbMission As System.Windows.Forms.CheckBox
+    Friend WithEvents chbCallsign As System.Windows.Forms.CheckBox
+    Friend WithEvents chbNike As System.Windows.Forms.CheckBox
+    Friend WithEvents tsbCoordinationCard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuCoordinationCard As System.Windows.Forms.MenuItem
+    Friend WithEvents lblInfo As System.Windows.Forms.Label
+    Friend WithEvents mnuSettings As System.Windows.Forms.MenuItem
+    Friend WithEvents grpControl As System.Windows.Forms.GroupBox
+    Friend WithEvents lsbTanker As System.Windows.Forms.ListBox
+    Friend WithEvents btnClearLines As System.Windows.Forms.Button
+    Friend WithEvents chbHawk As System.Windows.Forms.CheckBox
+    Friend WithEvents chbNumbers As System.Windows.Forms.CheckBox
+    Friend WithEvents chbFineGrid As System.Windows.Forms.CheckBox
+    Friend WithEvents chbNavOffsets As System.Windows.Forms.CheckBox
+    Friend WithEvents chbCheatSamNoSpot As System.Windows.Forms.CheckBox
+    Friend WithEvents chbCheatSamOnMove As System.Windows.Forms.CheckBox
+    Friend WithEvents chbPatriot As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,65 @@
+Partial Class flcsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chbSA11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA15 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbShowSamNoRadar As System.Windows.Forms.CheckBox
+    Friend WithEvents chbShowSamOwnside As System.Windows.Forms.CheckBox
+    Friend WithEvents grpLegend As System.Windows.Forms.GroupBox
+    Friend WithEvents lblColorOwnSide As System.Windows.Forms.Label
+    Friend WithEvents lblColorNoRad As System.Windows.Forms.Label
+    Friend WithEvents lblColorThread As System.Windows.Forms.Label
+    Friend WithEvents lblColorDtc As System.Windows.Forms.Label
+    Friend WithEvents chbJstars As System.Windows.Forms.CheckBox
+    Friend WithEvents lblJstarActivective As System.Windows.Forms.Label
+    Friend WithEvents pnlJstarGreen As System.Windows.Forms.Panel
+    Friend WithEvents pnlJstarRed As System.Windows.Forms.Panel
+    Friend WithEvents chbSA13 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblColorJstar As System.Windows.Forms.Label
+    Friend WithEvents chb2S6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSA8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSkyGuard As System.Windows.Forms.CheckBox
+    Friend WithEvents chbChapparal As System.Windows.Forms.CheckBox
+    Friend WithEvents lblTrkDistInfo As System.Windows.Forms.Label
+    Friend WithEvents chbSearch As System.Windows.Forms.CheckBox
+    Friend WithEvents chbSearchLarge As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSelectAll As System.Windows.Forms.Button
+    Friend WithEvents chbShowSearchOwnside As System.Windows.Forms.CheckBox
+    Friend WithEvents trbFill As System.Windows.Forms.TrackBar
+    Friend WithEvents lblFillPerc As System.Windows.Forms.Label
+    Friend WithEvents lblCircleFill As System.Windows.Forms.Label
+    Friend WithEvents lblColorSearch As System.Windows.Forms.Label
+    Friend WithEvents tsbWeather As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeperator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWeather As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents pnlMapCallsignRed As System.Windows.Forms.Panel
+    Friend WithEvents pnlMapCallsignGreen As System.Windows.Forms.Panel
+    Friend WithEvents pnlMapMissionRed As System.Windows.Forms.Panel
+    Friend WithEvents pnlMapMissionGreen As System.Windows.Forms.Panel
+    Friend WithEvents cntDataCard As WeaponDeliveryPlanner.cntDataCard
+    Friend WithEvents cntDTC As WeaponDeliveryPlanner.cntDTC
+    Friend WithEvents cntHADB As WeaponDeliveryPlanner.cntHADB
+    Friend WithEvents cntMunition As WeaponDeliveryPlanner.cntMunition
+    Friend WithEvents cntPopUp As WeaponDeliveryPlanner.cntPopUp
+    Friend WithEvents cntPerformance As WeaponDeliveryPlanner.cntPerformance
+    Friend WithEvents cntThreats As WeaponDeliveryPlanner.cntThreats
+    Friend WithEvents cntTOSS As WeaponDeliveryPlanner.cntTOSS
+    Friend WithEvents chbCheatSamInActive As System.Windows.Forms.CheckBox
+    Friend WithEvents chbShowVortac As System.Windows.Forms.CheckBox
+    Friend WithEvents chbAirstrips As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTcnMaxRange As System.Windows.Forms.CheckBox
+    Friend WithEvents lblThrSize As System.Windows.Forms.Label
+    Friend WithEvents grpPackage As System.Windows.Forms.GroupBox
+    Friend WithEvents chbElm5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbElm4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbElm3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbElm2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbElm1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblBullseye As System.Windows.Forms.Label
+    Friend WithEvents chbShowBullsEyeCursor As System.Windows.Forms.CheckBox
+    Friend WithEvents mnuFile As System.Windows.Forms.MenuItem
+
+End Class
