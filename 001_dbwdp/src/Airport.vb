@@ -339,7 +339,7 @@ Public Class Airport
                 Pos += 4
                 Array.Copy(BitConverter.GetBytes(AirportTable(i).runway(j).ilsFreq), 0, bytes, Pos, 4)
                 Pos += 4
-                Array.Copy(BitConverter.GetBytes(AirportTable(i).runway(j).coarse), 0, bytes, Pos, 2)
+                Array.Copy(BitConverter.GetBytes(CShort(AirportTable(i).runway(j).coarse)), 0, bytes, Pos, 2)
                 Pos += 2
                 Array.Copy(BitConverter.GetBytes(AirportTable(i).runway(j).toda), 0, bytes, Pos, 2)
                 Pos += 2

@@ -65,7 +65,7 @@ Public Class Area
 
         If index >= 0 And index < TheaterTable.Length Then
             'Herausfinden, welches Theater dem gesuchten Zone _ ID entspricht und erzeugen des Pfades
-            TheaterName = Trim(New String(TheaterTable(index).name))
+            TheaterName = Trim(New String(TheaterTable(index).name).Replace(Chr(0), ""))
             TheaterDir = ProgramDir & TheaterName
 
             ' Remove null characters
@@ -116,9 +116,7 @@ Public Class Area
 
         Dim numAreas As Short = CType(BitConverter.ToInt16(FullFile, offset), Short)
         offset += 2
-        ' VB takes the upper bound here, so the table has numAreas + 1 entries and the last one
-        ' stays at its default.
-        Dim AreaTable(numAreas) As DatabaseStructs.Area
+        Dim AreaTable(numAreas - 1) As DatabaseStructs.Area
         For i As Integer = 0 To numAreas - 1
             Dim a As New DatabaseStructs.Area
 
@@ -190,7 +188,7 @@ Public Class Area
     End Function
 
     ''' <summary>
-    ''' Writes the count, then per area the two ids, 20 name bytes and the 15 point singles in the
+    ''' Writes the count, then per area the two ids, 40 name bytes and the 15 point singles in the
     ''' same order the reader uses. Returns True whenever it finishes; IO errors are thrown to the
     ''' caller.
     ''' </summary>
@@ -235,7 +233,7 @@ Public Class Area
         'variables used to hold the byte info before transfer to the save file array.
         Dim tmp1_AreaId(2) As Byte
         Dim tmp1_TheatreId(2) As Byte
-        Dim tmpString(20) As Byte
+        Dim tmpString(39) As Byte
         Dim Point1_X(4) As Byte
         Dim Point1_Y(4) As Byte
         Dim Point1_Z(4) As Byte
@@ -259,15 +257,15 @@ Public Class Area
             offset += 2
             System.Array.Copy(BitConverter.GetBytes(AreaTable(i).TheaterId), 0, FullFile, offset, 2)
             offset += 2
-            'write area name (20)
-            For tmpInt8 = 0 To 19
-                ' Each name must hold at least 20 chars, each with a code from 0 to 255; a shorter
+            'write area name (40)
+            For tmpInt8 = 0 To 39
+                ' Each name must hold at least 40 chars, each with a code from 0 to 255; a shorter
                 ' array fails on indexing and a higher char code makes CByte throw
                 ' OverflowException.
                 tmpString(tmpInt8) = CByte(AscW(AreaTable(i).name(tmpInt8)))
             Next
-            System.Array.Copy(tmpString, 0, FullFile, offset, 20)
-            offset += 20
+            System.Array.Copy(tmpString, 0, FullFile, offset, 40)
+            offset += 40
             'write point 1 x as floating point (4)
             Point1_X = BitConverter.GetBytes(AreaTable(i).Point1_X)
             System.Array.Copy(Point1_X, 0, FullFile, offset, 4)

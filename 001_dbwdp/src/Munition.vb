@@ -103,7 +103,7 @@ Public Class Munition
     Private Sub Write_Munition(ByVal DataTable As DatabaseStructs.Munition(), ByVal DatabasePath As String)
 
         Dim MunitionFile As String
-        MunitionFile = DatabasePath & "Munition.XML"
+        MunitionFile = DatabasePath & "Munition.xml"
 
         ' The file is always rebuilt from scratch, never merged with earlier content.
         If System.IO.File.Exists(MunitionFile) Then System.IO.File.Delete(MunitionFile)

@@ -387,14 +387,12 @@ Public Class Threats
 #Region "Write Threat Methods"
 
     ''' <summary>
-    ''' Writes the AAA table to ThreatsAaa.XML, building a complete temporary file first. The
+    ''' Writes the AAA table to ThreatsAaa.xml, building a complete temporary file first. The
     ''' existing file is touched only after the temporary file is closed, so an exception while
     ''' writing records leaves it as it was.
     ''' </summary>
     Private Sub Write_Threat_AAA(ByVal DataTable() As DatabaseStructs.ThreatAaa, ByVal DatabasePath As String)
-        ' The extension differs in case from the one ReadThreatAaa uses. Windows file names are
-        ' case-insensitive, so both name the same file.
-        Dim ThreatFile As String = DatabasePath & "ThreatsAaa.XML"
+        Dim ThreatFile As String = DatabasePath & "ThreatsAaa.xml"
 
         ' A temp file left behind by an earlier save that stopped part way is removed first, so
         ' its content is never copied over the database.
@@ -535,7 +533,7 @@ Public Class Threats
     ''' Write_Threat_AAA.
     ''' </summary>
     Private Sub Write_Threat_SamSys(ByVal DataTable() As DatabaseStructs.ThreatSamSys, ByVal DatabasePath As String)
-        Dim ThreatFile As String = DatabasePath & "ThreatsSamSys.XML"
+        Dim ThreatFile As String = DatabasePath & "ThreatsSamSys.xml"
 
         Dim tempFile As String = ThreatFile & ".tmp"
         If IO.File.Exists(tempFile) = True Then
@@ -691,7 +689,7 @@ Public Class Threats
     ''' Write_Threat_AAA.
     ''' </summary>
     Private Sub Write_Threat_SamMsl(ByVal DataTable() As DatabaseStructs.ThreatSamMsl, ByVal DatabasePath As String)
-        Dim ThreatFile As String = DatabasePath & "ThreatsSamMsl.XML"
+        Dim ThreatFile As String = DatabasePath & "ThreatsSamMsl.xml"
 
         Dim tempFile As String = ThreatFile & ".tmp"
         If IO.File.Exists(tempFile) = True Then
@@ -829,7 +827,7 @@ Public Class Threats
     ''' Write_Threat_AAA.
     ''' </summary>
     Private Sub Write_Threat_Rad(ByVal DataTable() As DatabaseStructs.ThreatRad, ByVal DatabasePath As String)
-        Dim ThreatFile As String = DatabasePath & "ThreatsRad.XML"
+        Dim ThreatFile As String = DatabasePath & "ThreatsRad.xml"
 
         Dim tempFile As String = ThreatFile & ".tmp"
         If IO.File.Exists(tempFile) = True Then

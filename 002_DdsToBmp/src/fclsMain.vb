@@ -27,6 +27,8 @@ Public Class fclsMain
             If Not tmpbmp Is Nothing Then
                 Dim savePath As String = outputDir & "\" & DdsFileName & ".bmp"
                 savePath = savePath.Replace("\\", "\")
+                ' Image.Save hands the path to native GDI+, which MONO_IOMAP does not map, so "\" is turned into the system separator here.
+                savePath = savePath.Replace("\"c, Path.DirectorySeparatorChar)
                 Try
                     tmpbmp.Save(savePath, System.Drawing.Imaging.ImageFormat.Bmp)
                 Catch ex As Exception

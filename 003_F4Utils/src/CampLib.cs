@@ -50,6 +50,65 @@ namespace F4Utils
 
 		public int MAX_WEAPONS_IN_LIST = 64;
 
+		/// <summary>
+		/// Unit conversions used by the planner: 1 NM = 1.852 km, 1 m = 3.28084 ft (so 1 km =
+		/// 3280.84 ft), 1 kt = 1.68781 ft/s, and degrees to radians. They are constants, so they are
+		/// reached both through an instance (L.FEET_PER_KM) and through the class name.
+		/// </summary>
+		public const double NM_TO_KM = 1.852;
+		public const double FEET_PER_METER = 3.28084;
+		public const double METERS_TO_FT = FEET_PER_METER;
+		public const double FEET_PER_KM = 3280.84;
+		public const double KM_TO_FT = FEET_PER_KM;
+		public const double KNOTS_TO_FTPSEC = 1.68781;
+		public const double DTR = Math.PI / 180.0;
+
+		/// <summary>
+		/// A point or vector in sim feet (x north, y east, z down).
+		/// </summary>
+		public struct Dvector3
+		{
+			public double x;
+			public double y;
+			public double z;
+		}
+
+		/// <summary>
+		/// Straight distance in feet between two points given in feet. Example: (0,0) to (300,400)
+		/// gives 500.
+		/// </summary>
+		public double GetDistFeet(double x1, double y1, double x2, double y2)
+		{
+			return Math.Sqrt((x2 - x1) * (x2 - x1) + (y2 - y1) * (y2 - y1));
+		}
+
+		/// <summary>
+		/// True bearing in degrees (0 to below 360) from point 1 to point 2. Each point is given as
+		/// (y = feet east, x = feet north). Example: due east gives 90.
+		/// </summary>
+		public double GetBearingFeet(double y1, double x1, double y2, double x2)
+		{
+			double brg = Math.Atan2(y2 - y1, x2 - x1) / DTR;
+			if (brg < 0)
+				brg += 360.0;
+			return brg;
+		}
+
+		/// <summary>
+		/// Text for a formation spacing step (-8 to +7; 0 is the standard spacing): below 0
+		/// "Close", 0 "Normal", above 0 "Wide". Values out of range give "".
+		/// </summary>
+		public string SpacingString(int Spacing)
+		{
+			if (Spacing < -8 || Spacing > 7)
+				return "";
+			if (Spacing < 0)
+				return "Close";
+			if (Spacing == 0)
+				return "Normal";
+			return "Wide";
+		}
+
 		public CampLib()
 		{
 			// 8000 + 4000 + 16000 = 28000. It is computed here so it follows any change made to
@@ -1099,7 +1158,7 @@ namespace F4Utils
 							case "Port":
 								rString = Conversion.Str(19);
 								break;
-							case "PowerPlant":
+							case "Power Plant":
 								rString = Conversion.Str(20);
 								break;
 							case "Radar":
@@ -1977,7 +2036,9 @@ namespace F4Utils
 				dubSec = 0;
 			}
 
-			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec)); 
+			// The same error can leave 16.99999 for 17 s; the 0.0001 added keeps it from
+			// truncating to 16.
+			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec + 0.0001));
 
 			if (intHour < 10)
 			{
@@ -2055,7 +2116,7 @@ namespace F4Utils
 				dubSec = 0;
 			}
 
-			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec)); 
+			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec + 0.0001));
 
 			// The milliseconds come from the fractional second left after truncation. They are
 			// rounded, not truncated, to absorb floating error. Example: 1234 ms gives seconds
@@ -2150,7 +2211,7 @@ namespace F4Utils
 				dubSec = 0;
 			}
 
-			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec)); 
+			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec + 0.0001));
 
 			if (intHour < 10)
 			{
@@ -2215,7 +2276,7 @@ namespace F4Utils
 				dubSec = 0;
 			}
 
-			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec)); 
+			int intSec = (int)System.Math.Round(Conversion.Fix(dubSec + 0.0001));
 
 			string strMin;
 

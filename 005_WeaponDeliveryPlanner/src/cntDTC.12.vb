@@ -50,7 +50,7 @@ Partial Public Class cntDTC
 
 #Region " Emitters "
 
-    Private Sub btnOpenChange_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpenChange_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenChange_8.Click
         Dim Okay As Boolean
 
         Dim tmpSTPT As fclsMain.Camp_STPT
@@ -113,7 +113,7 @@ Partial Public Class cntDTC
         End If
     End Sub
 
-    Private Sub btnOpenChange_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpenChange_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenChange_9.Click
         Dim Okay As Boolean
 
         Dim tmpSTPT As fclsMain.Camp_STPT

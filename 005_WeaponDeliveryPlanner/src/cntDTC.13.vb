@@ -439,7 +439,7 @@ Partial Public Class cntDTC
 
     End Sub
 
-    Private Sub btnLoad_Hpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLoad_Hpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad_Hpn.Click
 
         Open_File("harpoon")
 
@@ -448,7 +448,7 @@ Partial Public Class cntDTC
 
     End Sub
 
-    Private Sub btnSave_Hpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Hpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave_Hpn.Click
 
         Save_File("harpoon")
 

@@ -240,7 +240,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnSaveDtcEws_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveDtcEws_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcEws.Click
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 
@@ -260,7 +260,7 @@ Partial Public Class cntDTC
         Call EWS_Change()
     End Sub
 
-    Private Sub chbCmdsIncl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chbCmdsIncl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbCmdsIncl.CheckedChanged
         Call CheckLabelColor()
         blnCallsignSaved = False
         Check_Saved_Status()

@@ -277,7 +277,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnSaveDtcMfd_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSaveDtcMfd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveDtcMfd.Click
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 

@@ -300,7 +300,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnSaveDtcRad_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveDtcRad_Click(sender As Object, e As EventArgs) Handles btnSaveDtcRad.Click
         fclsMain.SaveCallsign_DTC(True)
         fclsMain.SaveTE_DTC("Both")
     End Sub

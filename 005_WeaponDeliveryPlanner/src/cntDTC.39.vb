@@ -397,14 +397,14 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnSaveDtcNavOffset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveDtcNavOffset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcNavOffset.Click
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 
 #End Region
 
 #Region "numbers"
-    Private Sub numVIP_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub numVIP_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles numVIP_STPTnr.Leave, numVIP_RNG_VAL.Leave, numVIP_BRG_VAL.Leave, numVIP_ELV_VAL.Leave
         ManualData()
     End Sub
     ''' <summary>

@@ -123,7 +123,7 @@ Partial Public Class cntDTC
         End If
     End Sub
 
-    Private Sub btnSaveDtcSys_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveDtcSys_Click(sender As Object, e As EventArgs) Handles btnSaveDtcSys.Click
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 
@@ -449,7 +449,7 @@ Partial Public Class cntDTC
 
     End Sub
 
-    Private Sub mxtLaser_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mxtLaser_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mxtLaser.Leave
 
         If Not IsNumeric(mxtLaser.Text) Then
             mxtLaser.Text = "0"
@@ -520,7 +520,7 @@ Partial Public Class cntDTC
 
 #Region "CheckBoxes"
 
-    Private Sub chbHudIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chbHudIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbHudIncl.Click
         CheckLabelColor()
 
         blnCallsignSaved = False
@@ -528,13 +528,13 @@ Partial Public Class cntDTC
 
     End Sub
 
-    Private Sub chbViewsIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chbViewsIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbViewsIncl.Click
         CheckLabelColor()
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub chbMasterArmIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chbMasterArmIncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbMasterArmIncl.Click
         CheckLabelColor()
 
         blnCallsignSaved = False

@@ -176,32 +176,32 @@ Partial Public Class cntDTC
         FillSystemdata()
     End Sub
 
-    Private Sub cboAIM9_Spot_Scan_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboAIM9_Spot_Scan_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboAIM9_Spot_Scan.SelectedIndexChanged
         fclsMain.CampAIM.SpotScan = cboAIM9_Spot_Scan.SelectedIndex
         ' The saved flag is cleared before the status check, so the status reflects this change.
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboAIM9_TD_BP_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboAIM9_TD_BP_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboAIM9_TD_BP.SelectedIndexChanged
         fclsMain.CampAIM.TD_BP = cboAIM9_TD_BP.SelectedIndex
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboAIM120_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboAIM120_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboAIM120.SelectedIndexChanged
         fclsMain.CampAIM.TargetSize = cboAIM120.SelectedIndex
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboPower_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboPower_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboPower.SelectedIndexChanged
         fclsMain.CampAGM.Mav_AutoPwr = cboPower.SelectedIndex
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboPowerDir_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboPowerDir_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboPowerDir.SelectedIndexChanged
         ' The stored direction is 1-based, so item 0 is stored as 1. A cleared selection (index
         ' -1) is stored as 0.
         fclsMain.CampAGM.Mav_AutoPwrDir = cboPowerDir.SelectedIndex + 1
@@ -209,13 +209,13 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboPowerWpt_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboPowerWpt_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboPowerWpt.SelectedIndexChanged
         fclsMain.CampAGM.Mav_AutoPwrWpt = cboPowerWpt.SelectedIndex
         blnCallsignSaved = False
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboP1_SubMode_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboP1_SubMode_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboP1_SubMode.SelectedIndexChanged
         ' List order and stored submode codes differ: CCRP=8, CCIP=7, DTOS=9, LADD=10. Any other
         ' index leaves the stored code and the card text unchanged, but the card is still redrawn
         ' and the callsign marked unsaved.
@@ -238,7 +238,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboP1_Fuze_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboP1_Fuze_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboP1_Fuze.SelectedIndexChanged
         ' The fuze index is stored as is. The card text changes only for 0 (NSTL), 1 (NOSE) and 2
         ' (TAIL), and any other index keeps the previous text.
         fclsMain.CampAGB.Profile1.Fuze = cboP1_Fuze.SelectedIndex
@@ -255,7 +255,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub cboP1_SGL_PAIR_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboP1_SGL_PAIR_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboP1_SGL_PAIR.SelectedIndexChanged
         fclsMain.CampAGB.Profile1.SGL_PAIR = cboP1_SGL_PAIR.SelectedIndex
         ' Every index except 0 shows PAIR on the card, including a cleared selection.
         If cboP1_SGL_PAIR.SelectedIndex = 0 Then
@@ -315,7 +315,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_Spacing_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_Spacing_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_Spacing.Leave
         ' Non-numeric text is replaced with "0" first so CInt never receives text it cannot
         ' convert. The card then shows "0" as well.
         If IsNumeric(mxtP1_Spacing.Text) = False Then mxtP1_Spacing.Text = "0"
@@ -328,7 +328,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_Pulse_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_Pulse_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_Pulse.Leave
         Dim intP1_Pulse As Integer
         If IsNumeric(mxtP1_Pulse.Text) = True Then
             intP1_Pulse = CInt(mxtP1_Pulse.Text)
@@ -345,7 +345,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_Angle_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_Angle_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_Angle.Leave
         If IsNumeric(mxtP1_Angle.Text) = False Then mxtP1_Angle.Text = "0"
         fclsMain.CampAGB.Profile1.Release_Angle = CInt(mxtP1_Angle.Text)
         fclsMain.cntDataCard.txtWpn_RelAngle1.Text = mxtP1_Angle.Text
@@ -354,7 +354,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_C1_AD1_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_C1_AD1_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_C1_AD1.Leave
         Dim sngP1_C1_AD1 As String
         If IsNumeric(mxtP1_C1_AD1.Text) = True Then
             ' The delay is stored at 100 times the typed value. For example, 0.25 becomes 25, is
@@ -376,7 +376,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_C1_AD2_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_C1_AD2_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_C1_AD2.Leave
         Dim sngP1_C1_AD2 As String
         If IsNumeric(mxtP1_C1_AD2.Text) = True Then
             dblP1_C1_AD2 = CDbl(mxtP1_C1_AD2.Text) * 100
@@ -391,7 +391,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_C2_AD_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_C2_AD_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_C2_AD.Leave
         Dim sngP1_C2_AD As String
         If IsNumeric(mxtP1_C2_AD.Text) = True Then
             dblP1_C2_AD1 = CDbl(mxtP1_C2_AD.Text) * 100
@@ -406,7 +406,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub mxtP1_C2_BA_Leave(sender As Object, e As System.EventArgs)
+    Private Sub mxtP1_C2_BA_Leave(sender As Object, e As System.EventArgs) Handles mxtP1_C2_BA.Leave
         If IsNumeric(mxtP1_C2_BA.Text) = False Then mxtP1_C2_BA.Text = "0"
         ' Burst altitude follows the same rule as spacing: non-numeric text becomes 0, and
         ' fractional text is rounded when stored but shown unrounded on the card.
@@ -516,7 +516,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnSaveDtcWpn_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveDtcWpn_Click(sender As Object, e As EventArgs) Handles btnSaveDtcWpn.Click
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 

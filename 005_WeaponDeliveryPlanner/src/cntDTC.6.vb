@@ -92,7 +92,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnChangeLine51_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangeLine51_Click(sender As Object, e As EventArgs) Handles btnChangeLine51.Click
         Dim y As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 51
@@ -129,7 +129,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnChangeLine52_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangeLine52_Click(sender As Object, e As EventArgs) Handles btnChangeLine52.Click
         Dim y As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 52
@@ -166,7 +166,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnChangeLine53_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangeLine53_Click(sender As Object, e As EventArgs) Handles btnChangeLine53.Click
         Dim y As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 53
@@ -203,7 +203,7 @@ Partial Public Class cntDTC
         Check_Saved_Status()
     End Sub
 
-    Private Sub btnChangeLine54_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangeLine54_Click(sender As Object, e As EventArgs) Handles btnChangeLine54.Click
         Dim y As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 54

@@ -6,7 +6,7 @@ Imports System.IO
 Partial Public Class cntDTC
     Inherits System.Windows.Forms.UserControl
 
-    Private L As BMSUtils.CampLib
+    Private L As F4Utils.CampLib
     Private P As clsPhyconst
     Private objC As clsCoordinates
     Private ProgramPath As String
@@ -349,7 +349,7 @@ DoNone:
     ''' <summary>
     ''' Saves the callsign DTC first and the TE DTC second.
     ''' </summary>
-    Private Sub btnSaveDtcStpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveDtcStpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcStpt.Click
         Call fclsMain.SaveCallsign_DTC(True)
         Call fclsMain.SaveTE_DTC("Both")
     End Sub
@@ -377,7 +377,7 @@ DoNone:
         fInfo.ShowDialog()
     End Sub
 
-    Private Sub btnRebuildStptList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRebuildStptList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRebuildStptList.Click
         '//This sub rebuilds the steerpoint list according the flightplan.
         '//In Falcon you can add several steerpoints to the list eventhough
         '//they are not captured in the flightplan. This sub will rebuild a steerpoint

@@ -58,8 +58,8 @@ Partial Public Class cntDataCard
         fclsMain.intTheaterBase = fclsMain.TheaterTable(fclsMain.intTheaterRow).base
         ' The control name and the theater selector get the same FixName result, so the selector
         ' changes only if it lists names in that form.
-        Me.Name = FixName(fclsMain.TheaterTable(fclsMain.intTheaterRow).name)
-        fclsMain.tscTheater.SelectedItem = FixName(fclsMain.TheaterTable(fclsMain.intTheaterRow).name)
+        Me.Name = L.FixName(fclsMain.TheaterTable(fclsMain.intTheaterRow).name)
+        fclsMain.tscTheater.SelectedItem = L.FixName(fclsMain.TheaterTable(fclsMain.intTheaterRow).name)
 
         ' ****************************
         ' Mission Name

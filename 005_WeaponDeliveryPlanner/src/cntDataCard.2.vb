@@ -4,7 +4,7 @@ Imports BMSUtils
 Partial Public Class cntDataCard
     Inherits System.Windows.Forms.UserControl
 
-    Dim L As New BMSUtils.CampLib
+    Dim L As New F4Utils.CampLib
     Dim P As New clsPhyconst
     Dim objC As New clsCoordinates
     Dim SH As New clsStringHelper

@@ -56,17 +56,17 @@ Partial Public Class cntDataCard
                         ' Each range is divided by the per-unit constant and rounded to one
                         ' decimal. A quotient of 4.937 shows as 4.9. Math.Round rounds exact
                         ' midpoints to even, so 2.25 shows as 2.2.
-                        TPVIP = Round(TPVIP / NM_TO_FT, 1)
-                        PUPVIP = Round(PUPVIP / NM_TO_FT, 1)
-                        OA1VIP = Round(OA1VIP / NM_TO_FT, 1)
-                        OA2VIP = Round(OA2VIP / NM_TO_FT, 1)
+                        TPVIP = Round(TPVIP / P.NM_TO_FT, 1)
+                        PUPVIP = Round(PUPVIP / P.NM_TO_FT, 1)
+                        OA1VIP = Round(OA1VIP / P.NM_TO_FT, 1)
+                        OA2VIP = Round(OA2VIP / P.NM_TO_FT, 1)
                         units = " nm"
 
                     ElseIf intSetRange = 2 Then
-                        TPVIP = Round(TPVIP / FEET_PER_KM, 1)
-                        PUPVIP = Round(PUPVIP / FEET_PER_KM, 1)
-                        OA1VIP = Round(OA1VIP / FEET_PER_KM, 1)
-                        OA2VIP = Round(OA2VIP / FEET_PER_KM, 1)
+                        TPVIP = Round(TPVIP / L.FEET_PER_KM, 1)
+                        PUPVIP = Round(PUPVIP / L.FEET_PER_KM, 1)
+                        OA1VIP = Round(OA1VIP / L.FEET_PER_KM, 1)
+                        OA2VIP = Round(OA2VIP / L.FEET_PER_KM, 1)
                         units = " km"
 
                     End If
@@ -97,17 +97,17 @@ Partial Public Class cntDataCard
 
                     ' fix range to nm or km for labels
                     If intSetRange = 1 Then
-                        TPVRP = Round(TPVRP / NM_TO_FT, 1)
-                        PUPVRP = Round(PUPVRP / NM_TO_FT, 1)
-                        OA1VRP = Round(OA1VRP / NM_TO_FT, 1)
-                        OA2VRP = Round(OA2VRP / NM_TO_FT, 1)
+                        TPVRP = Round(TPVRP / P.NM_TO_FT, 1)
+                        PUPVRP = Round(PUPVRP / P.NM_TO_FT, 1)
+                        OA1VRP = Round(OA1VRP / P.NM_TO_FT, 1)
+                        OA2VRP = Round(OA2VRP / P.NM_TO_FT, 1)
                         units = " nm"
 
                     ElseIf intSetRange = 2 Then
-                        TPVRP = Round(TPVRP / FEET_PER_KM, 1)
-                        PUPVRP = Round(PUPVRP / FEET_PER_KM, 1)
-                        OA1VRP = Round(OA1VRP / FEET_PER_KM, 1)
-                        OA2VRP = Round(OA2VRP / FEET_PER_KM, 1)
+                        TPVRP = Round(TPVRP / L.FEET_PER_KM, 1)
+                        PUPVRP = Round(PUPVRP / L.FEET_PER_KM, 1)
+                        OA1VRP = Round(OA1VRP / L.FEET_PER_KM, 1)
+                        OA2VRP = Round(OA2VRP / L.FEET_PER_KM, 1)
                         units = " km"
 
                     End If
@@ -197,16 +197,16 @@ Partial Public Class cntDataCard
 
                     ' fix range to nm or km for labels
                     If intSetRange = 1 Then
-                        TPVIP = Round(TPVIP / NM_TO_FT, 1)
-                        PUPVIP = Round(PUPVIP / NM_TO_FT, 1)
-                        OA1VIP = Round(OA1VIP / NM_TO_FT, 1)
-                        OA2VIP = Round(OA2VIP / NM_TO_FT, 1)
+                        TPVIP = Round(TPVIP / P.NM_TO_FT, 1)
+                        PUPVIP = Round(PUPVIP / P.NM_TO_FT, 1)
+                        OA1VIP = Round(OA1VIP / P.NM_TO_FT, 1)
+                        OA2VIP = Round(OA2VIP / P.NM_TO_FT, 1)
                         units = " nm"
                     ElseIf intSetRange = 2 Then
-                        TPVIP = Round(TPVIP / FEET_PER_KM, 1)
-                        PUPVIP = Round(PUPVIP / FEET_PER_KM, 1)
-                        OA1VIP = Round(OA1VIP / FEET_PER_KM, 1)
-                        OA2VIP = Round(OA2VIP / FEET_PER_KM, 1)
+                        TPVIP = Round(TPVIP / L.FEET_PER_KM, 1)
+                        PUPVIP = Round(PUPVIP / L.FEET_PER_KM, 1)
+                        OA1VIP = Round(OA1VIP / L.FEET_PER_KM, 1)
+                        OA2VIP = Round(OA2VIP / L.FEET_PER_KM, 1)
                         units = " km"
                     End If
 
@@ -234,16 +234,16 @@ Partial Public Class cntDataCard
 
                     ' fix range to nm or km for labels
                     If intSetRange = 1 Then
-                        TPVRP = Round(TPVRP / NM_TO_FT, 1)
-                        PUPVRP = Round(PUPVRP / NM_TO_FT, 1)
-                        OA1VRP = Round(OA1VRP / NM_TO_FT, 1)
-                        OA2VRP = Round(OA2VRP / NM_TO_FT, 1)
+                        TPVRP = Round(TPVRP / P.NM_TO_FT, 1)
+                        PUPVRP = Round(PUPVRP / P.NM_TO_FT, 1)
+                        OA1VRP = Round(OA1VRP / P.NM_TO_FT, 1)
+                        OA2VRP = Round(OA2VRP / P.NM_TO_FT, 1)
                         units = " nm"
                     ElseIf intSetRange = 2 Then
-                        TPVRP = Round(TPVRP / FEET_PER_KM, 1)
-                        PUPVRP = Round(PUPVRP / FEET_PER_KM, 1)
-                        OA1VRP = Round(OA1VRP / FEET_PER_KM, 1)
-                        OA2VRP = Round(OA2VRP / FEET_PER_KM, 1)
+                        TPVRP = Round(TPVRP / L.FEET_PER_KM, 1)
+                        PUPVRP = Round(PUPVRP / L.FEET_PER_KM, 1)
+                        OA1VRP = Round(OA1VRP / L.FEET_PER_KM, 1)
+                        OA2VRP = Round(OA2VRP / L.FEET_PER_KM, 1)
                         units = " km"
                     End If
                     lblVIPbrg.Text = fclsMain.cntDTC.numVRP_BRG_VAL.Text
@@ -329,16 +329,16 @@ Partial Public Class cntDataCard
 
                 ' fix range to nm or km for labels
                 If intSetRange = 1 Then
-                    TPVRP = Round(TPVRP / NM_TO_FT, 1)
-                    PUPVRP = Round(PUPVRP / NM_TO_FT, 1)
-                    OA1VRP = Round(OA1VRP / NM_TO_FT, 1)
-                    OA2VRP = Round(OA2VRP / NM_TO_FT, 1)
+                    TPVRP = Round(TPVRP / P.NM_TO_FT, 1)
+                    PUPVRP = Round(PUPVRP / P.NM_TO_FT, 1)
+                    OA1VRP = Round(OA1VRP / P.NM_TO_FT, 1)
+                    OA2VRP = Round(OA2VRP / P.NM_TO_FT, 1)
                     units = " nm"
                 ElseIf intSetRange = 2 Then
-                    TPVRP = Round(TPVRP / FEET_PER_KM, 1)
-                    PUPVRP = Round(PUPVRP / FEET_PER_KM, 1)
-                    OA1VRP = Round(OA1VRP / FEET_PER_KM, 1)
-                    OA2VRP = Round(OA2VRP / FEET_PER_KM, 1)
+                    TPVRP = Round(TPVRP / L.FEET_PER_KM, 1)
+                    PUPVRP = Round(PUPVRP / L.FEET_PER_KM, 1)
+                    OA1VRP = Round(OA1VRP / L.FEET_PER_KM, 1)
+                    OA2VRP = Round(OA2VRP / L.FEET_PER_KM, 1)
                     units = " km"
                 End If
                 lblVIPbrg.Text = fclsMain.cntDTC.numVRP_BRG_VAL.Text
@@ -454,16 +454,16 @@ Partial Public Class cntDataCard
 
                     ' fix range to nm or km for labels
                     If intSetRange = 1 Then
-                        TPVIP = Round(TPVIP / NM_TO_FT, 1)
-                        PUPVIP = Round(PUPVIP / NM_TO_FT, 1)
-                        OA1VIP = Round(OA1VIP / NM_TO_FT, 1)
-                        OA2VIP = Round(OA2VIP / NM_TO_FT, 1)
+                        TPVIP = Round(TPVIP / P.NM_TO_FT, 1)
+                        PUPVIP = Round(PUPVIP / P.NM_TO_FT, 1)
+                        OA1VIP = Round(OA1VIP / P.NM_TO_FT, 1)
+                        OA2VIP = Round(OA2VIP / P.NM_TO_FT, 1)
                         units = " nm"
                     ElseIf intSetRange = 2 Then
-                        TPVIP = Round(TPVIP / FEET_PER_KM, 1)
-                        PUPVIP = Round(PUPVIP / FEET_PER_KM, 1)
-                        OA1VIP = Round(OA1VIP / FEET_PER_KM, 1)
-                        OA2VIP = Round(OA2VIP / FEET_PER_KM, 1)
+                        TPVIP = Round(TPVIP / L.FEET_PER_KM, 1)
+                        PUPVIP = Round(PUPVIP / L.FEET_PER_KM, 1)
+                        OA1VIP = Round(OA1VIP / L.FEET_PER_KM, 1)
+                        OA2VIP = Round(OA2VIP / L.FEET_PER_KM, 1)
                         units = " km"
                     End If
 
@@ -490,16 +490,16 @@ Partial Public Class cntDataCard
 
                     ' fix range to nm or km for labels
                     If intSetRange = 1 Then
-                        TPVRP = Round(TPVRP / NM_TO_FT, 1)
-                        PUPVRP = Round(PUPVRP / NM_TO_FT, 1)
-                        OA1VRP = Round(OA1VRP / NM_TO_FT, 1)
-                        OA2VRP = Round(OA2VRP / NM_TO_FT, 1)
+                        TPVRP = Round(TPVRP / P.NM_TO_FT, 1)
+                        PUPVRP = Round(PUPVRP / P.NM_TO_FT, 1)
+                        OA1VRP = Round(OA1VRP / P.NM_TO_FT, 1)
+                        OA2VRP = Round(OA2VRP / P.NM_TO_FT, 1)
                         units = " nm"
                     ElseIf intSetRange = 2 Then
-                        TPVRP = Round(TPVRP / FEET_PER_KM, 1)
-                        PUPVRP = Round(PUPVRP / FEET_PER_KM, 1)
-                        OA1VRP = Round(OA1VRP / FEET_PER_KM, 1)
-                        OA2VRP = Round(OA2VRP / FEET_PER_KM, 1)
+                        TPVRP = Round(TPVRP / L.FEET_PER_KM, 1)
+                        PUPVRP = Round(PUPVRP / L.FEET_PER_KM, 1)
+                        OA1VRP = Round(OA1VRP / L.FEET_PER_KM, 1)
+                        OA2VRP = Round(OA2VRP / L.FEET_PER_KM, 1)
                         units = " km"
                     End If
                     lblVIPbrg.Text = fclsMain.cntDTC.numVRP_BRG_VAL.Text

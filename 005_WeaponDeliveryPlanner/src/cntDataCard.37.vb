@@ -65,7 +65,7 @@ Partial Public Class cntDataCard
     End Sub
 
     Function CreateAptSchedule() As Bitmap
-        Dim MyCampLib As BMSUtils.CampLib
+        Dim MyCampLib As F4Utils.CampLib
         Dim objNr As Integer
         Dim callsignToFlight() As Integer = Nothing
         Dim callsignArray(100, 1) As UInteger
@@ -113,7 +113,7 @@ Partial Public Class cntDataCard
             Exit Function
         End If
 
-        MyCampLib = New BMSUtils.CampLib()
+        MyCampLib = New F4Utils.CampLib()
 
         ReDim callsignToFlight(-1)
 

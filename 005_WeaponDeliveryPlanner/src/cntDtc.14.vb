@@ -46,7 +46,7 @@ Partial Public Class cntDTC
             ' The copy prompt appears only in mission mode. In campaign mode no copy is offered.
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             ' The unsaved flag follows the same switch as the table write. Campaign mode clears
@@ -93,7 +93,7 @@ Partial Public Class cntDTC
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             If blnCamp_TE Then
@@ -136,7 +136,7 @@ Partial Public Class cntDTC
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             If blnCamp_TE Then
@@ -179,7 +179,7 @@ Partial Public Class cntDTC
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             If blnCamp_TE Then
@@ -222,7 +222,7 @@ Partial Public Class cntDTC
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             If blnCamp_TE Then
@@ -265,7 +265,7 @@ Partial Public Class cntDTC
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
                 If MessageBox.Show("Do you want to copy the STPT to your callsign.ini?", "Question", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    CopyOpenMtoC()
+                    CopyHpnMtoC()
                 End If
             End If
             If blnCamp_TE Then

@@ -10,14 +10,14 @@ Partial Public Class cntHADB
 
     Dim C As New clsPhyconst, objC As New clsCoordinates
     Dim ProgramPath As String = My.Application.Info.DirectoryPath
-    Dim intPullingGs As Integer = 3, intZoomFactor As Integer = 40000
+    Public intPullingGs As Integer = 3, intZoomFactor As Integer = 40000
     Dim dblPUPtoPUPMANm As Double
     Dim dblDriftAngleDeg As Double
     Dim dblRollRadius As Double, dblPullRadius As Double, dblPushRadius As Double
     Dim dblPUPtoPUPMAfeet As Double, dblPUPtoPUPMMETERS As Double
     Dim dblINGRtoCMDprPUPMnm As Double
     Dim dblPullDeltaNM As Double, dblTotalPulloutNM As Double, dblTotalPulloutFeet As Double
-    Dim strDTC As String = "None", blnGettingCoords As Boolean = False
+    Public strDTC As String = "None", blnGettingCoords As Boolean = False
     Dim arrFile(500) As String, strHADBPrint(28, 1) As String
     Dim blnMouseClick As Boolean = True, blnGotTGT As Boolean = False
     Dim blnDoVIP As Boolean = False, blnShowPPTnr As Boolean = False

@@ -178,22 +178,16 @@ Partial Public Class cntHADB
 	Private dblGhostBearingDeg As Double
 	Private intAppOldHed As Integer
 	Private intAppNewHed As Integer
-	''' <summary>
-	''' Like every Integer field here, this starts at 0. Any arithmetic that divides by it must run
-	''' only after it has been set.
-	''' </summary>
-	Private intZoomFactor As Integer
 
-	Private dblVRP As STPT
-	Private dblPUP As STPT
-	Private dblOA1 As STPT
-    Private dblOA2 As STPT
-	Private blnGettingCoords As Boolean
+	Private dblVRP As cntTOSS.STPT
+	Private dblPUP As cntTOSS.STPT
+	Private dblOA1 As cntTOSS.STPT
+    Private dblOA2 As cntTOSS.STPT
     Private intFileLenght As Integer
-	Private TgtPiont As Coords
-	Private IpPiont As Coords
-	Private decOrig_TGT As STPT  ' origin
-	Private decOrig_IP As STPT  ' origin
+	Private TgtPiont As cntTOSS.Coords
+	Private IpPiont As cntTOSS.Coords
+	Private decOrig_TGT As cntTOSS.STPT  ' origin
+	Private decOrig_IP As cntTOSS.STPT  ' origin
 	Private strTGT_XYZ As String
 	Private strIP_XYZ As String
 	Public strIPcoords As String
@@ -215,8 +209,6 @@ Partial Public Class cntHADB
     ''' <summary>
     ''' All of these Boolean flags start as False until code sets them.
     ''' </summary>
-    Private blnGotTGT As Boolean
-    Private blnShowPPTnr As Boolean
 	Private blnTGT As Boolean
     Private blnIP As Boolean
 

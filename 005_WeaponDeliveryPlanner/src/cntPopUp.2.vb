@@ -14,14 +14,14 @@ Partial Public Class cntPopUp
     Dim strPopUpPrint(26, 1) As String
     Dim strTGTdeg_NE(2) As String, strIPdeg_NE(2) As String
     Dim strTGT_STPT_deg As String = "", strIP_STPT_deg As String = ""
-    Dim intIngressAlt As Integer = 100
-    Dim intDiveAngleDeg As Integer = 30
-    Dim intCAS As Integer = 500
+    Public intIngressAlt As Integer = 100
+    Public intDiveAngleDeg As Integer = 30
+    Public intCAS As Integer = 500
     Dim intTAS As Integer = 550
-    Dim intReleaseHeight As Integer = 3000
-    Dim intTrackingTime As Integer = 5
-    Dim dblPullingGs As Double = 3
-    Dim intAttackHeadingDeg As Integer = 0
+    Public intReleaseHeight As Integer = 3000
+    Public intTrackingTime As Integer = 5
+    Public dblPullingGs As Double = 3
+    Public intAttackHeadingDeg As Integer = 0
     Dim dblAttackHeadingRad As Double = 0
     Dim intAttackBrgDeg As Integer = 0
     Dim dblAttackBrgRad As Double = 0
@@ -50,7 +50,7 @@ Partial Public Class cntPopUp
     Dim dblT1_VIP(1), dblT1_VIPPUP(1), dblT1_VRP(1), dblT1_VRPPUP(1) As Double
     ' structure for these guys: N, E (Elv implied)
     Dim dblT2_VIP(1), dblT2_VIPPUP(1), dblT2_VRP(1), dblT2_VRPPUP(1) As Double
-    Dim strDTC As String = "None"
+    Public strDTC As String = "None"
     Dim blnGettingCoords As Boolean = False
     ''' <summary>
     ''' This array holds 501 entries, indices 0 to 500.

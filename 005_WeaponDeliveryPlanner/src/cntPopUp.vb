@@ -28,7 +28,6 @@ Partial Public Class cntPopUp
     Dim strDocument As String
     Dim decOrig_TGT As FalconPoint
     Dim decOrig_IP As FalconPoint
-    Dim strIP_STPT_deg As String
     Public strWaypoint As String
     Public strIPpoint As String
     Dim TargetElv As Integer
@@ -172,7 +171,6 @@ Partial Public Class cntPopUp
     Dim blnLoadedFlag As Boolean
     Public blnRef As Boolean
 
-    Dim blnDoVIP As Boolean
     Dim blnTGT As Boolean
     Dim blnIP As Boolean
 

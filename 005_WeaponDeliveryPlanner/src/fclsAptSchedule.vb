@@ -135,7 +135,7 @@ Public Class fclsAptSchedule
     End Sub
 
     Private Sub CreateAptSchedule()
-        Dim CampLib As DCS.CampLib
+        Dim CampLib As F4Utils.CampLib
         Dim FltNr As Integer
         Dim SquadNr As Integer
         Dim ObjSquId As Integer
@@ -170,7 +170,7 @@ Public Class fclsAptSchedule
         If fclsMain.SelFlightNr = -1 Then Exit Sub
         If fclsMain.FlightTable Is Nothing Then Exit Sub
 
-        CampLib = New DCS.CampLib
+        CampLib = New F4Utils.CampLib
 
         ' Rows 0 to 100, where column 0 is a flight index and column 1 is its departure time. Rows
         ' never filled stay zero.

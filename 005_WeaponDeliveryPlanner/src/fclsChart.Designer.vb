@@ -138,6 +138,7 @@ Partial Class fclsChart
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.MaximizeBox = False
+        Me.KeyPreview = True
         Me.Name = "fclsChart"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

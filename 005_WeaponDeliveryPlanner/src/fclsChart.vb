@@ -1,5 +1,5 @@
 Public Class fclsChart
-    Private L As New BMSUtils.CampLib
+    Private L As New F4Utils.CampLib
     ''' <summary>
     ''' The chart being shown: 0 is the ground chart and 1-4 are parking charts 1-4.
     ''' </summary>
@@ -29,7 +29,7 @@ Public Class fclsChart
             If fclsMain.strAPTLayout = "" Then
                 ' strAPTLayout must be set before CreateGroundChart, which builds the PNG file
                 ' name from it.
-                fclsMain.strAPTLayout = CStr(fclsMain.AirportTable(AptRow).name) + "_ACG"
+                fclsMain.strAPTLayout = L.FixName(fclsMain.AirportTable(AptRow).name) + "_ACG"
             End If
             '### Create Ground Chart ###
             CreateGroundChart(AptRow)
@@ -47,22 +47,22 @@ Public Class fclsChart
             ' from strParkingChart1-4. Runway indexes 0-3 map to strParkingChart1-4 and to SelRwy,
             ' so runway needs at least four entries. A chart whose name is already set is not
             ' redrawn here, even if its file is missing.
-            fclsMain.strParkingChart1 = CStr(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + CStr(fclsMain.AirportTable(AptRow).runway(0).nr)
+            fclsMain.strParkingChart1 = L.FixName(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + L.FixName(fclsMain.AirportTable(AptRow).runway(0).nr)
             CreateParkingChart(AptRow, 0)
             fclsMain.cntDTC.ParkingLoc1()
         End If
         If fclsMain.strParkingChart2 = "" Then
-            fclsMain.strParkingChart2 = CStr(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + CStr(fclsMain.AirportTable(AptRow).runway(1).nr)
+            fclsMain.strParkingChart2 = L.FixName(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + L.FixName(fclsMain.AirportTable(AptRow).runway(1).nr)
             CreateParkingChart(AptRow, 1)
             fclsMain.cntDTC.ParkingLoc2()
         End If
         If fclsMain.strParkingChart3 = "" Then
-            fclsMain.strParkingChart3 = CStr(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + CStr(fclsMain.AirportTable(AptRow).runway(2).nr)
+            fclsMain.strParkingChart3 = L.FixName(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + L.FixName(fclsMain.AirportTable(AptRow).runway(2).nr)
             CreateParkingChart(AptRow, 2)
             fclsMain.cntDTC.ParkingLoc3()
         End If
         If fclsMain.strParkingChart4 = "" Then
-            fclsMain.strParkingChart4 = CStr(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + CStr(fclsMain.AirportTable(AptRow).runway(3).nr)
+            fclsMain.strParkingChart4 = L.FixName(fclsMain.AirportTable(AptRow).name) + "_APC_RWY" + L.FixName(fclsMain.AirportTable(AptRow).runway(3).nr)
             CreateParkingChart(AptRow, 3)
             fclsMain.cntDTC.ParkingLoc4()
         End If

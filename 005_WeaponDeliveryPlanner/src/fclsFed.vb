@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class fclsFed
-    Dim L As New BMSUtils.CampLib
+    Dim L As New F4Utils.CampLib
     Dim P As New clsPhyconst
     Dim objC As New clsCoordinates
 

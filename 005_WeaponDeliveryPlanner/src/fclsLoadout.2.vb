@@ -255,6 +255,9 @@ Partial Public Class fclsLoadout
             ' Every aircraft gets 16 hardpoint slots (0 to 15); Preserve keeps any entries already
             ' there.
             ReDim Preserve Aircraft(Acn).LoadoutTable(15)
+            For Hpts As Integer = 0 To 15
+                If Aircraft(Acn).LoadoutTable(Hpts).WeaponID = 0 Then Aircraft(Acn).LoadoutTable(Hpts).Pylon = -1 : Aircraft(Acn).LoadoutTable(Hpts).Rack = -1
+            Next
         Next
 
         If cboType.Items.Count >= 4 Then
@@ -344,8 +347,8 @@ Partial Public Class fclsLoadout
             For Hpts As Integer = 0 To Aircraft(Acn).LoadoutTable.Length - 1 'set all fields to a default state
                 Aircraft(Acn).LoadoutTable(Hpts).WeaponID = 0
                 Aircraft(Acn).LoadoutTable(Hpts).WeaponCount = 0
-                Aircraft(Acn).LoadoutTable(Hpts).Pylon = 0
-                Aircraft(Acn).LoadoutTable(Hpts).Rack = 0
+                Aircraft(Acn).LoadoutTable(Hpts).Pylon = -1
+                Aircraft(Acn).LoadoutTable(Hpts).Rack = -1
             Next
         Next
         WeightsDragsFuel()

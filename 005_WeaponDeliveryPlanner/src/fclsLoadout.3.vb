@@ -23,12 +23,12 @@ Partial Public Class fclsLoadout
 
         ' A count of zero or less clears the hardpoint and returns early, so everything below this
         ' block runs only with a positive Amount. WeaponCount keeps Amount as given, so a negative
-        ' value is stored as is, while WeaponID, Pylon, Rack and Type become 0.
+        ' value is stored as is, while WeaponID and Type become 0 and Pylon and Rack -1 (none).
         If Amount <= 0 Then
             Aircraft(m_PilotSeat).LoadoutTable(Hpt).WeaponID = 0
             Aircraft(m_PilotSeat).LoadoutTable(Hpt).WeaponCount = Amount
-            Aircraft(m_PilotSeat).LoadoutTable(Hpt).Pylon = 0
-            Aircraft(m_PilotSeat).LoadoutTable(Hpt).Rack = 0
+            Aircraft(m_PilotSeat).LoadoutTable(Hpt).Pylon = -1
+            Aircraft(m_PilotSeat).LoadoutTable(Hpt).Rack = -1
             Aircraft(m_PilotSeat).LoadoutTable(Hpt).Type = 0
 
             ' Linked slots other than Ac get the cleared entry, following the same rule as the
@@ -216,7 +216,7 @@ Partial Public Class fclsLoadout
         End If
 
         RG = GetRack(Hpt, WpnID, Amount)   'Get Rack
-        If RG - 1 <> 0 Then
+        If RG <> -1 Then
             L.FixName(m_WeaponDataEntries(RG).Name)         'Make it human readable
         End If
 

@@ -301,10 +301,9 @@ Partial Public Class fclsLoadout
         '   sort column will be name column certainly not X column
         Try
             ' Rows end up ordered by name, not in StoresList order, so the last column carries the
-            ' StoresList index to map a row back. If clmName is missing, the catch leaves the rows
-            ' unsorted instead of failing the fill.
-            dgvLoadOut.Columns("clmName").SortMode = DataGridViewColumnSortMode.Programmatic
-            Dim SortCol As DataGridViewColumn = dgvLoadOut.Columns("clmName")
+            ' StoresList index to map a row back.
+            dgvLoadOut.Columns("Column0").SortMode = DataGridViewColumnSortMode.Programmatic
+            Dim SortCol As DataGridViewColumn = dgvLoadOut.Columns("Column0")
             dgvLoadOut.Sort(SortCol, System.ComponentModel.ListSortDirection.Ascending)
         Catch ex As Exception
         End Try

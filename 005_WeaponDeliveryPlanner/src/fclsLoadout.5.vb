@@ -406,14 +406,18 @@ Partial Public Class fclsLoadout
     Private Sub SetSeat()
         ' If no seat button is checked, m_PilotSeat keeps its previous value.
         If rbnLead.Checked = True Then
-            m_PilotSeat = EnumSeats.Lead
+            m_PilotSeat = Seat.Lead
         ElseIf rbnWingman.Checked = True Then
-            m_PilotSeat = EnumSeats.Wingman
+            m_PilotSeat = Seat.Wing
         ElseIf rbnElemLead.Checked = True Then
-            m_PilotSeat = EnumSeats.ElementLead
+            m_PilotSeat = Seat.ElemLead
         ElseIf rbnElemWingman.Checked = True Then
-            m_PilotSeat = EnumSeats.ElementWing
+            m_PilotSeat = Seat.ElemWing
         End If
+        blnLead = rbnLead.Checked
+        blnWing = rbnWingman.Checked
+        blnElmLead = rbnElemLead.Checked
+        blnElmWing = rbnElemWingman.Checked
         ' Any exception in the flight lookup chain, such as no mission data or a bad flight index,
         ' falls back to the type shown on the performance panel.
         Try

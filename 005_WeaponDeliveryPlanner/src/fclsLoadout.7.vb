@@ -166,12 +166,12 @@ RackFound:
     End Function
 
     ''' <summary>
-    ''' Runs the same search as GetPylon but returns the rack's own rackCT row. It returns 0, not
-    ''' -1, when nothing matches. Pylons with pylonCT 0 are not skipped, and class 5 keeps the name
+    ''' Runs the same search as GetPylon but returns the rack's own rackCT row, or -1 when nothing
+    ''' matches. Pylons with pylonCT 0 are not skipped, and class 5 keeps the name
     ''' "tank".
     ''' </summary>
     Private Function GetRack(ByVal Hpt As Integer, ByVal WpnId As Integer, ByVal Amount As Integer) As Integer
-        Dim rtnRackDT As Integer
+        Dim rtnRackDT As Integer = -1
         Dim rtnRackCT As Integer
 
 
@@ -185,9 +185,8 @@ RackFound:
         gNr = GetGroupNr(m_AcRackGroup(Hpt))
         If gNr <> -1 Then
 
-            ' Exit Function returns the default 0 here, not -1.
-            If m_BmsRackDataTable.RackGroups Is Nothing Then Exit Function
-            If m_BmsRackDataTable.RackGroups(gNr).pylonList Is Nothing Then Exit Function
+            If m_BmsRackDataTable.RackGroups Is Nothing Then Return rtnRackDT
+            If m_BmsRackDataTable.RackGroups(gNr).pylonList Is Nothing Then Return rtnRackDT
 
             For pyID As Integer = 0 To m_BmsRackDataTable.RackGroups(gNr).pylonList.Length - 1
                 For pyrID As Integer = 0 To m_BmsRackDataTable.RackGroups(gNr).pylonList(pyID).rackNameList.Length - 1

@@ -12,39 +12,6 @@ Imports BMS420Utils
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
 
-    Dim L As CampLib
-    Public MinorPart As Integer
-    Public Build As Integer
-    Public FileVersion As Short
-    Public LatestFmapFileVersion As Integer
-    Public Year As Integer
-    Public Month As Integer
-    Public Day As Integer
-    ' Theater size (cells)
-    Public TheaterXCells As Integer
-    Public TheaterYCells As Integer
-    Private XCELLS As Integer
-    Private YCELLS As Integer
-    ' Variables for saving the original wx data values after reading the weather in SFMap
-    Private Map_Wind_Heading As Integer
-    Private Map_Wind_Speed As Single
-    Private Map_StratusZ_Fair As Integer
-    Private Map_StratusZ_Incl As Integer
-    Private Map_ContrailLayer() As Integer
-    Public WeatherType(,) As Integer
-    Public Pressure(,) As Integer
-    Public Temperature(,) As Single
-    Public WindSpeed(,) As Single
-    Public WindHeading(,) As Single
-    Public WindSpeedNew(,,) As Single
-    Public WindHeadingNew(,,) As Single
-    Public CumulusBase(,) As Single
-    Public CumulusSize(,) As Single
-    Public CumulusDensity(,) As Integer
-    Public HasTowerCumulus(,) As Integer
-    Public HasShowerCumulus(,) As Integer
-    Public FogEndBelowLayerMapData(,) As Single
-    Private FogLayerZ(,) As Single
 
     ''' <summary>
     ''' ReadFMapDataNew reads the whole file into memory and parses it with one running offset.

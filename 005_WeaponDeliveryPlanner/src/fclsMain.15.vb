@@ -381,7 +381,7 @@ Partial Public Class fclsMain
         GetAirportID = -1
 
         Dim cntry As Integer
-        Dim cLib As New BMSUtils.CampLib
+        Dim cLib As New F4Utils.CampLib
 
         ' An unknown theater name gives ID -1, which GetTheaterRow maps to row 0. The search
         ' then uses the first theater's base.

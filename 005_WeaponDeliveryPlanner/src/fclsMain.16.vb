@@ -21,7 +21,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub SamIntel()
 
-        Dim vectorObj As BMSUtils.CampLib.Dvector3
+        Dim vectorObj As F4Utils.CampLib.Dvector3
         Dim classId, dataId As Integer
         Dim vuClasId, vuDataId As Integer
         Dim moveType, sclassType As Integer

@@ -208,14 +208,14 @@ Partial Public Class fclsMain
 
          End With
 
-         Dim ptTemp As PointF = P.HalfWay(ptPoint1, ptPoint2)
+         Dim ptTemp As PointF = objC.HalfWay(ptPoint1, ptPoint2)
 
          tblCampSTPT(intSTPT).HalfWayX = CDec(ptTemp.X)
          tblCampSTPT(intSTPT).HalfWayY = CDec(ptTemp.Y)
-         ' The track is scaled by P.RTD and passed through Single before storing.
-         ' MissionHalfPoints stores P.Track as returned.
-         tblCampSTPT(intSTPT).Track = CDec(P.RTD * CSng(P.Track(ptPoint1, ptPoint2)))
-         tblCampSTPT(intSTPT).Distance = P.Distance(ptPoint1, ptPoint2)
+         ' The track (degrees) is passed through Single before storing.
+         ' MissionHalfPoints stores objC.Track as returned.
+         tblCampSTPT(intSTPT).Track = CDec(CSng(objC.Track(ptPoint1, ptPoint2)))
+         tblCampSTPT(intSTPT).Distance = objC.Distance(ptPoint1, ptPoint2)
 
       Next intSTPT
 
@@ -246,12 +246,12 @@ Partial Public Class fclsMain
          ' track and distance it already held. Only the start point is checked.
          If ptPoint1.X <> 0 Then
 
-            Dim ptTemp As PointF = P.HalfWay(ptPoint1, ptPoint2)
+            Dim ptTemp As PointF = objC.HalfWay(ptPoint1, ptPoint2)
 
             tblMissionSTPT(intMSTPT).HalfWayX = CDec(ptTemp.X)
             tblMissionSTPT(intMSTPT).HalfWayY = CDec(ptTemp.Y)
-            tblMissionSTPT(intMSTPT).Track = P.Track(ptPoint1, ptPoint2)
-            tblMissionSTPT(intMSTPT).Distance = P.Distance(ptPoint1, ptPoint2)
+            tblMissionSTPT(intMSTPT).Track = objC.Track(ptPoint1, ptPoint2)
+            tblMissionSTPT(intMSTPT).Distance = objC.Distance(ptPoint1, ptPoint2)
 
          End If
 

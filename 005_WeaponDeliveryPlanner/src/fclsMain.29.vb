@@ -104,7 +104,7 @@ Partial Public Class fclsMain
                 pStpt.X = FlightTable(SelFlightNr).waypoints(l).GridX * P.KM_TO_FT
                 pStpt.Y = FlightTable(SelFlightNr).waypoints(l).GridY * P.KM_TO_FT
 
-                dist = Convert.ToDouble(P.Distance(pStpt, pFlight))
+                dist = Convert.ToDouble(objC.Distance(pStpt, pFlight))
                 ' A shortestDist of 0 means nothing recorded yet for this threat, so the first
                 ' waypoint always sets it.
                 If shortestDist > dist Or shortestDist = 0 Then shortestDist = dist
@@ -172,7 +172,7 @@ Partial Public Class fclsMain
                     Dim pointstpt As New PointF
                     pointstpt.X = FlightTable(SelFlightNr).waypoints(j).GridX * P.KM_TO_FT
                     pointstpt.Y = FlightTable(SelFlightNr).waypoints(j).GridY * P.KM_TO_FT
-                    d = Convert.ToDouble(P.Distance(pointstpt, pFlight))
+                    d = Convert.ToDouble(objC.Distance(pointstpt, pFlight))
                     If d < 1.5F * tblAF_PPT(i).FalconRNG Then
                         tblCampPPT(cnterPPT) = (tblAF_PPT(i))
                         tblMissionPPT(cnterPPT) = tblAF_PPT(i)

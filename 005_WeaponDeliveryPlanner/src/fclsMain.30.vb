@@ -1141,7 +1141,7 @@ Partial Public Class fclsMain
             lblBullseye.Visible = True
 
             ' Both points are built with their axes swapped: X comes from the Y value and Y from
-            ' the X value. The swap must stay the same for v1 and v2, or P.Track and P.Distance
+            ' the X value. The swap must stay the same for v1 and v2, or objC.Track and objC.Distance
             ' compare mismatched axes. The bullseye and CurPos share units, which is why both are
             ' scaled by the same P.KM_TO_FT.
             lblBullseye.Location = New Point(intPosX, intPosY)
@@ -1158,8 +1158,8 @@ Partial Public Class fclsMain
             ' The track is zero-padded to three digits, and the distance is converted from feet to
             ' nautical miles and rounded to whole miles. For example, a track of 45.3 and a
             ' distance of 12.6 nm give "045º/13".
-            Dim Track As String = Format(P.Track(v1, v2), "#000") & "º"
-            Dim Distance As String = Format(P.Distance(v1, v2) / P.NM_TO_FT, "#0")
+            Dim Track As String = Format(objC.Track(v1, v2), "#000") & "º"
+            Dim Distance As String = Format(objC.Distance(v1, v2) / P.NM_TO_FT, "#0")
 
             lblBullseye.Text = Track & "/" & Distance
 

@@ -10,15 +10,14 @@ Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
 
     Dim P As New clsPhyconst
-    Private L As New BMSUtils.CampLib
+    Private L As New F4Utils.CampLib
 
     Dim objC As New clsCoordinates
     Private SH As New clsStringHelper
 
-    Dim m_TrayMenu As New ContextMenuStrip()
     Public blnVersion As Boolean = True
 
-    Dim blnDebug As Boolean = False
+    Public blnDebug As Boolean = False
 
     ' recent mission files
     Public arrRecentCampList(4) As String
@@ -27,37 +26,36 @@ Partial Public Class fclsMain
     ''' </summary>
     Public arrRecentTeList(4) As String
 
-    Dim blnLargeThr As Boolean = False
+    Public blnLargeThr As Boolean = False
 
 
     '-------------------------------------------------------
     'New Map drawing code
-    Dim GameWorldW As Int32 = 2048  'Real World at scaling factor 0.3105
-    Dim GameWorldH As Int32 = 2048  'These must be even, in dual-screen, this will be the combined screen scale.
-    Dim CampW As Double = 3358699.5
-    Dim CampH As Double = 3358699.5
+    Public GameWorldW As Int32 = 2048  'Real World at scaling factor 0.3105
+    Public GameWorldH As Int32 = 2048  'These must be even, in dual-screen, this will be the combined screen scale.
+    Public CampW As Double = 3358699.5
+    Public CampH As Double = 3358699.5
     ''' <summary>
     ''' FeetPerPixel * 2048 pixels = 1639.98999 * 2048, which is about 3358699.5, the CampW and
     ''' CampH values. Change these three together.
     ''' </summary>
-    Dim FeetPerPixel As Double = 1639.989990234375
+    Public FeetPerPixel As Double = 1639.989990234375
     Dim picMapW As Int32 = 2048  'Real World at scaling factor 0.3105
     Dim picMapH As Int32 = 2048  'These must be even, in dual-screen, this will be the combined screen scale.
     Dim blnMap As Boolean = False
-    Dim blnLargeMap As Boolean = True
+    Public blnLargeMap As Boolean = True
     Dim MapFull As Double = 1
     Dim ZoomNr As Double = 0.3105
-    Dim ZoomLimit As Double = 0.3369140625
-    Dim MapZoom As Double = MapFull
-    Dim MapPoint As New Point(0, 0)
-    Dim MousePos As New Point(0, 0)
+    Public ZoomLimit As Double = 0.3369140625
+    Public MapZoom As Double = MapFull
+    Public MapPoint As New Point(0, 0)
+    Public MousePos As New Point(0, 0)
     Public MapFontSize As Int32 = 12
 
     Dim decOrig_TGT(1) As Double
     Dim decOrig_IP(1) As Double
 
     ' variables for printing
-    Dim pdoc As New System.Drawing.Printing.PrintDocument
 
     Public ProgramPath As String = My.Application.Info.DirectoryPath
     ''' <summary>
@@ -72,30 +70,30 @@ Partial Public Class fclsMain
 
     ' used to check for Falcon installed yes / no
     Public blnFalconInstalled As Boolean = False
-    Dim blnFalconFound As Boolean = False
+    Public blnFalconFound As Boolean = False
     Dim blnTheaterInstalled As Boolean = False
     Dim strFalconLoc As String = ""
-    Dim strFalconDir As String = ""
-    Dim strLastFalconDir As String = ""
+    Public strFalconDir As String = ""
+    Public strLastFalconDir As String = ""
     Dim strTdfLoc As String = ""
-    Dim strCallsignLoc As String = "\User\Config\"
-    Dim strMissionLoc As String = "\data\Campaign\"
-    Dim strCallsignFile As String = ""
-    Dim strMissionFile As String = ""
-    Dim strLastCallsignFile As String = ""
-    Dim strLastMissionFile As String = ""
-    Dim strLastCallsignDir As String = ""
-    Dim strLastMissionDir As String = ""
+    Public strCallsignLoc As String = "\User\Config\"
+    Public strMissionLoc As String = "\data\Campaign\"
+    Public strCallsignFile As String = ""
+    Public strMissionFile As String = ""
+    Public strLastCallsignFile As String = ""
+    Public strLastMissionFile As String = ""
+    Public strLastCallsignDir As String = ""
+    Public strLastMissionDir As String = ""
     ' main data file name for opening previous session
-    Dim strLastDataCardFile As String = ""
+    Public strLastDataCardFile As String = ""
 
     ' mission name for save mission as and print
-    Dim strMissionName As String = ""
+    Public strMissionName As String = ""
     ' mission name for mission file header to open
     Dim strWriteMission As String = ""
 
     ' used as user name for printing and configuration save
-    Dim strUserName As String = ""
+    Public strUserName As String = ""
     ' used as names for file save 
     Dim strNames As String = ""
 
@@ -116,7 +114,7 @@ Partial Public Class fclsMain
     ' terrain data file array
     Dim arrTdf(0) As String
     ' tacan info
-    Dim arrStatIls() As StationsIls = New StationsIls(0) {}
+    Public arrStatIls() As StationsIls = New StationsIls(0) {}
 
     ' Falcon variable two dimensions array
     Dim MagVar(,) As Single = New Single(0, 0) {}
@@ -160,15 +158,15 @@ Partial Public Class fclsMain
     Dim arrTheaters() As Theaters = New Theaters(0) {}
 
     ' PPT type variables
-    Dim tblABCoords() As ABCoords = New ABCoords(500) {}
+    Public tblABCoords() As ABCoords = New ABCoords(500) {}
     Dim tblNavaids() As Navaid = New Navaid(0) {}
 
     ' text length to show in flight list
     Dim intCallsignLenght As Int32 = 0
     Dim intMissionLenght As Int32 = 0
 
-    Dim IFF_POS_EVENTS As Int32 = 2                  'one for now and one to erase it
-    Dim IFF_TIME_EVENTS As Int32 = 12
+    Public IFF_POS_EVENTS As Int32 = 2                  'one for now and one to erase it
+    Public IFF_TIME_EVENTS As Int32 = 12
     Dim IFF_MAX_INTG_RANGE_NM As Single = 115      ' assume max MK-XII range of 100+nm as max
     Dim IFF_MODE_OFF As Int32 = -1
     Dim IFF_INVALID_MODE4KEY As Int32 = -2
@@ -186,7 +184,7 @@ Partial Public Class fclsMain
     Dim FF As FontFamily = FontFamily.GenericSansSerif
 
     Dim tblSamIntel() As Camp_PPT = New Camp_PPT(0) {}
-    Dim tblAF_PPT() As Camp_PPT = New Camp_PPT(0) {}
+    Public tblAF_PPT() As Camp_PPT = New Camp_PPT(0) {}
     Dim tblCheat_PptNoSpot() As Camp_PPT = New Camp_PPT(0) {}
     Dim tblCheat_PptOnMove() As Camp_PPT = New Camp_PPT(0) {}
     Dim tblCheat_PptInActive() As Camp_PPT = New Camp_PPT(0) {}
@@ -260,25 +258,25 @@ Partial Public Class fclsMain
     Dim strBoth_file As String = ""
     Dim strEWS_file As String = ""
     Dim strMFD_file As String = ""
-    Dim strRadio_file As String = ""
-    Dim strSystems_file As String = ""
+    Public strRadio_file As String = ""
+    Public strSystems_file As String = ""
     Dim strWeapons_file As String = ""
     Dim strHarm_file As String = ""
 
     ' number of fed files
-    Dim numFed As Int32 = 0
+    Public numFed As Int32 = 0
     ' load error text
     Dim LoadErrorText As String = ""
 
-    Dim FltRadio() As FltRad = New FltRad(-1) {}
+    Public FltRadio() As FltRad = New FltRad(-1) {}
 
     ' weapon loadout and rack group variable
-    Dim AcRackGroup(15) As String
+    Public AcRackGroup(15) As String
     ''' <summary>
     ''' Both bounds are inclusive, giving 151 rows by 61 columns.
     ''' </summary>
-    Dim RackGroupTable(150, 60) As Int32
-    Dim RackObjectTable(150) As RackObject
+    Public RackGroupTable(150, 60) As Int32
+    Public RackObjectTable(150) As RackObject
     Dim blnCT As Boolean = False ' Combat Ready Training
     Dim blnFED As Boolean = False ' Common FED data
     Dim blnACD As Boolean = False ' Common AC LOD data
@@ -293,7 +291,7 @@ Partial Public Class fclsMain
     Dim blnRWD As Boolean = False ' COMMON AC LOD DATA
     Dim blnSWD As Boolean = False ' WEAPON STRING 
     Dim blnSSD As Boolean = False ' STORES STRING 
-    Dim blnVCD As Boolean = False ' VIEW CONTROL TABLE
+    Public blnVCD As Boolean = False ' VIEW CONTROL TABLE
     Dim blnUCD As Boolean = False ' COMMON WEAPON STATUS 
     Dim blnVSD As Boolean = False ' View Definitions 
     Dim blnWCD As Boolean = False ' COMMON Waypoint type 
@@ -304,11 +302,11 @@ Partial Public Class fclsMain
     ''' </summary>
     Dim StoresList(64) As StoresStr ' weapon name list loaded from Bmsdata.ws (BMS4, BMS4.10+)
     ' loadouts slot "points"
-    Dim LoadoutTable(15) As Loadout
+    Public LoadoutTable(15) As Loadout
     '---------------------------
 
     ' lead table
-    Dim LeadTable(10) As Lead
+    Public LeadTable(10) As Lead
 
     ' string table
     Dim StringIndex(4016) As Int32
@@ -320,24 +318,24 @@ Partial Public Class fclsMain
     Dim EmbeddedFileInfoTabel(20) As EmbeddedFileInfo
 
     ' campaign
-    Dim CampaignTable(1) As CampaignClassDataType
-    Dim ObjectiveTable(-1) As BMSUtils.Objective
-    Dim ObjectiveDeltaTable(-1) As BMSUtils.ObjectiveDeltas
-    Dim TeamBasicInfoTable(8) As TeamBasicInfo
+    Public CampaignTable(1) As CampaignClassDataType
+    Public ObjectiveTable(-1) As BMSUtils.Objective
+    Public ObjectiveDeltaTable(-1) As BMSUtils.ObjectiveDeltas
+    Public TeamBasicInfoTable(8) As TeamBasicInfo
     Dim PersistantTable(-1) As PersistantObject 'In BMS there four diferent strutures to storage persistent Object.
     ''' <summary>
     ''' This holds 1001 pilot slots, indexes 0 to 1000.
     ''' </summary>
     Dim PilotsTable(1000) As Pilots ' Callsign/IDs for BMS 4.33+ data file
-    Dim CallsignTable(160) As Callsigns
+    Public CallsignTable(160) As Callsigns
     Dim PoliticalTable(100) As Political
-    Dim UnitTable(-1) As BMSUtils.Unit
+    Public UnitTable(-1) As BMSUtils.Unit
 
     ' reset all flights listbox
     Public SelFlightNr As Int32 = -1
 
     ' actual PPT
-    Dim PPT(-1) As PPTini
+    Public PPT(-1) As PPTini
 
     Public blnPPTloaded As Boolean = False ' flag if PPT data is loaded
 
@@ -381,14 +379,14 @@ Partial Public Class fclsMain
     'of changing the actual layer
     Dim Map_ContrailLayer(3) As Int32           'Address 01EF4380]
 
-    Dim WeatherType(,) As Int32 = New Int32(0, 0) {}            'Address 01EF4600]
+    Public WeatherType(,) As Int32 = New Int32(0, 0) {}            'Address 01EF4600]
 
-    Dim Pressure(,) As Int32 = New Int32(0, 0) {}               'Address 01EF3554]
-    Dim Temperature(,) As Single = New Single(0, 0) {}          'Address 01EF3558]
-    Dim WindSpeed(,) As Single = New Single(0, 0) {}            'Address 01EF355C]
-    Dim WindHeading(,) As Single = New Single(0, 0) {}          'Address 01EF3560]
-    Dim WindSpeedNew(,,) As Single = New Single(0, 0, 0) {}     'Address 01EF3564]
-    Dim WindHeadingNew(,,) As Single = New Single(0, 0, 0) {}   'Address 01EF35D4]
+    Public Pressure(,) As Int32 = New Int32(0, 0) {}               'Address 01EF3554]
+    Public Temperature(,) As Single = New Single(0, 0) {}          'Address 01EF3558]
+    Public WindSpeed(,) As Single = New Single(0, 0) {}            'Address 01EF355C]
+    Public WindHeading(,) As Single = New Single(0, 0) {}          'Address 01EF3560]
+    Public WindSpeedNew(,,) As Single = New Single(0, 0, 0) {}     'Address 01EF3564]
+    Public WindHeadingNew(,,) As Single = New Single(0, 0, 0) {}   'Address 01EF35D4]
 
     Dim WeatherTypeLarge(,) As Single = New Single(0, 0) {}     'Address 01EF4BC4]
     Dim PressureLarge(,) As Single = New Single(0, 0) {}        'Address 01EF4BC8]
@@ -404,7 +402,7 @@ Partial Public Class fclsMain
     Dim HasTowerCumulus(,) As Int32 = New Int32(0, 0) {}        'Address 01EF4BE0]
     Dim HasShowerCumulus(,) As Int32 = New Int32(0, 0) {}       'Address 01EF4BE0]
     'Fog Layer
-    Dim FogEndBelowLayerMapData(,) As Single = New Single(0, 0) {}  'Address 02006864]
+    Public FogEndBelowLayerMapData(,) As Single = New Single(0, 0) {}  'Address 02006864]
     ' Fog Z Coordinates (distance from the ground)
     Dim FogLayerZ(,) As Single = New Single(0, 0) {}            'Address 02006868]
 

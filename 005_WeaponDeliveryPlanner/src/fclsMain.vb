@@ -215,7 +215,7 @@ Partial Public Class fclsMain
     ''' carries no page number, so any page counter the handler uses has to be reset before each
     ''' Print call.
     ''' </summary>
-    Dim WithEvents pdoc As System.Drawing.Printing.PrintDocument
+    Dim WithEvents pdoc As New System.Drawing.Printing.PrintDocument
 
     Public AtoExp As Boolean
 
@@ -690,10 +690,10 @@ Partial Public Class fclsMain
     Public FileVersion As Short
 
     ' Array to hold data about theaters
-    Public TheaterTable() As Theater
-    Public CountryTable() As Country
-    Public AirportTable() As Airport
-    Public AreaTable() As Area
+    Public TheaterTable() As DatabaseStructs.Theater
+    Public CountryTable() As DatabaseStructs.Country
+    Public AirportTable() As DatabaseStructs.Airport
+    Public AreaTable() As DatabaseStructs.Area
 
     Public intSelApt As Integer             'Selected Apt from DTC... Not needed to be global
 
@@ -988,7 +988,7 @@ Partial Public Class fclsMain
     ''' The tray menu and its items are WithEvents, so their Click handlers follow whatever object
     ''' is assigned to these fields.
     ''' </summary>
-    Dim WithEvents m_TrayMenu As System.Windows.Forms.ContextMenuStrip
+    Dim WithEvents m_TrayMenu As New System.Windows.Forms.ContextMenuStrip
     Dim WithEvents mnuTrayDisplayForm As System.Windows.Forms.ToolStripMenuItem
     Dim WithEvents mnuTrayLoc As System.Windows.Forms.ToolStripMenuItem
     Dim WithEvents mnuTraySep1 As System.Windows.Forms.ToolStripSeparator

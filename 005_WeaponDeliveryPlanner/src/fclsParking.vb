@@ -2856,10 +2856,10 @@ Public Class fclsParking
         pName = fclsMain.RemoveBase(m_fName)
         bName = fclsMain.RemoveBase(m_ObjName)
 
-        ' Ground charts save as <base>_AGC.png. Parking charts add _APC_RWY and the runway name,
+        ' Ground charts save as <base>_ACG.png, the name fclsChart and the data card look for. Parking charts add _APC_RWY and the runway name,
         ' so each runway gets its own file.
         If m_GroundChart = True Then
-            fileName = pName & bName & "_AGC.png"
+            fileName = pName & bName & "_ACG.png"
 
             oName = bName & " Ground Chart"
         Else

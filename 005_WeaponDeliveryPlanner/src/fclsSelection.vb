@@ -7,7 +7,7 @@ Imports BMSUtils.F4Structs
 Public Class fclsSelection
 
   Dim Pack As Integer
-  Dim L As New BMSUtils.CampLib()
+  Dim L As New F4Utils.CampLib()
 
   Dim blnFlightCheck As Boolean = False
 

@@ -581,16 +581,6 @@ Get24:
         Return index
     End Function
 
-    ' Overview:    Function to obtain the first word of a line
-    Private Function FirstWordSpace(ByVal Line As String) As String
-        ' Returns the line up to its first space, trimmed. A line with no space comes back whole.
-        Dim i As Integer = 1
-
-        i = FirstSpace(Line)
-
-        FirstWordSpace = Mid(Line, 1, i)
-        FirstWordSpace = Trim(FirstWordSpace)
-    End Function
 
     ' Overview:    Function to obtain the first word of a comma delimited line
     Function FirstWordComma(ByVal Line As String) As String
@@ -654,39 +644,7 @@ Get24:
         ThirdWord = ThirdWord
     End Function
 
-    ' Overview:    Function to locate the first space in a line
-    Private Function FirstSpace(ByVal Line As String) As Integer
-        ' Returns the 1-based position of the first space. The last character is never examined,
-        ' so a line without a space returns its length: "NumGroups 12" gives 10 and "Rack" gives
-        ' 4.
-        Dim ch As Char
-        Dim ctr As Integer = 1
-        Dim max As Integer
 
-        max = Line.Length
-
-
-        Do Until (ctr = max)
-            ch = Mid(Line, ctr, 1)
-            If ch = " " Then
-                Exit Do
-            End If
-            ctr = ctr + 1
-        Loop
-        Return ctr
-    End Function
-
-    ' Overview:    Function to cut the first word of a line from the line
-    Private Function CutFirstWordSpace(ByVal Line As String) As String
-        Dim ctr As Integer
-
-        ctr = FirstSpace(Line)
-
-        ' With no space, FirstSpace returns the line length, so only the last character is left:
-        ' "Rack" gives "k".
-        CutFirstWordSpace = Mid(Line, ctr, Line.Length)
-        CutFirstWordSpace = Trim(CutFirstWordSpace)
-    End Function
 
 
 #End Region
