@@ -17,7 +17,7 @@ RESULTS=$(mktemp -d)
 passed=0; failed=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   name=$(basename "$dll" .dll)
-  timeout 900 mono "$RUNNER" "$dll" -noshadow -xml "$RESULTS/$name.xml"
+  timeout 900 mono "$RUNNER" "$dll" -noshadow -parallel none -xml "$RESULTS/$name.xml"
   if [ -f "$RESULTS/$name.xml" ]; then
     p=$(grep -o '<assembly [^>]*' "$RESULTS/$name.xml" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')
     f=$(grep -o '<assembly [^>]*' "$RESULTS/$name.xml" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')

@@ -1593,6 +1593,14 @@ namespace F4Utils
 		/// Turns a fixed-length, NUL-padded name buffer into a trimmed string. The first NUL ends
 		/// the name, and everything after it is ignored.
 		/// </summary>
+		/// <summary>
+		/// FixName for a name held in a String (read from a file as text).
+		/// </summary>
+		public string FixName(string name)
+		{
+			return FixName(name == null ? null : name.ToCharArray());
+		}
+
 		public string FixName(char[] nameChars)
 		{
 			string strHold;

@@ -99,7 +99,7 @@ Partial Public Class cntTOSS
     'control initialization
     Private Sub Setup()
         'Check if file exists in the current directory
-        Dim strFile As String = ProgramPath & ".\Setup.ini"
+        Dim strFile As String = ProgramPath & "\Setup.ini"
 
         Dim ConfigReturn_Ref, ConfigReturn_Delivery, ConfigReturn_LAT As String
         Dim ConfigReturn_IngrSpd, ConfigReturn_IngrHeight, ConfigReturn_PullingG As String
@@ -128,7 +128,7 @@ Partial Public Class cntTOSS
         Else
             MsgBox("File does not exists: " & strFile, MsgBoxStyle.Critical)
 
-            ' These defaults take the same path as INI values, so the inversion and range checks
+            ' These defaults take the same path as INI values, so the parsing and range checks
             ' below still apply.
             ConfigReturn_Ref = CStr(False)
             ConfigReturn_Delivery = CStr(False)
@@ -151,15 +151,8 @@ Partial Public Class cntTOSS
         'Start here with the searching for the value, if it failes than a default will be set
         If ConfigReturn_Ref <> "" Then
             Try
-                ' The stored Ref value is inverted: "True" in the INI gives blnRef = False, and
-                ' "False" gives True. A value that will not parse gives False. With no INI file
-                ' the default "False" ends up as blnRef = True.
+                ' A value that will not parse gives False.
                 blnRef = CBool(ConfigReturn_Ref)
-                If blnRef Then
-                    blnRef = False
-                Else
-                    blnRef = True
-                End If
             Catch ex As Exception
                 blnRef = False
             End Try
@@ -263,8 +256,8 @@ Partial Public Class cntTOSS
 
         'ReleaseSpd
         If IsNumeric(ConfigReturn_RelSpd) Then
-            If (CDbl(ConfigReturn_RelSpd) >= trbReleaseSpd.Minimum And CDbl(ConfigReturn_RelSpd) <= trbReleaseSpd.Maximum) Then
-                trbReleaseSpd.Value = CInt(ConfigReturn_RelSpd)
+            If (CDbl(ConfigReturn_RelSpd) / 10 >= trbReleaseSpd.Minimum And CDbl(ConfigReturn_RelSpd) / 10 <= trbReleaseSpd.Maximum) Then
+                trbReleaseSpd.Value = CInt(CDbl(ConfigReturn_RelSpd) / 10)
             Else
                 ' The fallback 50 is shown as 500 kt because the label multiplies by 10.
                 trbReleaseSpd.Value = 50
@@ -638,6 +631,7 @@ Partial Public Class cntTOSS
             lblTurnVal.Text = "Right"
             strTurnDirection = "Right"
         End If
+        strTurn = strTurnDirection
 
         ApproachHed()
 
@@ -658,6 +652,7 @@ Partial Public Class cntTOSS
     Public Sub ChangeRelAngle()
         lblRelAngleVal.Text = CStr(trbReleaseAngle.Value)
         intReleaseAngleDeg = trbReleaseAngle.Value
+        dblReleaseAngleRad = intReleaseAngleDeg * C.DTR
 
         ProgramFlow(False)
     End Sub

@@ -222,7 +222,7 @@ Public Class clsCoordinates
 
         'DDM (E,N)
         If (FeetE < 0 Or FeetE > m_CampW) Then Return "00,00.000/000,00.000"
-        If (FeetN < 0 Or FeetN > m_CampW) Then Return "00,00.000/000,00.000"
+        If (FeetN < 0 Or FeetN > m_CampH) Then Return "00,00.000/000,00.000"
         E = Math.Min(FeetE, m_CampW) 'Wir müssen die Vars benutzen, um Manipulation zu verhindern!
         N = Math.Min(FeetN, m_CampH)
         If E = 0 Then Return "00,00.000/000,00.000"

@@ -9,7 +9,8 @@ Public Class clsPhyconst
     Public Const RTD As Double = 180.0 / Math.PI          ' radians to degrees
     Public Const DEG_TO_MIN As Double = 60.0              ' minutes of arc in a degree
     Public Const FEET_PER_METER As Double = 3.28084
-    Public Const FEET_PER_KM As Double = 3280.84
+    ' The game's own kilometre: a 1024 km theater is 3358699.5 ft wide (fclsMain.ReadWdpDatabase).
+    Public Const FEET_PER_KM As Double = 3279.98
     Public Const KM_TO_FT As Double = FEET_PER_KM
     Public Const NM_TO_FT As Double = 6076.12
     Public Const FT_TO_NM As Double = 1.0 / NM_TO_FT

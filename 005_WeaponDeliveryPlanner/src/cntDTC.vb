@@ -21,7 +21,7 @@ Partial Public Class cntDTC
     ''' <summary>
     ''' Filled by ReadHarmList. It is empty after a read that found no valid lines.
     ''' </summary>
-    Private HarmSystems() As fclsMain.HarmList
+    Private HarmSystems() As fclsMain.HarmList = {}
 
 #Region "Campaign/TE"
     ''' <summary>

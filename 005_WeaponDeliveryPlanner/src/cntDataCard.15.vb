@@ -1337,9 +1337,8 @@ Partial Public Class cntDataCard
         If IsNumeric(Pitch) Then
             intPitch = CInt(Pitch)
             If Pitch >= 8 And Pitch <= 13 Then
-                ' The item set here is an Integer, so it is found only if cboPitch holds Integer
-                ' items; a string item "10" does not equal the number 10.
-                fclsMain.cntPerformance.cboPitch.SelectedItem = intPitch
+                ' cboPitch holds the pitches as text ("8" to "13").
+                fclsMain.cntPerformance.cboPitch.SelectedItem = CStr(intPitch)
             End If
         End If
 

@@ -58,8 +58,8 @@ Partial Public Class cntDataCard
         'Flight
         objIni.INIWrite(fName, "Flight", "Pilot1", lblLead.Text)
         ' Key numbers follow flight position, not control names: Pilot2 comes from lblWing1,
-        ' Pilot3 from lblElement and Pilot4 from lblWing4. The _IDM, _TCN, _TO, _LND and _Note
-        ' keys use the same four positions.
+        ' Pilot3 from lblElement and Pilot4 from lblWing4. The _IDM, _TCN, _TO, _LND, _Lsr and
+        ' _Mode23 keys use the same four positions.
         objIni.INIWrite(fName, "Flight", "Pilot2", lblWing1.Text)
         objIni.INIWrite(fName, "Flight", "Pilot3", lblElement.Text)
         objIni.INIWrite(fName, "Flight", "Pilot4", lblWing4.Text)
@@ -84,12 +84,15 @@ Partial Public Class cntDataCard
         objIni.INIWrite(fName, "Flight", "Element_LND", txtElement_Lnd.Text)
         objIni.INIWrite(fName, "Flight", "Wing4_LND", txtWing4_Lnd.Text)
 
-        ' The Note keys are filled from the txt*_Lsr boxes. The file keeps the Note name whatever
-        ' the boxes are called.
-        objIni.INIWrite(fName, "Flight", "Lead_Note", txtLead_Lsr.Text)
-        objIni.INIWrite(fName, "Flight", "Wing1_Note", txtWing1_Lsr.Text)
-        objIni.INIWrite(fName, "Flight", "Element_Note", txtElement_lsr.Text)
-        objIni.INIWrite(fName, "Flight", "Wing4_Note", txtWing4_Lsr.Text)
+        objIni.INIWrite(fName, "Flight", "Lead_Lsr", txtLead_Lsr.Text)
+        objIni.INIWrite(fName, "Flight", "Wing1_Lsr", txtWing1_Lsr.Text)
+        objIni.INIWrite(fName, "Flight", "Element_Lsr", txtElement_lsr.Text)
+        objIni.INIWrite(fName, "Flight", "Wing4_Lsr", txtWing4_Lsr.Text)
+
+        objIni.INIWrite(fName, "Flight", "Lead_Mode23", txtLead_Mode23.Text)
+        objIni.INIWrite(fName, "Flight", "Wing1_Mode23", txtWing1_Mode23.Text)
+        objIni.INIWrite(fName, "Flight", "Element_Mode23", txtElement_Mode23.Text)
+        objIni.INIWrite(fName, "Flight", "Wing4_Mode23", txtWing4_Mode23.Text)
 
         'Package
         objIni.INIWrite(fName, "Package", "CallSign1", rbnCallsign1.Text)

@@ -110,7 +110,7 @@ Fill_IP_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(1).Arrive <> CDate(FlightPlan(1).Depart) Then
+            If FlightPlan(1).Arrive <> FlightPlan(1).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(1).Arrive)
                 strTOS = L.GetTime(FlightPlan(1).Depart)
@@ -230,7 +230,7 @@ Fill_WP3_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(2).Arrive <> CDate(FlightPlan(2).Depart) Then
+            If FlightPlan(2).Arrive <> FlightPlan(2).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(2).Arrive)
                 strTOS = L.GetTime(FlightPlan(2).Depart)
@@ -324,7 +324,7 @@ Fill_WP4_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(3).Arrive <> CDate(FlightPlan(3).Depart) Then
+            If FlightPlan(3).Arrive <> FlightPlan(3).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(3).Arrive)
                 strTOS = L.GetTime(FlightPlan(3).Depart)
@@ -417,7 +417,7 @@ Fill_WP5_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(4).Arrive <> CDate(FlightPlan(4).Depart) Then
+            If FlightPlan(4).Arrive <> FlightPlan(4).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(4).Arrive)
                 strTOS = L.GetTime(FlightPlan(4).Depart)
@@ -511,7 +511,7 @@ Fill_WP6_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(5).Arrive <> CDate(FlightPlan(5).Depart) Then
+            If FlightPlan(5).Arrive <> FlightPlan(5).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(5).Arrive)
                 strTOS = L.GetTime(FlightPlan(5).Depart)
@@ -604,7 +604,7 @@ Fill_WP7_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(6).Arrive <> CDate(FlightPlan(6).Depart) Then
+            If FlightPlan(6).Arrive <> FlightPlan(6).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(6).Arrive)
                 strTOS = L.GetTime(FlightPlan(6).Depart)
@@ -697,7 +697,7 @@ Fill_WP8_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(7).Arrive <> CDate(FlightPlan(7).Depart) Then
+            If FlightPlan(7).Arrive <> FlightPlan(7).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(7).Arrive)
                 strTOS = L.GetTime(FlightPlan(7).Depart)
@@ -790,7 +790,7 @@ Fill_WP9_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(8).Arrive <> CDate(FlightPlan(8).Depart) Then
+            If FlightPlan(8).Arrive <> FlightPlan(8).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(8).Arrive)
                 strTOS = L.GetTime(FlightPlan(8).Depart)
@@ -883,7 +883,7 @@ Fill_WP10_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(9).Arrive <> CDate(FlightPlan(9).Depart) Then
+            If FlightPlan(9).Arrive <> FlightPlan(9).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(9).Arrive)
                 strTOS = L.GetTime(FlightPlan(9).Depart)
@@ -976,7 +976,7 @@ Fill_WP11_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(10).Arrive <> CDate(FlightPlan(10).Depart) Then
+            If FlightPlan(10).Arrive <> FlightPlan(10).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(10).Arrive)
                 strTOS = L.GetTime(FlightPlan(10).Depart)
@@ -1068,7 +1068,7 @@ Fill_WP12_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(11).Arrive <> CDate(FlightPlan(11).Depart) Then
+            If FlightPlan(11).Arrive <> FlightPlan(11).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(11).Arrive)
                 strTOS = L.GetTime(FlightPlan(11).Depart)
@@ -1161,7 +1161,7 @@ Fill_WP13_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(12).Arrive <> CDate(FlightPlan(12).Depart) Then
+            If FlightPlan(12).Arrive <> FlightPlan(12).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(12).Arrive)
                 strTOS = L.GetTime(FlightPlan(12).Depart)
@@ -1254,7 +1254,7 @@ Fill_WP14_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(13).Arrive <> CDate(FlightPlan(13).Depart) Then
+            If FlightPlan(13).Arrive <> FlightPlan(13).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(13).Arrive)
                 strTOS = L.GetTime(FlightPlan(13).Depart)
@@ -1347,7 +1347,7 @@ Fill_WP15_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(14).Arrive <> CDate(FlightPlan(14).Depart) Then
+            If FlightPlan(14).Arrive <> FlightPlan(14).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(14).Arrive)
                 strTOS = L.GetTime(FlightPlan(14).Depart)
@@ -1440,7 +1440,7 @@ Fill_WP16_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(15).Arrive <> CDate(FlightPlan(15).Depart) Then
+            If FlightPlan(15).Arrive <> FlightPlan(15).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(15).Arrive)
                 strTOS = L.GetTime(FlightPlan(15).Depart)
@@ -1533,7 +1533,7 @@ Fill_WP17_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(16).Arrive <> CDate(FlightPlan(16).Depart) Then
+            If FlightPlan(16).Arrive <> FlightPlan(16).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(16).Arrive)
                 strTOS = L.GetTime(FlightPlan(16).Depart)
@@ -1626,7 +1626,7 @@ Fill_WP18_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(17).Arrive <> CDate(FlightPlan(17).Depart) Then
+            If FlightPlan(17).Arrive <> FlightPlan(17).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(17).Arrive)
                 strTOS = L.GetTime(FlightPlan(17).Depart)
@@ -1719,7 +1719,7 @@ Fill_WP19_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(18).Arrive <> CDate(FlightPlan(18).Depart) Then
+            If FlightPlan(18).Arrive <> FlightPlan(18).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(18).Arrive)
                 strTOS = L.GetTime(FlightPlan(18).Depart)
@@ -1812,7 +1812,7 @@ Fill_WP20_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(19).Arrive <> CDate(FlightPlan(19).Depart) Then
+            If FlightPlan(19).Arrive <> FlightPlan(19).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(19).Arrive)
                 strTOS = L.GetTime(FlightPlan(19).Depart)
@@ -1905,7 +1905,7 @@ Fill_WP21_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(20).Arrive <> CDate(FlightPlan(20).Depart) Then
+            If FlightPlan(20).Arrive <> FlightPlan(20).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(20).Arrive)
                 strTOS = L.GetTime(FlightPlan(20).Depart)
@@ -1998,7 +1998,7 @@ Fill_WP22_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(21).Arrive <> CDate(FlightPlan(21).Depart) Then
+            If FlightPlan(21).Arrive <> FlightPlan(21).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(21).Arrive)
                 strTOS = L.GetTime(FlightPlan(21).Depart)
@@ -2091,7 +2091,7 @@ Fill_WP23_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(22).Arrive <> CDate(FlightPlan(22).Depart) Then
+            If FlightPlan(22).Arrive <> FlightPlan(22).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(22).Arrive)
                 strTOS = L.GetTime(FlightPlan(22).Depart)
@@ -2184,7 +2184,7 @@ Fill_WP24_Card:
         Else
 
             'Check for TOT or TOS
-            If FlightPlan(23).Arrive <> CDate(FlightPlan(23).Depart) Then
+            If FlightPlan(23).Arrive <> FlightPlan(23).Depart Then
                 'copy TOT value to string
                 strTOT = L.GetTime(FlightPlan(23).Arrive)
                 strTOS = L.GetTime(FlightPlan(23).Depart)

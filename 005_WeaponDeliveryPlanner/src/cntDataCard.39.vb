@@ -378,8 +378,8 @@ Partial Public Class cntDataCard
         Dim strDMS, strNorthing, strEasting As String
         Dim snglX, snglY As Single
 
-        snglX = fclsMain.CampaignTable(0).BullseyeX * P.KM_TO_FT
-        snglY = fclsMain.CampaignTable(0).BullseyeY * P.KM_TO_FT
+        snglX = CSng(fclsMain.CampaignTable(0).BullseyeX * P.KM_TO_FT)
+        snglY = CSng(fclsMain.CampaignTable(0).BullseyeY * P.KM_TO_FT)
 
         ' Y is passed before X, and swapping them would exchange the north and east axes. Both
         ' campaign values are stored in kilometres and are converted to feet above.

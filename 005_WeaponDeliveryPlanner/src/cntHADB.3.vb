@@ -76,7 +76,7 @@ Partial Public Class cntHADB
     End Sub
 
     Private Sub Setup()
-        Dim strIniFile As String = ProgramPath & ".\Setup.ini"
+        Dim strIniFile As String = ProgramPath & "\Setup.ini"
         ' Without the INI file, every slider keeps its designer value and no Change* routine runs
         ' from here.
         If System.IO.File.Exists(strIniFile) Then

@@ -67,7 +67,7 @@ Partial Public Class cntHADB
             If PicturePath = vbNullString Then Exit Sub
 
             'Show the profile
-            picProfile.BackgroundImage = Image.FromFile(PicturePath)
+            picProfile.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(PicturePath)))
 
         Catch ex As Exception
             ' If loading fails, the previous background image stays in place.

@@ -266,7 +266,7 @@ Partial Public Class cntPopUp
 
         ' If loading fails, the message is shown and the previous picture stays in place.
         Try
-            picProfile.Image = Image.FromFile(strPic)
+            picProfile.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strPic)))
             picProfile.BackgroundImageLayout = ImageLayout.Stretch
         Catch ex As Exception
             MessageBox.Show("An error has occurred with loading the correct picture! Error: " & ex.Message, "PopUp", MessageBoxButtons.OK, MessageBoxIcon.Error)

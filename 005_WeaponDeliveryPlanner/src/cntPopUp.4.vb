@@ -3,6 +3,7 @@ Imports System.Drawing.Drawing2D
 Imports BMS.Common
 Imports BMS.Systems
 Imports dbwdp.Db
+Imports WeaponDeliveryPlanner.clsPhyconst
 
 Partial Public Class cntPopUp
     Inherits System.Windows.Forms.UserControl

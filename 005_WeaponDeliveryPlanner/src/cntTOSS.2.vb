@@ -1,5 +1,6 @@
 Imports System.Math
 Imports BMSLocation
+Imports WeaponDeliveryPlanner.clsPhyconst
 
 Partial Public Class cntTOSS
     Inherits UserControl
@@ -561,7 +562,7 @@ Partial Public Class cntTOSS
             ' In VB an empty string also equals Nothing, so an empty path exits without a message.
             If PicturePath = Nothing Then Exit Sub
 
-            picProfile.BackgroundImage = System.Drawing.Image.FromFile(PicturePath)
+            picProfile.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(PicturePath)))
         Catch ex As Exception
             MessageBox.Show("An error has occurred with loading the correct picture! Error: " & ex.Message, "TOSS", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -19,8 +19,8 @@ Partial Public Class cntTOSS
     Public intDiveAngleDeg As Integer
     Public intReleaseAngleDeg As Integer ' Angle in Degrees
     ''' <summary>
-    ''' Holds radians while intReleaseAngleDeg holds degrees, and assigning either leaves the other
-    ''' as it was. For example, 30 degrees is about 0.5236 rad.
+    ''' Holds radians while intReleaseAngleDeg holds degrees; ChangeRelAngle sets both. For example,
+    ''' 30 degrees is about 0.5236 rad.
     ''' </summary>
     Private dblReleaseAngleRad As Double ' Angle in Rad
     Public intReleaseCAS As Integer
@@ -46,7 +46,7 @@ Partial Public Class cntTOSS
     Private intBombRange As Integer
     Private strBombType As String
     Private intAimOffDist As Integer
-    Private intAngleOff As Integer
+    Public intAngleOff As Integer
     Public intAttackHeadingDeg As Integer
     Private intAttackBearingDeg As Integer
     Private intApproachHeadingDeg As Integer

@@ -700,7 +700,7 @@ NextCount:
                 If File.Exists(local_file) Then
                     Try
                         ' Create a memory bitmap
-                        Dim tBitmap As New Bitmap(local_file)
+                        Dim tBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(local_file)))
                         If Not (tBitmap Is Nothing) Then
                             ' The clone is returned and the loaded bitmap is disposed.
                             memBitmap = CType(tBitmap.Clone(), Bitmap)

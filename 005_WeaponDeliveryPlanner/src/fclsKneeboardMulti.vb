@@ -1200,7 +1200,7 @@ Public Class fclsKneeboardMulti
         ' The page index maps directly to the file number: index 0 reads 7982.dds, index 15 reads
         ' 7997.dds.
         Nr = Nr + 7982
-        x = fclsMain.objectdir & "KoreaObj\" & Nr & ".dds"
+        x = fclsMain.threeddatadir & "KoreaObj\" & Nr & ".dds"
         ' A missing or unreadable file yields an empty transparent 1024 x 2048 page, never
         ' Nothing.
         If File.Exists(x) Then

@@ -25,9 +25,9 @@ Partial Public Class fclsLoadout
         ' shown and its tooltip text is empty.
         If LCase$(strPylon) = "- no weapon" Then strPylon = ""
         RackID = GetRack(Hpt, WpnID, Amount)
-        ' A rack ID of exactly 1 leaves the rack name empty; any other value is used as an index
+        ' A rack ID of -1 (no rack) leaves the rack name empty; any other value is used as an index
         ' into m_WeaponDataEntries.
-        If RackID - 1 <> 0 Then
+        If RackID <> -1 Then
             strRack = L.FixName(New String(m_WeaponDataEntries(RackID).Name))
             If LCase$(Mid$(strRack, 1, 2)) = "r " Then
                 strRack = Mid$(strRack, 2, strRack.Length)

@@ -674,4 +674,319 @@ Partial Public Class fclsMain
 
     End Sub
 #End Region
+
+#Region "UNI File w/Version"
+    ''' <summary>
+    ''' Splits the units from the UniFile parse into typed tables by runtime type, and also appends
+    ''' each one to UnitTable.
+    ''' </summary>
+    Private Sub ReadUniFile(ByVal classTableEntries As F4Structs.Falcon4EntityClassType(), ByVal version As Integer, ByVal contents As Byte())
+        Dim uf As New UniFile(contents, version, classTableEntries)
+        Dim units() As Unit
+        units = uf.units
+        If Not units Is Nothing Then
+            For Each u As Unit In units
+                Dim e As CampaignBase = u
+                Dim id As F4Structs.VU_ID = e.id
+                Dim entityType As UShort = e.entityType
+                Dim x As Short = e.x
+                Dim y As Short = e.y
+                Dim z As Single = e.z
+                Dim spotTime As UInteger = e.spotTime
+                Dim spotted As Short = e.spotted
+                Dim baseFlags As UShort = e.baseFlags
+                Dim owner As Byte = e.owner
+                Dim campId As Short = e.campId
+                Dim last_check As UInteger = u.last_check
+                Dim roster As Integer = u.roster
+                Dim unit_flags As Integer = u.unit_flags
+                Dim dest_x As Short = u.dest_x
+                Dim dest_y As Short = u.dest_y
+                Dim target_id As F4Structs.VU_ID = u.target_id
+                Dim cargo_id As F4Structs.VU_ID = u.cargo_id
+                Dim moved As Byte = u.moved
+                Dim losses As Byte = u.losses
+                Dim tactic As Byte = u.tactic
+                Dim current_wp As UShort = u.current_wp
+                Dim name_id As Short = u.name_id
+                Dim reinforcement As Short = u.reinforcement
+                Dim numWaypoints As UShort = u.numWaypoints
+                Dim waypoints As Waypoint() = u.waypoints
+                ' The checks run in order: AirUnit, then GroundUnit, then TaskForce. An AirUnit
+                ' that is not a Flight, Package or Squadron, or a GroundUnit that is neither
+                ' Battalion nor Brigade, is stored only in UnitTable.
+                If TypeOf u Is AirUnit Then
+                    If TypeOf u Is Flight Then
+                        Dim a As Flight = TryCast(u, Flight)
+                        Dim fuel_burnt As Integer = a.fuel_burnt
+                        Dim last_move As UInteger = a.last_move
+                        Dim last_combat As UInteger = a.last_combat
+                        Dim time_on_target As UInteger = a.time_on_target
+                        Dim mission_over_time As UInteger = a.mission_over_time
+                        Dim mission_target As Short = a.mission_target
+                        Dim use_loadout As Byte = a.use_loadout
+                        Dim weapons As Byte() = a.weapons
+                        Dim loadouts As Byte = a.loadouts
+                        Dim loadout As F4Structs.LoadoutStruct() = a.loadout
+                        Dim weapon As Short() = a.weapon
+                        Dim mission As Byte = a.mission
+                        Dim old_mission As Byte = a.old_mission
+                        Dim last_direction As Byte = a.last_direction
+                        Dim priority As Byte = a.priority
+                        Dim mission_id As Byte = a.mission_id
+                        Dim dummy As Byte = a.dummy
+                        Dim eval_flags As Byte = a.eval_flags
+                        Dim mission_context As Byte = a.mission_context
+                        Dim package As F4Structs.VU_ID = a.package
+                        Dim squadron As F4Structs.VU_ID = a.squadron
+                        Dim requester As F4Structs.VU_ID = a.requester
+                        Dim slots As Byte() = a.slots
+                        Dim pilots As Byte() = a.pilots
+                        Dim plane_stats As Byte() = a.plane_stats
+                        Dim player_slots As Byte() = a.player_slots
+                        Dim last_player_slot As Byte = a.last_player_slot
+                        Dim callsign_id As Byte = a.callsign_id
+                        Dim callsign_num As Byte = a.callsign_num
+                        ' For builds above 13261 the waypoint Formation byte is packed: the low
+                        ' nibble is the formation and the high nibble holds a second value stored
+                        ' with a bias of 8. Only the low nibble is written back. Example: 0x93
+                        ' gives formation 3 and a high value of 9 - 8 = 1. This tests the Build
+                        ' field, not the version argument.
+                        If Build > 13261 Then
+                            For i As Integer = 0 To a.waypoints.Length - 1
+                                Dim dummy2 As Byte = a.waypoints(i).Formation
+                                Dim f As Integer = dummy2 And &HF
+                                Dim x_ As Integer = (((dummy2 >> 4) And &HF) - 8)
+                                a.waypoints(i).Formation = f
+                            Next
+                        End If
+                        ' ReDim Preserve to upper bound FlightNR grows the array by one and copies
+                        ' it on every flight. After this step the length always equals FlightNR +
+                        ' 1 until the counter increments.
+                        ReDim Preserve FlightTable(FlightNR)
+                        FlightTable(FlightNR) = a
+                        FlightNR += 1
+                    ElseIf TypeOf u Is Package Then
+                        Dim b As Package = TryCast(u, Package)
+                        Dim elements As Byte = b.elements
+                        Dim element As F4Structs.VU_ID() = b.element
+                        Dim interceptor As F4Structs.VU_ID = b.interceptor
+                        Dim awacs As F4Structs.VU_ID = b.awacs
+                        Dim jstar As F4Structs.VU_ID = b.jstar
+                        Dim ecm As F4Structs.VU_ID = b.ecm
+                        Dim tanker As F4Structs.VU_ID = b.tanker
+                        Dim wait_cycles As Byte = b.wait_cycles
+                        Dim flights As Byte = b.flights
+                        Dim wait_for As Short = b.wait_for
+                        Dim iax As Short = b.iax
+                        Dim iay As Short = b.iay
+                        Dim eax As Short = b.eax
+                        Dim eay As Short = b.eay
+                        Dim bpx As Short = b.bpx
+                        Dim bpy As Short = b.bpy
+                        Dim tpx As Short = b.tpx
+                        Dim tpy As Short = b.tpy
+                        Dim takeoff As UInteger = b.takeoff
+                        Dim tp_time As UInteger = b.tp_time
+                        Dim package_flags As UInteger = b.package_flags
+                        Dim caps As Short = b.caps
+                        Dim requests As Short = b.requests
+                        Dim threat_stats As Short = b.threat_stats
+                        Dim responses As Short = b.responses
+                        Dim num_ingress_waypoints As Byte = b.num_ingress_waypoints
+                        Dim ingress_waypoints As Waypoint() = b.ingress_waypoints
+                        Dim num_egress_waypoints As Byte = b.num_egress_waypoints
+                        Dim egress_waypoints As Waypoint() = b.egress_waypoints
+                        Dim mis_request As F4Structs.MissionRequest = b.mis_request
+                        ReDim Preserve PackageTable(PackageNR)
+                        PackageTable(PackageNR) = b
+                        PackageNR += 1
+                    ElseIf TypeOf u Is Squadron Then
+                        Dim c As Squadron = TryCast(u, Squadron)
+                        Dim fuel As Integer = c.fuel
+                        Dim specialty As Byte = c.specialty
+                        Dim stores As Byte() = c.stores
+                        Dim pilots As Pilot() = c.pilots
+                        Dim schedule As Integer() = c.schedule
+                        Dim airbase_id As F4Structs.VU_ID = c.airbase_id
+                        Dim hot_spot As F4Structs.VU_ID = c.hot_spot
+                        Dim junk As F4Structs.VU_ID = c.junk
+                        Dim rating As Byte() = c.rating
+                        Dim aa_kills As Short = c.aa_kills
+                        Dim ag_kills As Short = c.ag_kills
+                        Dim as_kills As Short = c.as_kills
+                        Dim an_kills As Short = c.an_kills
+                        Dim missions_flown As Short = c.missions_flown
+                        Dim mission_score As Short = c.mission_score
+                        Dim total_losses As Byte = c.total_losses
+                        Dim pilot_losses As Byte = c.pilot_losses
+                        Dim squadron_patch As Byte = c.squadron_patch
+                        ReDim Preserve SquadronTable(SquadNR)
+                        SquadronTable(SquadNR) = c
+                        SquadNR += 1
+                    End If
+                ElseIf TypeOf u Is GroundUnit Then
+                    Dim tfc As GroundUnit = TryCast(u, GroundUnit)
+                    Dim orders As Byte = tfc.orders
+                    Dim division As Short = tfc.division
+                    Dim aobj As F4Structs.VU_ID = tfc.aobj
+                    If TypeOf u Is Battalion Then
+                        Dim v As Battalion = TryCast(u, Battalion)
+                        Dim last_move As UInteger = v.last_move
+                        Dim last_combat As UInteger = v.last_combat
+                        Dim parent_id As F4Structs.VU_ID = v.parent_id
+                        Dim last_obj As F4Structs.VU_ID = v.last_obj
+                        Dim lfx As Short = v.lfx
+                        Dim lfy As Short = v.lfy
+                        Dim rfx As Short = v.rfx
+                        Dim rfy As Short = v.rfy
+                        Dim supply As Byte = v.supply
+                        Dim fatigue As Byte = v.fatigue
+                        Dim morale As Byte = v.morale
+                        Dim heading As Byte = v.heading
+                        Dim final_heading As Byte = v.final_heading
+                        Dim dummy As Byte = v.dummy
+                        Dim position As Byte = v.position
+
+                        ReDim Preserve BattalionTable(BattalionNR)
+                        BattalionTable(BattalionNR) = v
+                        BattalionNR += 1
+                    ElseIf TypeOf u Is Brigade Then
+                        Dim w As Brigade = TryCast(u, Brigade)
+                        Dim element As F4Structs.VU_ID() = w.element
+                        Dim elements As Byte = w.elements
+
+                        ReDim Preserve BrigadeTable(BrigadeNR)
+                        BrigadeTable(BrigadeNR) = w
+                        BrigadeNR += 1
+                    End If
+                ElseIf TypeOf u Is TaskForce Then
+                    Dim tf As TaskForce = TryCast(u, TaskForce)
+                    Dim orders As Byte = tf.orders
+                    Dim supply As Byte = tf.supply
+
+                    ReDim Preserve TaskForceTable(TaskForceNR)
+                    TaskForceTable(TaskForceNR) = tf
+                    TaskForceNR += 1
+                End If
+                ' UnitTable must be non-Nothing before the first call because its Length is read
+                ' here. Every unit lands here, including those not matched by the type branches
+                ' above.
+                ReDim Preserve UnitTable(UnitTable.Length)
+                UnitTable(UnitNR) = u
+                UnitNR += 1
+
+            Next
+        End If
+
+    End Sub
+#End Region
+
+#Region "Campaign file structures"
+    ''' <summary>
+    ''' The campaign block (.CMP) as ReadCampaign fills it, field by field in file order.
+    ''' </summary>
+    Public Structure CampaignClassDataType
+        Dim CurrentTime As UInteger
+        Dim StartTime As UInteger
+        Dim TimeLimit As UInteger
+        Dim TE_VictoryPoints As Integer
+        Dim TE_Type As Integer
+        Dim TE_number_teams As Integer
+        Dim TE_number_aircraft() As Integer
+        Dim TE_number_f16s() As Integer
+        Dim TE_team As Integer
+        Dim TE_team_pts() As Integer
+        Dim TE_flags As Integer
+        Dim LastMajorEvent As UInteger
+        Dim LastResupply As UInteger
+        Dim LastRepair As UInteger
+        Dim LastReinforcement As UInteger
+        Dim TimeStamp As Short
+        Dim Group As Short
+        Dim GroundRatio As Short
+        Dim AirRatio As Short
+        Dim AirDefenseRatio As Short
+        Dim NavalRatio As Short
+        Dim Brief As Short
+        Dim TheaterSizeX As Short
+        Dim TheaterSizeY As Short
+        Dim CurrentDay As Byte
+        Dim ActiveTeam As Byte
+        Dim DayZero As Byte
+        Dim EndgameResult As Byte
+        Dim Situation As Byte
+        Dim EnemyAirExp As Byte
+        Dim EnemyADExp As Byte
+        Dim BullseyeName As Byte
+        Dim BullseyeX As Short
+        Dim BullseyeY As Short
+        Dim TheaterName As String
+        Dim Scenario As String
+        Dim SaveFile As String
+        Dim UIName As String
+        Dim PlayerSquadronID As F4Structs.VU_ID
+        Dim NumRecentEventEntries As Short
+        Dim RecentEventEntries() As F4Structs.EventNode
+        Dim NumPriorityEventEntries As Short
+        Dim PriorityEventEntries() As F4Structs.EventNode
+        Dim CampMapSize As UShort
+        Dim CampMap() As Byte
+        Dim LastIndexNum As Short
+        Dim NumAvailableSquadrons As Short
+        Dim SquadInfo() As SquadInfo
+        Dim Tempo As Byte
+        Dim CreatorIP As UInteger
+        Dim CreationTime As UInteger
+        Dim CreationRand As UInteger
+    End Structure
+
+    Public Structure SquadInfo
+        Dim X As Single
+        Dim Y As Single
+        Dim id As F4Structs.VU_ID
+        Dim descriptionIndex As Short
+        Dim nameId As Short
+        Dim airbaseIcon As Short
+        Dim squadronPath As Short
+        Dim specialty As Byte
+        Dim currentStrength As Byte
+        Dim country As Byte
+        Dim airbaseName() As Char
+        Dim padding As Byte
+        Dim flags As Integer
+        Dim campId As Short
+        Dim texSet As Short
+        Dim squadronName() As Char
+    End Structure
+
+    Public Structure TeamBasicInfo
+        Dim teamFlag As Byte
+        Dim teamColor As Byte
+        Dim teamName As String
+        Dim teamMotto As String
+    End Structure
+
+    ''' <summary>
+    ''' One entry of the directory of a campaign/TE file: the embedded file's name, and the offset
+    ''' and size of its data.
+    ''' </summary>
+    Public Structure EmbeddedFileInfo
+        Dim Name As String
+        Dim Offset As UInteger
+        Dim Size As UInteger
+    End Structure
+
+    Public Structure Callsigns
+        Dim Name As String
+    End Structure
+
+    Public Structure Pilots
+        Dim Name As String
+    End Structure
+
+    Public Structure Political
+        Dim Name As String
+    End Structure
+#End Region
 End Class

@@ -8,6 +8,7 @@ Imports DevIL
 Imports Un4seen.Bass
 Imports System.Xml
 Imports BMSUtils.Coordinates
+Imports BMSUtils
 Imports WeaponDeliveryPlanner.frmThrdMessage
 
 Partial Public Class fclsMain
@@ -269,6 +270,11 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 30
             fclsWait.Text = "Standby... Loading Falcon4_DDP.xml"
             fclsWait.Refresh()
+            DirtyDataEntries = ddpTable.LoadDDP(DefaultObjectdir, objectdir & "FALCON4_DDP.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "DDP XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 40
             fclsWait.Text = "Standby... Loading Falcon4_FCD.xml"
             fclsWait.Refresh()
@@ -280,7 +286,7 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 50
             fclsWait.Text = "Standby... Loading Falcon4_FED.xml"
             fclsWait.Refresh()
-            FeatureEntryDataTable = fedTable.LoadFED(DefaultObjectdir, objectdir & "FALCON4_FED.xml", blnTest, g_nObectiveDataReadMode)
+            FeatureEntryDataTable = fedTable.LoadFED(DefaultObjectdir, objectdir & "FALCON4_FED.xml", blnTest, g_nObjectiveDataReadMode)
             If Not blnTest Then
                 LoadErrorText = LoadErrorText & "FED XML not found, reverting to binary." & vbNewLine
                 blnTest = blnReadFromXml
@@ -288,10 +294,15 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 60
             fclsWait.Text = "Standby... Loading Falcon4_ICD.xml"
             fclsWait.Refresh()
+            IRSTDataTable = icdTable.LoadICD(DefaultObjectdir, objectdir & "FALCON4_ICD.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "ICD XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 70
             fclsWait.Text = "Standby... Loading Falcon4_OCD.xml"
             fclsWait.Refresh()
-            ObjectDataEntries = ocdTable.LoadOCD(DefaultObjectdir, objectdir & "FALCON4_OCD.xml", blnTest, g_nObectiveDataReadMode)
+            ObjectDataEntries = ocdTable.LoadOCD(DefaultObjectdir, objectdir & "FALCON4_OCD.xml", blnTest, g_nObjectiveDataReadMode)
             If Not blnTest Then
                 LoadErrorText = LoadErrorText & "OCD XML not found, reverting to binary." & vbNewLine
                 blnTest = blnReadFromXml
@@ -299,7 +310,7 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 80
             fclsWait.Text = "Standby... Loading Falcon4_PDX.xml"
             fclsWait.Refresh()
-            PtDataEntriesExtended = pdxTable.LoadPDX(DefaultObjectdir, objectdir & "FALCON4_PDX.xml", blnTest, g_nObectiveDataReadMode)
+            PtDataEntriesExtended = pdxTable.LoadPDX(DefaultObjectdir, objectdir & "FALCON4_PDX.xml", blnTest, g_nObjectiveDataReadMode)
             If Not blnTest Then
                 LoadErrorText = LoadErrorText & "PDX XML not found, reverting to binary." & vbNewLine
                 blnTest = blnReadFromXml
@@ -315,15 +326,35 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 110
             fclsWait.Text = "Standby... Loading Falcon4_RCD.xml"
             fclsWait.Refresh()
+            RadarDataTable = rcdTable.LoadRCD(DefaultObjectdir, objectdir & "FALCON4_RCD.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "RCD XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 120
             fclsWait.Text = "Standby... Loading Falcon4_RKT.xml"
             fclsWait.Refresh()
+            RocketDataTable = rktTable.LoadRKT(DefaultObjectdir, objectdir & "FALCON4_RKT.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "RKT XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 130
             fclsWait.Text = "Standby... Loading Falcon4_RWD.xml"
             fclsWait.Refresh()
+            RwrDataTable = rwdTable.LoadRWD(DefaultObjectdir, objectdir & "FALCON4_RWD.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "RWD XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 140
             fclsWait.Text = "Standby... Loading Falcon4_SSD.xml"
             fclsWait.Refresh()
+            SquadronStoresDataTable = ssdTable.LoadSSD(DefaultObjectdir, objectdir & "FALCON4_SSD.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "SSD XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 150
             fclsWait.Text = "Standby... Loading Falcon4_SWD.xml"
             fclsWait.Refresh()
@@ -351,6 +382,11 @@ Partial Public Class fclsMain
             fclsWait.pgbWait.Value = 180
             fclsWait.Text = "Standby... Loading Falcon4_VSD.xml"
             fclsWait.Refresh()
+            VisualDataTable = vsdTable.LoadVSD(DefaultObjectdir, objectdir & "FALCON4_VSD.xml", blnTest)
+            If Not blnTest Then
+                LoadErrorText = LoadErrorText & "VSD XML not found, reverting to binary." & vbNewLine
+                blnTest = blnReadFromXml
+            End If
             fclsWait.pgbWait.Value = 190
             fclsWait.Text = "Standby... Loading Falcon4_WCD.xml"
             fclsWait.Refresh()
@@ -369,7 +405,7 @@ Partial Public Class fclsMain
             End If
             ' Feature and point-data counts are only rebuilt from the ObjectiveRelatedData folder
             ' in this read mode. Otherwise the loaded values remain.
-            If g_nObectiveDataReadMode = 0 Then
+            If g_nObjectiveDataReadMode = 0 Then
                 Dim strDir As String = objectdir & "\ObjectiveRelatedData"
                 Dim fedCounts() As F4Structs.ItemCountVec = fedTable.ReadXmlFedItemCount(strDir)
                 If fedCounts IsNot Nothing Then
@@ -417,8 +453,8 @@ Partial Public Class fclsMain
             SimACDefEntries = acdTable.LoadACD(DefaultObjectdir, objectdir & "FALCON4.acd", blnTest)
             classTableEntries = ctTable.LoadCT(DefaultObjectdir, objectdir & "FALCON4.ct", blnTest)
             FeatureDataEntries = fcdTable.LoadFCD(DefaultObjectdir, objectdir & "FALCON4.fcd", blnTest)
-            FeatureEntryDataTable = fedTable.LoadFED(DefaultObjectdir, objectdir & "FALCON4.fed", blnTest, g_nObectiveDataReadMode)
-            ObjectDataEntries = ocdTable.LoadOCD(DefaultObjectdir, objectdir & "FALCON4.ocd", blnTest, g_nObectiveDataReadMode)
+            FeatureEntryDataTable = fedTable.LoadFED(DefaultObjectdir, objectdir & "FALCON4.fed", blnTest, g_nObjectiveDataReadMode)
+            ObjectDataEntries = ocdTable.LoadOCD(DefaultObjectdir, objectdir & "FALCON4.ocd", blnTest, g_nObjectiveDataReadMode)
             SimWeaponDataEntries = swdTable.LoadSWD(DefaultObjectdir, objectdir & "FALCON4.swd", blnTest)
             UnitDataEntries = ucdTable.LoadUCD(DefaultObjectdir, objectdir & "FALCON4.ucd", blnTest)
             VehicleDataEntries = vcdTable.LoadVCD(DefaultObjectdir, objectdir & "FALCON4.vcd", blnTest)
@@ -433,7 +469,7 @@ Partial Public Class fclsMain
 
         Dim tsp = Date.Now - dtsTod
         Dim strHdrFile As String = threeddatadir & "KoreaObj.hdr"
-        HDRTable = Nothing
+        Me.HDRTable = Nothing
         ' On these builds the header is produced by the background worker, so HDRTable stays
         ' Nothing until that work completes. The IsBusy check is needed because RunWorkerAsync
         ' throws InvalidOperationException while the worker is still running.
@@ -447,7 +483,7 @@ Partial Public Class fclsMain
             ' Falls back to the Korea theater's objects folder, or the default install path if no
             ' theater is named "Korea".
             If File.Exists(strHdrFile) Then
-                HDRTable = hdrTable.ReadHDRTable(strHdrFile)
+                Me.HDRTable = hdrTable.ReadHDRTable(strHdrFile)
             Else
                 Dim num As Integer = -1
                 For i As Integer = 0 To arrTheaters.Length - 1
@@ -463,7 +499,7 @@ Partial Public Class fclsMain
                 End If
 
                 If File.Exists(DefObjDir & "KoreaObj.hdr") Then
-                    HDRTable = hdrTable.ReadHDRTable(DefObjDir & "KoreaObj.hdr")
+                    Me.HDRTable = hdrTable.ReadHDRTable(DefObjDir & "KoreaObj.hdr")
                 End If
             End If
         End If

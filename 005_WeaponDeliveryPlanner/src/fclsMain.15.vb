@@ -682,6 +682,106 @@ TryAgain:
 
     End Sub
 
+    ''' <summary>
+    ''' Opens a campaign (.cam) or TE (.tac) file: reads its directory of embedded files (laid out
+    ''' as GetObj reads it), unpacks the campaign block (.CMP: Int32 packed length, Int32 unpacked
+    ''' length, LZSS data) and hands each block to its reader: ReadCampaign, ReadObjFile,
+    ''' ReadObdFile, ReadPst and ReadUniFile. The tables they fill are emptied first. Returns False
+    ''' when the file is missing or a block can't be read.
+    ''' </summary>
+    Public Function OpenCampaignFile(fileName As String) As Boolean
+        If Not File.Exists(fileName) Then Return False
+        Dim buffer() As Byte = File.ReadAllBytes(fileName)
+
+        Try
+            Dim dirOffset As Integer = BitConverter.ToInt32(buffer, 0)
+            Dim fileCount As Integer = BitConverter.ToInt32(buffer, dirOffset)
+            dirOffset += 4
+            ReDim EmbeddedFileInfoTabel(fileCount - 1)
+            For I As Integer = 0 To fileCount - 1
+                Dim nameLength As Integer = buffer(dirOffset)
+                dirOffset += 1
+                EmbeddedFileInfoTabel(I).Name = System.Text.Encoding.Default.GetString(buffer, dirOffset, nameLength)
+                dirOffset += nameLength
+                EmbeddedFileInfoTabel(I).Offset = BitConverter.ToUInt32(buffer, dirOffset)
+                dirOffset += 4
+                EmbeddedFileInfoTabel(I).Size = BitConverter.ToUInt32(buffer, dirOffset)
+                dirOffset += 4
+            Next
+
+            intFileVer = ReadFileVersion(fileName)
+            intObjFileVer = intFileVer
+
+            ObjNr = 0
+            ReDim ObjectiveTable(-1)
+            NumObdEntries = 0
+            ReDim ObjectiveDeltaTable(-1)
+            NumPstEntries = 0
+            ReDim PersistantTable(-1)
+            UnitNR = 0 : FlightNR = 0 : PackageNR = 0 : SquadNR = 0 : BattalionNR = 0 : BrigadeNR = 0 : TaskForceNR = 0
+            ReDim UnitTable(-1)
+            ReDim FlightTable(-1)
+            ReDim PackageTable(-1)
+            ReDim SquadronTable(-1)
+            ReDim BattalionTable(-1)
+            ReDim BrigadeTable(-1)
+            ReDim TaskForceTable(-1)
+
+            For Each entry As EmbeddedFileInfo In EmbeddedFileInfoTabel
+                Dim block(CInt(entry.Size) - 1) As Byte
+                Array.Copy(buffer, CLng(entry.Offset), block, 0, CLng(entry.Size))
+                Select Case Path.GetExtension(entry.Name).ToUpperInvariant
+                    Case ".CMP"
+                        Dim packedLength As Integer = BitConverter.ToInt32(block, 0)
+                        Dim packed(packedLength - 1) As Byte
+                        Array.Copy(block, 8, packed, 0, packedLength)
+                        ReadCampaign(Lzss.Codec.Decompress(packed, BitConverter.ToInt32(block, 4)))
+                    Case ".OBJ"
+                        ReDim ObjectiveTable(BitConverter.ToInt16(block, 0) - 1)
+                        ReadObjFile(block, intObjFileVer, 0)
+                    Case ".OBD"
+                        Dim numDeltas As Integer = BitConverter.ToInt16(block, 0)
+                        ReDim Preserve ObjectiveDeltaTable(NumObdEntries + numDeltas - 1)
+                        ReadObdFile(block, intFileVer, numDeltas)
+                    Case ".PST"
+                        ReadPst(block, intFileVer)
+                    Case ".UNI"
+                        ReadUniFile(classTableEntries, intFileVer, block)
+                End Select
+            Next
+        Catch ex As Exception
+            Return False
+        End Try
+
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The version of a campaign or TE file: the number written as text in its embedded .VER
+    ''' file. -1 when the file has no such entry or can't be read.
+    ''' </summary>
+    Public Function ReadFileVersion(fName As String) As Integer
+        Try
+            Dim buffer() As Byte = File.ReadAllBytes(fName)
+            Dim dirOffset As Integer = BitConverter.ToInt32(buffer, 0)
+            Dim fileCount As Integer = BitConverter.ToInt32(buffer, dirOffset)
+            dirOffset += 4
+            For I As Integer = 0 To fileCount - 1
+                Dim nameLength As Integer = buffer(dirOffset)
+                Dim entryName As String = System.Text.Encoding.Default.GetString(buffer, dirOffset + 1, nameLength)
+                dirOffset += 1 + nameLength
+                Dim offset As Integer = BitConverter.ToInt32(buffer, dirOffset)
+                Dim size As Integer = BitConverter.ToInt32(buffer, dirOffset + 4)
+                dirOffset += 8
+                If Path.GetExtension(entryName).ToUpperInvariant = ".VER" Then
+                    Return CInt(Trim(System.Text.Encoding.Default.GetString(buffer, offset, size)))
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        Return -1
+    End Function
+
     Public Function CorrectAptName(Apt As String) As String
         CorrectAptName = Apt
         If InStr(Apt, " BFS") > 0 Then CorrectAptName = Apt.Replace(" BFS", "")

@@ -504,10 +504,11 @@ Partial Public Class fclsMain
         Dim _ProgramStart As New System.Diagnostics.ProcessStartInfo
         _ProgramStart.FileName = strDecoderFile
         _ProgramStart.Arguments = strCommand
-        _ProgramStart.UseShellExecute = True
+        _ProgramStart.UseShellExecute = False
         _ProgramStart.WindowStyle = ProcessWindowStyle.Normal
         Try
-            Process.Start(_ProgramStart)
+            ' The caller reads the .bmp right after this returns, so wait for the converter.
+            Process.Start(_ProgramStart).WaitForExit()
         Catch ex As Exception
             Return False
         End Try
@@ -614,8 +615,8 @@ Partial Public Class fclsMain
                 b.Dispose()
             End If
         End If
-        ' A Bitmap loaded from a file keeps that file open for as long as the Bitmap lives.
-        bitThrMap = New System.Drawing.Bitmap(strPath)
+        ' Read through a stream: GDI+ under Mono takes no backslash path.
+        bitThrMap = New System.Drawing.Bitmap(New MemoryStream(File.ReadAllBytes(strPath)))
         ' Only maps exactly 2048 wide are enlarged. ResizeImage keeps the aspect ratio, so 2048 by
         ' 1024 becomes 4096 by 2048.
         If blnLargeMap = True AndAlso bitThrMap.Width = 2048 Then
@@ -661,7 +662,7 @@ Partial Public Class fclsMain
                 b.Dispose()
             End If
         End If
-        bitThrMapWhite = New System.Drawing.Bitmap(strPath)
+        bitThrMapWhite = New System.Drawing.Bitmap(New MemoryStream(File.ReadAllBytes(strPath)))
         If blnLargeMap = True AndAlso bitThrMapWhite.Width = 2048 Then
             Dim sz = New Size
             sz.Width = 4096

@@ -573,7 +573,7 @@ Partial Public Class fclsMain
 
         ' Entity types are offset by 100 from their class table index, and out-of-range results
         ' return an empty array.
-        TypePos = CType(ObjectiveTable.Item(ObjNr), BMSUtils.CampaignBase).entityType - 100
+        TypePos = CType(ObjectiveTable(ObjNr), BMSUtils.CampaignBase).entityType - 100
         If TypePos <= 0 Or TypePos >= classTableEntries.Length Then Return RwyArray
 
         [Class] = classTableEntries(TypePos).vuClassData.classInfo_(2)

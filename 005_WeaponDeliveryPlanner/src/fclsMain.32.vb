@@ -225,4 +225,13 @@ Partial Public Class fclsMain
         Dim tileset As String
     End Structure
 
+    Public Enum RelType As Integer
+        NoRelations = 0
+        Allied = 1
+        Friendly = 2
+        Neutral = 3
+        Hostile = 4
+        War = 5
+    End Enum
+
 End Class

@@ -396,11 +396,11 @@ Partial Public Class fclsMain
     'Generic Decks
     Dim StratusBase(,) As Single = New Single(0, 0) {}          'Address 02006280]
     'Cumulus Layer
-    Dim CumulusBase(,) As Single = New Single(0, 0) {}          'Address 01EF4BD8]
-    Dim CumulusSize(,) As Single = New Single(0, 0) {}          'Address 01EF4BDC]
-    Dim CumulusDensity(,) As Int32 = New Int32(0, 0) {}         'Address 01EF4BE0]
-    Dim HasTowerCumulus(,) As Int32 = New Int32(0, 0) {}        'Address 01EF4BE0]
-    Dim HasShowerCumulus(,) As Int32 = New Int32(0, 0) {}       'Address 01EF4BE0]
+    Public CumulusBase(,) As Single = New Single(0, 0) {}          'Address 01EF4BD8]
+    Public CumulusSize(,) As Single = New Single(0, 0) {}          'Address 01EF4BDC]
+    Public CumulusDensity(,) As Int32 = New Int32(0, 0) {}         'Address 01EF4BE0]
+    Public HasTowerCumulus(,) As Int32 = New Int32(0, 0) {}        'Address 01EF4BE0]
+    Public HasShowerCumulus(,) As Int32 = New Int32(0, 0) {}       'Address 01EF4BE0]
     'Fog Layer
     Public FogEndBelowLayerMapData(,) As Single = New Single(0, 0) {}  'Address 02006864]
     ' Fog Z Coordinates (distance from the ground)
@@ -487,9 +487,9 @@ Partial Public Class fclsMain
         ReadWdpDatabase()
         If TheaterTable IsNot Nothing Then
             numTheaters = TheaterTable.Length
-            ' A table counts as loaded only with more than one row. Nothing, or a single row,
-            ' leaves its flag False.
-            If TheaterTable.Length > 1 Then
+            ' The theaters count as loaded with one row, the countries and airports only with more
+            ' than one. Nothing leaves the flag False.
+            If TheaterTable.Length > 0 Then
                 blnTheaters = True
             Else
                 blnTheaters = False

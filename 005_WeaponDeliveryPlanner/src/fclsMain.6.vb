@@ -140,11 +140,11 @@ Partial Public Class fclsMain
         strLastTeFile = iniSetup.INIRead(strIniFile, "Main", "TE")
         strLastCampFile = iniSetup.INIRead(strIniFile, "Main", "Camp")
         strCamTeTrn = iniSetup.INIRead(strIniFile, "Main", "CamTeTrn")
-        ' Only a numeric CamTeTrn is assigned; other text leaves CamTeTrn unchanged.
+        ' Only a numeric CamTeTrn is assigned; other text sets it to 0.
         If IsNumeric(strCamTeTrn) Then
             CamTeTrn = strCamTeTrn
         Else
-            strCamTeTrn = 0
+            CamTeTrn = 0
         End If
 
         strLastDataCardFile = iniSetup.INIRead(strIniFile, "Main", "DataCard")

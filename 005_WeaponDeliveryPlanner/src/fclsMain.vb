@@ -215,7 +215,7 @@ Partial Public Class fclsMain
     ''' carries no page number, so any page counter the handler uses has to be reset before each
     ''' Print call.
     ''' </summary>
-    Dim WithEvents pdoc As New System.Drawing.Printing.PrintDocument
+    Friend WithEvents pdoc As New System.Drawing.Printing.PrintDocument
 
     Public AtoExp As Boolean
 
@@ -944,12 +944,7 @@ Partial Public Class fclsMain
     Private g_bUseXmlDatabase As Boolean
 
     'Set values for processing objectiveinfo data
-    Private g_nObectiveDataReadMode As Integer
     Private g_sTileSet As String
-    ''' <summary>
-    ''' g_nObjectiveDataReadMode and g_nObectiveDataReadMode above are two distinct fields whose
-    ''' names differ by one letter. A value stored in one is never seen through the other.
-    ''' </summary>
     Private g_nObjectiveDataReadMode As Integer
 
     Public g_bEnableNewTerrain As Boolean

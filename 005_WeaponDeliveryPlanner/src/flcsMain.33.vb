@@ -612,14 +612,6 @@ Partial Public Class flcsMain
         Dim entries As Integer
     End Structure
 
-    Public Enum RelType As Integer
-        NoRelations = 0
-        Allied = 1
-        Friendly = 2
-        Neutral = 3
-        Hostile = 4
-        War = 5
-    End Enum
 
     Public Structure TE_Backup_STPT
         Dim FalconX As Single

@@ -3,17 +3,18 @@
 // campaign or TE file. The game's own record layouts can't be had, so each block holds a plain
 // layout of the same fields, little-endian, in the order the classes below declare them:
 //
-//   .OBJ / .OBD / .UNI block: Int16 count, Int32 unpacked size, Int32 packed size, then the
-//                             records packed with Lzss.Codec (Lzss.cs).
+//   .OBJ / .OBD / .UNI block: Int16 count, Int32 version, Int32 size of the records, then the
+//                             records.
 //   .PST block (not packed):  Int32 count, then the records.
 //   VU_ID = UInt32 num_, UInt32 creator_.
 //   CampaignBase = id, UInt16 entityType, Int16 x, Int16 y, Single z, UInt32 spotTime,
 //                  Int16 spotted, UInt16 baseFlags, Byte owner, Int16 campId.
 //   Objective    = CampaignBase, UInt32 lastRepair, Int32 obj_flags, Byte supply, fuel, losses,
 //                  Byte numStatuses, fstatus[numStatuses], Byte priority, Int16 nameId,
-//                  VU_ID parent, Byte first_owner, Byte links, links x LinkData (VU_ID id,
+//                  Int32 parent (its id's num_), Byte first_owner, Byte links, links x LinkData (VU_ID id,
 //                  Byte cost), Single detect_ratio; from version 103 on also Single
-//                  simPostion.x, simPostion.y, simHeaing.
+//                  simPostion.x, simPostion.y, simHeaing; from 106 on also Byte length and
+//                  ASCII CampName.
 //   ObjectiveDeltas = VU_ID id, UInt32 last_repair, Byte owner, supply, fuel, losses,
 //                  Byte numStatuses, fStatus[numStatuses].
 //   PersistantObject = Single x, Single y, VU_ID unionData, Int16 visType, Int16 flags.
@@ -116,13 +117,15 @@ namespace BMSUtils
         public byte[] fstatus;
         public byte priority;
         public short nameId;
-        public VU_ID parent;
+        /// <summary>The num_ of the parent objective's id.</summary>
+        public int parent;
         public byte first_owner;
         public byte links;
         public LinkData[] link_data;
         public float detect_ratio;
         public SimPosition simPostion;
         public float simHeaing;
+        public string CampName;
     }
 
     public class ObjectiveDeltas
@@ -353,17 +356,13 @@ namespace BMSUtils
             return wps;
         }
 
-        /// <summary>Unpacks a block that starts with Int16 count, Int32 unpacked size and Int32
-        /// packed size; gives the record count and a reader over the unpacked records.</summary>
-        internal static BinaryReader OpenPacked(byte[] contents, out int count)
+        /// <summary>A block that starts with Int16 count, Int32 version and Int32 size of the
+        /// records; gives the record count and a reader over the records.</summary>
+        internal static BinaryReader OpenBlock(byte[] contents, out int count)
         {
             count = BitConverter.ToInt16(contents, 0);
-            int unpacked = BitConverter.ToInt32(contents, 2);
-            int packed = BitConverter.ToInt32(contents, 6);
-            var data = new byte[packed];
-            Array.Copy(contents, 10, data, 0, packed);
-            byte[] plain = Lzss.Codec.Decompress(data, unpacked);
-            return new BinaryReader(new MemoryStream(plain));
+            int size = BitConverter.ToInt32(contents, 6);
+            return new BinaryReader(new MemoryStream(contents, 10, Math.Min(size, contents.Length - 10)));
         }
     }
 
@@ -376,7 +375,7 @@ namespace BMSUtils
         public ObjFile(byte[] contents, int version, int subVer)
         {
             int count;
-            using (var r = BlockReader.OpenPacked(contents, out count))
+            using (var r = BlockReader.OpenBlock(contents, out count))
             {
                 objectives = new Objective[count];
                 for (int i = 0; i < count; i++)
@@ -392,7 +391,7 @@ namespace BMSUtils
                     o.fstatus = r.ReadBytes(o.numStatuses);
                     o.priority = r.ReadByte();
                     o.nameId = r.ReadInt16();
-                    o.parent = BlockReader.ReadVuId(r);
+                    o.parent = r.ReadInt32();
                     o.first_owner = r.ReadByte();
                     o.links = r.ReadByte();
                     o.link_data = new LinkData[o.links];
@@ -407,6 +406,8 @@ namespace BMSUtils
                         o.simPostion.y = r.ReadSingle();
                         o.simHeaing = r.ReadSingle();
                     }
+                    if (version >= 106)
+                        o.CampName = Encoding.ASCII.GetString(r.ReadBytes(r.ReadByte()));
                     objectives[i] = o;
                 }
             }
@@ -421,7 +422,7 @@ namespace BMSUtils
         public ObdFile(byte[] contents, int version)
         {
             int count;
-            using (var r = BlockReader.OpenPacked(contents, out count))
+            using (var r = BlockReader.OpenBlock(contents, out count))
             {
                 deltas = new ObjectiveDeltas[count];
                 for (int i = 0; i < count; i++)
@@ -474,7 +475,7 @@ namespace BMSUtils
         public UniFile(byte[] contents, int version, Falcon4EntityClassType[] classTableEntries)
         {
             int count;
-            using (var r = BlockReader.OpenPacked(contents, out count))
+            using (var r = BlockReader.OpenBlock(contents, out count))
             {
                 var list = new List<Unit>();
                 for (int i = 0; i < count; i++)

@@ -30,7 +30,7 @@ namespace BMSUtils.F4Structs
     public struct ObjClassDataType
     {
         public short Index;
-        public string Name;
+        public char[] Name;
         public short DataRate;
         public short DeagDistance;
         public short PtDataIndex;
@@ -42,7 +42,7 @@ namespace BMSUtils.F4Structs
     public struct FeatureClassDataType
     {
         public short Index;
-        public string Name;
+        public char[] Name;
         public short RepairTime;
         public byte Priority;
         public ushort Flags;
@@ -107,7 +107,7 @@ namespace BMSUtils.F4Structs
 
     public struct WeaponListDataType
     {
-        public string Name;
+        public char[] Name;
         public short[] WeaponID;
         public byte[] Quantity;
     }
@@ -119,7 +119,7 @@ namespace BMSUtils.F4Structs
         public byte DamageType;
         public short Range;
         public ushort Flags;
-        public string Name;
+        public char[] Name;
         public byte[] HitChance;
         public byte FireRate;
         public byte Rariety;
@@ -140,8 +140,8 @@ namespace BMSUtils.F4Structs
         public short Index;
         public short HitPoints;
         public uint Flags;
-        public string Name;
-        public string NCTR;
+        public char[] Name;
+        public char[] NCTR;
         public float RCSfactor;
         public int MaxWt;
         public int EmptyWt;
@@ -176,7 +176,7 @@ namespace BMSUtils.F4Structs
         public float xEjectVel;
         public float yEjectVel;
         public float zEjectVel;
-        public string mnemonic;
+        public char[] mnemonic;
         public int weaponClass;
         public int domain;
         public int weaponType;
@@ -190,7 +190,7 @@ namespace BMSUtils.F4Structs
         public short[] VehicleType;
         public byte[] VehicleClass;
         public ushort Flags;
-        public string Name;
+        public char[] Name;
         public int MoveType;
         public short MovementSpeed;
         public short MaxRange;
@@ -234,11 +234,11 @@ namespace BMSUtils.F4Structs
     }
 
     public struct DirtyDataClassType { public byte[] data; }
-    public struct IRDataType { public string Name; }
-    public struct RadarDataType { public string Name; }
+    public struct IRDataType { public char[] Name; }
+    public struct RadarDataType { public char[] Name; }
     public struct RocketClassDataType { public short weaponId; }
-    public struct RwrDataType { public string Name; }
-    public struct VisualDataType { public string Name; }
+    public struct RwrDataType { public char[] Name; }
+    public struct VisualDataType { public char[] Name; }
     public struct CellState { public byte[] data; }
     public struct Weather { public byte[] data; }
     public struct MissionRequest { public byte[] data; }
@@ -282,8 +282,8 @@ namespace BMSUtils.F4Structs
         public short Formation;
         public double Fuel;
         public double Heading;
-        public double Latitude;
-        public double Longtitude;
+        public string Latitude;
+        public string Longtitude;
         public double Speed;
     }
 
@@ -292,7 +292,7 @@ namespace BMSUtils.F4Structs
         public string rackName;
         public int rackCT;
         public int stations;
-        public int[] wClass;
+        public string[] wClass;
         public int[] wId;
     }
 

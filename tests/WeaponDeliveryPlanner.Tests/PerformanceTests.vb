@@ -6,10 +6,22 @@ Imports dbwdp
 ''' Performance page (cntPerformance on the main form) against the engine tables, the loadout
 ''' hand-back, the airport chart name and the [Performance] section of Setup.ini.
 ''' </summary>
+<Collection("MainForm")>
 Public Class PerformanceTests
 
-    Private ReadOnly Main As fclsMain = WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
-    Private ReadOnly Perf As cntPerformance = Main.cntPerformance
+    ' Read on every use: My.Forms keeps one default form per thread, and the program's code uses the
+    ' one of the thread running the test.
+    Private ReadOnly Property Main As fclsMain
+        Get
+            Return WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+        End Get
+    End Property
+
+    Private ReadOnly Property Perf As cntPerformance
+        Get
+            Return Main.cntPerformance
+        End Get
+    End Property
 
     ''' <summary>
     ''' One airport, elevation 500 ft, runway 09 of RwyLength ft heading 90.
@@ -21,7 +33,7 @@ Public Class PerformanceTests
         apt.z = 500
         ReDim apt.runway(3)
         For r As Integer = 0 To 3
-            apt.runway(r).nr = If(r = 0, "09", "27").PadRight(3, ChrW(0)).ToCharArray
+            apt.runway(r).nr = If(r = 0, "09", If(r = 1, "27", "")).PadRight(3, ChrW(0)).ToCharArray
             apt.runway(r).coarse = If(r = 0, 90, 270)
             apt.runway(r).toda = RwyLength
         Next
@@ -79,30 +91,139 @@ Public Class PerformanceTests
         CheckTakeoff(New clsPW220)
     End Sub
 
+    ''' <summary>
+    ''' An F-16C-52 picked on the page: clsAircraftData names the F100-PW-229, which has no table of
+    ''' its own, and the page serves it from the PW200 (default) table.
+    ''' </summary>
     <Fact>
     Public Sub EngineWithoutOwnTableUsesPW200()
         SetAirport(9000)
-        SetAircraft(229, 19900, 48000)
-        Perf.ProgramFlow()
+        SetAircraft(200, 0, 0)
+        Dim Veh As New BMSUtils.F4Structs.VehicleClassDataType
+        Veh.Name = "F-16C-52"
+        Main.VehicleDataEntries = New BMSUtils.F4Structs.VehicleClassDataType() {Veh}
+        Main.blnLoaded = True
+        Main.blnVCD = True
+        Perf.FillCombobox()
+        Perf.cboType.SelectedItem = "F-16C-52"
+        Assert.Equal(229, Perf.CurrentEngine)
+        Assert.Equal(0, Main.SelVeh)
         CheckTakeoff(New clsPW200)
     End Sub
 
+    ''' <summary>
+    ''' The loadout editor run silently (DoClose, as the data card does) on an aircraft whose
+    ''' hardpoint 3 carries two 2000 lb stores: the load weight reaches the performance page.
+    ''' Weapon row 0 (the empty slot's id) weighs 100 lb, so an empty pylon or rack slot that is
+    ''' counted shows up in the total.
+    ''' </summary>
     <Fact>
-    Public Sub LoadoutHandedBackMovesTheTotals()
+    Public Sub LoadoutEditorMovesTheTotals()
         SetAirport(9000)
-        SetAircraft(200, 19900, 48000)
+        SetAircraft(200, 19000, 42300)
         Perf.ProgramFlow()
         Dim Before As Integer = CInt(Perf.lblGross_Val.Text)
-        ' What fclsLoadout.CloseForm hands back: two 2000 lb stores and a 2200 lb tank.
-        Perf.intLoadout = 4000
-        Perf.intDrag = 60
-        Perf.intExtFuel = 2200
-        Perf.SetFuel()
-        Perf.FillLoadoutDrag()
-        Assert.Equal(Before + 4000 + 2200, CInt(Perf.lblGross_Val.Text))
-        Assert.Equal(CStr(7162 + 2200), Perf.lblFuel_val.Text)
-        Assert.Equal("60", Perf.lblDrag_Val.Text)
-        Assert.Equal(New clsPW200().ClimbScheduleSOLDERA(60), Main.cntDataCard.lblSolderaClimb.Text)
+
+        Dim Veh As New BMSUtils.F4Structs.VehicleClassDataType
+        Veh.Name = "F-16C-52" : Veh.EmptyWt = 19000 : Veh.MaxWt = 42300 : Veh.FuelWt = 7162
+        ReDim Veh.Weapon(15) : ReDim Veh.Weapons(15)
+        Veh.Weapons(3) = &HFF : Veh.Weapon(3) = 0
+        Dim List As New BMSUtils.F4Structs.WeaponListDataType
+        List.WeaponID = New Short() {1} : List.Quantity = New Byte() {2}
+        Dim Empty As New BMSUtils.F4Structs.WeaponClassDataType
+        Empty.Name = "" : Empty.Weight = 100 : Empty.DragIndex = 1
+        Dim Bomb As New BMSUtils.F4Structs.WeaponClassDataType
+        Bomb.Name = "MK-84" : Bomb.Weight = 2000 : Bomb.DragIndex = 20 : Bomb.Index = 1
+        Dim Ct(1) As BMSUtils.F4Structs.Falcon4EntityClassType
+        For i As Integer = 0 To 1
+            Ct(i).vuClassData.classInfo_ = New Byte(7) {}
+        Next
+        Dim Sim As New BMSUtils.F4Structs.SimWeaponDataType
+        Sim.mnemonic = "MK-84" : Sim.weaponClass = 2 : Sim.weaponType = 3
+        Dim Load As New BMSUtils.F4Structs.LoadoutStruct
+        Load.WeaponID = New Short(15) {} : Load.WeaponCount = New Byte(15) {}
+        Load.WeaponID(3) = 1 : Load.WeaponCount(3) = 2
+
+        Main.VehicleDataEntries = New BMSUtils.F4Structs.VehicleClassDataType() {Veh}
+        Main.WeaponDataEntries = New BMSUtils.F4Structs.WeaponClassDataType() {Empty, Bomb}
+        Main.classTableEntries = Ct
+        Main.SimWeaponDataEntries = New BMSUtils.F4Structs.SimWeaponDataType() {Sim}
+
+        Dim f As New fclsLoadout
+        f.Loadout = New BMSUtils.F4Structs.LoadoutStruct() {Load}
+        f.NrOfAc = 1
+        f.classTableEntries = Main.classTableEntries
+        f.WeaponDataEntries = Main.WeaponDataEntries
+        f.WeaponListDataTable = New BMSUtils.F4Structs.WeaponListDataType() {List}
+        f.SimWeaponDataEntries = Main.SimWeaponDataEntries
+        f.VehicleDataEntries = Main.VehicleDataEntries
+        f.AcNr = 0
+        f.DoClose = True
+        f.Visible = False
+        f.Show()
+        f.Close()
+        f.Dispose()
+
+        Assert.Equal(4000, Perf.intLoadout)
+        Assert.Equal("4000", Perf.lblLoadout_Val.Text)
+        Assert.Equal(Before + 4000, CInt(Perf.lblGross_Val.Text))
+        Assert.Equal(New clsPW200().ClimbScheduleSOLDERA(Perf.intDrag), Main.cntDataCard.lblSolderaClimb.Text)
+    End Sub
+
+    ''' <summary>
+    ''' An airport without a chart picture: fclsChart has fclsParking draw the ground chart, saves it
+    ''' under the airport's _ACG name, and the DTC's chart lookup (LayoutLoc) finds it there.
+    ''' </summary>
+    <Fact>
+    Public Sub GroundChartDrawnAndFoundAgain()
+        SetAirport(9000)
+        Main.AirportTable(0).campId = 12
+        Dim Obj As New BMSUtils.Objective
+        Obj.campId = 12 : Obj.entityType = 101 : Obj.x = 100 : Obj.y = 100
+        Main.ObjectiveTable = New BMSUtils.Objective() {Obj}
+        Dim Ct(1) As BMSUtils.F4Structs.Falcon4EntityClassType
+        Ct(0).vuClassData.classInfo_ = New Byte(7) {}
+        Ct(1).vuClassData.classInfo_ = New Byte() {3, 2, 1, 0, 0, 0, 0, 0}
+        Main.classTableEntries = Ct
+        Dim Ocd As New BMSUtils.F4Structs.ObjClassDataType
+        Ocd.Name = "Airbase".ToCharArray
+        Main.ObjectDataEntries = New BMSUtils.F4Structs.ObjClassDataType() {Ocd}
+        ' One runway, a header for each direction (090 and 270), then its four corner points.
+        Dim Hdr(2) As BMSUtils.F4Structs.PtHeaderDataType
+        Hdr(0).type = 1 : Hdr(0).data = 90 : Hdr(0).nextHeader = 1
+        Hdr(1).type = 1 : Hdr(1).data = 270 : Hdr(1).nextHeader = 2
+        Hdr(2).type = 8 : Hdr(2).first = 0 : Hdr(2).count = 3 : Hdr(2).nextHeader = 0
+        Main.PtHeaderDataEntries = Hdr
+        Dim Pts(3) As BMSUtils.F4Structs.PtDataTypeExtended
+        For i As Integer = 0 To 3
+            Pts(i).type = 8
+            Pts(i).xOffset = If(i < 2, 4500, -4500)
+            Pts(i).yOffset = If(i = 0 Or i = 3, -75, 75)
+        Next
+        Main.PtDataEntriesExtended = Pts
+
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "wdp-perf-chart")
+        If IO.Directory.Exists(Dir) Then IO.Directory.Delete(Dir, True)
+        IO.Directory.CreateDirectory(Dir)
+        Main.ProgramPath = Dir
+        ' What cntDTC's Load does on the running main form.
+        GetType(cntDTC).GetField("ProgramPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Main.cntDTC, Dir)
+        Main.strChartDir = "\Charts\"
+        Main.strAPTLayout = ""
+        Main.strLayoutLoc = ""
+        Main.strParkingChart1 = "-" : Main.strParkingChart2 = "-" : Main.strParkingChart3 = "-" : Main.strParkingChart4 = "-"
+
+        Dim Chart As New fclsChart
+        Chart.AptRow = 0
+        Chart.Show()
+        Dim Shown As Boolean = Chart.cntChart.Image IsNot Nothing
+        Chart.Close()
+        Chart.Dispose()
+
+        Assert.Equal("Testfield_ACG", Main.strAPTLayout)
+        Assert.True(IO.File.Exists(Main.strLayoutLoc))
+        Assert.EndsWith("Testfield_ACG.png", Main.strLayoutLoc)
+        Assert.True(Shown)
     End Sub
 
     <Fact>
@@ -136,20 +257,44 @@ Public Class PerformanceTests
         Assert.Equal("29.92", Perf.lblQNH_Inch_Val.Text)
     End Sub
 
+    ''' <summary>
+    ''' The [Performance] section written by the main form when closing (WriteSetup) is read back by
+    ''' cntPerformance.Setup at the next start.
+    ''' </summary>
     <Fact>
     Public Sub SetupIniPerformanceSectionReadBack()
+        SetAirport(9000)
+        Dim Thr As New DatabaseStructs.Theater
+        Thr.id = 1 : Thr.base = 1 : Thr.name = "Korea".ToCharArray
+        Dim Cntry As New DatabaseStructs.Country
+        Cntry.id = 1 : Cntry.theaterId = 1 : Cntry.name = "Korea".ToCharArray
+        Main.TheaterTable = New DatabaseStructs.Theater() {Thr} : Main.numTheaters = 1
+        Main.CountryTable = New DatabaseStructs.Country() {Cntry} : Main.numCountries = 1
+        Main.AirportTable(0).countryId = 1
+        Main.ThrDatabaseName = "Korea"
+        Main.VehicleDataEntries = Nothing
+        Perf.FillCombobox()
+
         Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "wdp-perf-setup")
         IO.Directory.CreateDirectory(Dir)
         Main.ProgramPath = Dir
-        Dim Ini As New clsIni
-        Dim File As String = Main.ProgramPath & "\Setup.ini"
-        Ini.INIWrite(File, "Performance", "Temp", "27")
-        Ini.INIWrite(File, "Performance", "Pitch", "12")
-        Ini.INIWrite(File, "Performance", "Power", "1")
-        Ini.INIWrite(File, "Performance", "TaxiFuel", "300")
-        Ini.INIWrite(File, "Performance", "CruiseAlt", "22000")
+        IO.File.Delete(Dir & "\Setup.ini")
+        Perf.Database(7, "27")
+        Perf.txtTemp.Text = "27"
+        Perf.cboPitch.SelectedItem = "12"
+        Perf.cboPower.SelectedItem = "SOLDERA"
+        Perf.numTaxiFuel.Value = 300
+        Perf.txtCruiseAlt.Text = "22000"
+        Main.WriteSetup()
+
+        Perf.Database(7, "09")
+        Perf.txtTemp.Text = ""
         Perf.FillCombobox()
+        Perf.numTaxiFuel.Value = 0
+        Perf.txtCruiseAlt.Text = ""
         Perf.Setup()
+        Assert.Equal("Testfield", Perf.lblAPT_VAL.Text)
+        Assert.Equal("27", Perf.cboRWY.Text)
         Assert.Equal("27", Perf.txtTemp.Text)
         Assert.Equal("12", Perf.cboPitch.Text)
         Assert.Equal("SOLDERA", Perf.cboPower.Text)

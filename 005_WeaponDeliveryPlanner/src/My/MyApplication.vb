@@ -14,10 +14,9 @@ Namespace My
 
             fclsStartPicture.pgbProgress.Value = 0
             fclsStartPicture.Show()
-            ' GetFullPath(".") resolves against the current working directory, not the
-            ' executable's folder, so Setup.ini is read and created wherever the process was
-            ' started from.
-            strSetupFile = System.IO.Path.GetFullPath(".") & "\Setup.ini"
+            ' Setup.ini lives in the program folder, where fclsMain's Setup and WriteSetup read and
+            ' write it, so a first start and the next agree.
+            strSetupFile = My.Application.Info.DirectoryPath & "\Setup.ini"
 
             ' The setup panel marks a first run, when Setup.ini does not exist yet.
             If File.Exists(strSetupFile) = False Then
@@ -71,7 +70,7 @@ Namespace My
                                           & "Turn=True" & vbCrLf _
                                           & "AttackHdg=0" & vbCrLf _
                                           & "VIPtoPUP=3" & vbCrLf _
-                                          & "OA2toAO=0" & vbCrLf _
+                                          & "OA2atAO=0" & vbCrLf _
                                           & "HighLow=Low" & vbCrLf _
                                           & "Direction=North" & vbCrLf _
                                           & "Waypoint=5" & vbCrLf & vbCrLf _
@@ -99,13 +98,13 @@ Namespace My
                                           & "LAT=True" & vbCrLf _
                                           & "DiveAngle=0" & vbCrLf _
                                           & "IngressCAS=500" & vbCrLf _
-                                          & "IngressHeight=9" & vbCrLf _
+                                          & "IngressHeight=900" & vbCrLf _
                                           & "PullingGs=3" & vbCrLf _
                                           & "Turn=Right" & vbCrLf _
                                           & "OA2toPUP=3" & vbCrLf _
                                           & "ReleaseAngle=30" & vbCrLf _
                                           & "ReleaseCAS=450" & vbCrLf _
-                                          & "ReleaseHeight=3" & vbCrLf _
+                                          & "ReleaseHeight=300" & vbCrLf _
                                           & "AngleOff=30" & vbCrLf _
                                           & "AttackHdg=0" & vbCrLf _
                                           & "Waypoint=5" & vbCrLf & vbCrLf _
@@ -201,6 +200,7 @@ Namespace My
             'check bms
             If blnVersion = True Then
                 strLocalFalconLoc = loc.FalconLoc(KeyName)
+                KeyName = loc.FalconKey(strLocalFalconLoc)
 
                 strLancherExe = strLocalFalconLoc & "\Launcher.exe"
                 If File.Exists(strLancherExe) = True Then

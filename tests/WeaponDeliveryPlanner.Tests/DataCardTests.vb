@@ -1,0 +1,367 @@
+Imports Xunit
+Imports WeaponDeliveryPlanner
+Imports dbwdp
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports System.Windows.Forms
+
+''' <summary>
+''' The data card (cntDataCard on the main form): filling it from a mission file, changing flight,
+''' the backup card file, printing, the kneeboard textures and the airport schedule; then the rules
+''' those jobs rest on.
+''' </summary>
+<Collection("MainForm")>
+Public Class DataCardTests
+
+    ''' <summary>
+    ''' My.Forms keeps one default instance per thread, so both are taken on the thread the test runs on.
+    ''' </summary>
+    Private ReadOnly Property Main As fclsMain
+        Get
+            Return WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+        End Get
+    End Property
+
+    Private ReadOnly Property Card As cntDataCard
+        Get
+            Return Main.cntDataCard
+        End Get
+    End Property
+
+    Private Shared Function TempDir() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "card_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    Private Function CallPrivate(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
+        Return Target.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Target, Args)
+    End Function
+
+    Private Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of TextBox)
+        For Each c As Control In Parent.Controls
+            If TypeOf c Is TextBox Then Yield DirectCast(c, TextBox)
+            For Each t As TextBox In Boxes(c)
+                Yield t
+            Next
+        Next
+    End Function
+
+    ''' <summary>
+    ''' One theater whose base is itself, so LoadDataCard can look the theater up.
+    ''' </summary>
+    Private Sub SetTheater()
+        Dim thr As New DatabaseStructs.Theater
+        thr.id = 1
+        thr.base = 1
+        thr.name = "Korea".PadRight(40, ChrW(0)).ToCharArray
+        Main.TheaterTable = New DatabaseStructs.Theater() {thr}
+        Main.ThrDatabaseName = "Korea"
+        Main.intTheaterBase = 1
+    End Sub
+
+    ''' <summary>
+    ''' One airfield of that theater, Kunsan (id 7), runways 18 and 36 at 30 ft.
+    ''' </summary>
+    Private Sub SetAirport()
+        Dim cty As New DatabaseStructs.Country
+        cty.id = 1
+        cty.theaterId = 1
+        cty.name = "Korea".PadRight(20, ChrW(0)).ToCharArray
+        Main.CountryTable = New DatabaseStructs.Country() {cty}
+        Main.numCountries = 1
+        Dim apt As New DatabaseStructs.Airport
+        apt.id = 7
+        apt.countryId = 1
+        apt.campId = 1
+        apt.name = "Kunsan".PadRight(40, ChrW(0)).ToCharArray
+        apt.z = 30
+        apt.uhf = 292100
+        apt.tcnBand = "X".ToCharArray
+        apt.layout = "".ToCharArray
+        apt.Icao = "RKJK".ToCharArray
+        apt.Iata = "KUV".ToCharArray
+        ReDim apt.runway(3)
+        For r As Integer = 0 To 3
+            apt.runway(r).nr = If(r = 0, "18", "36").PadRight(3, ChrW(0)).ToCharArray
+            apt.runway(r).coarse = If(r = 0, 180, 360)
+        Next
+        Main.AirportTable = New DatabaseStructs.Airport() {apt}
+        Main.numAirports = 1
+        Main.SelFlightNr = -1
+    End Sub
+
+    Private Shared Function GameData(<CallerFilePath> Optional ByVal Me_ As String = "") As String
+        Return Path.Combine(Path.GetDirectoryName(Me_), "..", "..", "stubs", "GameInstall", "Data") & Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>
+    ''' Answers the flight selection dialog, once it is open, with flight Num of the opened file.
+    ''' </summary>
+    Private Function AnswerSelection(ByVal Num As UInteger) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If TypeOf f Is fclsSelection Then
+                                       t.Stop()
+                                       For i As Integer = 0 To Main.FlightTable.Length - 1
+                                           If Main.FlightTable(i).id.num_ = Num Then
+                                               Main.SelFlightID = Main.FlightTable(i).id
+                                               Main.SelFlightNr = i
+                                           End If
+                                       Next
+                                       f.DialogResult = DialogResult.OK
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' The stand-in game's class tables and Kunsan, then stubs/GameInstall's te_new.tac opened
+    ''' through the card (as File > Open does) with flight Num chosen.
+    ''' </summary>
+    Private Sub OpenMission(ByVal Num As UInteger)
+        Dim Objects As String = GameData() & Path.Combine("TerrData", "objects") & Path.DirectorySeparatorChar
+        Main.objectdir = Objects
+        Main.DefaultObjectdir = Objects
+        Main.threeddatadir = Objects
+        Main.MinorPart = 36
+        Main.Build = 20000
+        Main.blnFalconFound = True
+        Main.LoadDatabase()
+        Main.Side = 0
+        Main.blnLoaded = True
+        SetTheater()
+        SetAirport()
+        Dim t As Timer = AnswerSelection(Num)
+        Card.OpenFile(GameData() & Path.Combine("Campaign", "te_new.tac"))
+        t.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub OpenedMissionFillsTheCardForTheChosenFlight()
+        OpenMission(30)
+        Assert.Equal("te_new", Card.strMission)
+        ' Take-off at 08:00 and the departure airfield come from the file.
+        Assert.Equal("  08:00:00", Card.lblTOS1.Text)
+        Assert.Equal("Kunsan", Card.lblDepName.Text)
+        Assert.Equal(1, Card.SelFltInPack)
+        Assert.True(Card.rbnCallsign1.Checked)
+        Assert.Equal(Card.rbnCallsign1.Text, Card.lblCallsign1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DifferentFlightRefillsTheCardForIt()
+        OpenMission(30)
+        Dim First As String = Card.lblCallsign1.Text
+        Dim t As Timer = AnswerSelection(31)
+        Card.btnSelDiffFlight.PerformClick()
+        t.Dispose()
+        Assert.Equal(2, Card.SelFltInPack)
+        Assert.True(Card.rbnCallsign2.Checked)
+        Assert.Equal(Card.rbnCallsign2.Text, Card.lblCallsign1.Text)
+        Assert.NotEqual(First, Card.lblCallsign1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AirportScheduleDrawsTheDepartureBoardOfTheHomeBase()
+        OpenMission(30)
+        Dim Schedule As New fclsAptSchedule
+        Schedule.DcPath = TempDir() & Path.DirectorySeparatorChar
+        Schedule.MissionName = Card.strMission
+        Schedule.Package = Main.SelPackageName
+        Schedule.Callsign = Card.strCallsign
+        Schedule.Show()
+        Dim Board As Bitmap = DirectCast(Schedule.pnlSchedule.BackgroundImage, Bitmap)
+        Assert.Equal(New Size(600, 1200), Board.Size)
+        Assert.Equal("Kunsan", DirectCast(GetType(fclsAptSchedule).GetField("Airport", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Schedule), String))
+        Schedule.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SavedCardLoadsBackEveryBox()
+        Dim f As String = Path.Combine(TempDir(), "card.bdc")
+        Dim Values As New Dictionary(Of TextBox, String)
+        Dim n As Integer = 1000
+        SetTheater()
+        SetAirport()
+        ' A mission is open (so no loadout question), flight 1 of a two-flight package is selected.
+        Main.blnMissionLoaded = True
+        Main.blnLoaded = True
+        Card.rbnCallsign1.Checked = True
+        Card.lblAC1.Text = "2 F-16C"
+        Card.lblAC2.Text = "4 F-15C"
+        Card.lblAC3.Text = "2 F-16C"
+        Card.lblAC4.Text = "2 F-16C"
+        Card.lblAC5.Text = "1 E-3"
+        Card.lblDepName.Text = "Kunsan"
+        Card.lblArrName.Text = "Kunsan"
+        Card.lblAltnName.Text = "Kunsan"
+        For Each chb As CheckBox In {Card.chbAction, Card.chbTos, Card.chbHdg, Card.chbDist, Card.chbKias, Card.chbAlt, Card.chbFuel, Card.chbFormation}
+            chb.Checked = True
+        Next
+        For Each t As TextBox In Boxes(Card)
+            If t.Name = "" Then Continue For
+            n += 1
+            t.Text = CStr(n)
+            Values(t) = t.Text
+        Next
+        ' The selected flight's package TACAN is its lead's; the attack type is a profile name.
+        Card.txtTCN_1.Text = Card.txtLead_TCN.Text
+        Values(Card.txtTCN_1) = Card.txtLead_TCN.Text
+        Card.txtWpn_AttackType.Text = "None"
+        Values(Card.txtWpn_AttackType) = "None"
+        CallPrivate(Card, "SaveDataCard", f)
+
+        For Each t As TextBox In Values.Keys
+            t.Text = ""
+        Next
+        ' As btnLoadDataCard loads each of the three cards.
+        Card.LoadDataCard(f)
+        Card.FillDataCard()
+        Card.LoadCommCard(f)
+        Card.LoadBriefingCard(f)
+
+        Dim Lost As New List(Of String)
+        For Each kv In Values
+            ' These boxes are not part of the backup card; the EWS lines are shown from the DTC's
+            ' programs when the card is filled.
+            If {"txtEws1", "txtEws2", "txtEws3", "txtEws4", "txtEws5", "txtEws6", "txtBlueBlocks1", "txtBlueBlocks2", "txtBlueSafeArea", "txtHardDeck", "txtLaserCode1", "txtLaserCode2",
+                "txtLaserLST1", "txtLaserLST2", "txtRedBlocks1", "txtRedBlocks2", "txtRedSafeArea"}.Contains(kv.Key.Name) Then Continue For
+            If kv.Key.Text <> kv.Value Then Lost.Add(kv.Key.Name & "=" & kv.Key.Text & "/" & kv.Value)
+        Next
+        Assert.Empty(Lost)
+    End Sub
+
+    <Fact>
+    Public Sub PrintPageDrawsTheShownCardScaledIntoTheMargins()
+        Dim Page As New Bitmap(850, 1100)
+        Dim g As Graphics = Graphics.FromImage(Page)
+        g.Clear(Color.White)
+        Main.CurrentCard = 1
+        Card.lblDepName.Text = "KUNSAN"
+        Dim e As New PrintPageEventArgs(g, New Rectangle(50, 50, 750, 1000), New Rectangle(0, 0, 850, 1100), New PageSettings)
+        Card.PrintCardPage(Nothing, e)
+        g.Dispose()
+
+        Assert.False(e.HasMorePages)
+        ' The card (4:3) fills the margin width: text shows inside, nothing is drawn outside.
+        Dim Ink As Integer = 0
+        For y As Integer = 50 To 50 + 750 * 3 \ 4 - 1 Step 2
+            For x As Integer = 50 To 799 Step 2
+                If Page.GetPixel(x, y).R < 250 Then Ink += 1
+            Next
+        Next
+        Assert.True(Ink > 0)
+        Assert.Equal(Color.White.ToArgb, Page.GetPixel(20, 20).ToArgb)
+        Assert.Equal(Color.White.ToArgb, Page.GetPixel(400, 50 + 750 * 3 \ 4 + 20).ToArgb)
+    End Sub
+
+    <Fact>
+    Public Sub KneeboardPageIsWrittenAsDdsAndPreviewedFromThere()
+        Dim Dir As String = TempDir()
+        Directory.CreateDirectory(Path.Combine(Dir, "KoreaObj"))
+        Main.threeddatadir = Dir & Path.DirectorySeparatorChar
+        Main.objectdir = Path.Combine(Dir, "elsewhere") & Path.DirectorySeparatorChar
+        Dim Left(15) As fclsMain.Kneeboard
+        Dim Right(15) As fclsMain.Kneeboard
+        Left(0).Nr = 5 ' data card, left half
+        Right(0).Nr = 2 ' blank page
+        For i As Integer = 1 To 15
+            Left(i).Nr = -1
+            Right(i).Nr = -1
+        Next
+        CallPrivate(Card, "UpdateKneeboardMulti", Left, Right, False)
+
+        Dim Written As String = Path.Combine(Dir, "KoreaObj", "7982.dds")
+        Assert.True(File.Exists(Written))
+        Dim Page As Bitmap = DevIL.DevIL.LoadBitmap(Written)
+        Assert.Equal(New Size(2048, 2048), Page.Size)
+
+        Dim Preview As New fclsKneeboardMulti
+        Dim Half As Bitmap = DirectCast(CallPrivate(Preview, "GetOriginal", 0, True), Bitmap)
+        ' The preview reads the page just written, not an empty (transparent) page.
+        Assert.NotEqual(0, Half.GetPixel(512, 1024).A)
+        Preview.Dispose()
+    End Sub
+
+    ' ------------------------------------------------------------------ rules
+
+    <Theory>
+    <InlineData(0, 1000, "GRN ")>
+    <InlineData(30000, 2500, "BLU ")>
+    <InlineData(30000, 2499, "WHT ")>
+    <InlineData(16405, 3000, "WHT ")>
+    <InlineData(16404, 3000, "GRN ")>
+    <InlineData(2625, 200, "AMB ")>
+    <InlineData(2624, 5000, "RED ")>
+    Public Sub SolderaCodeTakesTheWorseOfVisibilityAndCloud(ByVal FogFt As Integer, ByVal CloudFt As Integer, ByVal Code As String)
+        Assert.Equal(Code, Card.SolderaColCode(FogFt, CloudFt))
+    End Sub
+
+    <Fact>
+    Public Sub TrendReportsAShiftOnceWithinTwoHours()
+        Dim L As New F4Utils.CampLib
+        Card.tblWeather(2).CumulusLayer = 3000
+        Card.BasicWeather.ShiftTime = New Long() {CLng(10 * L.CampaignHours), CLng(13 * L.CampaignHours)}
+        Card.BasicWeather.ShiftType = New Long() {3, 4}
+        Dim TrendWT As Integer = 0
+        Dim Args() As Object = {0, CUInt(9 * L.CampaignHours), 0, TrendWT, New PointF(0, 0)}
+        Dim Trend As String = DirectCast(CallPrivate(Card, "GetTrend", Args), String)
+        Assert.StartsWith("BECMG ", Trend)
+        Assert.Contains("BKN030", Trend)
+        Assert.Equal(2, CInt(Args(3)))
+        ' The same shift is not reported again; the next one is more than two hours away.
+        Assert.Equal("NOSIG ", DirectCast(CallPrivate(Card, "GetTrend", Args), String))
+    End Sub
+
+    <Fact>
+    Public Sub AirportRowShowsFrequenciesAndClearsForNoAirport()
+        Card.tblApt(0).Name = "Kunsan"
+        Card.tblApt(0).TCN = "75 X"
+        Card.tblApt(0).UHF = 292.1F
+        Card.tblApt(0).Elv = 29.6F
+        Card.tblApt(0).RWY = "36"
+        Card.tblApt(0).ILS = 110.3F
+        Card.tblApt(1) = New cntDataCard.Airport
+        Card.tblApt(1).Name = ""
+        Card.lblArrILS.Text = "old"
+        Card.FillAptLabels()
+        Assert.Equal("Kunsan", Card.lblDepName.Text)
+        Assert.Equal("292.100", Card.lblDEP_UHF.Text)
+        Assert.Equal("30", Card.lblDepElv.Text)
+        Assert.Equal("110.30", Card.lblDepILS.Text)
+        Assert.Equal("", Card.lblArrILS.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SwingTogglesTheFormationColumn()
+        Card.blnSwingFlpn = False
+        Card.SetSwingFltpln()
+        Assert.True(Card.blnSwingFlpn)
+        Assert.Equal("Swing", Card.lblFormation.Text)
+        Card.SetSwingFltpln()
+        Assert.Equal("Form", Card.lblFormation.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PackageTacanFollowsToTheLeadRowOnlyForTheSelectedFlight()
+        Card.SelFltInPack = 2
+        Card.txtLead_TCN.Text = "12Y"
+        Card.txtTCN_1.Text = "40Y"
+        Assert.Equal("40Y", Card.Packages(0).TCN)
+        Assert.Equal("12Y", Card.txtLead_TCN.Text)
+        Card.txtTCN_2.Text = "41Y"
+        Assert.Equal("41Y", Card.txtLead_TCN.Text)
+        Assert.Equal("41Y", Card.tblFlight(1).Lead_TCN)
+        Card.txtWing4_Mode23.Text = "4321"
+        Assert.Equal("4321", Card.tblFlight(1).Wing4_Mode23)
+    End Sub
+
+End Class

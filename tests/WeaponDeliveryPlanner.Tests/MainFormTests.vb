@@ -1,0 +1,215 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports System.Windows.Forms
+Imports Microsoft.Win32
+Imports Xunit
+Imports WeaponDeliveryPlanner
+
+''' <summary>
+''' The program's own start (My.MyApplication Startup, then fclsMain's Load) against the stand-in
+''' game install (stubs/GameInstall, found through the registry that Mono keeps in a folder), then
+''' the main window's jobs: a view switch, a recent file, a map check box, the measure tool,
+''' Setup.ini, and the lookups on tables the test fills. Needs an X display (Xvfb).
+''' </summary>
+<Collection("MainForm")>
+Public Class MainFormTests
+
+    Private ReadOnly Main As fclsMain = WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+    Private Shared Started As Boolean = False
+    ' Message boxes the program showed during Startup and Load (closed by the watcher).
+    Private Shared ReadOnly StartMessages As New List(Of String)
+    Private Shared LoadMessages() As String = {}
+    Private Shared Watcher As Threading.Timer
+
+    ' A message box would wait for a click no one gives: this closes each one and notes its text.
+    Private Shared Sub CloseMessageBoxes(ByVal State As Object)
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If F.GetType().Name = "MessageBoxForm" AndAlso F.IsHandleCreated Then
+                Dim T As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                SyncLock StartMessages
+                    StartMessages.Add(F.Text & ": " & If(T Is Nothing, "", CStr(T.GetValue(F))))
+                End SyncLock
+                F.BeginInvoke(New MethodInvoker(AddressOf F.Close))
+            End If
+        Next
+    End Sub
+
+    Private Shared Function GameInstall(<CallerFilePath> Optional ByVal Me_ As String = "") As String
+        ' The lowercase link to stubs/GameInstall: the terrain readers lowercase the install path.
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(Me_), "..", "..", "stubs", "gameinstall"))
+    End Function
+
+    Private Shared ReadOnly AppDir As String = Path.GetDirectoryName(GetType(fclsMain).Assembly.Location)
+
+    ''' <summary>Registry key of the stand-in install, Startup, then the main form's Load (once).</summary>
+    Public Sub New()
+        If Started Then Exit Sub
+        Started = True
+        Dim Reg As String = Path.Combine(Path.GetTempPath(), "wdp-registry-" & Process.GetCurrentProcess().Id)
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Reg)
+        Using K As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Benchmark Sims\Falcon BMS 4.37")
+            K.SetValue("baseDir", GameInstall())
+            K.SetValue("curTheater", "Korea")
+            K.SetValue("PilotName", "Viper")
+            K.SetValue("PilotCallsign", "Fang")
+        End Using
+        File.Delete(Path.Combine(AppDir, "Setup.ini"))
+        Watcher = New Threading.Timer(AddressOf CloseMessageBoxes, Nothing, 500, 500)
+        Dim App As Object = WeaponDeliveryPlanner.My.MyProject.Application
+        App.GetType().GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(App, New Object() {App, Nothing})
+        ' The name the user types in the first start's name dialog.
+        Call New clsIni().INIWrite(Path.Combine(AppDir, "Setup.ini"), "Main", "UserName", "Viper")
+        WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain.Show()
+        SyncLock StartMessages
+            LoadMessages = StartMessages.ToArray()
+        End SyncLock
+    End Sub
+
+    Private Function CallPrivate(ByVal Name As String) As Object
+        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, Nothing)
+    End Function
+
+    Private Function PrivateField(ByVal Name As String) As Object
+        Return GetType(fclsMain).GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Main)
+    End Function
+
+    Private Shared Function Ini(ByVal Section As String, ByVal Key As String) As String
+        Return New clsIni().INIRead(Path.Combine(AppDir, "Setup.ini"), Section, Key)
+    End Function
+
+    <Fact>
+    Public Sub StartupAndLoad_FindTheStandInInstallAndItsTheater()
+        ' First start: Setup.ini is written in the program folder, with the install Startup found.
+        Assert.True(File.Exists(Path.Combine(AppDir, "Setup.ini")))
+        Assert.Equal(GameInstall(), Ini("Main", "FalconDir"))
+        Assert.Equal("4.37", Ini("Main", "FalconKey"))
+        ' Load: the install, its version (the placeholder exe's file version) and the theater list.
+        Assert.Equal(GameInstall(), Main.strFalconDir)
+        Assert.Equal(37, Main.MinorPart)
+        Assert.Equal(23500, Main.Build)
+        Assert.Contains("Korea", Main.tscTheater.Items.Cast(Of String)())
+        Assert.Equal("Korea", CStr(Main.tscTheater.SelectedItem))
+        Assert.True(Main.Visible)
+        Assert.True(Main.cntDataCard.Visible)
+        ' Nothing on the start path was missing or failed.
+        Assert.Empty(LoadMessages)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsMenu_SwitchesViewsLikeTheToolbar()
+        Main.mnuMunition.PerformClick()
+        Assert.True(Main.cntMunition.Visible)
+        Assert.False(Main.cntThreats.Visible)
+        Assert.False(Main.tsbMunition.Enabled)
+        Main.mnuDTC.PerformClick()
+        Assert.True(Main.cntDTC.Visible)
+        Assert.False(Main.cntMunition.Visible)
+        Assert.False(Main.cntTOSS.Visible)
+        Main.mnuDataCard.PerformClick()
+        Assert.True(Main.cntDataCard.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateRecent_PutsTheOpenedFileFirstInItsListAndSavesIt()
+        Main.CamTeTrn = 0
+        Main.strLastCampFile = "C:\Camp\first.cam"
+        Main.UpdateRecent()
+        Main.strLastCampFile = "C:\Camp\second.cam"
+        Main.UpdateRecent()
+        Assert.Equal("1 C:\Camp\second.cam", Main.mnuRecent5.Text)
+        Assert.Equal("2 C:\Camp\first.cam", Main.mnuRecent6.Text)
+        Assert.True(Main.mnuRecent6.Enabled)
+        Assert.Equal("C:\Camp\second.cam", Ini("Main", "Recent5"))
+        ' The same file again does not move the list.
+        Main.UpdateRecent()
+        Assert.Equal("2 C:\Camp\first.cam", Main.mnuRecent6.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MapCheckBox_RedrawsItsLayer()
+        Main.mnuMAP.PerformClick()
+        Assert.True(Main.grpMap.Visible)
+        Dim Before As Image = Main.cntMap.Image
+        Assert.NotNull(Before)
+        Main.chbGrid.Checked = Not Main.chbGrid.Checked
+        Assert.Equal(Main.chbGrid.Checked, CBool(PrivateField("blnGrid")))
+        Assert.NotSame(Before, Main.cntMap.Image)
+        Main.mnuDataCard.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub MeasureTool_GivesTrackAndDistanceOfTwoPoints()
+        Main.mnuMAP.PerformClick()
+        Main.btnMeasure.PerformClick()
+        Assert.True(Main.blnMeasure)
+        Main.CurFeet = New PointF(100000, 100000)
+        Main.MeasurePoints(10, 10)
+        Main.CurFeet = New PointF(100000 + CSng(10 * clsPhyconst.NM_TO_FT), 100000)
+        Main.MeasurePoints(20, 10)
+        Assert.Equal("Trk: 090" & vbNewLine & "Dst: 10", Main.lblTrackDist.Text)
+        ' A third click clears both points; turning the tool off clears them too.
+        Main.MeasurePoints(30, 10)
+        Assert.False(Main.blnPoint1 Or Main.blnPoint2)
+        Main.btnMeasure.PerformClick()
+        Assert.False(Main.blnMeasure)
+        Main.mnuDataCard.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SetupIni_WrittenAtClosingIsReadBackAtLoad()
+        Main.chbWhiteMap.Checked = True
+        Main.cntTOSS.strTurn = "Left"
+        Main.WriteSetup()
+        Assert.Equal("Left", Ini("TOSS", "Turn"))
+        Main.chbWhiteMap.Checked = False
+        CallPrivate("Setup")
+        Assert.True(Main.chbWhiteMap.Checked)
+        ' A key that is not there reads as "".
+        Assert.Equal("", Ini("Main", "NoSuchKey"))
+        Main.chbWhiteMap.Checked = False
+        Main.WriteSetup()
+    End Sub
+
+    <Fact>
+    Public Sub PptLookups_AnswerFromThePptAndVehicleTables()
+        Dim Ppt(1) As fclsMain.PPTini
+        Ppt(0).Name = "SA-2" : Ppt(0).Code = "2" : Ppt(0).Range = 25
+        Ppt(1).Name = "Search" : Ppt(1).Code = "S" : Ppt(1).Range = 60
+        Main.PPT = Ppt
+        Assert.Equal(CSng(25 * clsPhyconst.NM_TO_FT), Main.GetSAMRng("sa-2"))
+        Assert.Equal("S", Main.GetSAMCode("Search"))
+        Assert.Equal("SA-2", Main.GetSAMName("2"))
+        Assert.Equal(0.0F, Main.GetSAMRng("SA-99"))
+        Assert.Equal("", Main.GetSAMCode("SA-99"))
+        Assert.Equal("", Main.GetSAMName("X"))
+    End Sub
+
+    <Fact>
+    Public Sub CampaignLookups_FindRowsByIdAndAnswerMinusOneWhenAbsent()
+        Dim SaveObj = Main.ObjectiveTable
+        Dim SaveFlt = Main.FlightTable
+        Try
+            Dim O As New BMSUtils.Objective
+            O.id.num_ = 77 : O.id.creator_ = 1 : O.campId = 12 : O.x = 10 : O.y = 20 : O.entityType = 105
+            Main.ObjectiveTable = {New BMSUtils.Objective, O}
+            Dim F As New BMSUtils.Flight
+            F.id.num_ = 5 : F.id.creator_ = 2
+            Main.FlightTable = {F}
+            Dim Id As New BMSUtils.F4Structs.VU_ID With {.num_ = 77, .creator_ = 1}
+            Assert.Equal(1, Main.GetObjNrFromCampId(12))
+            Assert.Equal(1, Main.GetObjNr(Id))
+            Assert.Equal(5, Main.GetObjCt(Id))
+            Assert.Equal(5.0F, Main.GetObjDistToPoint(Id, New PointF(13, 24)))
+            Assert.Equal(0, Main.GetFlightNr(New BMSUtils.F4Structs.VU_ID With {.num_ = 5, .creator_ = 2}))
+            Assert.Equal(-1, Main.GetObjNrFromCampId(99))
+            Assert.Equal(-1, Main.GetObjNr(New BMSUtils.F4Structs.VU_ID With {.num_ = 77, .creator_ = 9}))
+            Assert.Equal(-1, Main.GetFlightNr(Id))
+            Assert.Equal(-1, Main.GetObjCt(CUInt(1234)))
+        Finally
+            Main.ObjectiveTable = SaveObj
+            Main.FlightTable = SaveFlt
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,302 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports Xunit
+Imports WeaponDeliveryPlanner
+
+''' <summary>
+''' The attack planners (PopUp, HADB, TOSS), the threat and munition views and the small dialogs,
+''' through the controls of the main form. Values are worked out here from the planners' own
+''' formulas, with cntPerformance and clsBallistics for speed, turn radius and bomb range.
+''' </summary>
+Public Class PlannerTests
+
+    Private ReadOnly Main As fclsMain = WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+    Private ReadOnly AppDir As String = Path.GetDirectoryName(GetType(fclsMain).Assembly.Location)
+    Private Shared ReadOnly Loaded As New HashSet(Of Object)
+    Private Const DTR As Double = Math.PI / 180.0
+
+    Public Sub New()
+        ' The profile pictures and Setup.ini the planners read on Load (a missing one stops them with a message box).
+        Dim Pics As String = Path.Combine(AppDir, "Pictures")
+        Directory.CreateDirectory(Pics)
+        Dim Names As New List(Of String) From {"HADB_Left", "HADB_Right", "HADB_None"}
+        For Each R As String In {"VIP", "VIPOA2", "VRP", "VRPOA2"}
+            For Each T As String In {"Type1", "Type2"}
+                For Each S As String In {"Left", "Right"}
+                    Names.Add("PopUp_" & R & "_" & T & "_" & S)
+                Next
+            Next
+        Next
+        For Each R As String In {"VIP", "VRP"}
+            Names.Add("TOSS_" & R & "_Left") : Names.Add("TOSS_" & R & "_Right")
+        Next
+        For Each N As String In Names
+            Dim F As String = Path.Combine(Pics, N & ".jpg")
+            If Not File.Exists(F) Then
+                Using B As New Bitmap(4, 4)
+                    B.Save(F, Imaging.ImageFormat.Jpeg)
+                End Using
+            End If
+        Next
+        Main.ProgramPath = AppDir
+        Dim Ini As New clsIni
+        Ini.INIWrite(AppDir & "\Setup.ini", "TOSS", "LAT", "True")
+    End Sub
+
+    Private Shared Sub RaiseLoad(ByVal C As Control)
+        Dim M As MethodInfo = C.GetType().GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance)
+        M.Invoke(C, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub LoadOnce(ByVal C As Control)
+        SyncLock Loaded
+            If Not Loaded.Add(C) Then Exit Sub
+        End SyncLock
+        RaiseLoad(C)
+    End Sub
+
+    ''' <summary>The Click a user's click raises (the views are not on screen here).</summary>
+    Private Shared Sub Click(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub HadbSolutionMatchesHandWorkedMapAndAimOff()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        H.trbDiveAngle.Value = 30 : H.ChangeDiveAngle()
+        H.trbReleaseSpd.Value = 45 : H.ChangeReleaseSpd()
+        H.trbReleaseHeight.Value = 50 : H.ChangeReleaseHeight()
+        H.trbTrackingTime.Value = 5 : H.ChangeTrackingTime()
+        H.blnBomb = True
+        H.ProgramFlow(True)
+
+        Dim TAS As Integer = New cntPerformance().TAS(450, 5000)
+        Dim BR As Integer = New clsBallistics().Bombrange(-30, TAS, 5000, "Low")
+        Dim GS As Integer = TAS * Math.Cos(30 * DTR)
+        Dim Track As Integer = GS * 1.69 * 5
+        Assert.Equal(CStr(BR + Track), H.lblMAPVal.Text)
+        Dim AOD As Integer = 5000 / Math.Tan(30 * DTR) - BR
+        Assert.Equal(CStr(AOD), H.lblAODval.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PopUpSolutionMatchesHandWorkedPullDownAltitude()
+        Dim P As cntPopUp = Main.cntPopUp
+        LoadOnce(P)
+        P.trbDiveAngle.Value = 20 : P.ChangeDiveAngle()
+        P.trbSpeed.Value = 450 : P.ChangeSpeed()
+        P.trbReleaseHeight.Value = 40 : P.ChangeReleaseHeight()
+        P.trbTrackingTime.Value = 5 : P.ChangeTrackingTime()
+        P.trbG.Value = 30 : P.ChangeG()
+        P.ProgramFlow(True)
+
+        ' Climb = dive + 10 above 15 degrees, angle-off twice that; up to 4 G each degree is 50 ft.
+        Dim TAS As Integer = New cntPerformance().TAS(450, 4000)
+        Dim Tracking As Integer = TAS * Math.Sin(20 * DTR) * 1.69 * 5
+        Assert.Equal("30", P.lblClimbAngleVal.Text)
+        Assert.Equal("60.0", P.lblAngleOffVal.Text)
+        Assert.Equal(CStr(4000 + Tracking + 20 * 50 - 30 * 50), P.lblPulldownAltVal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TossSolutionCountsTheClimbFromPullUpToReleaseHeight()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        T.trbReleaseAngle.Value = 30 : T.ChangeRelAngle()
+        T.trbIngrSpd.Value = 45 : T.ChangeIngressSpeed()
+        T.trbIngrHeight.Value = 10 : T.ChangeIngressHeight()
+        T.trbReleaseSpd.Value = 50 : T.ChangeRelSpd()
+        T.trbG.Value = 4 : T.ChangePullingG()
+        T.ProgramFlow(True)         ' turn radius for these inputs
+        T.ChangePullingG()          ' pull-up from it, and the release-height range
+        T.trbReleaseHeight.Value = T.trbReleaseHeight.Maximum : T.ChangeRelHeight()
+        T.ProgramFlow(True)
+
+        Dim Perf As New cntPerformance
+        Dim R As Integer = CInt(Perf.TurnRadius(4, CInt(Perf.IngressTAS(450, 1000))))
+        Dim PullX As Integer = CInt(Math.Cos(30 * DTR) * R)
+        Dim PossibleRH As Integer = 1000 + CInt(Math.Sin(30 * DTR) * R)
+        Dim RH As Integer = T.intReleaseHeight
+        Assert.True(RH > PossibleRH)
+        Dim Climb As Integer = CInt((RH - PossibleRH) / Math.Tan(30 * DTR))
+        Dim BR As Integer = New clsBallistics().Bombrange(30, CInt(Perf.TAS(500, RH)), RH, "Low")
+        Assert.Equal(CStr(CInt(BR + PullX + Climb)), T.lblMAPVal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TossInputsWrittenToSetupIniAreReadBack()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        T.trbReleaseSpd.Value = 45 : T.ChangeRelSpd()
+        T.trbTurn.Value = 1 : T.ChangeTurn()
+        T.trbAngleOff.Value = 60 : T.ChangeAngleOff()
+        Main.WriteSetup()
+
+        T.trbReleaseSpd.Value = 30 : T.ChangeRelSpd()
+        T.trbTurn.Value = 0 : T.ChangeTurn()
+        T.trbAngleOff.Value = 0 : T.ChangeAngleOff()
+        RaiseLoad(T)                ' Load reads Setup.ini again
+
+        Assert.Equal(450, T.intReleaseCAS)
+        Assert.Equal("Right", T.strTurn)
+        Assert.Equal(60, T.intAngleOff)
+    End Sub
+
+    <Fact>
+    Public Sub HadbTurnLeftAddsAndRightSubtractsTheAngleOff()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        H.trbHeading.Value = 350 : H.ChangeHeading()
+        H.trbAngleOff.Value = 30 : H.ChangeAngleOff()
+        H.trbTurn.Value = 0 : H.ChangeTurn()
+        Assert.Equal("20", H.lblApproachHedVal.Text)
+        H.trbTurn.Value = 1 : H.ChangeTurn()
+        Assert.Equal("320", H.lblApproachHedVal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HadbZoomSliderSetsTheZoom()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        H.trbZoom.Value = 50
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.trbZoom, New Object() {EventArgs.Empty})
+        Assert.Equal(" 50%", H.lblZoom.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PopUpKeepsVipOnlyWithAnIp()
+        Dim P As cntPopUp = Main.cntPopUp
+        LoadOnce(P)
+        Dim DoVIP As FieldInfo = GetType(cntPopUp).GetField("blnDoVIP", BindingFlags.NonPublic Or BindingFlags.Instance)
+        DoVIP.SetValue(P, True)
+        P.blnRef = True : P.Ref()
+        Assert.True(P.blnRef)
+        Assert.Equal("VIP-TO-TGT", P.lblDEDvip_1.Text)
+
+        DoVIP.SetValue(P, False)
+        P.Ref()
+        Assert.False(P.blnRef)
+        Assert.Equal("TGT-TO-VRP", P.lblDEDvip_1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HadbEmptySetupValueFallsBackToTheDefault()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        Dim Ini As New clsIni
+        Ini.INIWrite(AppDir & "\Setup.ini", "HADB", "DiveAngle", "")
+        H.trbDiveAngle.Value = 45 : H.ChangeDiveAngle()
+        RaiseLoad(H)
+        Assert.Equal(30, H.intDiveAngleDeg)
+    End Sub
+
+    <Fact>
+    Public Sub ThreatListFilledFromTheDatabaseBySideAndTypeAndItsSoundPlays()
+        Dim Db As String = Path.Combine(AppDir, "Database") & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Db)
+        WriteDb(Db & "ThreatsAaa.xml", "Threats", "AAA", "NatoOpfor=0;Name=Gun B;InFalcon=No",
+                "NatoOpfor=0;Name=Gun A;InFalcon=Yes;RwrFile=gun.wav", "NatoOpfor=1;Name=Gun C;InFalcon=Yes")
+        Dim Snd As String = Path.Combine(Path.GetTempPath(), "wdp-planner-snd") & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Snd)
+        WriteWav(Snd & "gun.wav")
+        Main.sounddir = Snd
+
+        Dim T As cntThreats = Main.cntThreats
+        RaiseLoad(T)
+        Assert.Equal(2, T.lstName.Items.Count)          ' NATO AAA, by name
+        Assert.Equal("Gun A", T.lblLineVal1.Text)
+        Click(T.btnPlay)
+        Assert.True(T.IsPlaying)
+        Click(T.btnPlay)                                ' the same button again stops it
+        Assert.False(T.IsPlaying)
+
+        Click(T.pnlLeft)                                ' the side switch to OPFOR
+        Assert.Equal(1, T.lstName.Items.Count)
+        Assert.Equal("Gun C", T.lblLineVal1.Text)
+        Click(T.pnlRight)
+        T.chkInFalcon.Checked = True
+        Assert.Equal(1, T.lstName.Items.Count)
+    End Sub
+
+    ''' <summary>A database file as dbwdp reads it: one element per record (attribute Num), one child per
+    ''' field; each record is given as "Field=Value;Field=Value".</summary>
+    Private Shared Sub WriteDb(ByVal FileName As String, ByVal Root As String, ByVal Tag As String, ByVal ParamArray Records() As String)
+        Dim Doc As New XElement(Root)
+        For i As Integer = 0 To Records.Length - 1
+            Dim R As New XElement(Tag, New XAttribute("Num", i))
+            For Each Field As String In Records(i).Split(";"c)
+                R.Add(New XElement(Field.Split("="c)(0), Field.Split("="c)(1)))
+            Next
+            Doc.Add(R)
+        Next
+        Doc.Save(FileName)
+    End Sub
+
+    ''' <summary>One second of 8 kHz 8-bit mono silence.</summary>
+    Private Shared Sub WriteWav(ByVal FileName As String)
+        Using W As New BinaryWriter(File.Create(FileName))
+            W.Write("RIFF".ToCharArray) : W.Write(36 + 8000) : W.Write("WAVE".ToCharArray)
+            W.Write("fmt ".ToCharArray) : W.Write(16) : W.Write(CShort(1)) : W.Write(CShort(1))
+            W.Write(8000) : W.Write(8000) : W.Write(CShort(1)) : W.Write(CShort(8))
+            W.Write("data".ToCharArray) : W.Write(8000) : W.Write(New Byte(7999) {})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MunitionListShowsTheDatabaseRecords()
+        Dim Db As String = Path.Combine(AppDir, "Database") & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Db)
+        WriteDb(Db & "Munition.xml", "Munitions", "Munition", "Name=Bomb 1;Weight=500", "Name=Bomb 2;Weight=2000")
+        Dim C As cntMunition = Main.cntMunition
+        RaiseLoad(C)
+        Assert.Equal(New Object() {"Bomb 1", "Bomb 2"}, C.lstMunition.Items.Cast(Of Object).ToArray)
+        C.lstMunition.SelectedIndex = 1
+        Assert.Contains("Weight: 2000", C.txtInfo.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LinesDialogAddsThePointToBothTablesOfItsLine()
+        Main.intLine = 2
+        Main.CurFeet = New PointF(1000, 2000)
+        Dim F As New fclsLines
+        F.chbAdd_P3.Checked = True
+        Click(F.btnAdd)
+        Assert.Equal(1000.0, CDbl(Main.tblCampLine(8).FalconX))
+        Assert.Equal(2000.0, CDbl(Main.tblMissionLine(8).FalconY))
+        Assert.Equal(DialogResult.OK, F.DialogResult)
+    End Sub
+
+    <Fact>
+    Public Sub SmallDialogsHandTheirChoiceBack()
+        Dim Side As New fclsSide
+        Click(Side.btnTeam3)
+        Assert.Equal(3, Side.Side)
+
+        Dim Apt As New fclsAptToStpt
+        Apt.Nr = 1
+        RaiseLoad(Apt)
+        Apt.numStpt.Value = 5
+        Assert.Equal(5, Apt.Nr)
+
+        Dim Pack As New fclsPackageNr
+        Pack.MissionName = "M1" : Pack.Package = "7"
+        RaiseLoad(Pack)
+        Pack.txtPackageNr.Text = "8"
+        Click(Pack.btnOK)
+        Assert.Equal("8", Pack.Package)
+        Assert.Equal(DialogResult.OK, Pack.DialogResult)
+
+        File.WriteAllLines(Path.Combine(AppDir, "Names.ini"), {"/ pilots", "Alpha", "Bravo"})
+        Main.ProgramPath = AppDir
+        Dim Names As New fclsNames
+        RaiseLoad(Names)
+        Names.cboLead.SelectedIndex = 2
+        Click(Names.btnOK)
+        Assert.Equal("Bravo", Main.cntDataCard.strNames(1))
+        Assert.Equal(2, Main.intLead)
+    End Sub
+
+End Class
