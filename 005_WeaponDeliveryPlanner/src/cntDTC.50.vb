@@ -34,14 +34,15 @@ Partial Public Class cntDTC
         L = New CampLib
         P = New clsPhyconst
         objC = New clsCoordinates
+        ' The program folder, the same value as fclsMain.ProgramPath (fclsMain is still being built here).
+        ProgramPath = My.Application.Info.DirectoryPath
+        ReadHarmList()
+        FillHarmCombo()
         blnCamp_TE = True
     End Sub
 
     Private Sub cntDTC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ProgramPath = fclsMain.ProgramPath
         SetCoordData()
-        ReadHarmList()
-        FillHarmCombo()
         blnLoaded = True
     End Sub
 

@@ -23,7 +23,7 @@ Public Class fclsChart
 
     Private Sub fclsChart_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If System.IO.File.Exists(fclsMain.strLayoutLoc) Then
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strLayoutLoc)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strLayoutLoc)))
             Active = 0
         Else
             If fclsMain.strAPTLayout = "" Then
@@ -38,7 +38,7 @@ Public Class fclsChart
             ' Nothing when the camp id is not found or drawing throws, and the chart area then
             ' stays empty.
             If System.IO.File.Exists(fclsMain.strLayoutLoc) Then
-                cntChart.BackgroundImage = Image.FromFile(fclsMain.strLayoutLoc)
+                cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strLayoutLoc)))
                 Active = 0
             End If
         End If
@@ -159,7 +159,7 @@ Public Class fclsChart
             ' If the file is missing, Active and the shown image stay as they were, but size, zoom
             ' and buttons are still recomputed.
             cntChart.BackgroundImage = Nothing
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strLayoutLoc)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strLayoutLoc)))
             Active = 0
         End If
         SetSize()
@@ -170,7 +170,7 @@ Public Class fclsChart
     Private Sub btnApc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApc1.Click
         If System.IO.File.Exists(fclsMain.strParkingLoc1) Then
             cntChart.BackgroundImage = Nothing
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strParkingLoc1)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strParkingLoc1)))
             Active = 1
         End If
         SetSize()
@@ -181,7 +181,7 @@ Public Class fclsChart
     Private Sub btnApc2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApc2.Click
         If System.IO.File.Exists(fclsMain.strParkingLoc2) Then
             cntChart.BackgroundImage = Nothing
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strParkingLoc2)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strParkingLoc2)))
             Active = 2
         End If
         SetSize()
@@ -192,7 +192,7 @@ Public Class fclsChart
     Private Sub btnApc3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApc3.Click
         If System.IO.File.Exists(fclsMain.strParkingLoc3) Then
             cntChart.BackgroundImage = Nothing
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strParkingLoc3)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strParkingLoc3)))
             Active = 3
         End If
         SetSize()
@@ -203,7 +203,7 @@ Public Class fclsChart
     Private Sub btnApc4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApc4.Click
         If System.IO.File.Exists(fclsMain.strParkingLoc4) Then
             cntChart.BackgroundImage = Nothing
-            cntChart.BackgroundImage = Image.FromFile(fclsMain.strParkingLoc4)
+            cntChart.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fclsMain.strParkingLoc4)))
             Active = 4
         End If
         SetSize()
@@ -429,9 +429,8 @@ Public Class fclsChart
             If Not IO.Directory.Exists(Path) Then
                 IO.Directory.CreateDirectory(Path)
             End If
-            ' Save overwrites an existing file. Image.FromFile keeps its file open while the image
-            ' lives, so a PNG that is being shown cannot be overwritten.
-            mybmp.Save(FileName, System.Drawing.Imaging.ImageFormat.Png)
+            ' Save overwrites an existing file. GDI+ takes the path as it is (Mono maps no "\" there).
+            mybmp.Save(FileName.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
         End If
 
         Return mybmp
@@ -497,7 +496,7 @@ Public Class fclsChart
             If Not IO.Directory.Exists(Path) Then
                 IO.Directory.CreateDirectory(Path)
             End If
-            mybmp.Save(FileName, System.Drawing.Imaging.ImageFormat.Png)
+            mybmp.Save(FileName.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
         End If
 
         Return mybmp

@@ -686,7 +686,7 @@ TryAgain:
     ''' Opens a campaign (.cam) or TE (.tac) file: reads its directory of embedded files (laid out
     ''' as GetObj reads it), unpacks the campaign block (.CMP: Int32 packed length, Int32 unpacked
     ''' length, LZSS data) and hands each block to its reader: ReadCampaign, ReadObjFile,
-    ''' ReadObdFile, ReadPst and ReadUniFile. The tables they fill are emptied first. Returns False
+    ''' ReadObdFile, ReadPst, ReadUniFile and the team reader (.TEA into TeamTable). The tables they fill are emptied first. Returns False
     ''' when the file is missing or a block can't be read.
     ''' </summary>
     Public Function OpenCampaignFile(fileName As String) As Boolean
@@ -726,6 +726,7 @@ TryAgain:
             ReDim BattalionTable(-1)
             ReDim BrigadeTable(-1)
             ReDim TaskForceTable(-1)
+            ReDim TeamTable(-1)
 
             For Each entry As EmbeddedFileInfo In EmbeddedFileInfoTabel
                 Dim block(CInt(entry.Size) - 1) As Byte
@@ -747,6 +748,8 @@ TryAgain:
                         ReadPst(block, intFileVer)
                     Case ".UNI"
                         ReadUniFile(classTableEntries, intFileVer, block)
+                    Case ".TEA"
+                        TeamTable = New BMSUtils.TeamFile(block, intFileVer).teams
                 End Select
             Next
         Catch ex As Exception

@@ -18,6 +18,8 @@
 //   ObjectiveDeltas = VU_ID id, UInt32 last_repair, Byte owner, supply, fuel, losses,
 //                  Byte numStatuses, fStatus[numStatuses].
 //   PersistantObject = Single x, Single y, VU_ID unionData, Int16 visType, Int16 flags.
+//   Team (.TEA block, laid out as .OBJ) = Byte teamColor, Byte number of stances, stance[] (one
+//                  RelType a team), Byte length and ASCII teamMotto.
 //   Unit record  = UInt16 entityType (decides the kind through the class table, entry
 //                  entityType - 100: classInfo_ Domain 2 Air / 3 Land / 4 Sea, Type 1..3),
 //                  then CampaignBase (repeating entityType), the Unit fields, the waypoints,
@@ -577,6 +579,29 @@ namespace BMSUtils
             {
                 t.orders = r.ReadByte();
                 t.supply = r.ReadByte();
+            }
+        }
+    }
+
+    /// <summary>Reads the teams of a .TEA block, one Team a team number.</summary>
+    public class TeamFile
+    {
+        public Team[] teams;
+
+        public TeamFile(byte[] contents, int version)
+        {
+            int count;
+            using (var r = BlockReader.OpenBlock(contents, out count))
+            {
+                teams = new Team[count];
+                for (int i = 0; i < count; i++)
+                {
+                    var t = new Team();
+                    t.teamColor = r.ReadByte();
+                    t.stance = r.ReadBytes(r.ReadByte());
+                    t.teamMotto = Encoding.ASCII.GetString(r.ReadBytes(r.ReadByte()));
+                    teams[i] = t;
+                }
             }
         }
     }

@@ -32,7 +32,7 @@ def campaign_block():
     b += text('Korea', 40) + text('Stand-in TE', 40) + text('te_new', 40) + text('Stand-in TE', 40)
     b += vu(10) + p('h', 0) + p('h', 0) + p('H', 0) + p('h', 40) + p('h', 1)
     b += p('ff', (120 + 0.5) * FEET_PER_KM, (80 + 0.5) * FEET_PER_KM) + vu(10) + p('hhhh', 0, 35, 0, 0)
-    b += p('BBB', 1, 24, 1) + text('Kunsan AB', 80) + p('B', 0) + p('i', 0) + p('hh', 1, 0) + text('35th FS', 80)
+    b += p('BBB', 1, 24, 1) + text('Kunsan Airbase', 80) + p('B', 0) + p('i', 0) + p('hh', 1, 0) + text('35th FS', 80)
     b += p('B', 1) + p('III', 0, 0, 0)
     return p('ii', len(lzss_literals(b)), len(b)) + lzss_literals(b)
 
@@ -40,9 +40,10 @@ def base(num, etype, x, y, owner, camp_id, z=0.0):
     return vu(num) + p('Hhhf', etype, x, y, z) + p('IhH', 0, 0, 0) + p('B', owner) + p('h', camp_id)
 
 def objective(num, etype, x, y, camp_id, name, statuses, parent=0):
+    # nameId = campId: the name's line in Campaign/Strings.txt
     r = base(num, etype, x, y, 2, camp_id)
     r += p('Ii', 0, 0) + p('BBBB', 100, 100, 0, statuses) + bytes(statuses)
-    r += p('B', 1) + p('h', 0) + p('i', parent) + p('BB', 2, 0) + p('f', 1.0)
+    r += p('B', 1) + p('h', camp_id) + p('i', parent) + p('BB', 2, 0) + p('f', 1.0)
     r += p('fff', (x + 0.5) * FEET_PER_KM, (y + 0.5) * FEET_PER_KM, 0.0)
     r += p('B', len(name)) + name.encode('ascii')
     return r
@@ -70,18 +71,23 @@ def flight(num, mission, callsign, wps, weapons):
     r += p('4i', 7000, 7000, 0, 0) + bytes([1, 1, 0, 0]) + p('4i', 1688, 1688, 0, 0)
     return r
 
+def teams():
+    # RelType stances: 1 Allied (own team, USA-ROK), 3 Neutral (team 0), 5 War (DPRK), 0 none (unused)
+    rel = lambda a, b: 1 if a == b else 3 if 0 in (a, b) else 1 if {a, b} <= {1, 2} else 5 if {a, b} <= {1, 2, 3} else 0
+    return b''.join(p('BB', t, 8) + bytes(rel(t, o) for o in range(8)) + p('B', 0) for t in range(8))
+
 def te_file():
-    objs = objective(1, 100, 120, 80, 1, 'Kunsan AB', 2) + objective(2, 100, 150, 100, 2, 'Osan AB', 2) \
+    objs = objective(1, 100, 120, 80, 1, 'Kunsan Airbase', 2) + objective(2, 100, 150, 100, 2, 'Osan Airbase', 2) \
         + objective(3, 101, 121, 82, 3, 'Kunsan TACAN', 1, parent=1)
     obd = vu(1) + p('I', 0) + p('BBBB', 2, 100, 100, 0) + p('B', 2) + bytes(2)
     pst = p('i', 1) + p('ff', 394000.0, 262000.0) + vu(1) + p('hh', 0, 0)
-    strike_wps = [waypoint(120, 80, 0, 28800000, 28800000, 1, 0x80, 0),
+    strike_wps = [waypoint(120, 80, 0, 28800000, 28800000, 1, 0x80, 0, (1, 1)),
                   waypoint(135, 90, 2000, 29400000, 29400000, 0, 0x81, 450),
                   waypoint(150, 100, 1500, 30000000, 30000000, 17, 0x81, 480, (2, 1)),
-                  waypoint(120, 80, 0, 31800000, 31800000, 7, 0x80, 0)]
-    cap_wps = [waypoint(120, 80, 0, 28500000, 28500000, 1, 0x80, 0),
+                  waypoint(120, 80, 0, 31800000, 31800000, 7, 0x80, 0, (1, 1))]
+    cap_wps = [waypoint(120, 80, 0, 28500000, 28500000, 1, 0x80, 0, (1, 1)),
                waypoint(140, 95, 2500, 29100000, 32700000, 12, 0x82, 420),
-               waypoint(120, 80, 0, 33600000, 33600000, 7, 0x80, 0)]
+               waypoint(120, 80, 0, 33600000, 33600000, 7, 0x80, 0, (1, 1))]
     none = [0] * 16
     uni = unit(10, 104, 120, 80, 35, []) + p('iB', 100000, 1) + vu(1) + p('i', 3) + bytes([40, 80, 20]) \
         + p('B', 2) + p('hBB', 1, 3, 0) + p('hBB', 2, 2, 0)
@@ -91,7 +97,7 @@ def te_file():
     uni += unit(40, 105, 160, 110, 12, []) + p('Bh', 1, 0) + vu(0, 0) + vu(0, 0) + p('II', 0, 0) + bytes([100, 0, 100, 90])
     files = [('te_new.ver', str(VERSION).encode('ascii')), ('te_new.cmp', campaign_block()),
              ('te_new.obj', block(3, objs)), ('te_new.obd', block(1, obd)), ('te_new.pst', pst),
-             ('te_new.uni', block(5, uni))]
+             ('te_new.uni', block(5, uni)), ('te_new.tea', block(8, teams()))]
     data, entries, off = b'', b'', 4
     for name, content in files:
         entries += p('B', len(name)) + name.encode('ascii') + p('II', off + len(data), len(content))

@@ -15,15 +15,35 @@ Imports System.Windows.Forms
 ''' </summary>
 <Collection("MainForm")>
 Public Class DataCardTests
+    Implements IDisposable
+
+    Private Form As fclsMain
+    Private Saved As Dictionary(Of FieldInfo, Object)
 
     ''' <summary>
-    ''' My.Forms keeps one default instance per thread, so both are taken on the thread the test runs on.
+    ''' My.Forms keeps one default instance per thread, so the form is taken on the thread the test
+    ''' runs on. Its plain fields (values, strings, arrays, pictures) are noted first and put back
+    ''' after the test, so the missions and cards set here don't reach other test classes.
     ''' </summary>
     Private ReadOnly Property Main As fclsMain
         Get
-            Return WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+            If Form Is Nothing Then
+                Form = WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
+                Saved = New Dictionary(Of FieldInfo, Object)
+                For Each f As FieldInfo In GetType(fclsMain).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+                    If f.FieldType.IsValueType OrElse f.FieldType.IsArray OrElse f.FieldType Is GetType(String) OrElse f.FieldType Is GetType(Bitmap) Then Saved(f) = f.GetValue(Form)
+                Next
+            End If
+            Return Form
         End Get
     End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Saved Is Nothing Then Exit Sub
+        For Each kv In Saved
+            kv.Key.SetValue(Form, kv.Value)
+        Next
+    End Sub
 
     Private ReadOnly Property Card As cntDataCard
         Get
@@ -91,6 +111,7 @@ Public Class DataCardTests
         Next
         Main.AirportTable = New DatabaseStructs.Airport() {apt}
         Main.numAirports = 1
+        Main.blnAirports = True
         Main.SelFlightNr = -1
     End Sub
 
@@ -100,13 +121,14 @@ Public Class DataCardTests
 
     ''' <summary>
     ''' Answers the flight selection dialog, once it is open, with flight Num of the opened file.
+    ''' Any other dialog (a message box) is noted in Shown and closed, so a test fails instead of
+    ''' waiting on it.
     ''' </summary>
-    Private Function AnswerSelection(ByVal Num As UInteger) As Timer
+    Private Function AnswerSelection(ByVal Num As UInteger, ByVal Shown As List(Of String)) As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    If TypeOf f Is fclsSelection Then
-                                       t.Stop()
                                        For i As Integer = 0 To Main.FlightTable.Length - 1
                                            If Main.FlightTable(i).id.num_ = Num Then
                                                Main.SelFlightID = Main.FlightTable(i).id
@@ -114,6 +136,10 @@ Public Class DataCardTests
                                            End If
                                        Next
                                        f.DialogResult = DialogResult.OK
+                                       Exit For
+                                   ElseIf f.Modal Then
+                                       Shown.Add(f.Text)
+                                       f.Close()
                                        Exit For
                                    End If
                                Next
@@ -137,11 +163,17 @@ Public Class DataCardTests
         Main.LoadDatabase()
         Main.Side = 0
         Main.blnLoaded = True
+        ' The theater map the program loads at start.
+        Main.bitThrMap = New Bitmap(1024, 1024)
+        Main.bitThrMapWhite = New Bitmap(1024, 1024)
         SetTheater()
         SetAirport()
-        Dim t As Timer = AnswerSelection(Num)
+        Main.ReadStringFromTxt(GameData() & Path.Combine("Campaign", "Strings.txt"))
+        Dim Shown As New List(Of String)
+        Dim t As Timer = AnswerSelection(Num, Shown)
         Card.OpenFile(GameData() & Path.Combine("Campaign", "te_new.tac"))
         t.Dispose()
+        Assert.Empty(Shown)
     End Sub
 
     <Fact>
@@ -159,14 +191,24 @@ Public Class DataCardTests
     <Fact>
     Public Sub DifferentFlightRefillsTheCardForIt()
         OpenMission(30)
-        Dim First As String = Card.lblCallsign1.Text
-        Dim t As Timer = AnswerSelection(31)
-        Card.btnSelDiffFlight.PerformClick()
+        Dim Shown As New List(Of String)
+        Dim t As Timer = AnswerSelection(31, Shown)
+        ' The Click event of "Different Flight", as a mouse click raises it.
+        CallPrivate(Card.btnSelDiffFlight, "OnClick", EventArgs.Empty)
         t.Dispose()
+        Assert.Empty(Shown)
+        ' Flight 31 is the second of the package and takes off at 07:55.
         Assert.Equal(2, Card.SelFltInPack)
         Assert.True(Card.rbnCallsign2.Checked)
-        Assert.Equal(Card.rbnCallsign2.Text, Card.lblCallsign1.Text)
-        Assert.NotEqual(First, Card.lblCallsign1.Text)
+        Assert.Equal("  07:55:00", Card.lblTOS1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RowsPastTheLastWaypointCannotBeTypedIn()
+        OpenMission(30)
+        ' Flight 30 has 4 waypoints.
+        Assert.True(Card.txtKias4.Enabled And Card.txtFuel4.Enabled)
+        Assert.False(Card.txtKias5.Enabled Or Card.txtFuel5.Enabled)
     End Sub
 
     <Fact>
@@ -194,7 +236,13 @@ Public Class DataCardTests
         ' A mission is open (so no loadout question), flight 1 of a two-flight package is selected.
         Main.blnMissionLoaded = True
         Main.blnLoaded = True
+        Card.SelFltInPack = 1
         Card.rbnCallsign1.Checked = True
+        Card.rbnCallsign1.Text = "Viper1"
+        Card.rbnCallsign2.Text = "Eagle1"
+        Card.rbnCallsign3.Text = "Viper2"
+        Card.rbnCallsign4.Text = "Viper3"
+        Card.rbnCallsign5.Text = "Magic1"
         Card.lblAC1.Text = "2 F-16C"
         Card.lblAC2.Text = "4 F-15C"
         Card.lblAC3.Text = "2 F-16C"
@@ -212,11 +260,12 @@ Public Class DataCardTests
             t.Text = CStr(n)
             Values(t) = t.Text
         Next
-        ' The selected flight's package TACAN is its lead's; the attack type is a profile name.
-        Card.txtTCN_1.Text = Card.txtLead_TCN.Text
-        Values(Card.txtTCN_1) = Card.txtLead_TCN.Text
+        ' The attack type is a profile name. Boxes that follow others (the selected flight's package
+        ' TACAN is its lead's) are taken as they stand.
         Card.txtWpn_AttackType.Text = "None"
-        Values(Card.txtWpn_AttackType) = "None"
+        For Each t As TextBox In Values.Keys.ToList
+            Values(t) = t.Text
+        Next
         CallPrivate(Card, "SaveDataCard", f)
 
         For Each t As TextBox In Values.Keys

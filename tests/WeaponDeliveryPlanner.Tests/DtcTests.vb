@@ -10,13 +10,17 @@ Imports System.Reflection
 ''' </summary>
 <Collection("MainForm")>
 Public Class DtcTests
+    Implements IDisposable
 
     Private ReadOnly Main As fclsMain = WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain
     Private ReadOnly Dtc As cntDTC = Main.cntDTC
     Private ReadOnly Ini As New clsIni
+    Private ReadOnly Games As New List(Of String)
 
     Public Sub New()
         Main.blnLoaded = True
+        ' No theater is loaded here, so the data card (refreshed by the DTC pages) stays as it is.
+        Main.blnSelectingFlight = True
         Dtc.blnLoaded = True
         Dtc.blnCamp_TE = True
         Dtc.SetVersion(True, 30000)
@@ -24,15 +28,30 @@ Public Class DtcTests
         Main.Build = 30000
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Main.blnSelectingFlight = False
+        For Each Game As String In Games
+            Directory.Delete(Game, True)
+        Next
+    End Sub
+
     ''' <summary>
-    ''' A stand-in game folder with User\Config\Viper.ini holding the given lines.
+    ''' A stand-in game folder with User\Config\Viper.ini holding the given lines. A [Radio] section with
+    ''' all 40 presets follows them, as in every callsign file (the loader warns about each missing one).
     ''' </summary>
     Private Function CallsignFile(ParamArray Lines() As String) As String
         Dim Game As String = Path.Combine(Path.GetTempPath(), "dtc_" & Guid.NewGuid().ToString("N"))
         Dim Config As String = Path.Combine(Game, "User", "Config")
         Directory.CreateDirectory(Config)
+        Games.Add(Game)
         Dim f As String = Path.Combine(Config, "Viper.ini")
-        File.WriteAllLines(f, Lines)
+        Dim All As New List(Of String)(Lines)
+        If Not All.Contains("[Radio]") Then All.Add("[Radio]")
+        For i As Integer = 1 To 20
+            All.Add("UHF_" & i & "=" & (250000 + i * 1000))
+            All.Add("VHF_" & i & "=" & (120000 + i * 100))
+        Next
+        File.WriteAllLines(f, All)
         Main.strCallsignFile = f
         Return f
     End Function

@@ -119,7 +119,11 @@ Public Class ReadersTests
         w = New BinaryWriter(ms)
         w.Write(Packed.Length) : w.Write(Cmp.Length) : w.Write(Packed)
 
+        ' Teams: colour, stances towards teams 0 and 1, motto.
+        Dim Teams As Byte() = Block(2, New Byte() {0, 2, 1, 3, 0, 1, 2, 3, 1, 3, 85, 83, 65})
+
         Return TeFile(New List(Of KeyValuePair(Of String, Byte())) From {
+            New KeyValuePair(Of String, Byte())("test.tea", Teams),
             New KeyValuePair(Of String, Byte())("test.ver", Text.Encoding.ASCII.GetBytes("106")),
             New KeyValuePair(Of String, Byte())("test.cmp", ms.ToArray()),
             New KeyValuePair(Of String, Byte())("test.obj", Objs),
@@ -171,6 +175,8 @@ Public Class ReadersTests
         Assert.Equal(29400000UI, Main.FlightTable(1).waypoints(1).Arrive)
         Assert.Equal(20UI, Main.FlightTable(0).package.num_)
         Assert.Equal(3, Main.UnitTable.Length)
+        Assert.Equal(New Byte() {3, 1}, Main.TeamTable(1).stance)
+        Assert.Equal("USA", Main.TeamTable(1).teamMotto)
     End Sub
 
     <Fact>
