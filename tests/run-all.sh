@@ -12,12 +12,15 @@ if [ -z "${DISPLAY:-}" ]; then
   sleep 2
 fi
 export MONO_IOMAP=all
-RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+RUNNER_DIR=$(dirname "$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)")
 RESULTS=$(mktemp -d)
 passed=0; failed=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   name=$(basename "$dll" .dll)
-  timeout 900 mono "$RUNNER" "$dll" -noshadow -parallel none -xml "$RESULTS/$name.xml"
+  # The runner sits beside the tests and runs them in its own domain, so the program finds its
+  # folder as when it is started, and no domain unload waits on Mono's WinForms finalizers.
+  cp "$RUNNER_DIR"/xunit.* "$(dirname "$dll")/"
+  (cd "$(dirname "$dll")" && timeout 900 mono ./xunit.console.exe "$name.dll" -noshadow -noappdomain -parallel none -xml "$RESULTS/$name.xml")
   if [ -f "$RESULTS/$name.xml" ]; then
     p=$(grep -o '<assembly [^>]*' "$RESULTS/$name.xml" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')
     f=$(grep -o '<assembly [^>]*' "$RESULTS/$name.xml" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')

@@ -1590,10 +1590,6 @@ namespace F4Utils
 			return strReturn;
 		}
 		/// <summary>
-		/// Turns a fixed-length, NUL-padded name buffer into a trimmed string. The first NUL ends
-		/// the name, and everything after it is ignored.
-		/// </summary>
-		/// <summary>
 		/// FixName for a name held in a String (read from a file as text).
 		/// </summary>
 		public string FixName(string name)
@@ -1601,6 +1597,10 @@ namespace F4Utils
 			return FixName(name == null ? null : name.ToCharArray());
 		}
 
+		/// <summary>
+		/// Turns a fixed-length, NUL-padded name buffer into a trimmed string. The first NUL ends
+		/// the name, and everything after it is ignored.
+		/// </summary>
 		public string FixName(char[] nameChars)
 		{
 			string strHold;

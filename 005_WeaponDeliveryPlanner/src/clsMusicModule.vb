@@ -23,11 +23,6 @@ Public Class clsMusicModule
         Return Stream
     End Function
 
-    Public Function IsPlaying(ByVal Stream As Integer) As Boolean
-        If Stream = 0 Then Return False
-        Return Bass.BASS_ChannelIsActive(Stream) = BASSActive.BASS_ACTIVE_PLAYING
-    End Function
-
     Public Sub StopFile(ByVal Stream As Integer)
         If Stream = 0 Then Exit Sub
         Bass.BASS_ChannelStop(Stream)

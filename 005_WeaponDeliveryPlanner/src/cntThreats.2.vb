@@ -302,12 +302,6 @@ Partial Public Class cntThreats
         Stream = MM.PlayFile(fclsMain.sounddir & WavName, blnLoop)
     End Sub
 
-    Public ReadOnly Property IsPlaying() As Boolean
-        Get
-            Return MM IsNot Nothing AndAlso MM.IsPlaying(Stream)
-        End Get
-    End Property
-
     Private Sub StopSound()
         If Stream <> 0 Then MM.StopFile(Stream)
         Stream = 0

@@ -328,6 +328,8 @@ Partial Public Class fclsMain
 
         ' The flag is set only after every battalion has been processed.
         blnGotIntel = True
+        ' AutoFillPPT takes its PPTs from the sites this intel gives (SAMsNew).
+        btnAutoPPT.Enabled = True
         fWaitDlg.Close()
         fWaitDlg.Dispose()
         Me.Cursor = Cursors.Arrow

@@ -782,6 +782,8 @@ skipThisOne2:
     End Function
 
     Public Sub setPackageSelection()
+        ' A mission and a flight are loaded: "Get new Intel" (SamIntel) can gather the SAM sites now.
+        btnRedoIntel.Visible = True
         ' All five boxes are reset to disabled and unchecked before any is enabled. An empty slot
         ' (AC_Nr = 0) therefore stays off. Its text is not cleared.
         chbElm1.Enabled = False

@@ -137,13 +137,21 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub chbBullsEye_CheckedChanged(sender As Object, e As EventArgs) Handles chbBullsEye.CheckedChanged
+        ' The bullseye's own options show with it.
         btnSaveBullseye.Enabled = chbBullsEye.Checked
+        chbExtraLines.Visible = chbBullsEye.Checked
+        chbShowBullsEyeCursor.Visible = chbBullsEye.Checked
+        RedrawMap()
+    End Sub
+
+    Private Sub chbShowVortac_CheckedChanged(sender As Object, e As EventArgs) Handles chbShowVortac.CheckedChanged
+        chbTcnMaxRange.Visible = chbShowVortac.Checked
         RedrawMap()
     End Sub
 
     ' Layers and colours Draw reads straight from the check boxes
     Private Sub MapOption_Changed(sender As Object, e As EventArgs) Handles chbFineGrid.CheckedChanged, chbNumbers.CheckedChanged,
-            chbExtraLines.CheckedChanged, chbShowVortac.CheckedChanged, chbTcnMaxRange.CheckedChanged, chbWhiteMap.CheckedChanged,
+            chbExtraLines.CheckedChanged, chbTcnMaxRange.CheckedChanged, chbWhiteMap.CheckedChanged,
             chbTranspartent.CheckedChanged, cboTextColor.SelectedIndexChanged, chbShowSamNoRadar.CheckedChanged,
             chbShowSamOwnside.CheckedChanged, chbCheatSamNoSpot.CheckedChanged, chbCheatSamOnMove.CheckedChanged,
             chbCheatSamInActive.CheckedChanged

@@ -32,6 +32,7 @@ Partial Public Class fclsMain
             lsbSelect.Items.Add("Line 4")
             lsbSelect.Width = 70
             lsbSelect.Height = 100
+            btnSaveBullseye.Visible = True
         Else
             tsbDTC.Text = "STPT"
             mnuDTC.Text = "STPT"

@@ -7,7 +7,6 @@ namespace BMSUtils
 {
     public enum WPAction
     {
-        Push = 2,
         RTB = 7,
         OrbitTo = 12
     }
@@ -17,7 +16,6 @@ namespace BMSUtils
         public enum Waypoint_Action
         {
             PUSH = 2,
-            LAND = 7,
             HOLD = 8
         }
 

@@ -24,15 +24,12 @@ namespace BMSUtils.F4Structs
         public short[] visType;
         public short vehicleDataIndex;
         public byte dataType;
-        public short dataPtr;
     }
 
     public struct ObjClassDataType
     {
         public short Index;
         public char[] Name;
-        public short DataRate;
-        public short DeagDistance;
         public short PtDataIndex;
         public short IconIndex;
         public short Features;
@@ -43,7 +40,6 @@ namespace BMSUtils.F4Structs
     {
         public short Index;
         public char[] Name;
-        public short RepairTime;
         public byte Priority;
         public ushort Flags;
     }
@@ -59,7 +55,6 @@ namespace BMSUtils.F4Structs
     {
         public short Index;
         public short Flags;
-        public byte[] eClass;
         public byte Value;
         public FeatureOffset Offset;
         public short Facing;
@@ -72,8 +67,6 @@ namespace BMSUtils.F4Structs
         public byte count;
         public byte[] features;
         public short data;
-        public float sinHeading;
-        public float cosHeading;
         public short first;
         public short texIdx;
         public sbyte runwayNum;
@@ -93,14 +86,9 @@ namespace BMSUtils.F4Structs
     {
         public float xOffset;
         public float yOffset;
-        public float zOffset;
-        public float maxHeight;
-        public float maxWidth;
-        public float maxLength;
         public byte type;
         public byte flags;
         public short rootIdx;
-        public short branchIdx;
         public short parkingPointGroup;
         public string taxiwayLetter;
     }
@@ -120,12 +108,6 @@ namespace BMSUtils.F4Structs
         public short Range;
         public ushort Flags;
         public char[] Name;
-        public byte[] HitChance;
-        public byte FireRate;
-        public byte Rariety;
-        public ushort GuidanceFlags;
-        public byte Collective;
-        public short SimweapIndex;
         public short Weight;
         public short DragIndex;
         public ushort BlastRadius;
@@ -138,33 +120,18 @@ namespace BMSUtils.F4Structs
     public struct VehicleClassDataType
     {
         public short Index;
-        public short HitPoints;
         public uint Flags;
         public char[] Name;
-        public char[] NCTR;
-        public float RCSfactor;
         public int MaxWt;
         public int EmptyWt;
         public int FuelWt;
-        public short FuelEcon;
-        public short EngineSound;
-        public short HighAlt;
-        public short LowAlt;
         public short CruiseAlt;
-        public short MaxSpeed;
         public short RadarType;
-        public short NumberOfPilots;
-        public ushort RackFlags;
-        public ushort VisibleFlags;
-        public byte CallsignIndex;
-        public byte CallsignSlots;
-        public byte[] HitChance;
         public byte[] Strength;
         public byte[] Range;
         public byte[] Detection;
         public short[] Weapon;
         public byte[] Weapons;
-        public byte DamageMod;
     }
 
     public struct SimWeaponDataType
@@ -173,58 +140,40 @@ namespace BMSUtils.F4Structs
         public float cd;
         public float weight;
         public float area;
-        public float xEjectVel;
-        public float yEjectVel;
-        public float zEjectVel;
         public char[] mnemonic;
         public int weaponClass;
         public int domain;
         public int weaponType;
-        public int dataIdx;
     }
 
     public struct UnitClassDataType
     {
         public short Index;
-        public int NumElements;
         public short[] VehicleType;
-        public byte[] VehicleClass;
         public ushort Flags;
         public char[] Name;
         public int MoveType;
-        public short MovementSpeed;
         public short MaxRange;
         public int Fuel;
         public short Rate;
         public short PtDataIndex;
         public byte[] Scores;
-        public byte Role;
-        public byte[] HitChance;
         public byte[] Strength;
         public byte[] Range;
         public byte[] Detection;
-        public byte[] DamageMod;
         public byte RadarVehicle;
-        public short SpecialIndex;
         public short IconIndex;
     }
 
     public struct SimACDefType
     {
-        public int combatClass;
         public int airframeIdx;
-        public int signatureIdx;
-        public int[] sensorType;
-        public int[] sensorIdx;
     }
 
     public struct SquadronStoresDataType
     {
         public short Index;
         public byte[] Stores;
-        public byte infiniteAG;
-        public byte infiniteAA;
-        public byte infiniteGun;
     }
 
     public struct LoadoutStruct

@@ -1,9 +1,8 @@
-// Stand-in for the outside LZSS codec (Lzss.Codec) that packs the campaign blocks.
+// Stand-in for the outside LZSS codec (Lzss.Codec) that unpacks the campaign blocks.
 // Own code: classic LZSS with a 4096-byte ring buffer (starting at 4078, filled with zeros),
 // matches of 3 to 18 bytes, and a flag byte before every 8 items (bit set = literal byte,
 // bit clear = 2-byte match: low 8 bits of the ring position, then high 4 bits << 4 | length-3).
 using System;
-using System.IO;
 
 namespace Lzss
 {
@@ -56,76 +55,6 @@ namespace Lzss
             if (outPos < uncompressedLength)
                 Array.Resize(ref output, outPos);
             return output;
-        }
-
-        /// <summary>Packs data; Decompress(Compress(d), d.Length) gives d back.</summary>
-        public static byte[] Compress(byte[] data)
-        {
-            var ring = new byte[N];
-            int r = N - F;
-            var ms = new MemoryStream();
-            var item = new byte[17];
-            int itemLen = 1;
-            int mask = 1;
-            item[0] = 0;
-            int pos = 0;
-            while (pos < data.Length)
-            {
-                int bestLen = 0, bestPos = 0;
-                int maxLen = Math.Min(F, data.Length - pos);
-                if (maxLen > THRESHOLD)
-                {
-                    for (int start = 0; start < N; start++)
-                    {
-                        int len = 0;
-                        // Bytes of the match that are written while copying (the run overlaps
-                        // r) are taken from the input itself, as the decoder sees them.
-                        while (len < maxLen)
-                        {
-                            int rp = (start + len) & (N - 1);
-                            int dist = (rp - r) & (N - 1);
-                            byte c = dist < len ? data[pos + dist] : ring[rp];
-                            if (c != data[pos + len]) break;
-                            len++;
-                        }
-                        if (len > bestLen)
-                        {
-                            bestLen = len;
-                            bestPos = start;
-                            if (len == maxLen) break;
-                        }
-                    }
-                }
-                int step;
-                if (bestLen > THRESHOLD)
-                {
-                    item[itemLen++] = (byte)(bestPos & 0xFF);
-                    item[itemLen++] = (byte)(((bestPos >> 4) & 0xF0) | (bestLen - (THRESHOLD + 1)));
-                    step = bestLen;
-                }
-                else
-                {
-                    item[0] |= (byte)mask;
-                    item[itemLen++] = data[pos];
-                    step = 1;
-                }
-                for (int k = 0; k < step; k++)
-                {
-                    ring[r] = data[pos++];
-                    r = (r + 1) & (N - 1);
-                }
-                mask <<= 1;
-                if (mask == 0x100)
-                {
-                    ms.Write(item, 0, itemLen);
-                    item[0] = 0;
-                    itemLen = 1;
-                    mask = 1;
-                }
-            }
-            if (itemLen > 1)
-                ms.Write(item, 0, itemLen);
-            return ms.ToArray();
         }
     }
 }

@@ -13,10 +13,7 @@ namespace BMSUtils.BMSUtils.Resources
 {
     public enum F4ResourceType
     {
-        Unknown = 0,
-        Image = 1,
-        Sound = 2,
-        Flat = 3
+        Image = 1
     }
 
     public class F4ResourceBundleReader

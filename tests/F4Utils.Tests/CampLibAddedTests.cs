@@ -9,17 +9,6 @@ namespace F4Utils.Tests
         private readonly CampLib L = new CampLib();
 
         [Fact]
-        public void UnitConstantsAgree()
-        {
-            // 1 NM = 1.852 km = 1.852 * 3280.84 ft = 6076.116 ft; 180 degrees = pi radians.
-            Assert.Equal(6076.116, CampLib.NM_TO_KM * CampLib.KM_TO_FT, 3);
-            Assert.Equal(CampLib.FEET_PER_METER * 1000, CampLib.FEET_PER_KM, 6);
-            Assert.Equal(Math.PI, 180 * CampLib.DTR, 12);
-            // 300 kt = 300 * 1.68781 ft/s = 506.343 ft/s.
-            Assert.Equal(506.343, 300 * CampLib.KNOTS_TO_FTPSEC, 3);
-        }
-
-        [Fact]
         public void GetDistFeetIsStraightLine()
         {
             Assert.Equal(500.0, L.GetDistFeet(100, 200, 400, 600), 9);

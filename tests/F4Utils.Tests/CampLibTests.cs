@@ -11,7 +11,7 @@ namespace F4Utils.Tests
 		[Fact]
 		public void CampaignTime_ToText()
 		{
-			// 1 day, 3 h, 15 min, 20 s and 234 ms after the start: day 2, 03:15:20.234.
+			// 1 day, 3 h, 15 min, 21 s and 234 ms after the start: day 2, 03:15:21.234.
 			const uint t = 98121234;
 			Assert.Equal("2, 03:15:21", L.GetTimeDay(98121000));
 			Assert.Equal("2, 03:15:21:234", L.GetTimeDaySolderaSec(t));

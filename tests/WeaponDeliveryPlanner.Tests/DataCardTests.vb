@@ -1,12 +1,10 @@
 Imports Xunit
 Imports WeaponDeliveryPlanner
 Imports dbwdp
-Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' The data card (cntDataCard on the main form): filling it from a mission file, changing flight,

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
-Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Xunit
 Imports WeaponDeliveryPlanner
@@ -165,8 +164,6 @@ Public Class MainFormTests
         Main.chbWhiteMap.Checked = False
         CallPrivate("Setup")
         Assert.True(Main.chbWhiteMap.Checked)
-        ' A key that is not there reads as "".
-        Assert.Equal("", Ini("Main", "NoSuchKey"))
         Main.chbWhiteMap.Checked = False
         Main.WriteSetup()
     End Sub

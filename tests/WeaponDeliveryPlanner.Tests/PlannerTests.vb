@@ -1,7 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports System.Drawing
-Imports System.Windows.Forms
 Imports Xunit
 Imports WeaponDeliveryPlanner
 
@@ -208,10 +206,11 @@ Public Class PlannerTests
         RaiseLoad(T)
         Assert.Equal(2, T.lstName.Items.Count)          ' NATO AAA, by name
         Assert.Equal("Gun A", T.lblLineVal1.Text)
+        Dim Stream As FieldInfo = GetType(cntThreats).GetField("Stream", BindingFlags.NonPublic Or BindingFlags.Instance)
         Click(T.btnPlay)
-        Assert.True(T.IsPlaying)
+        Assert.NotEqual(0, CInt(Stream.GetValue(T)))   ' gun.wav opened and playing
         Click(T.btnPlay)                                ' the same button again stops it
-        Assert.False(T.IsPlaying)
+        Assert.Equal(0, CInt(Stream.GetValue(T)))
 
         Click(T.pnlLeft)                                ' the side switch to OPFOR
         Assert.Equal(1, T.lstName.Items.Count)

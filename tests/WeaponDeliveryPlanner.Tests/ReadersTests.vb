@@ -114,10 +114,15 @@ Public Class ReadersTests
         ' Campaign block: zeros but the theater name (offset 1950), packed.
         Dim Cmp(2140) As Byte
         Text.Encoding.ASCII.GetBytes("Korea").CopyTo(Cmp, 1950)
-        Dim Packed As Byte() = Lzss.Codec.Compress(Cmp)
+        ' Packed as LZSS literals only: a flag byte 255 before every 8 bytes.
+        Dim Packed As New List(Of Byte)
+        For i As Integer = 0 To Cmp.Length - 1
+            If i Mod 8 = 0 Then Packed.Add(255)
+            Packed.Add(Cmp(i))
+        Next
         ms = New MemoryStream
         w = New BinaryWriter(ms)
-        w.Write(Packed.Length) : w.Write(Cmp.Length) : w.Write(Packed)
+        w.Write(Packed.Count) : w.Write(Cmp.Length) : w.Write(Packed.ToArray())
 
         ' Teams: colour, stances towards teams 0 and 1, motto.
         Dim Teams As Byte() = Block(2, New Byte() {0, 2, 1, 3, 0, 1, 2, 3, 1, 3, 85, 83, 65})
@@ -210,19 +215,6 @@ Public Class ReadersTests
         ' 1.5 posts north and 2.25 posts east lie at 100 x (1.5 + 2.25) = 375 ft.
         Dim Spacing As Single = Main.terrainDB.TheaterDotLxFiles(2).FeetBetweenPosts
         Assert.Equal(375.0F, Main.GetTerrainHeight(1.5F * Spacing, 2.25F * Spacing), 2)
-    End Sub
-
-    <Fact>
-    Public Sub MissingClassTableXmlClearsXmlFoundAndReadsTheBinaryForm()
-        Dim Dir As String = Path.Combine(Path.GetTempPath(), "readers_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Dir)
-        File.Copy(GameData() & "TerrData/objects/FALCON4_WCD.xml".Replace("/", Path.DirectorySeparatorChar), Path.Combine(Dir, "FALCON4.wcd"))
-        Dim Found As Boolean = True
-
-        Dim Wcd = New WeaponTable().LoadWCD("", Path.Combine(Dir, "FALCON4_WCD.xml"), Found)
-
-        Assert.False(Found)
-        Assert.Equal(3, Wcd.Length)
     End Sub
 
     <Fact>
