@@ -106,8 +106,7 @@ Partial Public Class cntDataCard
         ' when a file exists but cannot be loaded.
         If File.Exists(strFile) Then
             Try
-                ' Image.FromFile keeps the file locked while the image is in use.
-                pnlPage_1.BackgroundImage = Image.FromFile(strFile)
+                pnlPage_1.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFile)))
             Catch ex As Exception
 
             End Try
@@ -119,7 +118,7 @@ Partial Public Class cntDataCard
 
         If File.Exists(strFile) Then
             Try
-                pnlPage_2.BackgroundImage = Image.FromFile(strFile)
+                pnlPage_2.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFile)))
             Catch ex As Exception
 
             End Try

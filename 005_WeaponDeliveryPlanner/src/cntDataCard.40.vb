@@ -350,7 +350,7 @@ Partial Class cntDataCard
             '
             ' file exists
             '
-            bmpReformPlan = Bitmap.FromFile(fName)
+            bmpReformPlan = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
 
             ' VB "/" divides as floating point, so these ratios keep their fractions. For example,
             ' a 1000 x 260 image gives scaleY = 1 and scaleX ≈ 2.71.
@@ -395,7 +395,7 @@ Partial Class cntDataCard
             '
             ' file exists
             '
-            bmpHoldingPlan = Bitmap.FromFile(fName)
+            bmpHoldingPlan = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
 
             Dim scaleY As Single = bmpHoldingPlan.Height / 261
             Dim scaleX As Single = bmpHoldingPlan.Width / 767
@@ -427,7 +427,7 @@ Partial Class cntDataCard
             '
             ' file exists
             '
-            bmpIngressPlan = Bitmap.FromFile(fName)
+            bmpIngressPlan = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
 
             Dim scaleY As Single = bmpIngressPlan.Height / 202
             Dim scaleX As Single = bmpIngressPlan.Width / 762
@@ -459,7 +459,7 @@ Partial Class cntDataCard
             '
             ' file exists
             '
-            bmpTargetPlan = Bitmap.FromFile(fName)
+            bmpTargetPlan = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
 
             Dim scaleY As Single = bmpTargetPlan.Height / 174
             Dim scaleX As Single = bmpTargetPlan.Width / 762

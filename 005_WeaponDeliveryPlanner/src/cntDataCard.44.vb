@@ -634,7 +634,7 @@ Partial Public Class cntDataCard
         Dim fName As String = fclsMain.ProgramPath & "\Datacards\" & Theaterstr & "_Left.jpg"
         If File.Exists(fName) Then
             Try
-                DataCard = New Bitmap(fName)
+                DataCard = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
             Catch ex As Exception
                 MessageBox.Show("Can't find: " & fName)
             End Try
@@ -659,7 +659,7 @@ Partial Public Class cntDataCard
         Dim fName As String = fclsMain.ProgramPath & "\Datacards\" & Theaterstr & "_Right.jpg"
         If File.Exists(fName) Then
             Try
-                DataCard = New Bitmap(fName)
+                DataCard = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(fName)))
             Catch ex As Exception
                 MessageBox.Show("Can't find: " & fName)
             End Try

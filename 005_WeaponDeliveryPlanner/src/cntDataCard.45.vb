@@ -20,7 +20,7 @@ Partial Public Class cntDataCard
             If LCase(Path.GetExtension(strFile)) = ".dds" Then
                 bmpPic = DevIL.DevIL.LoadBitmap(strFile)
             Else
-                bmpPic = Image.FromFile(strFile)
+                bmpPic = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFile)))
             End If
         End If
         Return bmpPic
@@ -281,8 +281,7 @@ Partial Public Class cntDataCard
                 ' If RwyNr is outside 0 to 3, no branch assigns the path, File.Exists gets Nothing
                 ' and returns False, so the chart is generated instead of loaded.
                 If File.Exists(depname_picture_file) = True Then
-                    ' Image.FromFile keeps the file locked until the image is disposed.
-                    bmpChart = Image.FromFile(depname_picture_file)
+                    bmpChart = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(depname_picture_file)))
                 Else
                     ' A chart that cannot be generated becomes the not-found page for Nr instead
                     ' of an exception.
@@ -338,7 +337,7 @@ Partial Public Class cntDataCard
                     End If
                 End If
                 If File.Exists(arrname_picture_file) = True Then
-                    bmpChart = Image.FromFile(arrname_picture_file)
+                    bmpChart = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(arrname_picture_file)))
                 Else
                     Try
                         bmpChart = CreateParkingChart(row, RwyNr)
@@ -392,7 +391,7 @@ Partial Public Class cntDataCard
                     End If
                 End If
                 If File.Exists(altnname_picture_file) = True Then
-                    bmpChart = Image.FromFile(altnname_picture_file)
+                    bmpChart = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(altnname_picture_file)))
                 Else
                     Try
                         bmpChart = CreateParkingChart(row, RwyNr)

@@ -176,9 +176,7 @@ Partial Public Class cntDataCard
                 ' directory, not ProgramPath.
                 If LocFileD1 = "" Then LocFileD1 = fclsMain.AirportTable(AptRow).name & "_ACG.png"
                 If System.IO.File.Exists(LocFileD1) Then
-                    ' Image.FromFile keeps the file open until the image is disposed. While this
-                    ' chart is alive, the PNG cannot be overwritten or deleted.
-                    bChart = Drawing.Image.FromFile(LocFileD1)
+                    bChart = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(LocFileD1)))
                 Else
                     ' Only filled when empty, so a name already held in fclsMain.strAPTLayout wins
                     ' over this airport's default. CreateGroundChart reads it to build the save
@@ -204,7 +202,7 @@ Partial Public Class cntDataCard
                 fclsMain.cntDTC.LayoutLoc()
                 LocFileD2 = fclsMain.strLayoutLoc
                 If System.IO.File.Exists(LocFileD2) Then
-                    bChart = Drawing.Image.FromFile(LocFileD2)
+                    bChart = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(LocFileD2)))
                 Else
                     If fclsMain.strAPTLayout = "" Then fclsMain.strAPTLayout = fclsMain.AirportTable(AptRow).name & "_ACG"
                     Try
@@ -225,7 +223,7 @@ Partial Public Class cntDataCard
                 fclsMain.cntDTC.LayoutLoc()
                 LocFileD3 = fclsMain.strLayoutLoc
                 If System.IO.File.Exists(LocFileD3) Then
-                    bChart = Drawing.Image.FromFile(LocFileD3)
+                    bChart = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(LocFileD3)))
                 Else
                     If fclsMain.strAPTLayout = "" Then fclsMain.strAPTLayout = fclsMain.AirportTable(AptRow).name & "_ACG"
                     Try

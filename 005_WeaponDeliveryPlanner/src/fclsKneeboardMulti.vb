@@ -421,7 +421,7 @@ Public Class fclsKneeboardMulti
                     Case ".dds"
                         x = DevIL.DevIL.LoadBitmap(f)
                     Case Else
-                        x = Image.FromFile(f)
+                        x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(f)))
                 End Select
                 If x IsNot Nothing Then
                     pnlPreview.BackgroundImage = x
@@ -1262,7 +1262,7 @@ Public Class fclsKneeboardMulti
                 Case ".dds"
                     x = DevIL.DevIL.LoadBitmap(f)
                 Case Else
-                    x = Image.FromFile(f)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(f)))
             End Select
 
         End If
@@ -1514,7 +1514,7 @@ Public Class fclsKneeboardMulti
                 ' With Rwy outside 0 to 3, strLoc stays Nothing and File.Exists returns False, so
                 ' generation is attempted.
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
                     If ChartRwy >= 0 Then
                         If Rwy = 0 Then
@@ -1582,7 +1582,7 @@ Public Class fclsKneeboardMulti
                 End If
 
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
                     If ChartRwy >= 0 Then
                         If Rwy = 0 Then
@@ -1646,7 +1646,7 @@ Public Class fclsKneeboardMulti
                 End If
 
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
 
                     If ChartRwy >= 0 Then
@@ -1713,7 +1713,7 @@ Public Class fclsKneeboardMulti
                 fclsMain.cntDTC.LayoutLoc()
                 strLoc = fclsMain.strLayoutLoc
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
                     ' Without a stored layout name, the file is named airport name & "_ACG";
                     ' CreateGroundChart saves under that name.
@@ -1735,7 +1735,7 @@ Public Class fclsKneeboardMulti
                 fclsMain.cntDTC.LayoutLoc()
                 strLoc = fclsMain.strLayoutLoc
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
                     If fclsMain.strAPTLayout = "" Then
                         fclsMain.strAPTLayout = CStr(fclsMain.AirportTable(AirportIndex).name) & "_ACG"
@@ -1755,7 +1755,7 @@ Public Class fclsKneeboardMulti
                 Call fclsMain.cntDTC.LayoutLoc()
                 strLoc = fclsMain.strLayoutLoc
                 If File.Exists(strLoc) Then
-                    x = Image.FromFile(strLoc)
+                    x = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strLoc)))
                 Else
                     If fclsMain.strAPTLayout = "" Then
                         fclsMain.strAPTLayout = CStr(fclsMain.AirportTable(AirportIndex).name) & "_ACG"

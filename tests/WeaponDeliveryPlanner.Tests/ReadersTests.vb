@@ -135,17 +135,20 @@ Public Class ReadersTests
             New KeyValuePair(Of String, Byte())("test.uni", Units)})
     End Function
 
-    <Fact>
-    Public Sub LoadDatabaseFillsTheClassTablesFromTheGameFolder()
-        Dim Objects As String = GameData() & "TerrData\objects\"
+    ''' <summary>The class tables of an objects folder, read as XML (a build that has them).</summary>
+    Private Sub LoadDatabase(ByVal Objects As String)
         Main.objectdir = Objects
         Main.DefaultObjectdir = Objects
         Main.threeddatadir = Objects
         Main.MinorPart = 36
         Main.Build = 20000
         Main.blnFalconFound = True
-
         Main.LoadDatabase()
+    End Sub
+
+    <Fact>
+    Public Sub LoadDatabaseFillsTheClassTablesFromTheGameFolder()
+        LoadDatabase(GameData() & "TerrData\objects\")
 
         Assert.Equal(11, Main.classTableEntries.Length)
         Assert.Equal("Mk-82", New String(Main.WeaponDataEntries(1).Name))
@@ -215,6 +218,35 @@ Public Class ReadersTests
         ' 1.5 posts north and 2.25 posts east lie at 100 x (1.5 + 2.25) = 375 ft.
         Dim Spacing As Single = Main.terrainDB.TheaterDotLxFiles(2).FeetBetweenPosts
         Assert.Equal(375.0F, Main.GetTerrainHeight(1.5F * Spacing, 2.25F * Spacing), 2)
+    End Sub
+
+    <Fact>
+    Public Sub MissingXmlTableFallsBackToTheBinaryFormWithAWarning()
+        ' A copy of the game's objects folder whose weapon table is there only in the binary form
+        ' (the stand-in's binary form holds the same text).
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "readers_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Dir)
+        For Each f As String In Directory.GetFiles(GameData() & Path.Combine("TerrData", "objects"))
+            File.Copy(f, Dir & Path.GetFileName(f))
+        Next
+        File.Move(Dir & "FALCON4_WCD.xml", Dir & "FALCON4.wcd")
+        ' The warning box is closed, so the test can't wait on it.
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then f.Close() : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        LoadDatabase(Dir)
+        t.Dispose()
+
+        ' The warning the box shows names the table whose XML was not found.
+        Assert.Equal("WCD XML not found, reverting to binary." & vbNewLine,
+                     GetType(fclsMain).GetField("LoadErrorText", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Main))
+        Assert.Equal("Mk-82", New String(Main.WeaponDataEntries(1).Name))
+        ' The next table is looked for as XML again.
+        Assert.NotNull(Main.WeaponListDataTable)
     End Sub
 
     <Fact>
