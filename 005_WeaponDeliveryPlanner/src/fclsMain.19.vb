@@ -500,7 +500,8 @@ Partial Public Class fclsMain
         ' form would create a folder with a different name.
         CheckForDir(strOutDirNoSpace)
 
-        strCommand = "-texdir " & strFileDir & " -outputdir " & strOutDir & " -filename " & strFileName
+        ' No folder ends in "\" before the next switch: Mono reads "\ " as an escaped space (DdsToBmp adds the "\").
+        strCommand = "-texdir " & strFileDir.TrimEnd("\"c) & " -outputdir " & strOutDir.TrimEnd("\"c) & " -filename " & strFileName
         Dim _ProgramStart As New System.Diagnostics.ProcessStartInfo
         _ProgramStart.FileName = strDecoderFile
         _ProgramStart.Arguments = strCommand
