@@ -107,16 +107,6 @@ Partial Public Class cntDTC
         fclsMain.cntDataCard.FillMap()
     End Sub
 
-    Private Sub btnPPTCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPPTCampaign.Click
-        blnCamp_TE = True
-        Camp_TE()
-    End Sub
-
-    Private Sub btnPptTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPptTE.Click
-        blnCamp_TE = False
-        Camp_TE()
-    End Sub
-
     Private Sub btnClearPPT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearPPT.Click
         ClearPPT()
         If btnCampaign.Enabled = False Then blnCallsignSaved = False Else blnMissionSaved = False
@@ -129,11 +119,6 @@ Partial Public Class cntDTC
 
     Private Sub btnCopyPptCtoM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyPptCtoM.Click
         CopyPPTCtoM()
-    End Sub
-
-    Private Sub btnSaveDtcPpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcPpt.Click
-        fclsMain.SaveCallsign_DTC(True)
-        fclsMain.SaveTE_DTC("Both")
     End Sub
 
     Private Sub btnLoad_PPT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad_PPT.Click
@@ -192,25 +177,10 @@ Partial Public Class cntDTC
 #End Region
 
 #Region "Lines"
-    Private Sub btnLineCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLineCampaign.Click
-        blnCamp_TE = True
-        Camp_TE()
-    End Sub
-
-    Private Sub btnLineTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLineTE.Click
-        blnCamp_TE = False
-        Camp_TE()
-    End Sub
-
     Private Sub btnClearLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearLines.Click
         ClearLines()
         If btnCampaign.Enabled = False Then blnCallsignSaved = False Else blnMissionSaved = False
         Check_Saved_Status()
-    End Sub
-
-    Private Sub btnSaveDtcLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcLine.Click
-        fclsMain.SaveCallsign_DTC(True)
-        fclsMain.SaveTE_DTC("Both")
     End Sub
 
     Private Sub btnLoad_Line_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad_Line.Click
@@ -225,16 +195,6 @@ Partial Public Class cntDTC
 #End Region
 
 #Region "Targets"
-    Private Sub btnTgtCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTgtCampaign.Click
-        blnCamp_TE = True
-        Camp_TE()
-    End Sub
-
-    Private Sub btnTgtTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTgtTE.Click
-        blnCamp_TE = False
-        Camp_TE()
-    End Sub
-
     Private Sub btnClearTgt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearTgt.Click
         ClearTgt()
         If btnCampaign.Enabled = False Then blnCallsignSaved = False Else blnMissionSaved = False
@@ -247,11 +207,6 @@ Partial Public Class cntDTC
 
     Private Sub btnCopyTgtCtoM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyTgtCtoM.Click
         CopyTgtCtoM()
-    End Sub
-
-    Private Sub btnSaveDtcTgt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcTgt.Click
-        fclsMain.SaveCallsign_DTC(True)
-        fclsMain.SaveTE_DTC("Both")
     End Sub
 
     Private Sub btnLoad_Target_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad_Target.Click
@@ -383,16 +338,6 @@ Partial Public Class cntDTC
         End If
     End Sub
 
-    Private Sub btnOpenCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCampaign.Click
-        blnCamp_TE = True
-        Camp_TE()
-    End Sub
-
-    Private Sub btnOpenTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenTE.Click
-        blnCamp_TE = False
-        Camp_TE()
-    End Sub
-
     Private Sub btnClearOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearOpen.Click
         ClearOpen()
         If btnCampaign.Enabled = False Then blnCallsignSaved = False Else blnMissionSaved = False
@@ -405,11 +350,6 @@ Partial Public Class cntDTC
 
     Private Sub btnCopyOpenCtoM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyOpenCtoM.Click
         CopyOpenCtoM()
-    End Sub
-
-    Private Sub btnSaveDtcOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcOpen.Click
-        fclsMain.SaveCallsign_DTC(True)
-        fclsMain.SaveTE_DTC("Both")
     End Sub
 
     Private Sub btnLoad_Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad_Open.Click

@@ -319,14 +319,14 @@ DoNone:
 #End Region
 
 #Region "Campaign/TE"
-    Private Sub btnCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCampaign.Click
+    Private Sub btnCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCampaign.Click, btnPPTCampaign.Click, btnLineCampaign.Click, btnTgtCampaign.Click, btnOpenCampaign.Click
         ' blnCamp_TE decides whether the rebuild and change handlers write tblCampSTPT or
         ' tblMissionSTPT.
         blnCamp_TE = True
         Camp_TE()
     End Sub
 
-    Private Sub btnTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTE.Click
+    Private Sub btnTE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTE.Click, btnPptTE.Click, btnLineTE.Click, btnTgtTE.Click, btnOpenTE.Click
         blnCamp_TE = False
         Camp_TE()
     End Sub
@@ -349,7 +349,7 @@ DoNone:
     ''' <summary>
     ''' Saves the callsign DTC first and the TE DTC second.
     ''' </summary>
-    Private Sub btnSaveDtcStpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcStpt.Click
+    Private Sub btnSaveDtcStpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDtcStpt.Click, btnSaveDtcPpt.Click, btnSaveDtcLine.Click, btnSaveDtcTgt.Click, btnSaveDtcOpen.Click
         Call fclsMain.SaveCallsign_DTC(True)
         Call fclsMain.SaveTE_DTC("Both")
     End Sub

@@ -44,6 +44,15 @@ Partial Public Class fclsMain
 #End Region
 
 #Region "Objectives"
+    ''' <summary>Row of the campaign object with id ID in Table; -1 when none.</summary>
+    Private Function FindById(ByVal Table() As CampaignBase, ByVal ID As F4Structs.VU_ID) As Integer
+        If Table Is Nothing Then Return -1
+        For i As Integer = 0 To Table.Length - 1
+            If Table(i).id.num_ = ID.num_ AndAlso Table(i).id.creator_ = ID.creator_ Then Return i
+        Next
+        Return -1
+    End Function
+
     Public Function GetObjNr(ByVal Num As UInteger) As Integer
         If ObjectiveTable Is Nothing Then Return -1
         For i As Integer = 0 To ObjectiveTable.Length - 1
@@ -53,11 +62,7 @@ Partial Public Class fclsMain
     End Function
 
     Public Function GetObjNr(ByVal ID As F4Structs.VU_ID) As Integer
-        If ObjectiveTable Is Nothing Then Return -1
-        For i As Integer = 0 To ObjectiveTable.Length - 1
-            If ObjectiveTable(i).id.num_ = ID.num_ AndAlso ObjectiveTable(i).id.creator_ = ID.creator_ Then Return i
-        Next
-        Return -1
+        Return FindById(ObjectiveTable, ID)
     End Function
 
     Public Function GetObjNrFromCampId(ByVal CampId As Integer) As Integer
@@ -194,35 +199,19 @@ Partial Public Class fclsMain
     End Function
 
     Public Function GetUnitNrinUnitTable(ByVal ID As F4Structs.VU_ID) As Integer
-        If UnitTable Is Nothing Then Return -1
-        For i As Integer = 0 To UnitTable.Length - 1
-            If UnitTable(i).id.num_ = ID.num_ AndAlso UnitTable(i).id.creator_ = ID.creator_ Then Return i
-        Next
-        Return -1
+        Return FindById(UnitTable, ID)
     End Function
 
     Public Function GetFlightNr(ByVal ID As F4Structs.VU_ID) As Integer
-        If FlightTable Is Nothing Then Return -1
-        For i As Integer = 0 To FlightTable.Length - 1
-            If FlightTable(i).id.num_ = ID.num_ AndAlso FlightTable(i).id.creator_ = ID.creator_ Then Return i
-        Next
-        Return -1
+        Return FindById(FlightTable, ID)
     End Function
 
     Public Function GetPackageNr(ByVal ID As F4Structs.VU_ID) As Integer
-        If PackageTable Is Nothing Then Return -1
-        For i As Integer = 0 To PackageTable.Length - 1
-            If PackageTable(i).id.num_ = ID.num_ AndAlso PackageTable(i).id.creator_ = ID.creator_ Then Return i
-        Next
-        Return -1
+        Return FindById(PackageTable, ID)
     End Function
 
     Public Function GetSquadNr(ByVal ID As F4Structs.VU_ID) As Integer
-        If SquadronTable Is Nothing Then Return -1
-        For i As Integer = 0 To SquadronTable.Length - 1
-            If SquadronTable(i).id.num_ = ID.num_ AndAlso SquadronTable(i).id.creator_ = ID.creator_ Then Return i
-        Next
-        Return -1
+        Return FindById(SquadronTable, ID)
     End Function
 
     ''' <summary>Vehicle data index of the first vehicle of unit data entry UnitNr; -1 when none.</summary>
