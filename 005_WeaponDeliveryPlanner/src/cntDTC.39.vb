@@ -401,6 +401,11 @@ Partial Public Class cntDTC
         fclsMain.SaveCallsign_DTC(True)
     End Sub
 
+    Private Sub tabNavOffsets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabNavOffsets.Click
+        FillNAVOFFSETSdata()
+        Check_Saved_Status()
+    End Sub
+
 #End Region
 
 #Region "numbers"

@@ -73,6 +73,12 @@ Partial Public Class cntDTC
         If blnLoaded Then fclsMain.Check_Saved_Status()
     End Sub
 
+    ''' <summary>A click on the DTC tabs shows the point pages and the saved status as they stand.</summary>
+    Private Sub tabDTC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabDTC.Click
+        Camp_TE()
+        Check_Saved_Status()
+    End Sub
+
     ''' <summary>
     ''' Shows the callsign data (blnCamp_TE = True) or the mission data on every point page. The
     ''' button of the shown set is disabled, so btnCampaign.Enabled = False means campaign mode.

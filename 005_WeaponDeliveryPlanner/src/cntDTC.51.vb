@@ -232,6 +232,7 @@ Partial Public Class cntDTC
         sfd.Title = "Save target list"
         sfd.DefaultExt = ".jpg"
         sfd.Filter = "JPEG (*.jpg)|*.jpg"
+        sfd.FileName = txtTargetList.Text
         If sfd.ShowDialog() = DialogResult.OK Then
             Dim bmp1 As Bitmap = CreateTgtList(1)
             Dim bmp2 As Bitmap = CreateTgtList(2)

@@ -179,6 +179,10 @@ Partial Public Class fclsMain
             pnlMapMissionRed.Visible = False
             pnlMapMissionGreen.Visible = True
         End If
+
+        ' The data card's boxes show the same; the AF layout has no DTC there.
+        cntDataCard.CheckCallsignSaved(cntDTC.blnCallsignDtcLoaded And cntDTC.blnCallsignSaved, blnVersion)
+        cntDataCard.CheckMissionSaved(cntDTC.blnMissionSaved, blnVersion)
     End Sub
     Public Function GetImportantFlight(ByVal PackageNr As Integer) As Integer
         Dim Imp As Integer

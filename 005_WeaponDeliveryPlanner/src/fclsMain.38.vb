@@ -254,8 +254,16 @@ Partial Public Class fclsMain
         End If
     End Sub
 
-    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click, btnSaveBullseye.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         SaveMap(True)
+    End Sub
+
+    ''' <summary>Writes the bullseye section into the callsign DTC file.</summary>
+    Private Sub btnSaveBullseye_Click(sender As Object, e As EventArgs) Handles btnSaveBullseye.Click
+        Dim fName As String = strCallsignFile
+        If fName = "" Then fName = strFalconDir & strCallsignLoc & strUserName & ".ini"
+        Dim objSave As New clsSaveDTC
+        objSave.SaveCallsign_Bullseye(fName)
     End Sub
 
     Private Sub btnSavePng_Click(sender As Object, e As EventArgs) Handles btnSavePng.Click

@@ -93,6 +93,23 @@ Public Class DtcTests
         Assert.Equal("2000", Dtc.lblElv_2.Text)
     End Sub
 
+    ''' <summary>
+    ''' The map's Save Bullseye writes the bullseye section into the callsign file. A dialog it
+    ''' opened instead (the map picture's) is closed, so the test fails rather than waits.
+    ''' </summary>
+    <Fact>
+    Public Sub SaveBullseyeWritesTheCallsignFile()
+        Dim f As String = CallsignFile()
+        Main.CampBullsEye.BullseyeInfoOnMFD = True
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(d) d.Modal).ToList().ForEach(Sub(d) d.Close())
+        t.Start()
+        GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.btnSaveBullseye, New Object() {EventArgs.Empty})
+        t.Dispose()
+
+        Assert.Equal("1", Ini.INIRead(f, "Bullseye", "BullseyeInfoOnMFD"))
+    End Sub
+
     <Fact>
     Public Sub MissionSteerpointsAreCopiedToTheCallsign()
         Main.tblMissionSTPT(3).FalconX = 111
