@@ -2023,7 +2023,7 @@ namespace F4Utils
 
 			// Each full 24 hours subtracted adds one to the 1-based day number shown before the
 			// comma.
-			while (intHour > 24)
+			while (intHour >= 24)
 			{
 				intHour -= 24;
 				intReturn++;
@@ -2107,7 +2107,7 @@ namespace F4Utils
 			int intHold = (int)System.Math.Round(Conversion.Fix(dubHours)); 
 			int intHour = intHold;
 
-			while (intHour > 24)
+			while (intHour >= 24)
 			{
 				intHour -= 24;
 				intReturn++;
@@ -2184,8 +2184,7 @@ namespace F4Utils
 			return strReturn;
 		}
 		/// <summary>
-		/// Time of day only, "HH:MM:SS". Unlike the day versions, this loop also strips an exact
-		/// 24, so hours stay in 0..23.
+		/// Time of day only, "HH:MM:SS"; hours stay in 0..23.
 		/// </summary>
 		public string GetTime(uint intTime)
 		{
@@ -2329,7 +2328,7 @@ namespace F4Utils
 
 			int intHold = (int)System.Math.Round(Conversion.Fix(dubHours)); 
 
-			while (intHold > 24)
+			while (intHold >= 24)
 			{
 				intHold -= 24;
 				intReturn++;
@@ -2353,7 +2352,7 @@ namespace F4Utils
 
 			int intHold = (int)System.Math.Round(Conversion.Fix(dubHours));
 
-			while (intHold > 24)
+			while (intHold >= 24)
 			{
 				intHold -= 24;
 			}

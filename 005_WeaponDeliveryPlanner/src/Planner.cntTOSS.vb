@@ -598,27 +598,19 @@ Partial Public Class cntTOSS
         ProgramFlow(False)
     End Sub
 
-    ''' <summary>
-    ''' Unlike the other Change routines, this one does not call ProgramFlow itself.
-    ''' </summary>
     Public Sub ChangeIngressHeight()
         lblIngrHeightVal.Text = CStr(trbIngrHeight.Value * 100)
         intIngressHeight = trbIngrHeight.Value * 100
 
-        PullUp()
-
         ' The pull-up point elevation always follows the ingress height.
         intVRPPUPelv = intIngressHeight
 
-        TrackBarReleaseHeight()
+        ProgramFlow(False)
     End Sub
 
     Public Sub ChangePullingG()
         lblGVal.Text = CStr(trbG.Value)
         intPullingGs = trbG.Value
-
-        PullUp()
-        TrackBarReleaseHeight()
 
         ProgramFlow(False)
     End Sub
@@ -689,6 +681,8 @@ Partial Public Class cntTOSS
         intAttackBearingDeg = CInt(intAttackHeadingDeg - 180)
         If intAttackBearingDeg < 0 Then intAttackBearingDeg += 360
 
+        ApproachHed()
+
         ProgramFlow(False)
     End Sub
 
@@ -745,6 +739,11 @@ Partial Public Class cntTOSS
 
         GetTAS()
         GetTurnRadius()
+        ' The pull-up arc from this radius, the release-height slider that follows it, and the
+        ' release TAS at the height the slider then holds.
+        PullUp()
+        TrackBarReleaseHeight()
+        GetTAS()
         Bombrange()
 
         Calc_LAT()

@@ -64,14 +64,10 @@ Public Class clsMeteo
         Dim Local_PressAlt As Integer
         Dim PinchDev As Integer
 
-        ' The deviation is a magnitude in hundredths of an inch and is subtracted whether pressure
-        ' is above or below 29.92. Example: 30.12 inHg gives 20, so 1000 ft becomes 980.
-        If PressInch > 29.92 Then
-            PinchDev = (PressInch - 29.92) * 100
-        Else
-            PinchDev = (29.92 - PressInch) * 100
-        End If
-        Local_PressAlt = Alt - PinchDev
+        ' About 1000 ft per inch below 29.92 inHg are added (subtracted above it). Example: 30.12
+        ' inHg gives -200, so 1000 ft becomes 800.
+        PinchDev = (29.92 - PressInch) * 1000
+        Local_PressAlt = Alt + PinchDev
 
         Return Local_PressAlt
 

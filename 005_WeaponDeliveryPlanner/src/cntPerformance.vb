@@ -271,7 +271,8 @@ Public Class cntPerformance
         If strValue <> "" AndAlso fclsMain.GetAirportID(strValue, fclsMain.ThrDatabaseName) <> -1 Then
             Database(fclsMain.GetAirportID(strValue, fclsMain.ThrDatabaseName), INI.INIRead(strIniFile, "Performance", "Rwy"))
         End If
-        txtTemp.Text = INI.INIRead(strIniFile, "Performance", "Temp")
+        strValue = INI.INIRead(strIniFile, "Performance", "Temp")
+        If strValue <> "" Then txtTemp.Text = strValue
         strValue = INI.INIRead(strIniFile, "Performance", "Type")
         If IsNumeric(strValue) AndAlso CInt(strValue) < cboType.Items.Count Then cboType.SelectedIndex = CInt(strValue)
         strValue = INI.INIRead(strIniFile, "Performance", "Pitch")
@@ -280,7 +281,8 @@ Public Class cntPerformance
         If IsNumeric(strValue) AndAlso CInt(strValue) < cboPower.Items.Count Then cboPower.SelectedIndex = CInt(strValue)
         strValue = INI.INIRead(strIniFile, "Performance", "TaxiFuel")
         If IsNumeric(strValue) AndAlso CDec(strValue) >= numTaxiFuel.Minimum AndAlso CDec(strValue) <= numTaxiFuel.Maximum Then numTaxiFuel.Value = CDec(strValue)
-        txtCruiseAlt.Text = INI.INIRead(strIniFile, "Performance", "CruiseAlt")
+        strValue = INI.INIRead(strIniFile, "Performance", "CruiseAlt")
+        If strValue <> "" Then txtCruiseAlt.Text = strValue
     End Sub
 #End Region
 
@@ -292,6 +294,7 @@ Public Class cntPerformance
 
     Private Sub Inputs_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPitch.SelectedIndexChanged, cboPower.SelectedIndexChanged, txtTemp.Leave, txtWindDir.Leave, txtWindSpd.Leave, txtCruiseAlt.Leave
         ProgramFlow()
+        ProgramflowTurn()
     End Sub
 
     Private Sub txtQNH_Hpa_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQNH_Hpa.Leave

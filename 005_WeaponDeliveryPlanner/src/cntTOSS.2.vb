@@ -669,7 +669,8 @@ Partial Public Class cntTOSS
 
         End If
         'Label the new TrackBar2 position before changing the releasecas
-        ChangeRelHeight()
+        lblReleaseHeightVal.Text = CStr(trbReleaseHeight.Value * 100)
+        intReleaseHeight = trbReleaseHeight.Value * 100
     End Sub
 
     ''' <summary>

@@ -167,7 +167,7 @@ Partial Public Class fclsMain
         clsIniFile.INIWrite(INIfile, "PopUp", "Ref", CStr(cntPopUp.blnRef))
         clsIniFile.INIWrite(INIfile, "PopUp", "Profile", CStr(cntPopUp.blnProfile))
         clsIniFile.INIWrite(INIfile, "PopUp", "Bomb", CStr(cntPopUp.blnBomb))
-        clsIniFile.INIWrite(INIfile, "PopUp", "IngressAlt", CStr(cntPopUp.intIngressAlt))
+        clsIniFile.INIWrite(INIfile, "PopUp", "IngressAlt", CStr(cntPopUp.trbIngressHeight.Value * 100))
         clsIniFile.INIWrite(INIfile, "PopUp", "DiveAngle", CStr(cntPopUp.intDiveAngleDeg))
         clsIniFile.INIWrite(INIfile, "PopUp", "CAS", CStr(cntPopUp.intCAS))
         clsIniFile.INIWrite(INIfile, "PopUp", "ReleaseHeight", CStr(cntPopUp.intReleaseHeight))

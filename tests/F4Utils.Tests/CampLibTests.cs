@@ -25,6 +25,17 @@ namespace F4Utils.Tests
 			Assert.Equal("1, 01:30:00", L.GetTimeDay(5400000));
 		}
 
+		[Theory]
+		[InlineData(86400000u, "2, 00:00:00")]
+		[InlineData(89999000u, "2, 00:59:59")]
+		public void CampaignTime_HourTwentyFourIsTheNextDay(uint t, string text)
+		{
+			Assert.Equal(text, L.GetTimeDay(t));
+			Assert.Equal(text + ":000", L.GetTimeDaySolderaSec(t));
+			Assert.Equal("2", L.GetDay(t));
+			Assert.Equal("00", L.GetHour(t));
+		}
+
 		[Fact]
 		public void CampaignTime_FromText()
 		{

@@ -250,6 +250,29 @@ Public Class PerformanceTests
         Assert.True(Perf.blnRefusal)
     End Sub
 
+    ''' <summary>
+    ''' 990 hPa is 29.23 inHg, 0.69 inHg below standard: about 1000 ft per inch over the 500 ft field.
+    ''' </summary>
+    <Fact>
+    Public Sub LowQnhRaisesThePressureAltitude()
+        SetAirport(9000)
+        SetAircraft(200, 19900, 48000)
+        Perf.txtQNH_Hpa.Text = "990"
+        Perf.QnhHpa()
+        Perf.ProgramFlow()
+        Assert.Equal("1185 ft", Perf.lblPressAlt_Val.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CruiseAltitudeChangeMovesTheTurnRadius()
+        SetAirport(9000)
+        SetAircraft(200, 19900, 48000)
+        Perf.txtCruiseAlt.Text = "25000" : Perf.ProgramflowTurn()
+        Perf.txtCruiseAlt.Text = "15000"
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Perf.txtCruiseAlt, New Object() {EventArgs.Empty})
+        Assert.Equal(CStr(Math.Round(Perf.TurnRadius(Perf.numTurnG.Value, Perf.TAS(Val(Perf.txtTurnCAS.Text), 15000)), 0)), Perf.lblTurnRadius_Val.Text)
+    End Sub
+
     <Fact>
     Public Sub EmptyQnhFieldGivesStandardPressure()
         Perf.txtQNH_Hpa.Text = ""
@@ -300,6 +323,22 @@ Public Class PerformanceTests
         Assert.Equal("SOLDERA", Perf.cboPower.Text)
         Assert.Equal(300D, Perf.numTaxiFuel.Value)
         Assert.Equal("22000", Perf.txtCruiseAlt.Text)
+    End Sub
+
+    ''' <summary>
+    ''' A first start: Setup.ini without a [Performance] section leaves the page's defaults.
+    ''' </summary>
+    <Fact>
+    Public Sub SetupIniWithoutPerformanceKeepsTheDefaults()
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "wdp-perf-first")
+        IO.Directory.CreateDirectory(Dir)
+        Main.ProgramPath = Dir
+        IO.File.WriteAllText(Dir & "/Setup.ini", "[Main]" & vbCrLf & "UserName=Viper" & vbCrLf)
+        Perf.txtTemp.Text = "15"
+        Perf.txtCruiseAlt.Text = "25000"
+        Perf.Setup()
+        Assert.Equal("15", Perf.txtTemp.Text)
+        Assert.Equal("25000", Perf.txtCruiseAlt.Text)
     End Sub
 
 End Class

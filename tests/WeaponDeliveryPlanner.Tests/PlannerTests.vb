@@ -108,8 +108,7 @@ Public Class PlannerTests
         T.trbIngrHeight.Value = 10 : T.ChangeIngressHeight()
         T.trbReleaseSpd.Value = 50 : T.ChangeRelSpd()
         T.trbG.Value = 4 : T.ChangePullingG()
-        T.ProgramFlow(True)         ' turn radius for these inputs
-        T.ChangePullingG()          ' pull-up from it, and the release-height range
+        T.ProgramFlow(True)         ' turn radius, pull-up and release-height range for these inputs
         T.trbReleaseHeight.Value = T.trbReleaseHeight.Maximum : T.ChangeRelHeight()
         T.ProgramFlow(True)
 
@@ -122,6 +121,28 @@ Public Class PlannerTests
         Dim Climb As Integer = CInt((RH - PossibleRH) / Math.Tan(30 * DTR))
         Dim BR As Integer = New clsBallistics().Bombrange(30, CInt(Perf.TAS(500, RH)), RH, "Low")
         Assert.Equal(CStr(CInt(BR + PullX + Climb)), T.lblMAPVal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TossPullUpFollowsASpeedChange()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        T.trbReleaseAngle.Value = 19 : T.ChangeRelAngle()
+        T.trbIngrHeight.Value = 10 : T.ChangeIngressHeight()
+        T.trbReleaseSpd.Value = 50 : T.ChangeRelSpd()
+        T.trbG.Value = 4 : T.ChangePullingG()
+        T.trbIngrSpd.Value = 40 : T.ChangeIngressSpeed() : T.ProgramFlow(True)
+        T.trbIngrSpd.Value = 47 : T.ChangeIngressSpeed() : T.ProgramFlow(True)
+        T.trbReleaseHeight.Value = T.trbReleaseHeight.Minimum : T.ChangeRelHeight()
+        T.ProgramFlow(True)
+
+        ' Release below the top of the pull-up: the bomb range plus the arc's ground run.
+        Dim Perf As New cntPerformance
+        Dim R As Integer = CInt(Perf.TurnRadius(4, CInt(Perf.IngressTAS(470, 1000))))
+        Dim RH As Integer = T.intReleaseHeight
+        Assert.True(RH <= 1000 + CInt(Math.Sin(19 * DTR) * R))
+        Dim BR As Integer = New clsBallistics().Bombrange(19, CInt(Perf.TAS(500, RH)), RH, "Low")
+        Assert.Equal(CStr(BR + CInt(Math.Cos(19 * DTR) * R)), T.lblMAPVal.Text)
     End Sub
 
     <Fact>
@@ -144,6 +165,20 @@ Public Class PlannerTests
     End Sub
 
     <Fact>
+    Public Sub PopUpIngressHeightSavedAsSetAboveTheTarget()
+        Dim P As cntPopUp = Main.cntPopUp
+        LoadOnce(P)
+        Dim Elv As FieldInfo = GetType(cntPopUp).GetField("TargetElv", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Elv.SetValue(P, 172)
+        P.trbIngressHeight.Value = 3 : P.ChangeIngressHeight()
+        Main.WriteSetup()
+        Elv.SetValue(P, 0)
+        P.trbIngressHeight.Value = 5 : P.ChangeIngressHeight()
+        RaiseLoad(P)                ' Load reads Setup.ini again
+        Assert.Equal(3, P.trbIngressHeight.Value)
+    End Sub
+
+    <Fact>
     Public Sub HadbTurnLeftAddsAndRightSubtractsTheAngleOff()
         Dim H As cntHADB = Main.cntHADB
         LoadOnce(H)
@@ -153,6 +188,17 @@ Public Class PlannerTests
         Assert.Equal("20", H.lblApproachHedVal.Text)
         H.trbTurn.Value = 1 : H.ChangeTurn()
         Assert.Equal("320", H.lblApproachHedVal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TossApproachHeadingFollowsTheAttackHeading()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        T.trbHeading.Value = 0 : T.ChangeHeading()
+        T.trbTurn.Value = 1 : T.ChangeTurn()
+        T.trbAngleOff.Value = 30 : T.ChangeAngleOff()
+        T.trbHeading.Value = 90 : T.ChangeHeading()
+        Assert.Equal("60", T.lblApproachHedVal.Text)
     End Sub
 
     <Fact>
