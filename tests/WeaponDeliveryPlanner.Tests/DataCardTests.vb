@@ -162,8 +162,8 @@ Public Class DataCardTests
         Main.Side = 0
         Main.blnLoaded = True
         ' The theater map the program loads at start.
-        Main.bitThrMap = New Bitmap(1024, 1024)
-        Main.bitThrMapWhite = New Bitmap(1024, 1024)
+        Main.bitThrMap = New Bitmap(2048, 2048)
+        Main.bitThrMapWhite = New Bitmap(2048, 2048)
         SetTheater()
         SetAirport()
         Main.ReadStringFromTxt(GameData() & Path.Combine("Campaign", "Strings.txt"))

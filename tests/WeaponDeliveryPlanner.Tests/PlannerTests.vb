@@ -143,6 +143,36 @@ Public Class PlannerTests
         Assert.Equal(60, T.intAngleOff)
     End Sub
 
+    ''' <summary>A planner's profile view drawn on the shipped theater map as LoadMap reads it, with the
+    ''' feet per map pixel SetTheater gives a 1024 km theater (the program's maps are GameWorldW pixels
+    ''' wide) and the main form loaded; the main form's values are put back after.</summary>
+    Private Function DrawOnTheaterMap(ByVal Draw As Func(Of Bitmap)) As Bitmap
+        Dim Map As Bitmap = Main.bitThrMap, FPP As Double = Main.FeetPerPixel, Loaded As Boolean = Main.blnLoaded
+        Main.bitThrMap = New Bitmap(New MemoryStream(File.ReadAllBytes(Path.Combine(AppDir, "Map", "KoreaMap.png"))))
+        Main.FeetPerPixel = Main.CampH / Main.GameWorldW
+        Main.blnLoaded = True
+        Try
+            Return Draw()
+        Finally
+            Main.bitThrMap = Map : Main.FeetPerPixel = FPP : Main.blnLoaded = Loaded
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub HadbProfileDrawsItsViewOutOfTheTheaterMap()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        Assert.NotNull(DrawOnTheaterMap(Function() H.Draw(True)))
+    End Sub
+
+    <Fact>
+    Public Sub TossProfileDrawsItsViewOutOfTheTheaterMap()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        T.ProgramFlow(True)         ' the target the view is centred on
+        Assert.NotNull(DrawOnTheaterMap(Function() T.Draw(True)))
+    End Sub
+
     <Fact>
     Public Sub HadbTurnLeftAddsAndRightSubtractsTheAngleOff()
         Dim H As cntHADB = Main.cntHADB
