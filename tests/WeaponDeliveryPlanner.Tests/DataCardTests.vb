@@ -210,6 +210,15 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub FeatureEditorBuildsOnTheFeatureRecordsOfTheDatabase()
+        OpenMission(30)
+        Main.ReadFedInfo()
+        ' As the DMPI double-click builds it: its check boxes draw the first objective class's
+        ' features (one record each in FedInfo.dat) while the form is made.
+        Call New fclsFed().Dispose()
+    End Sub
+
+    <Fact>
     Public Sub AirportScheduleDrawsTheDepartureBoardOfTheHomeBase()
         OpenMission(30)
         Dim Schedule As New fclsAptSchedule
