@@ -162,8 +162,8 @@ Public Class DataCardTests
         Main.Side = 0
         Main.blnLoaded = True
         ' The theater map the program loads at start.
-        Main.bitThrMap = New Bitmap(1024, 1024)
-        Main.bitThrMapWhite = New Bitmap(1024, 1024)
+        Main.bitThrMap = New Bitmap(2048, 2048)
+        Main.bitThrMapWhite = New Bitmap(2048, 2048)
         SetTheater()
         SetAirport()
         Main.ReadStringFromTxt(GameData() & Path.Combine("Campaign", "Strings.txt"))
@@ -207,6 +207,15 @@ Public Class DataCardTests
         ' Flight 30 has 4 waypoints.
         Assert.True(Card.txtKias4.Enabled And Card.txtFuel4.Enabled)
         Assert.False(Card.txtKias5.Enabled Or Card.txtFuel5.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub FeatureEditorBuildsOnTheFeatureRecordsOfTheDatabase()
+        OpenMission(30)
+        Main.ReadFedInfo()
+        ' As the DMPI double-click builds it: its check boxes draw the first objective class's
+        ' features (one record each in FedInfo.dat) while the form is made.
+        Call New fclsFed().Dispose()
     End Sub
 
     <Fact>
