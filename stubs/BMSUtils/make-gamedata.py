@@ -36,8 +36,8 @@ def campaign_block():
     b += p('B', 1) + p('III', 0, 0, 0)
     return p('ii', len(lzss_literals(b)), len(b)) + lzss_literals(b)
 
-def base(num, etype, x, y, owner, camp_id, z=0.0):
-    return vu(num) + p('Hhhf', etype, x, y, z) + p('IhH', 0, 0, 0) + p('B', owner) + p('h', camp_id)
+def base(num, etype, x, y, owner, camp_id, z=0.0, spotted=0):
+    return vu(num) + p('Hhhf', etype, x, y, z) + p('IhH', 0, spotted, 0) + p('B', owner) + p('h', camp_id)
 
 def objective(num, etype, x, y, camp_id, name, statuses, parent=0):
     # nameId = campId: the name's line in Campaign/Strings.txt
@@ -54,9 +54,9 @@ def block(count, records):
 def waypoint(x, y, z, arrive, depart, action, formation, speed, target=(0, 0)):
     return p('hhhIIBBf', x, y, z, arrive, depart, action, formation, speed) + vu(*target) + p('B', 0)
 
-def unit(num, etype, x, y, name_id, wps):
-    r = p('H', etype) + base(num, etype, x, y, 2, 0)
-    r += p('Iii', 0, 0, 0) + p('hh', x, y) + vu(0, 0) + vu(0, 0) + p('BBB', 0, 0, 0) + p('H', 0)
+def unit(num, etype, x, y, name_id, wps, owner=2, roster=0, spotted=0):
+    r = p('H', etype) + base(num, etype, x, y, owner, 0, spotted=spotted)
+    r += p('Iii', 0, roster, 0) + p('hh', x, y) + vu(0, 0) + vu(0, 0) + p('BBB', 0, 0, 0) + p('H', 0)
     r += p('hh', name_id, 0) + p('H', len(wps)) + b''.join(wps)
     return r
 
@@ -71,13 +71,19 @@ def flight(num, mission, callsign, wps, weapons):
     r += p('4i', 7000, 7000, 0, 0) + bytes([1, 1, 0, 0]) + p('4i', 1688, 1688, 0, 0)
     return r
 
+def sam_battery(num, etype, x, y, name_id, owner):
+    # A spotted battalion whose radar vehicle (roster bits 0-1: vehicle slot 0) is operating.
+    return unit(num, etype, x, y, name_id, [], owner, roster=1, spotted=1) + p('Bh', 1, 0) + vu(0, 0) + vu(0, 0) \
+        + p('II', 0, 0) + bytes([100, 0, 100, 90])
+
 def teams():
     # RelType stances: 1 Allied (own team, USA-ROK), 3 Neutral (team 0), 5 War (DPRK), 0 none (unused)
     rel = lambda a, b: 1 if a == b else 3 if 0 in (a, b) else 1 if {a, b} <= {1, 2} else 5 if {a, b} <= {1, 2, 3} else 0
     return b''.join(p('BB', t, 8) + bytes(rel(t, o) for o in range(8)) + p('B', 0) for t in range(8))
 
 def te_file():
-    objs = objective(1, 100, 120, 80, 1, 'Kunsan Airbase', 2) + objective(2, 100, 150, 100, 2, 'Osan Airbase', 2) \
+    # Airbases: class table entry 11 (the chart readers skip entry 0).
+    objs = objective(1, 111, 120, 80, 1, 'Kunsan Airbase', 2) + objective(2, 111, 150, 100, 2, 'Osan Airbase', 2) \
         + objective(3, 101, 121, 82, 3, 'Kunsan TACAN', 1, parent=1)
     obd = vu(1) + p('I', 0) + p('BBBB', 2, 100, 100, 0) + p('B', 2) + bytes(2)
     pst = p('i', 1) + p('ff', 394000.0, 262000.0) + vu(1) + p('hh', 0, 0)
@@ -94,10 +100,11 @@ def te_file():
     uni += unit(20, 103, 120, 80, 0, []) + p('B', 2) + vu(30) + vu(31) + p('II', 28500000, 30000000)
     uni += flight(30, 15, 5, strike_wps, ([0, 0, 1, 1, 2] + none[:11], [1, 1, 3, 3, 1] + none[:11]))
     uni += flight(31, 2, 6, cap_wps, ([0, 0] + none[:14], [1, 1] + none[:14]))
-    uni += unit(40, 105, 160, 110, 12, []) + p('Bh', 1, 0) + vu(0, 0) + vu(0, 0) + p('II', 0, 0) + bytes([100, 0, 100, 90])
+    # SAM batteries: SA-6 and SA-2 of DPRK (team 3) near the strike route, a ROK Hawk south of Kunsan.
+    uni += sam_battery(40, 105, 160, 110, 12, 3) + sam_battery(41, 112, 140, 100, 13, 3) + sam_battery(42, 113, 116, 74, 14, 2)
     files = [('te_new.ver', str(VERSION).encode('ascii')), ('te_new.cmp', campaign_block()),
              ('te_new.obj', block(3, objs)), ('te_new.obd', block(1, obd)), ('te_new.pst', pst),
-             ('te_new.uni', block(5, uni)), ('te_new.tea', block(8, teams()))]
+             ('te_new.uni', block(7, uni)), ('te_new.tea', block(8, teams()))]
     data, entries, off = b'', b'', 4
     for name, content in files:
         entries += p('B', len(name)) + name.encode('ascii') + p('II', off + len(data), len(content))

@@ -225,6 +225,27 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub NewIntelShowsTheMissionsSamsAndAutoPptTakesTheNearestToTheRoute()
+        OpenMission(30)
+        ' The program's vehicle to PPT names and the game's PPT list, as the program reads them.
+        CallPrivate(Main, "ReadVehToPPT")
+        Main.ReadPPT(GameData() & Path.Combine("Campaign", "ppt.ini"), False)
+        CallPrivate(Main.btnSelectAll, "OnClick", EventArgs.Empty)
+        ' The program's first side, USA: ROK is allied, DPRK at war.
+        Main.Side = 1
+        ' "Get new Intel" on the map, the SAM lists as the map's redraw builds them, then "Auto PPT".
+        CallPrivate(Main.btnRedoIntel, "OnClick", EventArgs.Empty)
+        Main.SAMsNew()
+        ' The mission's enemy batteries are the threats; the own side's Hawk is not one.
+        Assert.Equal({"SA-2", "SA-6"}, Main.tblAF_PPT.Select(Function(p) p.Name).OrderBy(Function(n) n).ToArray())
+        CallPrivate(Main.btnAutoPPT, "OnClick", EventArgs.Empty)
+        ' The SA-2 lies 11 km from steerpoint 2, the SA-6 14 km from the target.
+        Assert.Equal("SA-2", Main.tblCampPPT(0).Name)
+        Assert.Equal("SA-6", Main.tblCampPPT(1).Name)
+        Assert.Equal(CSng(14 * clsPhyconst.NM_TO_FT), Main.tblCampPPT(1).FalconRNG)
+    End Sub
+
+    <Fact>
     Public Sub SavedCardLoadsBackEveryBox()
         Dim f As String = Path.Combine(TempDir(), "card.bdc")
         Dim Values As New Dictionary(Of TextBox, String)

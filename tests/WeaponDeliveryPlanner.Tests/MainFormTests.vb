@@ -65,8 +65,8 @@ Public Class MainFormTests
         End SyncLock
     End Sub
 
-    Private Function CallPrivate(ByVal Name As String) As Object
-        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, Nothing)
+    Private Function CallPrivate(ByVal Name As String, ParamArray Args() As Object) As Object
+        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, Args)
     End Function
 
     Private Function PrivateField(ByVal Name As String) As Object
@@ -180,6 +180,64 @@ Public Class MainFormTests
         Assert.Equal(0.0F, Main.GetSAMRng("SA-99"))
         Assert.Equal("", Main.GetSAMCode("SA-99"))
         Assert.Equal("", Main.GetSAMName("X"))
+    End Sub
+
+    ''' <summary>Job with stubs/GameInstall's TE open; the campaign tables other tests read are put back.</summary>
+    Private Sub WithTheTe(ByVal Job As Action)
+        Dim SaveObj = Main.ObjectiveTable
+        Dim SaveFlt = Main.FlightTable
+        Try
+            Assert.True(Main.OpenCampaignFile(Path.Combine(GameInstall(), "Data", "Campaign", "te_new.tac")))
+            Job()
+        Finally
+            Main.ObjectiveTable = SaveObj
+            Main.FlightTable = SaveFlt
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MapAirports_AreNamedAtTheMissionsAirbases()
+        ' The program's own Korea airports against the TE: each airbase has the airport of its
+        ' campaign id on it, and the map writes that airport's name there ("Names / Data"), right of
+        ' the airbase's icon.
+        WithTheTe(Sub()
+                      Main.chbAptName.Checked = True
+                      Dim Map As Bitmap = DirectCast(CallPrivate("DrawMapAirports", New Bitmap(2048, 2048)), Bitmap)
+                      Dim Bases = Main.ObjectiveTable.Where(Function(o) Main.AirportTable.Any(Function(a) a.campId = o.campId)).ToArray()
+                      Assert.Equal(2, Bases.Length)
+                      For Each O In Bases
+                          Dim Apt = Main.AirportTable.First(Function(a) a.campId = O.campId)
+                          Assert.InRange(Math.Abs(Apt.x - O.simPostion.x) + Math.Abs(Apt.y - O.simPostion.y), 0, 3000)
+                          Dim X As Integer = CInt(Apt.x / Main.FeetPerPixel)
+                          Dim Y As Integer = CInt((Main.CampH - Apt.y) / Main.FeetPerPixel)
+                          Assert.Contains(Enumerable.Range(X + 30, 40), Function(i) Enumerable.Range(Y + 2, 40).Any(Function(j) Map.GetPixel(i, j).A > 0))
+                      Next
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DtcCharts_DrawAndSaveTheAirbasesGroundAndParkingCharts()
+        If Directory.Exists(Path.Combine(AppDir, "Charts")) Then Directory.Delete(Path.Combine(AppDir, "Charts"), True)
+        Main.strParkingChart1 = ""
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If TypeOf f Is fclsChart Then f.Close() : Exit For
+                               Next
+                           End Sub
+        ' The DTC's airport page shows Osan AB; its Charts button opens the chart dialog, closed
+        ' once it has loaded.
+        WithTheTe(Sub()
+                      Main.cntDTC.Database(Main.AirportTable.First(Function(a) a.campId = 2).id)
+                      t.Start()
+                      GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.cntDTC.btnChart, {EventArgs.Empty})
+                      t.Dispose()
+                  End Sub)
+        ' Both were drawn from the airbase's runway, taxiway and parking points.
+        Dim Ground As String = Main.strLayoutLoc.Replace("\"c, Path.DirectorySeparatorChar)
+        Assert.EndsWith(Path.Combine("Osan AB", "Osan AB_ACG.png"), Ground)
+        Assert.Equal(New Size(5324, 4096), Image.FromFile(Ground).Size)
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(Ground), "Osan AB_APC_RWY09.png")))
     End Sub
 
     <Fact>
