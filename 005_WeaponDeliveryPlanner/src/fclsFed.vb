@@ -58,7 +58,9 @@ Public Class fclsFed
 
         ' A nameId of 0 means the objective takes its name from its parent objective.
         Nr = Me.SelObjective
-        If Nr <> 0 Then
+        If fclsMain.intObjFileVer >= 106 Then
+            ObjText = fclsMain.ObjectiveTable(Nr).CampName
+        ElseIf Nr <> 0 Then
             CheckNr = fclsMain.ObjectiveTable(Nr).nameId
             If CheckNr = 0 Then
                 ObjNr = fclsMain.GetObjNr(fclsMain.ObjectiveTable(Nr).parent)
