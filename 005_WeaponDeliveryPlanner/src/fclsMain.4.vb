@@ -80,7 +80,6 @@ Partial Public Class fclsMain
     Public strMissionLoc As String = "\data\Campaign\"
     Public strCallsignFile As String = ""
     Public strMissionFile As String = ""
-    Public strLastCallsignFile As String = ""
     Public strLastMissionFile As String = ""
     Public strLastCallsignDir As String = ""
     Public strLastMissionDir As String = ""
@@ -435,6 +434,14 @@ Partial Public Class fclsMain
         InitializeComponent()
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint, True)
         Me.SetStyle(ControlStyles.DoubleBuffer, True)
+        ' The callsign tables in the sizes the loader gives them, so a save with no callsign file
+        ' loaded writes every section with its defaults.
+        CampEWS.Program = New EWS_Program(5) {}
+        CampMFD = New Camp_MFD_Mode With {.A_G = New Camp_MFD(3) {}, .A_A = New Camp_MFD(3) {}, .NAV = New Camp_MFD(3) {}, .MSL = New Camp_MFD(3) {}, .DGF = New Camp_MFD(3) {}, .S_J = New Camp_MFD(3) {}}
+        CampRadio = New Camp_Radio With {.UHF = New Integer(20) {}, .VHF = New Integer(20) {}, .UHFcomment = New String(20) {}, .VHFcomment = New String(20) {}}
+        CampIff.timeSettings = New IFFTimeData(IFF_TIME_EVENTS) {}
+        CampIff.posSettings = New IFFPOSData(IFF_POS_EVENTS) {}
+        CampHarm.Table = New Camp_Harm_Threats(4) {}
     End Sub
 
     ''' <summary>
