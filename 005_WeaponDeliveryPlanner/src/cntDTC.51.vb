@@ -38,6 +38,7 @@ Partial Public Class cntDTC
     Private Sub btnPilot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPilot.Click
         txtPilot.Text = fclsMain.strUserName
         txtPilot.Visible = True
+        txtPilot.BringToFront()
         txtPilot.Select()
     End Sub
 

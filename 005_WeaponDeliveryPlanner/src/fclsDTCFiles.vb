@@ -14,11 +14,6 @@ Public Class fclsDTCFiles
     Private Sub fclsDTCFiles_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If fclsMain.cntDTC.blnLoadCampOrTE = True Then
             lblCallsignName.Text = "Callsign File:"
-            ' The remembered callsign file wins only while it still exists on disk. Otherwise the
-            ' current or default path is kept.
-            If File.Exists(fclsMain.strLastCallsignFile) Then
-                fclsMain.strCallsignFile = fclsMain.strLastCallsignFile
-            End If
             If fclsMain.strCallsignFile = "" Then
                 fclsMain.strLastCallsignDir = fclsMain.strFalconDir & fclsMain.strCallsignLoc
                 fclsMain.strCallsignFile = fclsMain.strFalconDir & fclsMain.strCallsignLoc & fclsMain.strUserName & ".ini"
@@ -97,7 +92,6 @@ Public Class fclsDTCFiles
         If fclsMain.cntDTC.blnLoadCampOrTE = True Then
             If File.Exists(txtFileName.Text) Then
                 fclsMain.strCallsignFile = txtFileName.Text
-                fclsMain.strLastCallsignFile = txtFileName.Text
             Else
                 fclsMain.strCallsignFile = ""
                 MessageBox.Show("Callsign File does not exist", "Caution", MessageBoxButtons.OK)

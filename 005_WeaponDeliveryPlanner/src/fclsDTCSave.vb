@@ -18,9 +18,6 @@ Public Class fclsDTCSave
     Private Sub fclsDTCSave_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If fclsMain.cntDTC.blnLoadCampOrTE = True Then
             lblCallsignName.Text = "Callsign File:"
-            ' A remembered path wins over the current one only if that file still exists on disk,
-            ' so a deleted or moved file falls back to the current or default path.
-            If System.IO.File.Exists(fclsMain.strLastCallsignFile) = True Then fclsMain.strCallsignFile = fclsMain.strLastCallsignFile
             If fclsMain.strCallsignFile = "" Then fclsMain.strCallsignFile = fclsMain.strFalconDir & fclsMain.strCallsignLoc & fclsMain.strUserName & ".ini"
             txtCallsignFile.Text = fclsMain.strCallsignFile
         ElseIf fclsMain.cntDTC.blnLoadCampOrTE = False Then
@@ -68,12 +65,11 @@ Public Class fclsDTCSave
 
     ''' <summary>
     ''' The button's DialogResult closes the form after this runs. The path is stored as typed,
-    ''' unchecked, and copied to the remembered field so the next Load offers it again.
+    ''' unchecked; the next Load offers it again.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
         If fclsMain.cntDTC.blnLoadCampOrTE = True Then
             fclsMain.strCallsignFile = txtCallsignFile.Text
-            fclsMain.strLastCallsignFile = txtCallsignFile.Text
         ElseIf fclsMain.cntDTC.blnLoadCampOrTE = False Then
             fclsMain.strMissionFile = txtCallsignFile.Text
             fclsMain.strLastMissionFile = txtCallsignFile.Text

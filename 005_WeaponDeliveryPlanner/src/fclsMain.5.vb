@@ -48,7 +48,7 @@ Partial Public Class fclsMain
         clsIniFile.INIWrite(INIfile, "Main", "Camp", strLastCampFile)
         clsIniFile.INIWrite(INIfile, "Main", "CamTeTrn", CamTeTrn)
         clsIniFile.INIWrite(INIfile, "Main", "Username", strUserName)
-        clsIniFile.INIWrite(INIfile, "Main", "CallsignFile", strLastCallsignFile)
+        clsIniFile.INIWrite(INIfile, "Main", "CallsignFile", strCallsignFile)
         clsIniFile.INIWrite(INIfile, "Main", "Country", CStr(intCountryID))
         clsIniFile.INIWrite(INIfile, "Main", "Airport", CStr(intAirportID))
         clsIniFile.INIWrite(INIfile, "Main", "Briefing", cntDataCard.BriefingfName)

@@ -150,7 +150,7 @@ Partial Public Class fclsMain
         strLastDataCardFile = iniSetup.INIRead(strIniFile, "Main", "DataCard")
         strUserName = iniSetup.INIRead(strIniFile, "Main", "Username")
         cntDTC.lblPilotName.Text = strUserName
-        strLastCallsignFile = iniSetup.INIRead(strIniFile, "Main", "CallsignFile")
+        strCallsignFile = iniSetup.INIRead(strIniFile, "Main", "CallsignFile")
 
         Try
             intCountryID = iniSetup.INIRead(strIniFile, "Main", "Country")
