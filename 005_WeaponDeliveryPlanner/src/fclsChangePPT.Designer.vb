@@ -46,8 +46,10 @@ Partial Class fclsChangePPT
         Me.mxtPPT_N.Location = New System.Drawing.Point(100, 16)
         Me.mxtPPT_N.Mask = "00,00.000"
         Me.mxtPPT_N.Name = "mxtPPT_N"
+        Me.mxtPPT_N.PromptChar = Global.Microsoft.VisualBasic.ChrW(48)
         Me.mxtPPT_N.Size = New System.Drawing.Size(100, 26)
         Me.mxtPPT_N.TabIndex = 1
+        Me.mxtPPT_N.TextMaskFormat = System.Windows.Forms.MaskFormat.IncludePromptAndLiterals
         '
         'mxtPPT_E
         '
@@ -55,8 +57,10 @@ Partial Class fclsChangePPT
         Me.mxtPPT_E.Location = New System.Drawing.Point(210, 16)
         Me.mxtPPT_E.Mask = "000,00.000"
         Me.mxtPPT_E.Name = "mxtPPT_E"
+        Me.mxtPPT_E.PromptChar = Global.Microsoft.VisualBasic.ChrW(48)
         Me.mxtPPT_E.Size = New System.Drawing.Size(110, 26)
         Me.mxtPPT_E.TabIndex = 2
+        Me.mxtPPT_E.TextMaskFormat = System.Windows.Forms.MaskFormat.IncludePromptAndLiterals
         '
         'lblElv
         '

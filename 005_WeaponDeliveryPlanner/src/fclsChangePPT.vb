@@ -42,11 +42,37 @@ Public Class fclsChangePPT
     End Sub
 
     Private Sub btnApply_Click(sender As System.Object, e As System.EventArgs) Handles btnApply.Click
+        ' The coordinates are checked first, as in the other change dialogs; a wrong one is not
+        ' taken.
+        If CheckCoords() = False Then
+            Me.DialogResult = DialogResult.None
+            Exit Sub
+        End If
         PPT_N = mxtPPT_N.Text
         PPT_E = mxtPPT_E.Text
         PPT_Elv = If(IsNumeric(mxtPPT_elv.Text), mxtPPT_elv.Text, "0")
         PPT_Name = cboName.Text
-        PPT_Rng = If(IsNumeric(txtRange.Text), CSng(txtRange.Text), 0)
+        ' The box shows nautical miles; the DTC tables keep PPT ranges in feet.
+        PPT_Rng = If(IsNumeric(txtRange.Text), CSng(CDbl(txtRange.Text) * clsPhyconst.NM_TO_FT), 0)
     End Sub
+
+    ''' <summary>
+    ''' As in the other change dialogs, a coordinate that is set (not 0) but lies below the
+    ''' theater's origin is reset to zero with a message, and False is returned.
+    ''' </summary>
+    Private Function CheckCoords() As Boolean
+        Dim Boxes() As MaskedTextBox = {mxtPPT_N, mxtPPT_E}
+        Dim Origin() As Double = {fclsMain.FALCON_ORIGIN_LAT, fclsMain.FALCON_ORIGIN_LONG}
+        For i As Integer = 0 To 1
+            Dim Value As Double = If(IsNumeric(Boxes(i).Text), CDbl(Boxes(i).Text), 0)
+            If Value <> 0 AndAlso Value < Origin(i) Then
+                MessageBox.Show("Coordinate was not inside the theater. Try again or use " & Boxes(i).Mask & " to reset the coordinate", "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Boxes(i).Text = Boxes(i).Mask
+                Boxes(i).Focus()
+                Return False
+            End If
+        Next
+        Return True
+    End Function
 
 End Class
