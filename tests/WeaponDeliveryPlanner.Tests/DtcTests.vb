@@ -149,6 +149,86 @@ Public Class DtcTests
         Assert.Equal("Bridge", CStr(Dtc.dgvTargets.Rows(4).Cells(5).Value))
     End Sub
 
+    ''' <summary>
+    ''' A fresh install: the callsign tables as a new main form holds them and no callsign file
+    ''' yet. The save writes the whole file, and Open Callsign.ini File loads it back without error.
+    ''' </summary>
+    <Fact>
+    Public Sub SaveOnAFreshInstallWritesAWholeCallsignFile()
+        Dim f As String = CallsignFile()
+        File.Delete(f)
+        Using Fresh As New fclsMain
+            For Each Table As FieldInfo In GetType(fclsMain).GetFields().Where(Function(x) x.Name.StartsWith("Camp") AndAlso x.FieldType.DeclaringType Is GetType(fclsMain))
+                Table.SetValue(Main, Table.GetValue(Fresh))
+            Next
+        End Using
+
+        Main.SaveCallsign_DTC(True)
+
+        Assert.Equal("0", Ini.INIRead(f, "EWS", "PGM 5 Flare SI"))
+        Assert.NotEqual("", Ini.INIRead(f, "FCC_AGB", "Profile2_C2_BA"))
+        Dtc.GetCampFile()
+        Assert.Equal("Data Loaded", Dtc.lblCampLoaded.Text)
+        Assert.Equal("", Dtc.lblLoadError.Text)
+    End Sub
+
+    ''' <summary>
+    ''' PPT 57's Change button with the edit dialog answered: N 36,00.000, the given E, the SA-6
+    ''' (14 nm) picked, then Apply (and Cancel if it stays open). Returns the message boxes shown.
+    ''' </summary>
+    Private Function ChangePpt57(ByVal East As String) As List(Of String)
+        Dim Kept() As Object = {Main.PPT, Main.FALCON_ORIGIN_LAT, Main.FALCON_ORIGIN_LONG}
+        Main.PPT = {New fclsMain.PPTini With {.Name = "SA-6", .Range = 14, .Code = "6"}}
+        Main.FALCON_ORIGIN_LAT = 33
+        Main.FALCON_ORIGIN_LONG = 124
+        Main.tblCampPPT(1) = New fclsMain.Camp_PPT
+        Dim Shown As New List(Of String)
+        Dim Applied As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim Dlg As fclsChangePPT = Nothing
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                   If TypeOf f Is fclsChangePPT Then
+                                       Dlg = CType(f, fclsChangePPT)
+                                   ElseIf f.Modal Then
+                                       Shown.Add(f.Text)
+                                       f.Close()
+                                       Exit Sub
+                                   End If
+                               Next
+                               If Dlg Is Nothing Then Exit Sub
+                               If Applied Then Dlg.Close() : Exit Sub
+                               Applied = True
+                               Dlg.mxtPPT_N.Text = "36,00.000"
+                               Dlg.mxtPPT_E.Text = East
+                               Dlg.cboName.SelectedIndex = 0
+                               ' After the tick, so the next ticks can answer a message box it shows.
+                               Dlg.BeginInvoke(New MethodInvoker(AddressOf Dlg.btnApply.PerformClick))
+                           End Sub
+        t.Start()
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Dtc.btnPPT_2, {EventArgs.Empty})
+        t.Dispose()
+        Main.PPT = Kept(0) : Main.FALCON_ORIGIN_LAT = Kept(1) : Main.FALCON_ORIGIN_LONG = Kept(2)
+        Return Shown
+    End Function
+
+    <Fact>
+    Public Sub ChangedPptKeepsItsRangeInFeet()
+        Assert.Empty(ChangePpt57("127,00.000"))
+
+        Assert.Equal(CSng(14 * clsPhyconst.NM_TO_FT), Main.tblCampPPT(1).FalconRNG)
+        Assert.Equal(Format(14, "0.0") & "nm", Dtc.lblPPT_RNG_2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PartlyTypedPptCoordinateIsNotTaken()
+        ' "___,__._12" in the box: only the last two digits typed.
+        Assert.Equal({"Caution"}, ChangePpt57("   ,  . 12"))
+
+        Assert.Equal(0.0F, Main.tblCampPPT(1).FalconRNG)
+        Assert.Null(Main.tblCampPPT(1).East)
+    End Sub
+
     <Fact>
     Public Sub UhfPresetFromTheFileIsShown()
         CallsignFile("[Radio]", "UHF_3=305500")
