@@ -80,6 +80,7 @@ Partial Public Class fclsMain
     Public strMissionLoc As String = "\data\Campaign\"
     Public strCallsignFile As String = ""
     Public strMissionFile As String = ""
+    Public strLastCallsignFile As String = ""
     Public strLastMissionFile As String = ""
     Public strLastCallsignDir As String = ""
     Public strLastMissionDir As String = ""
