@@ -202,7 +202,7 @@ Public Class MainFormTests
         ' the airbase's icon.
         WithTheTe(Sub()
                       Main.chbAptName.Checked = True
-                      Dim Map As Bitmap = DirectCast(CallPrivate("DrawMapAirports", New Bitmap(2048, 2048)), Bitmap)
+                      Dim Map As Bitmap = DirectCast(CallPrivate("DrawMapAirports", New Bitmap(CInt(Main.CampH / Main.FeetPerPixel), CInt(Main.CampH / Main.FeetPerPixel))), Bitmap)
                       Dim Bases = Main.ObjectiveTable.Where(Function(o) Main.AirportTable.Any(Function(a) a.campId = o.campId)).ToArray()
                       Assert.Equal(2, Bases.Length)
                       For Each O In Bases
