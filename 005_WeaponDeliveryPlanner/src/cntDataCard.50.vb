@@ -236,6 +236,34 @@ Partial Public Class cntDataCard
         End If
     End Sub
 
+    ''' <summary>
+    ''' Leaving a fuel row commits it as its KeyUp does (a pasted value too) and marks the DTC
+    ''' unsaved. The row number is the end of the box name.
+    ''' </summary>
+    Private Sub txtFuel_Leave(sender As System.Object, e As System.EventArgs) Handles txtFuel2.Leave, txtFuel3.Leave, txtFuel4.Leave, txtFuel5.Leave, txtFuel6.Leave, txtFuel7.Leave, txtFuel8.Leave, txtFuel9.Leave, txtFuel10.Leave, txtFuel11.Leave, txtFuel12.Leave, txtFuel13.Leave, txtFuel14.Leave, txtFuel15.Leave, txtFuel16.Leave, txtFuel17.Leave, txtFuel18.Leave, txtFuel19.Leave, txtFuel20.Leave, txtFuel21.Leave, txtFuel22.Leave, txtFuel23.Leave, txtFuel24.Leave
+        If fclsMain.blnMissionLoaded And sender.Text <> "" Then
+            Dim Row As Short = CShort(Mid(sender.Name, 8))
+            If CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).numWaypoints = Row Then AltnFuel = sender.Text
+            CalculateFuel(sender.Text, Row)
+            fclsMain.cntDTC.blnCallsignSaved = False
+            fclsMain.cntDTC.Check_Saved_Status()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Leaving a TACAN box commits it where the card keeps it (a package row's TACAN; the lead box
+    ''' as its TextChanged does) and marks the DTC unsaved.
+    ''' </summary>
+    Private Sub txtTCN_Leave(sender As System.Object, e As System.EventArgs) Handles txtTCN_1.Leave, txtTCN_2.Leave, txtTCN_3.Leave, txtTCN_4.Leave, txtTCN_5.Leave, txtLead_TCN.Leave
+        If sender Is txtLead_TCN Then
+            txtLead_TCN_TextChanged(sender, e)
+        Else
+            Packages(CInt(Mid(sender.Name, 8)) - 1).TCN = sender.Text
+        End If
+        fclsMain.cntDTC.blnCallsignSaved = False
+        fclsMain.cntDTC.Check_Saved_Status()
+    End Sub
+
 #End Region
 #Region "Buttons"
 

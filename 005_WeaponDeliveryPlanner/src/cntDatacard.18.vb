@@ -295,8 +295,9 @@ Partial Public Class cntDataCard
                 LoadDataCard(fName)
                 FillDataCard()
             ElseIf fclsMain.CurrentCard = 2 Then 'Else Load the Comm Card
-                LoadCommCard(fName)
+                ' The mission's values first, so the card's loaded values stand over them.
                 FillCommCard()
+                LoadCommCard(fName)
             End If
             FillMap()
             Ofd.Dispose()

@@ -118,6 +118,8 @@ Partial Public Class fclsMain
         If DataCardPath = "" Then
             DataCardPath = ProgramPath & "\DataCards\"
         End If
+        ' The card's Load ran before this read, so its backgrounds come from this folder now.
+        cntDataCard.LoadBackgroundPics()
 
         strLastFalconDir = iniSetup.INIRead(strIniFile, "Main", "FalconDir")
 

@@ -147,6 +147,26 @@ Public Class DataCardTests
     End Function
 
     ''' <summary>
+    ''' Answers the file dialog, once it is open, as a user does: the name typed in, Open clicked.
+    ''' </summary>
+    Private Function AnswerFile(ByVal Name As String) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        Dim Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   Dim Owner As FieldInfo = f.GetType().GetField("owner", Flags)
+                                   If Owner Is Nothing OrElse Not TypeOf Owner.GetValue(f) Is FileDialog Then Continue For
+                                   t.Stop()
+                                   DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Owner.GetValue(f)), ComboBox).Text = Name
+                                   DirectCast(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Owner.GetValue(f)), Button).PerformClick()
+                                   Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>
     ''' The stand-in game's class tables and Kunsan, then stubs/GameInstall's te_new.tac opened
     ''' through the card (as File > Open does) with flight Num chosen.
     ''' </summary>
@@ -210,6 +230,19 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub LeavingAFuelRowRecalculatesTheRowsBeforeIt()
+        OpenMission(30)
+        Main.cntDTC.blnCallsignSaved = True
+        ' A value put in without a key (pasted), then the box is left.
+        Card.txtFuel4.Text = "9000"
+        CallPrivate(Card.txtFuel4, "OnLeave", EventArgs.Empty)
+        Assert.Equal(9000.0, Card.FlightPlan(3).Fuel)
+        Assert.Equal(CStr(Main.RoundUp(Card.FlightPlan(0).Fuel, 100)), Card.txtFuel1.Text)
+        Assert.True(Card.FlightPlan(0).Fuel > 9000)
+        Assert.False(Main.cntDTC.blnCallsignSaved)
+    End Sub
+
+    <Fact>
     Public Sub AirportScheduleDrawsTheDepartureBoardOfTheHomeBase()
         OpenMission(30)
         Dim Schedule As New fclsAptSchedule
@@ -269,11 +302,13 @@ Public Class DataCardTests
         For Each t As TextBox In Values.Keys
             t.Text = ""
         Next
-        ' As btnLoadDataCard loads each of the three cards.
-        Card.LoadDataCard(f)
-        Card.FillDataCard()
-        Card.LoadCommCard(f)
-        Card.LoadBriefingCard(f)
+        ' Each of the three cards shown in turn and loaded with Load DataCard.
+        For Each Shown As Integer In {1, 2, 3}
+            Main.CurrentCard = Shown
+            Dim t As Timer = AnswerFile(f)
+            CallPrivate(Card.btnLoadDataCard, "OnClick", EventArgs.Empty)
+            t.Dispose()
+        Next
 
         Dim Lost As New List(Of String)
         For Each kv In Values

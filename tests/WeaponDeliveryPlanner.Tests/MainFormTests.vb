@@ -59,6 +59,9 @@ Public Class MainFormTests
         App.GetType().GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(App, New Object() {App, Nothing})
         ' The name the user types in the first start's name dialog.
         Call New clsIni().INIWrite(Path.Combine(AppDir, "Setup.ini"), "Main", "UserName", "Viper")
+        ' Other classes of this collection mark the shared form loaded; a start begins unloaded, as
+        ' the views' Load events run before the form's Load reads the database.
+        Main.blnLoaded = False
         WeaponDeliveryPlanner.My.MyProject.Forms.fclsMain.Show()
         SyncLock StartMessages
             LoadMessages = StartMessages.ToArray()
@@ -159,12 +162,23 @@ Public Class MainFormTests
     Public Sub SetupIni_WrittenAtClosingIsReadBackAtLoad()
         Main.chbWhiteMap.Checked = True
         Main.cntTOSS.strTurn = "Left"
+        ' A Cards Directory with a data card picture.
+        Dim Cards As String = Main.DataCardPath
+        Main.DataCardPath = Path.Combine(Path.GetTempPath(), "wdp-cards-" & Process.GetCurrentProcess().Id) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Main.DataCardPath)
+        Using B As New Bitmap(8, 6)
+            B.Save(Main.DataCardPath & "DataCard.jpg", Imaging.ImageFormat.Jpeg)
+        End Using
         Main.WriteSetup()
         Assert.Equal("Left", Ini("TOSS", "Turn"))
         Main.chbWhiteMap.Checked = False
+        ' At a start the card's Load runs before Setup.ini is read.
+        Main.cntDataCard.pnlPage_1.BackgroundImage = Nothing
         CallPrivate("Setup")
         Assert.True(Main.chbWhiteMap.Checked)
+        Assert.Equal(New Size(8, 6), Main.cntDataCard.pnlPage_1.BackgroundImage.Size)
         Main.chbWhiteMap.Checked = False
+        Main.DataCardPath = Cards
         Main.WriteSetup()
     End Sub
 
