@@ -573,7 +573,7 @@ NextCount:
         ' Zoom and origin are reapplied from fclsMain. Callers that first copy the current Origin
         ' into MapPoint keep the user's pan; the others snap back to the last saved point.
         Me.cntImageControl.BackgroundImage = newBit
-        Me.cntImageControl.ZoomFactor = fclsMain.MapZoom
+        Me.cntImageControl.ZoomFactor = fclsMain.MapZoom * fclsMain.ZoomLimit
         Me.cntImageControl.DrawingBoard1.Origin = fclsMain.MapPoint
     End Sub
 

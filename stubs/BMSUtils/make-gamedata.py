@@ -140,7 +140,8 @@ def main():
     open(os.path.join(terr, 'theater.L2'), 'wb').write(b''.join(p('hH', 100 * (r + c), (r * 8 + c) % 16) for r in range(8) for c in range(8)))
     tex = os.path.join(ROOT, 'TerrData', 'korea', 'texture')
     os.makedirs(tex, exist_ok=True)
-    open(os.path.join(tex, 'texture.bin'), 'wb').write(p('ii', 1, 1) + p('iB', 1, 1) + text('H0000000', 20) + p('ii', 0, 0))
+    # One set of 16 tiles (tile id = set * 16 + tile): the texture ids of theater.L2 (0-15) are its tiles.
+    open(os.path.join(tex, 'texture.bin'), 'wb').write(p('ii', 1, 16) + p('iB', 16, 1) + b''.join(text('H%07d' % t, 20) + p('ii', 0, 0) for t in range(16)))
     res = os.path.join(ROOT, 'Art', 'resource')
     os.makedirs(res, exist_ok=True)
     colors = {'blu': (0, 0, 255), 'brn': (139, 69, 19), 'grn': (0, 160, 0), 'gry': (128, 128, 128),

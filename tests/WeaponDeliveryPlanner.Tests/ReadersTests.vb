@@ -150,7 +150,7 @@ Public Class ReadersTests
     Public Sub LoadDatabaseFillsTheClassTablesFromTheGameFolder()
         LoadDatabase(GameData() & "TerrData\objects\")
 
-        Assert.Equal(16, Main.classTableEntries.Length)
+        Assert.Equal(19, Main.classTableEntries.Length)
         Assert.Equal("Mk-82", New String(Main.WeaponDataEntries(1).Name))
         Assert.Equal(531S, Main.WeaponDataEntries(1).Weight)
         Assert.Equal(42300, Main.VehicleDataEntries(0).MaxWt)
