@@ -213,9 +213,29 @@ Public Class DataCardTests
     Public Sub FeatureEditorBuildsOnTheFeatureRecordsOfTheDatabase()
         OpenMission(30)
         Main.ReadFedInfo()
-        ' As the DMPI double-click builds it: its check boxes draw the first objective class's
-        ' features (one record each in FedInfo.dat) while the form is made.
-        Call New fclsFed().Dispose()
+        ' The theater's terrain and tile list, read from the install's path as SetTheater does.
+        Main.terraindir = Path.Combine(GameData(), "..", "..", "gameinstall") & "\data\Terrdata\korea\terrain\"
+        Main.terrainLoaded = CBool(CallPrivate(Main, "CreateTerrainDB", Main.terraindir))
+        CallPrivate(Main, "ReadTextBin", Main.terraindir)
+        ' The DMPI double-click opens the feature editor (one FedInfo.dat record per feature class)
+        ' on the strike target, Osan Airbase, with "Show Tiles" on.
+        Dim Names() As String = Nothing
+        Dim View As Bitmap = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim Fed As fclsFed = Application.OpenForms.OfType(Of fclsFed)().FirstOrDefault(Function(f) f.Visible)
+                               If Fed Is Nothing Then Exit Sub
+                               Names = Fed.dgvFed.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
+                               View = New Bitmap(Fed.cntImageControl.Width, Fed.cntImageControl.Height)
+                               Fed.cntImageControl.DrawingBoard1.DrawToBitmap(View, New Rectangle(Point.Empty, View.Size))
+                               Fed.Close()
+                           End Sub
+        t.Start()
+        CallPrivate(Card, "txtDMPI_Pri_MouseDoubleClick", Card.txtDMPI_Pri, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        t.Dispose()
+        ' Its features are listed, and its view shows them: the target runway outlined in red.
+        Assert.Equal({"Tower", "Runway"}, Names)
+        Assert.Contains(Color.Red.ToArgb(), From x In Enumerable.Range(0, View.Width) From y In Enumerable.Range(0, View.Height) Select View.GetPixel(x, y).ToArgb())
     End Sub
 
     <Fact>
