@@ -317,8 +317,8 @@ Partial Public Class fclsMain
             ' Used = 1 are skipped here and in every layer below.
             For n As Integer = 0 To nmbOfPPT - 1
                 If tblAF_PPT(n).Used = 1 Then GoTo skipThisOne1
-                x = tblAF_PPT(n).FalconX
-                y = tblAF_PPT(n).FalconY
+                x = tblAF_PPT(n).FalconY
+                y = tblAF_PPT(n).FalconX
                 RngStr = tblAF_PPT(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -333,10 +333,11 @@ Partial Public Class fclsMain
                 ' Assigning the Double quotient to an Integer rounds to the nearest whole pixel,
                 ' with halves going to the even number, so 2.5 becomes 2 and 3.5 becomes 4.
                 y = y / FeetPerPixel
-                ' Larger FalconX means higher on the map, so it is flipped against CampH and
-                ' becomes the pixel row, while FalconY becomes the pixel column. After these lines
-                ' y holds the column and x the row. With CampH 1,000,000, FeetPerPixel 500,
-                ' FalconX 400,000 and FalconY 250,000, the point lands at column 500, row 1200.
+                ' As for airports and steerpoints, larger FalconY means higher on the map, so it
+                ' is flipped against CampH and becomes the pixel row, while FalconX becomes the
+                ' pixel column. After these lines y holds the column and x the row. With CampH
+                ' 1,000,000, FeetPerPixel 500, FalconY 400,000 and FalconX 250,000, the point
+                ' lands at column 500, row 1200.
                 x = (CampH - x) / FeetPerPixel
                 ' Ring radius in pixels. A 60,000 ft range at 500 feet per pixel gives d = 120, so
                 ' the bounding square is 240 px wide and centred on the unit.
@@ -367,8 +368,8 @@ skipThisOne1:
             For n As Integer = 0 To nmbOfEnemySearchRadar - 1
                 If nmbOfEnemySearchRadar = 0 Then Exit For
                 If tblEnemySearchRadar(n).Used = 1 Then GoTo skipThisOne2
-                x = tblEnemySearchRadar(n).FalconX
-                y = tblEnemySearchRadar(n).FalconY
+                x = tblEnemySearchRadar(n).FalconY
+                y = tblEnemySearchRadar(n).FalconX
                 RngStr = tblEnemySearchRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -403,8 +404,8 @@ skipThisOne2:
             For n As Integer = 0 To tblCheat_PptNoSpot.Length - 1
                 If tblCheat_PptNoSpot.Length = 0 Then Exit For
                 If tblCheat_PptNoSpot(n).Used = 1 Then GoTo skipThisOne3
-                x = tblCheat_PptNoSpot(n).FalconX
-                y = tblCheat_PptNoSpot(n).FalconY
+                x = tblCheat_PptNoSpot(n).FalconY
+                y = tblCheat_PptNoSpot(n).FalconX
                 RngStr = tblCheat_PptNoSpot(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -438,8 +439,8 @@ skipThisOne3:
             For n As Integer = 0 To tblCheat_PptOnMove.Length - 1
                 If tblCheat_PptOnMove.Length = 0 Then Exit For
                 If tblCheat_PptOnMove(n).Used = 1 Then GoTo skipThisOne4
-                x = tblCheat_PptOnMove(n).FalconX
-                y = tblCheat_PptOnMove(n).FalconY
+                x = tblCheat_PptOnMove(n).FalconY
+                y = tblCheat_PptOnMove(n).FalconX
                 RngStr = tblCheat_PptOnMove(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -471,8 +472,8 @@ skipThisOne4:
             For n As Integer = 0 To tblCheat_PptInActive.Length - 1
                 If tblCheat_PptInActive.Length = 0 Then Exit For
                 If tblCheat_PptInActive(n).Used = 1 Then GoTo skipThisOne5
-                x = tblCheat_PptInActive(n).FalconX
-                y = tblCheat_PptInActive(n).FalconY
+                x = tblCheat_PptInActive(n).FalconY
+                y = tblCheat_PptInActive(n).FalconX
                 RngStr = tblCheat_PptInActive(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -511,8 +512,8 @@ skipThisOne5:
             For n As Integer = 0 To tblSamNoRadar.Length - 1
                 If tblSamNoRadar.Length = 0 Then Exit For
                 If tblSamNoRadar(n).Used = 1 Then GoTo skipThisOne6
-                x = tblSamNoRadar(n).FalconX
-                y = tblSamNoRadar(n).FalconY
+                x = tblSamNoRadar(n).FalconY
+                y = tblSamNoRadar(n).FalconX
                 RngStr = tblSamNoRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -547,8 +548,8 @@ skipThisOne6:
             For n As Integer = 0 To tblSamOwnSide.Length - 1
                 If tblSamOwnSide.Length = 0 Then Exit For
                 If tblSamOwnSide(n).Used = 1 Then GoTo skipThisOne7
-                x = tblSamOwnSide(n).FalconX
-                y = tblSamOwnSide(n).FalconY
+                x = tblSamOwnSide(n).FalconY
+                y = tblSamOwnSide(n).FalconX
                 RngStr = tblSamOwnSide(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -582,8 +583,8 @@ skipThisOne7:
             For n As Integer = 0 To nmbOfFriendlySearchRadar - 1
                 If nmbOfFriendlySearchRadar = 0 Then Exit For
                 If tblFriendlySearchRadar(n).Used = 1 Then GoTo skipThisOne8
-                x = tblFriendlySearchRadar(n).FalconX
-                y = tblFriendlySearchRadar(n).FalconY
+                x = tblFriendlySearchRadar(n).FalconY
+                y = tblFriendlySearchRadar(n).FalconX
                 RngStr = tblFriendlySearchRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -617,8 +618,8 @@ skipThisOne8:
             ' When cntDTC.blnCamp_TE is set the campaign table supplies position, range and label,
             ' otherwise the mission table does.
             If cntDTC.blnCamp_TE = True Then
-                x = tblCampPPT(n).FalconX
-                y = tblCampPPT(n).FalconY
+                x = tblCampPPT(n).FalconY
+                y = tblCampPPT(n).FalconX
                 RngInPts = GetSAMRng(tblCampPPT(n).Name)
                 If blnPPTnr = True Then
                     ' + binds tighter than &, so index 0 is labelled "Code/56" and index 14
@@ -641,8 +642,8 @@ skipThisOne8:
                     End If
                 End If
             Else
-                x = tblMissionPPT(n).FalconX
-                y = tblMissionPPT(n).FalconY
+                x = tblMissionPPT(n).FalconY
+                y = tblMissionPPT(n).FalconX
                 RngInPts = GetSAMRng(tblMissionPPT(n).Name)
                 If blnPPTnr = True Then
                     RngStr = tblMissionPPT(n).Code & "/" & n + 56

@@ -300,6 +300,10 @@ Public Class DataCardTests
         Main.SAMsNew()
         ' The mission's enemy batteries are the threats; the own side's Hawk is not one.
         Assert.Equal({"SA-2", "SA-6"}, Main.tblAF_PPT.Select(Function(p) p.Name).OrderBy(Function(n) n).ToArray())
+        ' The map's SAM layer rings each battery where it stands, on the steerpoints' axes.
+        CallPrivate(Main, "Recon")
+        Dim Map As Bitmap = DirectCast(CallPrivate(Main, "DrawMapPpt", New Bitmap(CInt(Main.CampH / Main.FeetPerPixel), CInt(Main.CampH / Main.FeetPerPixel))), Bitmap)
+        Assert.All(Main.tblAF_PPT, Sub(s) Assert.NotEqual(0, Map.GetPixel(CInt(s.FalconX / Main.FeetPerPixel), CInt((Main.CampH - s.FalconY) / Main.FeetPerPixel)).A))
         CallPrivate(Main.btnAutoPPT, "OnClick", EventArgs.Empty)
         ' The SA-2 lies 11 km from steerpoint 2, the SA-6 14 km from the target.
         Assert.Equal("SA-2", Main.tblCampPPT(0).Name)
