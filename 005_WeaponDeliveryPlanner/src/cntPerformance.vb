@@ -36,7 +36,8 @@ Public Class cntPerformance
 
 #Region "Airport"
     ''' <summary>
-    ''' Loads the airport into lblAPT_VAL and its four runways into cboRWY (index = runway index).
+    ''' Loads the airport into lblAPT_VAL and its four runways into cboRWY and the data card's
+    ''' cboDepRWY (index = runway index).
     ''' Rwy "0" takes the first runway, any other value the runway of that number.
     ''' </summary>
     Public Sub Database(ByVal AptID As Integer, ByVal Rwy As String)
@@ -48,12 +49,15 @@ Public Class cntPerformance
 
         Dim Sel As Integer = 0
         cboRWY.Items.Clear()
+        fclsMain.cntDataCard.cboDepRWY.Items.Clear()
         For r As Integer = 0 To 3
             Dim strNr As String = L.FixName(fclsMain.AirportTable(intAptRow).runway(r).nr) & ""
             cboRWY.Items.Add(strNr)
+            fclsMain.cntDataCard.cboDepRWY.Items.Add(strNr)
             If strNr = Rwy Then Sel = r
         Next
         cboRWY.SelectedIndex = Sel
+        fclsMain.cntDataCard.cboDepRWY.SelectedIndex = Sel
     End Sub
 
     Private Sub cboRWY_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboRWY.SelectedIndexChanged

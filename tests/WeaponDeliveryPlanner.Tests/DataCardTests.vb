@@ -201,6 +201,8 @@ Public Class DataCardTests
         ' Take-off at 08:00 and the departure airfield come from the file.
         Assert.Equal("  08:00:00", Card.lblTOS1.Text)
         Assert.Equal("Kunsan", Card.lblDepName.Text)
+        ' Its runways are offered on the card, the first chosen (the kneeboard's park chart takes it).
+        Assert.Equal("18", Card.cboDepRWY.Text)
         Assert.Equal(1, Card.SelFltInPack)
         Assert.True(Card.rbnCallsign1.Checked)
         Assert.Equal(Card.rbnCallsign1.Text, Card.lblCallsign1.Text)
