@@ -1905,7 +1905,7 @@ Public Class fclsKneeboardMulti
 
             ' Save overwrites an existing file of the same name; the directory is created first
             ' because Save does not create it.
-            bmp.Save(fName, Imaging.ImageFormat.Png)
+            bmp.Save(fName.Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
         End If
         Return bmp
     End Function
@@ -1993,7 +1993,7 @@ Public Class fclsKneeboardMulti
                 System.IO.Directory.CreateDirectory(DirName)
             End If
 
-            bmp.Save(fName, Imaging.ImageFormat.Png)
+            bmp.Save(fName.Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
         End If
         Return bmp
 

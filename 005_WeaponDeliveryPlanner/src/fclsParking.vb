@@ -467,9 +467,9 @@ Public Class fclsParking
         ' pRatio 3000/4096 ≈ 0.73, so the chart uses 1.50 ft/px.
         dFeetPerPx = Math.Max(pRatio, hRatio)
 
-        ' Format32bppRgb has no alpha channel. Clearing to white makes every undrawn area white in
-        ' the saved PNG.
-        Dim NewBit As New Bitmap(nWidth, nHeight, PixelFormat.Format32bppRgb)
+        ' Clearing to white makes every undrawn area white in the saved PNG. The charts are 32bpp
+        ' ARGB: libgdiplus (Mono) crashes when the kneeboard turns a drawn 32bpp RGB bitmap.
+        Dim NewBit As New Bitmap(nWidth, nHeight, PixelFormat.Format32bppArgb)
         Dim gr As Graphics
         gr = Graphics.FromImage(NewBit)
         gr.Clear(Color.White)
@@ -522,7 +522,7 @@ Public Class fclsParking
         AddIcons(NewBit, Me.m_Obj, Me.m_ObjNr, CenterOffsetFeet, dFeetPerPx, nWidth, nHeight)
         AddArrestor(NewBit, CenterOffsetFeet, dFeetPerPx)
 
-        Dim FullChart As New Bitmap(nWidth, nHeight, PixelFormat.Format32bppRgb)
+        Dim FullChart As New Bitmap(nWidth, nHeight, PixelFormat.Format32bppArgb)
 
         ' A ground chart uses the full map bitmap and draws its boxes over it. A parking chart
         ' scales the map into the area right of the 962 px spot table, keeps a 54 px right margin

@@ -255,6 +255,20 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub KneeboardGroundChart_IsDrawnAndTurnedToThePortraitPage()
+        If Directory.Exists(Path.Combine(AppDir, "Charts")) Then Directory.Delete(Path.Combine(AppDir, "Charts"), True)
+        Main.strAPTLayout = ""
+        Dim Chart As Bitmap = Nothing
+        WithTheTe(Sub()
+                      Main.cntDataCard.lblDepName.Text = "Osan AB"
+                      Chart = DirectCast(GetType(fclsKneeboardMulti).GetMethod("GetGroundChart", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(New fclsKneeboardMulti, {0, 0, True}), Bitmap)
+                  End Sub)
+        ' The new chart (5324 x 4096) is saved, then turned a quarter for the page.
+        Assert.Equal(New Size(4096, 5324), Chart.Size)
+        Assert.NotEmpty(Directory.GetFiles(Path.Combine(AppDir, "Charts"), "Osan AB_ACG.png", SearchOption.AllDirectories))
+    End Sub
+
+    <Fact>
     Public Sub CampaignLookups_FindRowsByIdAndAnswerMinusOneWhenAbsent()
         Dim SaveObj = Main.ObjectiveTable
         Dim SaveFlt = Main.FlightTable
