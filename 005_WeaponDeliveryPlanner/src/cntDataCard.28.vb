@@ -121,6 +121,10 @@ Partial Public Class cntDataCard
         ' This must follow the callsign selection above so the briefing shows the same callsign.
         lblBrfCallsign.Text = lblCallsign1.Text
 
+        ' A button with a callsign is enabled again; the tests below disable one without.
+        For Each rbn As RadioButton In New RadioButton() {rbnCallsign1, rbnCallsign2, rbnCallsign3, rbnCallsign4, rbnCallsign5}
+            rbn.Enabled = rbn.Text <> ""
+        Next
         ' This test reads the button text, so it also catches a slot that was skipped above but
         ' never had a callsign. Only VHF and TACAN are cleared here. UHF and datalink keep their
         ' text.

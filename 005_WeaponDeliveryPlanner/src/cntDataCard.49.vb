@@ -36,6 +36,8 @@ Partial Public Class cntDataCard
         fclsMain.Cursor = Cursors.Arrow
 
         fclsMain.TeFile = fName
+        ' The mission's DTC file (the DTC's mission file) sits beside it under the same name.
+        fclsMain.strMissionFile = IO.Path.ChangeExtension(fName, ".ini")
         fclsMain.blnMissionLoaded = True
         strMission = IO.Path.GetFileNameWithoutExtension(fName)
         blnCampaign = (LCase(IO.Path.GetExtension(fName)) = ".cam")

@@ -434,7 +434,8 @@ Partial Public Class fclsMain
             mapp = IO.Path.GetDirectoryName(strMissionFile)
             For i = 0 To arrTheaters.Length - 1
                 campaigndir = arrTheaters(i).campaigndir
-                If InStr(LCase(campaigndir), LCase(mapp)) > 0 Then
+                ' Compared with one separator, as the file dialog may give "/" where the .tdf gives "\".
+                If InStr(LCase(campaigndir).Replace("\", "/"), LCase(mapp).Replace("\", "/")) > 0 Then
                     ' Directory found. Set it.
                     SetDirectories(i)
                     blnThrFound = True

@@ -750,6 +750,14 @@ TryAgain:
                         ReadUniFile(classTableEntries, intFileVer, block)
                     Case ".TEA"
                         TeamTable = New BMSUtils.TeamFile(block, intFileVer).teams
+                    Case ".PLT"
+                        ' The callsigns' names: Int16 count, then each name as Byte length and text.
+                        NumCallEntries = BitConverter.ToInt16(block, 0)
+                        Dim offset As Integer = 2
+                        For I As Integer = 0 To NumCallEntries - 1
+                            CallsignTable(I).Name = System.Text.Encoding.Default.GetString(block, offset + 1, block(offset))
+                            offset += 1 + block(offset)
+                        Next
                 End Select
             Next
         Catch ex As Exception
@@ -954,9 +962,10 @@ TryAgain:
     ''So here it is.  On a change of theater the program calls the setup of all the data and forms.
     ''Perhaps this would be better if called every time the program is initialized
     Private Sub tscTheater_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tscTheater.SelectedIndexChanged
-        ' Acts only when the combo has focus, so index changes made in code while it lacks
-        ' focus do not reload the theater.
-        If tscTheater.Focused Then
+        ' Acts only on the user's pick: with the keyboard the combo has focus, with the mouse its
+        ' list is dropped down (Mono may leave the focus elsewhere). Index changes made in code do
+        ' not reload the theater.
+        If tscTheater.Focused OrElse tscTheater.DroppedDown Then
             SetTheater()
         End If
     End Sub

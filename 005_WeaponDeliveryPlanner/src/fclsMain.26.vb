@@ -775,9 +775,9 @@ Partial Public Class fclsMain
 		For i = 0 To 24
 			If Me.cntDTC.blnCamp_TE = True Then
 				Track = Math.Round(tblCampSTPT(i).Track, 0)
-				' Distance is converted from feet to nautical miles and rounded to one decimal.
+				' Distance (nautical miles) is rounded to one decimal.
 				' The track is rounded to whole degrees, with halves going to even.
-				Distance = Math.Round(tblCampSTPT(i).Distance / P.NM_TO_FT, 1)
+				Distance = Math.Round(tblCampSTPT(i).Distance, 1)
 
 				' The track is padded to three digits, so 7 becomes "007" and 45 becomes "045".
 				' The distance goes on a second line.
@@ -807,7 +807,7 @@ Partial Public Class fclsMain
 				End If
 			Else
 				Track = Math.Round(tblMissionSTPT(i).Track, 0)
-				Distance = Math.Round(tblMissionSTPT(i).Distance / P.NM_TO_FT, 1)
+				Distance = Math.Round(tblMissionSTPT(i).Distance, 1)
 
 				If Track < 100 Then
 					If Track < 10 Then

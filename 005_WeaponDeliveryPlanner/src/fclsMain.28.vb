@@ -215,7 +215,7 @@ Partial Public Class fclsMain
          ' The track (degrees) is passed through Single before storing.
          ' MissionHalfPoints stores objC.Track as returned.
          tblCampSTPT(intSTPT).Track = CDec(CSng(objC.Track(ptPoint1, ptPoint2)))
-         tblCampSTPT(intSTPT).Distance = objC.Distance(ptPoint1, ptPoint2)
+         tblCampSTPT(intSTPT).Distance = objC.Distance(ptPoint1, ptPoint2) / P.NM_TO_FT
 
       Next intSTPT
 
@@ -251,7 +251,7 @@ Partial Public Class fclsMain
             tblMissionSTPT(intMSTPT).HalfWayX = CDec(ptTemp.X)
             tblMissionSTPT(intMSTPT).HalfWayY = CDec(ptTemp.Y)
             tblMissionSTPT(intMSTPT).Track = objC.Track(ptPoint1, ptPoint2)
-            tblMissionSTPT(intMSTPT).Distance = objC.Distance(ptPoint1, ptPoint2)
+            tblMissionSTPT(intMSTPT).Distance = objC.Distance(ptPoint1, ptPoint2) / P.NM_TO_FT
 
          End If
 

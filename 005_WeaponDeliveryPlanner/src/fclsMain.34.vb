@@ -385,6 +385,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
         tsbPopUp.Enabled = True
@@ -418,6 +419,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
 
         tsbMap.Enabled = True
         tsbPopUp.Enabled = True
@@ -456,6 +458,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
         tsbDTC.Enabled = True
         tsbPopUp.Enabled = True
         tsbHADB.Enabled = True
@@ -507,6 +510,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
 
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
@@ -542,6 +546,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
 
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
@@ -577,6 +582,7 @@ Partial Public Class fclsMain
         Me.cntThreats.Visible = False
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
 
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
@@ -615,6 +621,7 @@ Partial Public Class fclsMain
 
         Me.cntMunition.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
 
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
@@ -652,6 +659,7 @@ Partial Public Class fclsMain
         Me.cntDataCard.Visible = False
         Me.cntThreats.Visible = False
         tsbCoordinationCard.Enabled = True
+        tsbMissionBrief.Enabled = True
         tsbDTC.Enabled = True
         tsbMap.Enabled = True
         tsbPopUp.Enabled = True

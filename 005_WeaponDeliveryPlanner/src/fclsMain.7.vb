@@ -315,14 +315,10 @@ Partial Public Class fclsMain
             Me.Cursor = Cursors.WaitCursor
 
             If File.Exists(strFalconLoc) Then
-                Dim i As Integer
-                i = strFalconLoc.LastIndexOf("\")
                 Try
-                    ' Mid with i from LastIndexOf keeps the directory without its trailing
-                    ' backslash. With no backslash, i is -1, Mid throws, and both values become
-                    ' empty.
-                    strFalconDir = Mid(strFalconLoc, 1, i)
-                    strFile = Mid(strFalconLoc, i + 1, strFalconLoc.Length)
+                    ' The directory without its trailing separator, and the file name.
+                    strFalconDir = Path.GetDirectoryName(strFalconLoc)
+                    strFile = Path.GetFileName(strFalconLoc)
                 Catch
                     strFalconDir = ""
                     strFile = ""

@@ -99,6 +99,8 @@ def te_file():
              ('te_new.obj', block(3, objs)), ('te_new.obd', block(1, obd)), ('te_new.pst', pst),
              ('te_new.uni', block(5, uni)), ('te_new.tea', block(8, teams()))]
     data, entries, off = b'', b'', 4
+    # .PLT: the callsigns' names, Int16 count, then Byte length and text each (flights 30 and 31 fly 5 and 6)
+    files.append(('te_new.plt', p('h', 7) + b''.join(p('B', len(c)) + c.encode('ascii') for c in ['Enfield', 'Springfield', 'Uzi', 'Colt', 'Dodge', 'Fang', 'Cobra'])))
     for name, content in files:
         entries += p('B', len(name)) + name.encode('ascii') + p('II', off + len(data), len(content))
         data += content
