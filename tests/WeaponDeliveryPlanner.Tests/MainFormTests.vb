@@ -9,7 +9,8 @@ Imports WeaponDeliveryPlanner
 ''' The program's own start (My.MyApplication Startup, then fclsMain's Load) against the stand-in
 ''' game install (stubs/GameInstall, found through the registry that Mono keeps in a folder), then
 ''' the main window's jobs: a view switch, a recent file, a map check box, the measure tool,
-''' Setup.ini, and the lookups on tables the test fills. Needs an X display (Xvfb).
+''' Setup.ini, a mission's callsigns, a theater reload after a mission, Settings, and the lookups
+''' on tables the test fills. Needs an X display (Xvfb).
 ''' </summary>
 <Collection("MainForm")>
 Public Class MainFormTests
@@ -75,6 +76,47 @@ Public Class MainFormTests
 
     Private Shared Function Ini(ByVal Section As String, ByVal Key As String) As String
         Return New clsIni().INIRead(Path.Combine(AppDir, "Setup.ini"), Section, Key)
+    End Function
+
+    Private Shared ReadOnly TeFile As String = Path.Combine(GameInstall(), "Data", "Campaign", "te_new.tac")
+
+    ''' <summary>
+    ''' Mono may leave a quit message queued (one is posted as the start picture closes) that would end
+    ''' the next dialog at once: an empty dialog, shown until its timer ticks, takes it first.
+    ''' </summary>
+    Private Shared Sub TakeQueuedQuit()
+        Dim Ticked As Boolean = False
+        For Try_ As Integer = 1 To 5
+            Using f As New Form, t As New Timer With {.Interval = 50}
+                AddHandler t.Tick, Sub()
+                                       Ticked = True
+                                       f.Close()
+                                   End Sub
+                t.Start()
+                f.ShowDialog()
+            End Using
+            If Ticked Then Exit For
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Closes each dialog a job opens, but message boxes (the watcher's) and the file dialog, which
+    ''' is answered with its proposed file (Open).
+    ''' </summary>
+    Private Function Answer() As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToArray()
+                                   If f.GetType().Name = "DialogForm" Then
+                                       DirectCast(f.AcceptButton, Button).PerformClick()
+                                   ElseIf f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        TakeQueuedQuit()
+        t.Start()
+        Return t
     End Function
 
     <Fact>
@@ -166,6 +208,48 @@ Public Class MainFormTests
         Assert.True(Main.chbWhiteMap.Checked)
         Main.chbWhiteMap.Checked = False
         Main.WriteSetup()
+    End Sub
+
+    <Fact>
+    Public Sub OpenedMission_NamesItsFlightsByCallsign()
+        Dim SaveFlt = Main.FlightTable
+        Try
+            Assert.True(Main.OpenCampaignFile(TeFile))
+            Using Sel As New fclsSelection
+                Sel.FillNodes()
+                Assert.Equal({"Fang1 F-16C", "Cobra1 F-16C"}, Sel.tvwSelection.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+            End Using
+        Finally
+            Main.FlightTable = SaveFlt
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheaterReload_AfterOpeningAMission_FindsTheMissionsTheater()
+        Dim SaveFlt = Main.FlightTable
+        Try
+            Using t As Timer = Answer()
+                Main.cntDataCard.OpenFile(TeFile)
+            End Using
+            Dim Before As Integer = StartMessages.Count
+            ' As a theater pick or Settings reloads it.
+            Main.SetTheater()
+            Assert.True(Main.blnThrFound)
+            Assert.Equal(Before, StartMessages.Count)
+        Finally
+            Main.FlightTable = SaveFlt
+            Main.blnMissionLoaded = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Settings_PointedAtTheLauncher_KeepsTheInstallFolder()
+        Dim Before As Integer = StartMessages.Count
+        Using t As Timer = Answer()
+            Main.mnuSettings.PerformClick()
+        End Using
+        Assert.Equal(GameInstall(), Main.strFalconDir)
+        Assert.Equal(Before, StartMessages.Count)
     End Sub
 
     <Fact>
