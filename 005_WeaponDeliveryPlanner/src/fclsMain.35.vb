@@ -743,22 +743,22 @@ skipThisOne:
             ' Callsign takes precedence over mission. With neither checked, the campaign line is
             ' used.
             If chbCallsign.Checked Then
-                y1 = tblCampLine(n).FalconX
-                x1 = tblCampLine(n).FalconY
+                x1 = tblCampLine(n).FalconX
+                y1 = tblCampLine(n).FalconY
             ElseIf chbMission.Checked Then
-                y1 = tblMissionLine(n).FalconX
-                x1 = tblMissionLine(n).FalconY
+                x1 = tblMissionLine(n).FalconX
+                y1 = tblMissionLine(n).FalconY
             Else
-                y1 = tblCampLine(n).FalconX
-                x1 = tblCampLine(n).FalconY
+                x1 = tblCampLine(n).FalconX
+                y1 = tblCampLine(n).FalconY
             End If
 
             ' A point at 0,0 counts as unset and gets no circle.
             If x1 = 0 And y1 = 0 Then GoTo skipThisOne2
 
             x1 = x1 / FeetPerPixel
-            ' Same mapping as the threat layers: FalconY becomes the column and CampH minus
-            ' FalconX the row.
+            ' Same mapping as the steerpoints and the threat layers: FalconX becomes the column
+            ' and CampH minus FalconY the row.
             y1 = (CampH - y1) / FeetPerPixel
 
             ' While the map is being built, only a white pixel marks each point.

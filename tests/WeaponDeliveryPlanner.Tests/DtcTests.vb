@@ -111,6 +111,17 @@ Public Class DtcTests
     End Sub
 
     <Fact>
+    Public Sub LoadedLinesAreDrawnOnTheSteerpointsAxes()
+        ' A line from FalconX 100,000 to 200,000 ft at FalconY 300,000 ft (the file gives Y first, as
+        ' for the steerpoints); the map draws it as it draws them, X across and Y up.
+        CallsignFile("[STPT]", "lineSTPT_0=300000.000000, 100000.000000, 0.000000", "lineSTPT_1=300000.000000, 200000.000000, 0.000000")
+        Dtc.GetCampFile()
+        Main.chbCallsign.Checked = True
+        Dim Map As Bitmap = DirectCast(GetType(fclsMain).GetMethod("DrawMapLine", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, {New Bitmap(CInt(Main.CampH / Main.FeetPerPixel), CInt(Main.CampH / Main.FeetPerPixel))}), Bitmap)
+        Assert.NotEqual(0, Map.GetPixel(CInt(150000 / Main.FeetPerPixel) - 1, CInt((Main.CampH - 300000) / Main.FeetPerPixel) - 1).A)
+    End Sub
+
+    <Fact>
     Public Sub MissionSteerpointsAreCopiedToTheCallsign()
         Main.tblMissionSTPT(3).FalconX = 111
         Main.tblMissionSTPT(3).FalconY = 222
