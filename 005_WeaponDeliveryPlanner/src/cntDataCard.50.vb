@@ -251,15 +251,10 @@ Partial Public Class cntDataCard
     End Sub
 
     ''' <summary>
-    ''' Leaving a TACAN box commits it where the card keeps it (a package row's TACAN; the lead box
-    ''' as its TextChanged does) and marks the DTC unsaved.
+    ''' The TACAN boxes' TextChanged handlers already keep the value where the card reads it;
+    ''' leaving one marks the DTC unsaved.
     ''' </summary>
     Private Sub txtTCN_Leave(sender As System.Object, e As System.EventArgs) Handles txtTCN_1.Leave, txtTCN_2.Leave, txtTCN_3.Leave, txtTCN_4.Leave, txtTCN_5.Leave, txtLead_TCN.Leave
-        If sender Is txtLead_TCN Then
-            txtLead_TCN_TextChanged(sender, e)
-        Else
-            Packages(CInt(Mid(sender.Name, 8)) - 1).TCN = sender.Text
-        End If
         fclsMain.cntDTC.blnCallsignSaved = False
         fclsMain.cntDTC.Check_Saved_Status()
     End Sub
