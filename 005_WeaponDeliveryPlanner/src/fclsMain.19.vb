@@ -846,7 +846,7 @@ Partial Public Class fclsMain
             MapZoom = 1
         End If
         cntMap.Image = target
-        cntMap.ZoomFactor = MapZoom
+        cntMap.ZoomFactor = MapZoom * ZoomLimit
         cntMap.Origin = MapPoint
         srcImage.Dispose()
         target.Dispose()

@@ -791,10 +791,9 @@ Partial Public Class fclsMain
 					Text = Track & vbNewLine & Distance
 				End If
 
-				' The label is anchored at the leg's halfway point. Screen X comes from HalfWayY
-				' and screen Y from HalfWayX.
-				X = tblCampSTPT(i).HalfWayY / FeetPerPixel
-				Y = (CampH - tblCampSTPT(i).HalfWayX) / FeetPerPixel
+				' The label is anchored at the leg's halfway point, placed as the steerpoints are.
+				X = tblCampSTPT(i).HalfWayX / FeetPerPixel
+				Y = (CampH - tblCampSTPT(i).HalfWayY) / FeetPerPixel
 
 				' Act1 and Act2 are the actions of the two preceding steerpoints. Before index 3
 				' they are 0, so those legs always pass the action-7 test.
@@ -819,8 +818,8 @@ Partial Public Class fclsMain
 					Text = Track & vbNewLine & Distance
 				End If
 
-				X = tblMissionSTPT(i).HalfWayY / FeetPerPixel
-				Y = (CampH - tblMissionSTPT(i).HalfWayX) / FeetPerPixel
+				X = tblMissionSTPT(i).HalfWayX / FeetPerPixel
+				Y = (CampH - tblMissionSTPT(i).HalfWayY) / FeetPerPixel
 
 				If i >= 3 Then
 					Act1 = tblMissionSTPT(i - 2).Action

@@ -373,7 +373,7 @@ Partial Public Class fclsMain
         ' The zoom is held at 1 or above before it is handed to the image control.
         If MapZoom < 1 Then MapZoom = 1
         cntMap.Image = bitMap
-        cntMap.ZoomFactor = MapZoom
+        cntMap.ZoomFactor = MapZoom * ZoomLimit
         cntMap.Origin = MapPoint
 
         bitMap.Dispose()
@@ -419,7 +419,7 @@ Partial Public Class fclsMain
             ZoomLimit = cntMap.Width / CloneImage.Width
             If MapZoom < 1 Then MapZoom = 1
             cntMap.Image = CloneImage
-            cntMap.ZoomFactor = MapZoom
+            cntMap.ZoomFactor = MapZoom * ZoomLimit
             cntMap.Origin = MapPoint
             patternCloneRect.Dispose()
             CloneImage.Dispose()

@@ -8,8 +8,8 @@ Imports System.Runtime.CompilerServices
 
 ''' <summary>
 ''' The data card (cntDataCard on the main form): filling it from a mission file, changing flight,
-''' the backup card file, printing, the kneeboard textures and the airport schedule; then the rules
-''' those jobs rest on.
+''' the backup card file, printing, the kneeboard textures, the airport schedule and the picked flight's
+''' map view; then the rules those jobs rest on.
 ''' </summary>
 <Collection("MainForm")>
 Public Class DataCardTests
@@ -311,6 +311,37 @@ Public Class DataCardTests
         Assert.Equal("SA-2", Main.tblCampPPT(0).Name)
         Assert.Equal("SA-6", Main.tblCampPPT(1).Name)
         Assert.Equal(CSng(14 * clsPhyconst.NM_TO_FT), Main.tblCampPPT(1).FalconRNG)
+    End Sub
+
+    <Fact>
+    Public Sub MapOfThePickedFlightOpensOnItsSteerpoints()
+        ' The theaters list the start reads (the map is drawn only with it); OpenMission's map is the small one.
+        Main.blnTheaters = True
+        Main.blnLargeMap = False
+        OpenMission(30)
+        ' The map as MAP draws it.
+        Main.strSelectionFlag = "MAP"
+        Main.Draw(False)
+        ' The map pixels cntMap shows: from its origin, its width over ZoomFactor screen pixels per map pixel.
+        Dim Side As Single = CSng(Main.cntMap.Width / Main.cntMap.ZoomFactor)
+        Dim Seen As New RectangleF(Main.cntMap.Origin, New SizeF(Side, Side))
+        ' The drawn map is taken back, as the form's start finds none (Dispose puts back the fields only).
+        Main.cntMap.Image = Nothing
+        Dim Stpts = Main.tblCampSTPT.Where(Function(s) s.FalconX <> 0).ToArray()
+        Assert.Equal(4, Stpts.Length)
+        Assert.All(Stpts, Sub(s) Assert.True(Seen.Contains(CSng(s.FalconX / Main.FeetPerPixel), CSng((Main.CampH - s.FalconY) / Main.FeetPerPixel))))
+    End Sub
+
+    <Fact>
+    Public Sub TrkDistLabelStandsAtTheMidpointOfItsLeg()
+        OpenMission(30)
+        Main.FeetPerPixel = Main.CampH / 2048
+        Dim Map As Bitmap = DirectCast(CallPrivate(Main, "DrawMapTrkDist", New Bitmap(2048, 2048)), Bitmap)
+        ' Leg 2 to 3 (track 056) is labelled from its midpoint down and to the right.
+        Dim S2 = Main.tblCampSTPT(1), S3 = Main.tblCampSTPT(2)
+        Dim X As Integer = CInt((S2.FalconX + S3.FalconX) / 2 / Main.FeetPerPixel)
+        Dim Y As Integer = CInt((Main.CampH - (S2.FalconY + S3.FalconY) / 2) / Main.FeetPerPixel)
+        Assert.Contains(Enumerable.Range(X, 20), Function(i) Enumerable.Range(Y, 20).Any(Function(j) Map.GetPixel(i, j).A > 0))
     End Sub
 
     <Fact>
