@@ -14,6 +14,9 @@ fi
 export MONO_IOMAP=all
 RUNNER_DIR=$(dirname "$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)")
 RESULTS=$(mktemp -d)
+# A home of their own: Mono's file dialogs start from the folder kept in ~/.mono/mwf_config, and a
+# folder that is gone there (with no ~/Desktop) stops a dialog on a message box.
+mkdir "$RESULTS/home"; export HOME="$RESULTS/home"
 passed=0; failed=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   name=$(basename "$dll" .dll)
