@@ -504,7 +504,7 @@ Partial Public Class fclsMain
         Dim g As Graphics = Graphics.FromImage(Map)
         Dim pen As New Pen(Color.Magenta, 2)
         Dim fnt As New Font("Arial", 8)
-        Dim st As New PointF(CSng(tblCampSTPT(NavOffsetStpt).FalconY / FeetPerPixel), CSng((CampH - tblCampSTPT(NavOffsetStpt).FalconX) / FeetPerPixel))
+        Dim st As New PointF(CSng(tblCampSTPT(NavOffsetStpt).FalconX / FeetPerPixel), CSng((CampH - tblCampSTPT(NavOffsetStpt).FalconY) / FeetPerPixel))
         Dim First As PointF = If(CampNavOffsets.Modesel = 2, pntVRP, pntVIP)
         Dim Names() As String = {If(CampNavOffsets.Modesel = 2, "VRP", "VIP"), "PUP", "OA1", "OA2"}
         Dim Pts() As PointF = {First, pntPUP, pntOA1, pntOA2}

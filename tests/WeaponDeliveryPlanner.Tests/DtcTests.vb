@@ -122,6 +122,16 @@ Public Class DtcTests
     End Sub
 
     <Fact>
+    Public Sub NavOffsetLinesStartAtTheirSteerpoint()
+        ' Steerpoint 3 at FalconX 100,000 ft, FalconY 300,000 ft (Y first in the file); the VIP lies
+        ' north-east of it, so its line leaves the steerpoint up and to the right.
+        CallsignFile("[STPT]", "target_2=300000.000000, 100000.000000, 0.000000, 1", "[NAV OFFSETS]", "Modesel=VIP", "VIP=3, 45, 30000, 0")
+        Dtc.GetCampFile()
+        Dim Map As Bitmap = DirectCast(GetType(fclsMain).GetMethod("DrawMapNavOffsets", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, {New Bitmap(CInt(Main.CampH / Main.FeetPerPixel), CInt(Main.CampH / Main.FeetPerPixel))}), Bitmap)
+        Assert.NotEqual(0, Map.GetPixel(CInt(100000 / Main.FeetPerPixel) + 2, CInt((Main.CampH - 300000) / Main.FeetPerPixel) - 2).A)
+    End Sub
+
+    <Fact>
     Public Sub MissionSteerpointsAreCopiedToTheCallsign()
         Main.tblMissionSTPT(3).FalconX = 111
         Main.tblMissionSTPT(3).FalconY = 222
