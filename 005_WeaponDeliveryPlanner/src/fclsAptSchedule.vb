@@ -132,6 +132,7 @@ Public Class fclsAptSchedule
                 End If
             End If
         End If
+        DialPackage.Dispose()
     End Sub
 
     Private Sub CreateAptSchedule()

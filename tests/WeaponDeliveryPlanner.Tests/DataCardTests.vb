@@ -288,6 +288,44 @@ Public Class DataCardTests
         Schedule.Close()
     End Sub
 
+    ''' <summary>
+    ''' The schedule's Save JPG, a few times over: the mission name cleared and OK pressed (the warning
+    ''' is closed), then Cancel (Save JPG closes the schedule). The dialogs' finalizers then run
+    ''' together, and the test run lives on.
+    ''' </summary>
+    <Fact>
+    Public Sub AirportScheduleSaveJpgCancelledLeavesNoDialogToFinalize()
+        OpenMission(30)
+        For k As Integer = 1 To 8
+            Dim Shown As New List(Of String)
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(d) d.Modal)
+                                   If TypeOf f Is fclsAptSchedule And Shown.Count = 0 Then
+                                       Shown.Add(f.Name)
+                                       f.BeginInvoke(New Action(AddressOf DirectCast(f, fclsAptSchedule).btnSaveJpg.PerformClick))
+                                   ElseIf TypeOf f Is fclsPackageNr And Shown.Count = 1 Then
+                                       Shown.Add(f.Name)
+                                       DirectCast(f, fclsPackageNr).txtMissionName.Text = ""
+                                       f.BeginInvoke(New Action(AddressOf DirectCast(f, fclsPackageNr).btnOK.PerformClick))
+                                   ElseIf TypeOf f Is fclsPackageNr Then
+                                       DirectCast(f, fclsPackageNr).btnCancel.PerformClick()
+                                   ElseIf f IsNot Nothing Then
+                                       Shown.Add(f.Text)
+                                       f.Close()
+                                   End If
+                               End Sub
+            t.Start()
+            GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Card.btnAirportSchedule, New Object() {EventArgs.Empty})
+            t.Dispose()
+            Assert.Equal({"fclsAptSchedule", "fclsPackageNr", "Warning"}, Shown)
+        Next
+        For i As Integer = 1 To 5
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        Next
+    End Sub
+
     <Fact>
     Public Sub NewIntelShowsTheMissionsSamsAndAutoPptTakesTheNearestToTheRoute()
         OpenMission(30)
