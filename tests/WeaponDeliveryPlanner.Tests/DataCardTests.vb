@@ -316,7 +316,7 @@ Public Class DataCardTests
                                    End If
                                End Sub
             t.Start()
-            GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Card.btnAirportSchedule, New Object() {EventArgs.Empty})
+            CallPrivate(Card.btnAirportSchedule, "OnClick", EventArgs.Empty)
             t.Dispose()
             Assert.Equal({"fclsAptSchedule", "fclsPackageNr", "Warning"}, Shown)
         Next
