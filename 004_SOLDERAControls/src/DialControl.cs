@@ -90,6 +90,7 @@ namespace SOLDERA.Controls {
 			}
 			set{
 				mMinimum=value;
+				if(mLevel<mMinimum)mLevel=mMinimum;
 				Invalidate();
 				OnChanged(EventArgs.Empty);
 			}
@@ -101,6 +102,7 @@ namespace SOLDERA.Controls {
 			}
 			set{
 				mMaximum=value;
+				if(mLevel>mMaximum)mLevel=mMaximum;
 				Invalidate();
 				OnChanged(EventArgs.Empty);
 			}

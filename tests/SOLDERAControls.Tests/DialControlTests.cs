@@ -51,6 +51,13 @@ namespace SOLDERAControls.Tests
 				dial.Level = -5;
 				Assert.Equal(0, dial.Level);
 				Assert.Equal(4, changed);
+
+				// Narrowing the range moves the level into it.
+				dial.Minimum = 5;
+				Assert.Equal(5, dial.Level);
+				dial.Level = 50;
+				dial.Maximum = 10;
+				Assert.Equal(10, dial.Level);
 			}
 		}
 	}
