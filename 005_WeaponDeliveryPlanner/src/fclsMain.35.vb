@@ -317,8 +317,8 @@ Partial Public Class fclsMain
             ' Used = 1 are skipped here and in every layer below.
             For n As Integer = 0 To nmbOfPPT - 1
                 If tblAF_PPT(n).Used = 1 Then GoTo skipThisOne1
-                x = tblAF_PPT(n).FalconY
-                y = tblAF_PPT(n).FalconX
+                y = tblAF_PPT(n).FalconY
+                x = tblAF_PPT(n).FalconX
                 RngStr = tblAF_PPT(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -332,31 +332,31 @@ Partial Public Class fclsMain
                 End If
                 ' Assigning the Double quotient to an Integer rounds to the nearest whole pixel,
                 ' with halves going to the even number, so 2.5 becomes 2 and 3.5 becomes 4.
-                y = y / FeetPerPixel
+                x = x / FeetPerPixel
                 ' As for airports and steerpoints, larger FalconY means higher on the map, so it
                 ' is flipped against CampH and becomes the pixel row, while FalconX becomes the
-                ' pixel column. After these lines y holds the column and x the row. With CampH
+                ' pixel column. After these lines x holds the column and y the row. With CampH
                 ' 1,000,000, FeetPerPixel 500, FalconY 400,000 and FalconX 250,000, the point
                 ' lands at column 500, row 1200.
-                x = (CampH - x) / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 ' Ring radius in pixels. A 60,000 ft range at 500 feet per pixel gives d = 120, so
                 ' the bounding square is 240 px wide and centred on the unit.
                 d = RngInPts / FeetPerPixel
                 ' While blnMapBuilding is set, each entry is reduced to a one-pixel outline in the
                 ' layer colour, with no ring, fill or label.
                 If Not blnMapBuilding Then
-                    ppl.X = y - d
-                    ppl.Y = x - d
+                    ppl.X = x - d
+                    ppl.Y = y - d
                     Rect = New Rectangle(ppl.X, ppl.Y, d * 2, d * 2)
                     g.FillEllipse(b_tSearchRadar, Rect)
                     g.DrawEllipse(p_friendlySearchRadar, Rect)
                     ' The black box with a coloured pixel inside marks the unit. The label's top
                     ' edge sits 5 px below the unit.
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_friendlySearchRadar, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_friendlySearchRadar, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_friendlySearchRadar, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_friendlySearchRadar, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_enemySearchRadar, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_enemySearchRadar, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne1:
             Next n
@@ -368,8 +368,8 @@ skipThisOne1:
             For n As Integer = 0 To nmbOfEnemySearchRadar - 1
                 If nmbOfEnemySearchRadar = 0 Then Exit For
                 If tblEnemySearchRadar(n).Used = 1 Then GoTo skipThisOne2
-                x = tblEnemySearchRadar(n).FalconY
-                y = tblEnemySearchRadar(n).FalconX
+                y = tblEnemySearchRadar(n).FalconY
+                x = tblEnemySearchRadar(n).FalconX
                 RngStr = tblEnemySearchRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -381,20 +381,20 @@ skipThisOne1:
                 Else
                     TextLen = 0
                 End If
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    nme.X = y - d
-                    nme.Y = x - d
+                    nme.X = x - d
+                    nme.Y = y - d
                     Rect = New Rectangle(nme.X, nme.Y, d * 2, d * 2)
                     g.FillEllipse(b_tFriendlySam, Rect)
                     g.DrawEllipse(p_FriendlySam, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_FriendlySam, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_FriendlySam, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_FriendlySam, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_FriendlySam, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_FriendlySam, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_FriendlySam, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne2:
             Next n
@@ -404,8 +404,8 @@ skipThisOne2:
             For n As Integer = 0 To tblCheat_PptNoSpot.Length - 1
                 If tblCheat_PptNoSpot.Length = 0 Then Exit For
                 If tblCheat_PptNoSpot(n).Used = 1 Then GoTo skipThisOne3
-                x = tblCheat_PptNoSpot(n).FalconY
-                y = tblCheat_PptNoSpot(n).FalconX
+                y = tblCheat_PptNoSpot(n).FalconY
+                x = tblCheat_PptNoSpot(n).FalconX
                 RngStr = tblCheat_PptNoSpot(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -414,22 +414,22 @@ skipThisOne2:
                 Else
                     TextLen = 0
                 End If
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    sos.X = y - d
-                    sos.Y = x - d
+                    sos.X = x - d
+                    sos.Y = y - d
                     Rect = New Rectangle(sos.X, sos.Y, d * 2, d * 2)
                     ' This layer and the on-move layer fill with the opaque colour rather than the
                     ' slider alpha, so the ring hides the map underneath.
                     g.FillEllipse(b_cheatNoSpot, Rect)
                     g.DrawEllipse(p_cheatNoSpot, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_cheatNoSpot, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_cheatNoSpot, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_cheatNoSpot, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_cheatNoSpot, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_cheatNoSpot, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_cheatNoSpot, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne3:
             Next n
@@ -439,8 +439,8 @@ skipThisOne3:
             For n As Integer = 0 To tblCheat_PptOnMove.Length - 1
                 If tblCheat_PptOnMove.Length = 0 Then Exit For
                 If tblCheat_PptOnMove(n).Used = 1 Then GoTo skipThisOne4
-                x = tblCheat_PptOnMove(n).FalconY
-                y = tblCheat_PptOnMove(n).FalconX
+                y = tblCheat_PptOnMove(n).FalconY
+                x = tblCheat_PptOnMove(n).FalconX
                 RngStr = tblCheat_PptOnMove(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -449,20 +449,20 @@ skipThisOne3:
                 Else
                     TextLen = 0
                 End If
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    fns.X = y - d
-                    fns.Y = x - d
+                    fns.X = x - d
+                    fns.Y = y - d
                     Rect = New Rectangle(fns.X, fns.Y, d * 2, d * 2)
                     g.FillEllipse(b_cheatOnMove, Rect)
                     g.DrawEllipse(p_cheatOnMove, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_cheatOnMove, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_cheatOnMove, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_cheatOnMove, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_cheatOnMove, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_cheatOnMove, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_cheatOnMove, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne4:
             Next n
@@ -472,8 +472,8 @@ skipThisOne4:
             For n As Integer = 0 To tblCheat_PptInActive.Length - 1
                 If tblCheat_PptInActive.Length = 0 Then Exit For
                 If tblCheat_PptInActive(n).Used = 1 Then GoTo skipThisOne5
-                x = tblCheat_PptInActive(n).FalconY
-                y = tblCheat_PptInActive(n).FalconX
+                y = tblCheat_PptInActive(n).FalconY
+                x = tblCheat_PptInActive(n).FalconX
                 RngStr = tblCheat_PptInActive(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -482,12 +482,12 @@ skipThisOne4:
                 Else
                     TextLen = 0
                 End If
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    snr.X = y - d
-                    snr.Y = x - d
+                    snr.X = x - d
+                    snr.Y = y - d
                     If blnVersion = True Then
                         g.DrawEllipse(p_cheatPpt, snr.X, snr.Y, d * 2, d * 2)
                     Else
@@ -498,11 +498,11 @@ skipThisOne4:
                     ' opacity follows the slider.
                     g.FillEllipse(b_cheatPpt, Rect)
                     g.DrawEllipse(p_cheatPpt, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_cheatPpt, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_cheatPpt, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_cheatPpt, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_cheatPpt, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_cheatPpt, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_cheatPpt, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne5:
             Next n
@@ -512,8 +512,8 @@ skipThisOne5:
             For n As Integer = 0 To tblSamNoRadar.Length - 1
                 If tblSamNoRadar.Length = 0 Then Exit For
                 If tblSamNoRadar(n).Used = 1 Then GoTo skipThisOne6
-                x = tblSamNoRadar(n).FalconY
-                y = tblSamNoRadar(n).FalconX
+                y = tblSamNoRadar(n).FalconY
+                x = tblSamNoRadar(n).FalconX
                 RngStr = tblSamNoRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -523,22 +523,22 @@ skipThisOne5:
                     TextLen = 0
                 End If
                 If x = 0 And y = 0 Then GoTo skipThisOne6
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    ppt.X = y - d
-                    ppt.Y = x - d
+                    ppt.X = x - d
+                    ppt.Y = y - d
                     Rect = New Rectangle(ppt.X, ppt.Y, d * 2, d * 2)
                     g.FillEllipse(b_tsamPpt, Rect)
                     g.DrawEllipse(p_samPpt, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_tsamPpt, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_tsamPpt, x - 1, y - 1, 1, 1)
                     ' The label and centre pixel use the translucent brush, so their opacity
                     ' follows the slider.
-                    g.DrawString(RngStr, drawFontLight, b_tsamPpt, y - TextLen, x + 5)
+                    g.DrawString(RngStr, drawFontLight, b_tsamPpt, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_samPpt, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_samPpt, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne6:
             Next n
@@ -548,8 +548,8 @@ skipThisOne6:
             For n As Integer = 0 To tblSamOwnSide.Length - 1
                 If tblSamOwnSide.Length = 0 Then Exit For
                 If tblSamOwnSide(n).Used = 1 Then GoTo skipThisOne7
-                x = tblSamOwnSide(n).FalconY
-                y = tblSamOwnSide(n).FalconX
+                y = tblSamOwnSide(n).FalconY
+                x = tblSamOwnSide(n).FalconX
                 RngStr = tblSamOwnSide(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -559,21 +559,21 @@ skipThisOne6:
                     TextLen = 0
                 End If
                 If x = 0 And y = 0 Then GoTo skipThisOne7
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
                     Dim sowPpt As New Point
-                    sowPpt.X = y - d
-                    sowPpt.Y = x - d
+                    sowPpt.X = x - d
+                    sowPpt.Y = y - d
                     Rect = New Rectangle(sowPpt.X, sowPpt.Y, d * 2, d * 2)
                     g.FillEllipse(b_tsamDefPpt, Rect)
                     g.DrawEllipse(p_samDefPpt, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_samDefPpt, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_samDefPpt, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_samDefPpt, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_samDefPpt, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_samDefPpt, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_samDefPpt, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne7:
             Next n
@@ -583,8 +583,8 @@ skipThisOne7:
             For n As Integer = 0 To nmbOfFriendlySearchRadar - 1
                 If nmbOfFriendlySearchRadar = 0 Then Exit For
                 If tblFriendlySearchRadar(n).Used = 1 Then GoTo skipThisOne8
-                x = tblFriendlySearchRadar(n).FalconY
-                y = tblFriendlySearchRadar(n).FalconX
+                y = tblFriendlySearchRadar(n).FalconY
+                x = tblFriendlySearchRadar(n).FalconX
                 RngStr = tblFriendlySearchRadar(n).Code
                 SamName = GetSAMName(RngStr)
                 RngInPts = GetSAMRng(SamName)
@@ -593,20 +593,20 @@ skipThisOne7:
                 Else
                     TextLen = 0
                 End If
-                y = y / FeetPerPixel
-                x = (CampH - x) / FeetPerPixel
+                x = x / FeetPerPixel
+                y = (CampH - y) / FeetPerPixel
                 d = RngInPts / FeetPerPixel
                 If Not blnMapBuilding Then
-                    fsr.X = y - d
-                    fsr.Y = x - d
+                    fsr.X = x - d
+                    fsr.Y = y - d
                     Rect = New Rectangle(fsr.X, fsr.Y, d * 2, d * 2)
                     g.FillEllipse(b_tFriendlySam, Rect)
                     g.DrawEllipse(p_FriendlySam, Rect)
-                    g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                    g.FillRectangle(b_FriendlySam, y - 1, x - 1, 1, 1)
-                    g.DrawString(RngStr, drawFontLight, b_FriendlySam, y - TextLen, x + 5)
+                    g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                    g.FillRectangle(b_FriendlySam, x - 1, y - 1, 1, 1)
+                    g.DrawString(RngStr, drawFontLight, b_FriendlySam, x - TextLen, y + 5)
                 Else
-                    g.DrawRectangle(p_FriendlySam, y - 1, x - 1, 1, 1)
+                    g.DrawRectangle(p_FriendlySam, x - 1, y - 1, 1, 1)
                 End If
 skipThisOne8:
             Next n
@@ -618,8 +618,8 @@ skipThisOne8:
             ' When cntDTC.blnCamp_TE is set the campaign table supplies position, range and label,
             ' otherwise the mission table does.
             If cntDTC.blnCamp_TE = True Then
-                x = tblCampPPT(n).FalconY
-                y = tblCampPPT(n).FalconX
+                y = tblCampPPT(n).FalconY
+                x = tblCampPPT(n).FalconX
                 RngInPts = GetSAMRng(tblCampPPT(n).Name)
                 If blnPPTnr = True Then
                     ' + binds tighter than &, so index 0 is labelled "Code/56" and index 14
@@ -642,8 +642,8 @@ skipThisOne8:
                     End If
                 End If
             Else
-                x = tblMissionPPT(n).FalconY
-                y = tblMissionPPT(n).FalconX
+                y = tblMissionPPT(n).FalconY
+                x = tblMissionPPT(n).FalconX
                 RngInPts = GetSAMRng(tblMissionPPT(n).Name)
                 If blnPPTnr = True Then
                     RngStr = tblMissionPPT(n).Code & "/" & n + 56
@@ -664,20 +664,20 @@ skipThisOne8:
             ' An entry at 0,0 counts as unset and is skipped before any drawing. Only this loop,
             ' the no-radar loop and the own-side loop make this check.
             If x = 0 And y = 0 Then GoTo skipThisOne
-            y = y / FeetPerPixel
-            x = (CampH - x) / FeetPerPixel
+            x = x / FeetPerPixel
+            y = (CampH - y) / FeetPerPixel
             d = RngInPts / FeetPerPixel
             If Not blnMapBuilding Then
-                ppl.X = y - d
-                ppl.Y = x - d
+                ppl.X = x - d
+                ppl.Y = y - d
                 Rect = New Rectangle(ppl.X, ppl.Y, d * 2, d * 2)
                 g.FillEllipse(b_tenemySearchRadar, Rect)
                 g.DrawEllipse(p_enemySearchRadar, Rect)
-                g.DrawRectangle(Pens.Black, y - 2, x - 2, 2, 2)
-                g.FillRectangle(b_enemySearchRadar, y - 1, x - 1, 1, 1)
-                g.DrawString(RngStr, drawFontLight, Brushes.Red, y - TextLen, x + 5)
+                g.DrawRectangle(Pens.Black, x - 2, y - 2, 2, 2)
+                g.FillRectangle(b_enemySearchRadar, x - 1, y - 1, 1, 1)
+                g.DrawString(RngStr, drawFontLight, Brushes.Red, x - TextLen, y + 5)
             Else
-                g.DrawRectangle(p_enemySearchRadar, y - 1, x - 1, 1, 1)
+                g.DrawRectangle(p_enemySearchRadar, x - 1, y - 1, 1, 1)
             End If
 skipThisOne:
         Next n
