@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ' String helpers for reading the game's and the program's text files. FirstWordSpace, FirstSpace and
-' CutFirstWordSpace moved here from the older copy flcsMain.7.vb.
+' CutFirstWordSpace (an older copy stands in flcsMain.7.vb, out of the build).
 Public Class clsStringHelper
 
     ' Overview:    Function to obtain the first word of a line

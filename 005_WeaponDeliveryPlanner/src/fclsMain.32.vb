@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
-' Nested structures moved here from the older copy flcsMain.33.vb (which stays out of the build),
-' grown by the fields that fclsMain and its callers read.
+' fclsMain's nested structures (an older copy stands in flcsMain.33.vb, out of the build).
 Partial Public Class fclsMain
 
     Public Structure Camp_Radio

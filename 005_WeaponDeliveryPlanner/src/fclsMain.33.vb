@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-' fclsMain's nested types that no file of the first commit declares, written from their callers.
+' fclsMain's nested types that its parts and the other classes use.
 Partial Public Class fclsMain
 
     ' One icon of an icon bundle and its resource name (fclsMain.19.vb)

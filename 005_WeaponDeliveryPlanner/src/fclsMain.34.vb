@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
-' The view switch and the tanker list / fill slider handlers, moved here from the older copy
-' flcsMain.8.vb (which stays out of the build).
+' The view switch and the tanker list / fill slider handlers (an older copy stands in flcsMain.8.vb,
+' out of the build).
 Partial Public Class fclsMain
 
     '****Tanker

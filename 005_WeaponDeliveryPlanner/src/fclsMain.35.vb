@@ -2,9 +2,8 @@ Option Strict Off
 Option Explicit On
 Imports System.IO
 Imports BMSUtils
-' SaveMap / CreateSaveMap (from flcsMain.10.vb), DrawMapPpt / DrawMapLine (from flcsMain.28.vb) and
-' setPackageSelection (from flcsMain.30.vb), moved here from the older copy flcsMain, which stays out
-' of the build.
+' SaveMap / CreateSaveMap, DrawMapPpt / DrawMapLine and setPackageSelection (older copies stand in
+' flcsMain.10.vb, flcsMain.28.vb and flcsMain.30.vb, out of the build).
 Partial Public Class fclsMain
 
     ''' <summary>

@@ -1,9 +1,9 @@
 Option Strict Off
 Option Explicit On
 Imports BMSUtils
-' fclsMain's lookups that its parts and the other classes call and no file of the first commit
-' holds, each computed from the tables fclsMain holds (PPT, VehToPPT, the campaign tables and the
-' class tables). Not found gives -1 for an index, "" for a name and 0 for a range.
+' fclsMain's lookups that its parts and the other classes call, each computed from the tables
+' fclsMain holds (PPT, VehToPPT, the campaign tables and the class tables).
+' Not found gives -1 for an index, "" for a name and 0 for a range.
 Partial Public Class fclsMain
 
 #Region "PPT lookups"

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
-' The campaign string tables fclsMain reads in SetTheater (written from their callers):
+' The campaign string tables fclsMain reads in SetTheater:
 ' strings.idx/.wch and objects.idx/.wch are index/text pairs (the .idx holds a UInt16 count and
 ' then that many UInt16 offsets into the .wch text; string i runs from offset i to offset i + 1),
 ' Strings.txt holds one string a line, optionally led by its number ("12 Osan").

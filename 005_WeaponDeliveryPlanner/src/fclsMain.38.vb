@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.IO
 ' The main window's menus and the map panel's controls joined to the routines their names and
-' the program call for (the events no file of the first commit handles).
+' the program call for.
 Partial Public Class fclsMain
 
 #Region "Options menu (the toolbar's twins) and the File / Help menus"

@@ -3,7 +3,7 @@ using Xunit;
 
 namespace F4Utils.Tests
 {
-	// Tests of 003's CampLib members as they stood in the first commit.
+	// Tests of CampLib's time, code-to-text and helper members.
 	public class CampLibTests
 	{
 		private readonly CampLib L = new CampLib();

@@ -3,8 +3,8 @@ using Xunit;
 
 namespace F4Utils.Tests
 {
-    /// <summary>The members added to CampLib for the planner, against values worked out by hand.</summary>
-    public class CampLibAddedTests
+    /// <summary>GetDistFeet, GetBearingFeet and SpacingString, against values worked out by hand.</summary>
+    public class CampLibGeometryTests
     {
         private readonly CampLib L = new CampLib();
 
