@@ -16,10 +16,10 @@ Partial Public Class cntDataCard
         ClearDatacard()
         Dim strCslgndtc As String
         Dim blnCslgndtc As Boolean
-        Dim Errnr As New clsLoadDTC
+        Dim objLoad As New clsLoadDTC
         Dim intErr As Integer
 
-        blnCslgndtc = Errnr.LoadCallsign(fclsMain.strCallsignFile, True, intErr)
+        blnCslgndtc = objLoad.LoadCallsign(fclsMain.strCallsignFile, True, intErr)
 
         fclsMain.cntDTC.blnCallsignDtcLoaded = blnCslgndtc
 

@@ -90,11 +90,11 @@ Partial Public Class cntDataCard
         Dim fontHead As Font
         Dim bmpAll As Bitmap
         Dim fbmp As Graphics
-        Dim RedBrush As SolidBrush
+        Dim BlackBrush As SolidBrush
         Dim carrierNr As Integer
         Dim carrierIndex As Integer
         Dim carrierId As BMSUtils.F4Structs.VU_ID
-        Dim squNr As Integer
+        Dim pkgNr As Integer
         Dim squIndex As Integer
         Dim TackanName As String
         Dim sOriginalName As String
@@ -125,7 +125,7 @@ Partial Public Class cntDataCard
         ' not wrapped.
         bmpAll = New Bitmap(600, 1200)
         fbmp = Graphics.FromImage(bmpAll)
-        RedBrush = New SolidBrush(Color.Black)
+        BlackBrush = New SolidBrush(Color.Black)
         fbmp.Clear(Color.White)
 
         'get objective index
@@ -220,36 +220,36 @@ Partial Public Class cntDataCard
         hpadding = 1 * font1.Size
 
         str = "Departures from " & TackanName
-        fbmp.DrawString(str, fontHead, RedBrush, hpadding, fltCounter)
+        fbmp.DrawString(str, fontHead, BlackBrush, hpadding, fltCounter)
         fltCounter = fltCounter + font1.Height * 2
 
         If callsignToFlight.Length > 0 Then
 
             str7 = "Dep Time"
             hpadding = 1 * font1.Size
-            fbmp.DrawString(str7, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str7, font2, BlackBrush, hpadding, fltCounter)
 
             str2 = "Aircraft"
             ' Column starts are multiples of the 12 point font size: 12, 108, 252, 360, 420 and
             ' 480 pixels. Keep the row offsets below in step with these header offsets.
             hpadding = hpadding + 8 * font1.Size
-            fbmp.DrawString(str2, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str2, font2, BlackBrush, hpadding, fltCounter)
 
             str8 = "Callsign"
             hpadding = hpadding + 12 * font1.Size
-            fbmp.DrawString(str8, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str8, font2, BlackBrush, hpadding, fltCounter)
 
             str9 = "Squad"
             hpadding = hpadding + 9 * font1.Size
-            fbmp.DrawString(str9, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str9, font2, BlackBrush, hpadding, fltCounter)
 
             str5 = "Pack"
             hpadding = hpadding + 5 * font1.Size
-            fbmp.DrawString(str5, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str5, font2, BlackBrush, hpadding, fltCounter)
 
             str6 = "Mission"
             hpadding = hpadding + 5 * font1.Size
-            fbmp.DrawString(str6, font2, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str6, font2, BlackBrush, hpadding, fltCounter)
             fltCounter = fltCounter + font1.Height * 2
 
             For x As Integer = 0 To callsignToFlight.Length - 1
@@ -258,9 +258,9 @@ Partial Public Class cntDataCard
                     str3 = MyCampLib.GetTimeDay(fclsMain.FlightTable(fltIndex).waypoints(0).Depart)
                     str4 = fclsMain.GetFlightVehName(fclsMain.GetFlightNr(fclsMain.FlightTable(fltIndex).id))
                     str8 = fclsMain.CallsignTable(CInt(fclsMain.FlightTable(fltIndex).callsign_id)).Name & fclsMain.FlightTable(fltIndex).callsign_num
-                    squNr = fclsMain.GetPackageNr(fclsMain.FlightTable(fltIndex).package)
-                    If squNr >= 0 And squNr < fclsMain.PackageTable.Length Then
-                        str5 = CStr(CInt(fclsMain.PackageTable(squNr).campId))
+                    pkgNr = fclsMain.GetPackageNr(fclsMain.FlightTable(fltIndex).package)
+                    If pkgNr >= 0 And pkgNr < fclsMain.PackageTable.Length Then
+                        str5 = CStr(CInt(fclsMain.PackageTable(pkgNr).campId))
                     Else
                         str5 = ""
                     End If
@@ -291,18 +291,18 @@ Partial Public Class cntDataCard
                 If str4.Length > 15 Then str4 = Mid(str4, 1, 15)
 
                 hpadding = 1 * font1.Size
-                fbmp.DrawString(str3, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str3, font1, BlackBrush, hpadding, fltCounter)
                 hpadding = hpadding + 8 * font1.Size
-                fbmp.DrawString(str4, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str4, font1, BlackBrush, hpadding, fltCounter)
                 hpadding = hpadding + 12 * font1.Size
-                fbmp.DrawString(str8, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str8, font1, BlackBrush, hpadding, fltCounter)
                 hpadding = hpadding + 9 * font1.Size
-                fbmp.DrawString(str9, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str9, font1, BlackBrush, hpadding, fltCounter)
                 hpadding = hpadding + 5 * font1.Size
-                fbmp.DrawString(str5, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str5, font1, BlackBrush, hpadding, fltCounter)
                 hpadding = hpadding + 5 * font1.Size
                 str = str6
-                fbmp.DrawString(str, font1, RedBrush, hpadding, fltCounter)
+                fbmp.DrawString(str, font1, BlackBrush, hpadding, fltCounter)
                 ' The selected flight moves down one font height, gets a rule across the card,
                 ' then moves down half a height. Every row still advances 1.5 heights, so the rows
                 ' below stay evenly spaced.
@@ -320,7 +320,7 @@ Partial Public Class cntDataCard
         Else
 
             str = "Currently no flights planned from " & TackanName
-            fbmp.DrawString(str, font1, RedBrush, hpadding, fltCounter)
+            fbmp.DrawString(str, font1, BlackBrush, hpadding, fltCounter)
             fltCounter = fltCounter + font1.Height * 2
         End If
 

@@ -149,9 +149,9 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.BattalionTable.Length - 1
-            ' BatIsEnemy returns False when the stance is 4 or 5, or when no flight is selected,
+            ' BatIsNotEnemy returns False when the stance is 4 or 5, or when no flight is selected,
             ' so exactly those battalions are listed.
-            If Not BatIsEnemy(j) Then
+            If Not BatIsNotEnemy(j) Then
                 ' Units with bit 131072 (0x20000) set in unit_flags are left out.
                 If (FclsMain.BattalionTable(j).unit_flags And 131072) <> 131072 Then
                     ' The class table index is entityType minus 100; for example, entityType 352
@@ -209,9 +209,9 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            ' SquadIsEnemy returns False when the stance is 4 or 5, or when no flight is selected,
+            ' SquadIsNotEnemy returns False when the stance is 4 or 5, or when no flight is selected,
             ' so exactly those squadrons are listed.
-            If Not SquadIsEnemy(j) Then
+            If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
                     Dim cinf As Byte = FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3)
@@ -263,7 +263,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            If Not SquadIsEnemy(j) Then
+            If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
                     Dim cinf As Byte = FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3)
@@ -313,7 +313,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            If Not SquadIsEnemy(j) Then
+            If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
                     Dim cinf As Integer = FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3)
@@ -363,7 +363,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            If Not SquadIsEnemy(j) Then
+            If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
                     Dim cinf As Integer = FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3)
@@ -414,7 +414,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            If Not SquadIsEnemy(j) Then
+            If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
                     Dim cinf As Integer = FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3)
@@ -454,7 +454,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function BatIsEnemy(ByVal Battalion As Integer) As Boolean
+    Private Function BatIsNotEnemy(ByVal Battalion As Integer) As Boolean
         ' With no selected flight this returns False, and the callers treat False as a unit to
         ' include.
         If FclsMain.SelFlightNr = -1 Then Return False
@@ -475,7 +475,7 @@ Partial Public Class cntDataCard
         Return Result
     End Function
 
-    Private Function SquadIsEnemy(ByVal Squadron As Integer) As Boolean
+    Private Function SquadIsNotEnemy(ByVal Squadron As Integer) As Boolean
         If FclsMain.SelFlightNr = -1 Then Return False
         Dim Result As Boolean = False
         Dim OwnerSqd, OwnerFlt As Byte
@@ -543,9 +543,7 @@ Partial Public Class cntDataCard
 
         Dim DestRect As Rectangle = New Rectangle(0, 0, WidthG, HeightG)
         Dim SourceRect As Rectangle = New Rectangle(0, 0, WidthG, HeightG)
-        ' DrawImage takes the destination rectangle second and the source third. Both are the same
-        ' left-half rectangle here, so their order does not matter.
-        g.DrawImage(BmJpgSiteA5l, SourceRect, DestRect, GraphicsUnit.Pixel)
+        g.DrawImage(BmJpgSiteA5l, DestRect, SourceRect, GraphicsUnit.Pixel)
 
         g.Dispose()
         If FormatType = ".jpg" Then
@@ -576,12 +574,11 @@ Partial Public Class cntDataCard
 
         Dim g As Graphics = Graphics.FromImage(BmHalf)
 
-        ' DrawImage takes the destination rectangle before the source, so SourceRect (0, 0) is
-        ' where the pixels land and DestRect picks the right half of the briefing. The output is
-        ' the right half, placed at the left edge of BmHalf.
-        Dim DestRect As Rectangle = New Rectangle(WidthG, 0, WidthG, HeightG)
-        Dim SourceRect As Rectangle = New Rectangle(0, 0, WidthG, HeightG)
-        g.DrawImage(BmJpgSiteA5r, SourceRect, DestRect, GraphicsUnit.Pixel)
+        ' SourceRect picks the right half of the briefing and DestRect places it at the left edge
+        ' of BmHalf.
+        Dim SourceRect As Rectangle = New Rectangle(WidthG, 0, WidthG, HeightG)
+        Dim DestRect As Rectangle = New Rectangle(0, 0, WidthG, HeightG)
+        g.DrawImage(BmJpgSiteA5r, DestRect, SourceRect, GraphicsUnit.Pixel)
 
         g.Dispose()
         If FormatType = ".jpg" Then

@@ -1310,8 +1310,8 @@ Partial Public Class cntPopUp
         Dim y As Single
         'Single that is used to set get the angle
         Dim z As Single
-        Dim blnNegx As Boolean
-        Dim blnNegy As Boolean
+        Dim blnNegN As Boolean
+        Dim blnNegE As Boolean
 
         'New y direction
         y = CDbl(EndN) - CDbl(BeginN)
@@ -1319,23 +1319,23 @@ Partial Public Class cntPopUp
 
         'North Pos or Negative
         If y > 0.0# Then
-            blnNegx = False
+            blnNegN = False
         Else
-            blnNegx = True
+            blnNegN = True
         End If
 
         'East Pos or Negative
         If x > 0.0# Then
-            blnNegy = False
+            blnNegE = False
         Else
-            blnNegy = True
+            blnNegE = True
         End If
 
 
-        If blnNegx Then
+        If blnNegN Then
 
             'Quad1 South Pos and East Pos
-            If blnNegy Then
+            If blnNegE Then
 
                 'Bearing for the degrees
                 z = Math.Atan(Math.Abs(x) / Math.Abs(y))
@@ -1367,7 +1367,7 @@ Partial Public Class cntPopUp
             'N is positive
 
         Else
-            If blnNegy Then
+            If blnNegE Then
 
                 'Was quad 2
                 z = (Math.Atan(Math.Abs((y) / (x))))

@@ -27,7 +27,7 @@ Partial Public Class fclsMain
         End If
 
         Dim iniSetup As clsIni = New clsIni()
-        Dim strTEN3 As String
+        Dim strModerator As String
         Dim strSaveLoc As String
         Dim strCamTeTrn As String
         Dim strTooltips As String
@@ -59,11 +59,11 @@ Partial Public Class fclsMain
         End Try
 
         Try
-            strTEN3 = iniSetup.INIRead(strIniFile, "Main", "Moderator")
-            strTEN3 = Trim(strTEN3)
+            strModerator = iniSetup.INIRead(strIniFile, "Main", "Moderator")
+            strModerator = Trim(strModerator)
             ' Trimmed first, then "true" in any case or "1" turns Moderator on; anything else, or
             ' a failed read, leaves it off.
-            If LCase(strTEN3) = "true" Or strTEN3 = "1" Then
+            If LCase(strModerator) = "true" Or strModerator = "1" Then
                 Moderator = True
             Else
                 Moderator = False

@@ -1637,7 +1637,7 @@ Public Class fclsParking
     ''' FirstFeature through FirstFeature + Features - 1 of the feature entry table.
     ''' </summary>
     Private Sub AddFeatures(ByRef NewBit As Bitmap, ThisObj As Integer, ShiftFromCenter As PointF, FeetPerPx As Single, pSizeW As Single, pSizeH As Single)
-        Dim nFonts As Integer
+        Dim LastFeature As Integer
         Dim i As Integer
         Dim n As Integer
         Dim gr As Graphics
@@ -1656,8 +1656,8 @@ Public Class fclsParking
         Dim fcts As Single
         Dim pFeat As PointF
 
-        nFonts = Me.m_ObjectDataEntries(ThisObj).Features - 1
-        For i = 0 To nFonts
+        LastFeature = Me.m_ObjectDataEntries(ThisObj).Features - 1
+        For i = 0 To LastFeature
 
 
             n = Me.m_ObjectDataEntries(ThisObj).FirstFeature + i
@@ -1710,7 +1710,7 @@ Public Class fclsParking
     ''' painted over the taxi and spot layers.
     ''' </summary>
     Private Sub AddCoverRunways(ByRef NewBit As Bitmap, ShiftFromCenter As PointF, FeetPerPx As Single, pSizeW As Single, pSizeH As Single)
-        Dim nFonts As Integer
+        Dim LastFeature As Integer
         Dim i As Integer
         Dim n As Integer
         Dim gr As Graphics
@@ -1728,9 +1728,9 @@ Public Class fclsParking
         Dim fcts As Single
         Dim pFeat As PointF
 
-        nFonts = Me.m_ObjectDataEntries(m_Obj).Features - 1
+        LastFeature = Me.m_ObjectDataEntries(m_Obj).Features - 1
 
-        For i = 0 To nFonts
+        For i = 0 To LastFeature
 
 
             n = Me.m_ObjectDataEntries(m_Obj).FirstFeature + i
@@ -2260,8 +2260,8 @@ Public Class fclsParking
     ''' to the runways with the same runwayNum.
     ''' </summary>
     Public Sub CreateParkingList()
-        Dim voLo1 As Integer
-        Dim voLo2 As Integer
+        Dim TypePos As Integer
+        Dim [Class] As Integer
         Dim Rwy As Integer
         Dim i As Integer
         Dim fo As Integer
@@ -2269,8 +2269,8 @@ Public Class fclsParking
         Dim fsp As Integer
         Dim fc As Integer
         Dim fv As Integer
-        Dim LtiT As Single
-        Dim LnkT As Single
+        Dim ObjFeetX As Single
+        Dim ObjFeetY As Single
         Dim SpotX As Single
         Dim SpotY As Single
         Dim North As String
@@ -2281,36 +2281,36 @@ Public Class fclsParking
         ' all.
         ReDim Rwys(-1)
 
-        voLo1 = m_ObjectiveTable(m_ObjNr).entityType - 100
+        TypePos = m_ObjectiveTable(m_ObjNr).entityType - 100
 
         ' entityType minus 100 indexes the class table. Index 0 and anything past the end are
         ' skipped.
-        If voLo1 > 0 And voLo1 < Me.m_classTableEntries.Length Then
-            voLo2 = m_classTableEntries(voLo1).vuClassData.classInfo_(2)
-            If voLo2 = 1 Or voLo2 = 2 Then
+        If TypePos > 0 And TypePos < Me.m_classTableEntries.Length Then
+            [Class] = m_classTableEntries(TypePos).vuClassData.classInfo_(2)
+            If [Class] = 1 Or [Class] = 2 Then
 
 
                 If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
-                    LtiT = ObjectiveTable(m_ObjNr).simPostion.x
-                    LnkT = ObjectiveTable(m_ObjNr).simPostion.y
+                    ObjFeetX = ObjectiveTable(m_ObjNr).simPostion.x
+                    ObjFeetY = ObjectiveTable(m_ObjNr).simPostion.y
 
                 Else
-                    LtiT = (m_ObjectiveTable(m_ObjNr).x + 0.5) * P.KM_TO_FT
-                    LnkT = (m_ObjectiveTable(m_ObjNr).y + 0.5) * P.KM_TO_FT
+                    ObjFeetX = (m_ObjectiveTable(m_ObjNr).x + 0.5) * P.KM_TO_FT
+                    ObjFeetY = (m_ObjectiveTable(m_ObjNr).y + 0.5) * P.KM_TO_FT
                 End If
 
                 ' Variation is looked up at the objective's position. Without magnetic data it is
                 ' 0, so MagHdg equals the true heading.
                 If fclsMain.blnGotMagVar Then
-                    newPosn.X = LtiT
-                    newPosn.Y = LnkT
+                    newPosn.X = ObjFeetX
+                    newPosn.Y = ObjFeetY
                     Shdg = fclsMain.GetMagVar(newPosn)
 
                 Else
                     Shdg = 0
                 End If
 
-                m_Obj = m_classTableEntries(voLo1).dataType
+                m_Obj = m_classTableEntries(TypePos).dataType
                 L.FixName(New String(m_ObjectDataEntries(m_Obj).Name))
 
                 fp = m_ObjectDataEntries(m_Obj).PtDataIndex
@@ -2354,11 +2354,11 @@ Public Class fclsParking
                                     ' FeetX and FeetY are world feet, the objective position plus
                                     ' the offset. The bounding boxes and coordinate strings use
                                     ' them.
-                                    Rwys(Rwy).Spots(fsp).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    Rwys(Rwy).Spots(fsp).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    Rwys(Rwy).Spots(fsp).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    Rwys(Rwy).Spots(fsp).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     Rwys(Rwy).Spots(fsp).Group = Me.PtDataEntriesExtendeds(j).parkingPointGroup
-                                    SpotX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    SpotY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    SpotX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    SpotY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     North = ""
                                     ' FeetToCoordsBoth takes Y first. The north and east strings
                                     ' both come from its one result, with fixed "N" and "E"
@@ -2378,8 +2378,8 @@ Public Class fclsParking
                                     Rwys(Rwy).TaxiPt(fv).taxiwayLetter = Me.PtDataEntriesExtendeds(j).taxiwayLetter
                                     Rwys(Rwy).TaxiPt(fv).xOffset = Me.PtDataEntriesExtendeds(j).xOffset
                                     Rwys(Rwy).TaxiPt(fv).yOffset = Me.PtDataEntriesExtendeds(j).yOffset
-                                    Rwys(Rwy).TaxiPt(fv).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    Rwys(Rwy).TaxiPt(fv).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    Rwys(Rwy).TaxiPt(fv).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    Rwys(Rwy).TaxiPt(fv).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
 
                                 End If
                             End If
@@ -2398,10 +2398,10 @@ Public Class fclsParking
                                     HeliPt(fsp).Nr = j - fo
                                     HeliPt(fsp).xOffset = Me.PtDataEntriesExtendeds(j).xOffset
                                     HeliPt(fsp).yOffset = Me.PtDataEntriesExtendeds(j).yOffset
-                                    HeliPt(fsp).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    HeliPt(fsp).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
-                                    SpotX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    SpotY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    HeliPt(fsp).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    HeliPt(fsp).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
+                                    SpotX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    SpotY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     North = ""
                                     North = objC.FeetToCoordsBoth(SpotY, SpotX)
                                     HeliPt(fsp).North = "N" & objC.GetNorthDeg(North)
@@ -2432,8 +2432,8 @@ Public Class fclsParking
                                         fsp = Rwys(k).RwyPt.Length - 1
                                         Rwys(k).RwyPt(fsp).xOffset = m_PtDataEntriesExtended(j).xOffset
                                         Rwys(k).RwyPt(fsp).yOffset = m_PtDataEntriesExtended(j).yOffset
-                                        Rwys(k).RwyPt(fsp).FeetX = LtiT + m_PtDataEntriesExtended(j).xOffset
-                                        Rwys(k).RwyPt(fsp).FeetY = LnkT + m_PtDataEntriesExtended(j).yOffset
+                                        Rwys(k).RwyPt(fsp).FeetX = ObjFeetX + m_PtDataEntriesExtended(j).xOffset
+                                        Rwys(k).RwyPt(fsp).FeetY = ObjFeetY + m_PtDataEntriesExtended(j).yOffset
                                     End If
                                 Next
 
@@ -2446,8 +2446,8 @@ Public Class fclsParking
                                         fsp = Rwys(k).SupportPt.Length - 1
                                         Rwys(k).SupportPt(fsp).xOffset = m_PtDataEntriesExtended(j).xOffset
                                         Rwys(k).SupportPt(fsp).yOffset = m_PtDataEntriesExtended(j).yOffset
-                                        Rwys(k).SupportPt(fsp).FeetX = LtiT + m_PtDataEntriesExtended(j).xOffset
-                                        Rwys(k).SupportPt(fsp).FeetY = LnkT + m_PtDataEntriesExtended(j).yOffset
+                                        Rwys(k).SupportPt(fsp).FeetX = ObjFeetX + m_PtDataEntriesExtended(j).xOffset
+                                        Rwys(k).SupportPt(fsp).FeetY = ObjFeetY + m_PtDataEntriesExtended(j).yOffset
                                     End If
                                 Next
 
@@ -2488,8 +2488,8 @@ Public Class fclsParking
     ''' numRwy stay untouched. Keep the two in step.
     ''' </summary>
     Public Sub CreateParkingListTemp(ThisObjNr As Integer)
-        Dim voLo1 As Integer
-        Dim voLo2 As Integer
+        Dim TypePos As Integer
+        Dim [Class] As Integer
         Dim Rwy As Integer
         Dim i As Integer
         Dim fo As Integer
@@ -2497,8 +2497,8 @@ Public Class fclsParking
         Dim fsp As Integer
         Dim fc As Integer
         Dim fv As Integer
-        Dim LtiT As Single
-        Dim LnkT As Single
+        Dim ObjFeetX As Single
+        Dim ObjFeetY As Single
         Dim SpotX As Single
         Dim SpotY As Single
         Dim North As String
@@ -2507,24 +2507,24 @@ Public Class fclsParking
         Dim HeliPt() As F4Structs.HeliSpots = New F4Structs.HeliSpots() {}
         ReDim RwysTemp(-1)
 
-        voLo1 = m_ObjectiveTable(ThisObjNr).entityType - 100
+        TypePos = m_ObjectiveTable(ThisObjNr).entityType - 100
 
-        If voLo1 > 0 And voLo1 < Me.m_classTableEntries.Length Then
-            voLo2 = m_classTableEntries(voLo1).vuClassData.classInfo_(2)
-            If voLo2 = 1 Or voLo2 = 2 Then
+        If TypePos > 0 And TypePos < Me.m_classTableEntries.Length Then
+            [Class] = m_classTableEntries(TypePos).vuClassData.classInfo_(2)
+            If [Class] = 1 Or [Class] = 2 Then
 
                 If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
-                    LtiT = m_ObjectiveTable(ThisObjNr).simPostion.x
-                    LnkT = m_ObjectiveTable(ThisObjNr).simPostion.y
+                    ObjFeetX = m_ObjectiveTable(ThisObjNr).simPostion.x
+                    ObjFeetY = m_ObjectiveTable(ThisObjNr).simPostion.y
 
                 Else
-                    LtiT = (m_ObjectiveTable(ThisObjNr).x + 0.5) * P.KM_TO_FT
-                    LnkT = (m_ObjectiveTable(ThisObjNr).y + 0.5) * P.KM_TO_FT
+                    ObjFeetX = (m_ObjectiveTable(ThisObjNr).x + 0.5) * P.KM_TO_FT
+                    ObjFeetY = (m_ObjectiveTable(ThisObjNr).y + 0.5) * P.KM_TO_FT
                 End If
 
                 If fclsMain.blnGotMagVar Then
-                    newPosn.X = LtiT
-                    newPosn.Y = LnkT
+                    newPosn.X = ObjFeetX
+                    newPosn.Y = ObjFeetY
                     Shdg = fclsMain.GetMagVar(newPosn)
 
                 Else
@@ -2532,7 +2532,7 @@ Public Class fclsParking
                 End If
 
                 Dim g As Integer
-                g = m_classTableEntries(voLo1).dataType
+                g = m_classTableEntries(TypePos).dataType
                 L.FixName(New String(m_ObjectDataEntries(g).Name))
 
                 fp = m_ObjectDataEntries(g).PtDataIndex
@@ -2565,11 +2565,11 @@ Public Class fclsParking
                                     RwysTemp(Rwy).Spots(fsp).Type = Me.PtDataEntriesExtendeds(j).type
                                     RwysTemp(Rwy).Spots(fsp).xOffset = Me.PtDataEntriesExtendeds(j).xOffset
                                     RwysTemp(Rwy).Spots(fsp).yOffset = Me.PtDataEntriesExtendeds(j).yOffset
-                                    RwysTemp(Rwy).Spots(fsp).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    RwysTemp(Rwy).Spots(fsp).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    RwysTemp(Rwy).Spots(fsp).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    RwysTemp(Rwy).Spots(fsp).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     RwysTemp(Rwy).Spots(fsp).Group = Me.PtDataEntriesExtendeds(j).parkingPointGroup
-                                    SpotX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    SpotY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    SpotX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    SpotY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     North = ""
                                     North = objC.FeetToCoordsBoth(SpotY, SpotX)
                                     RwysTemp(Rwy).Spots(fsp).North = "N" & objC.GetNorthDeg(North)
@@ -2584,8 +2584,8 @@ Public Class fclsParking
                                     RwysTemp(Rwy).TaxiPt(fv).taxiwayLetter = Me.PtDataEntriesExtendeds(j).taxiwayLetter
                                     RwysTemp(Rwy).TaxiPt(fv).xOffset = Me.PtDataEntriesExtendeds(j).xOffset
                                     RwysTemp(Rwy).TaxiPt(fv).yOffset = Me.PtDataEntriesExtendeds(j).yOffset
-                                    RwysTemp(Rwy).TaxiPt(fv).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    RwysTemp(Rwy).TaxiPt(fv).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    RwysTemp(Rwy).TaxiPt(fv).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    RwysTemp(Rwy).TaxiPt(fv).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
 
                                 End If
                             End If
@@ -2602,10 +2602,10 @@ Public Class fclsParking
                                     HeliPt(fsp).Nr = j - fo
                                     HeliPt(fsp).xOffset = Me.PtDataEntriesExtendeds(j).xOffset
                                     HeliPt(fsp).yOffset = Me.PtDataEntriesExtendeds(j).yOffset
-                                    HeliPt(fsp).FeetX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    HeliPt(fsp).FeetY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
-                                    SpotX = LtiT + Me.PtDataEntriesExtendeds(j).xOffset
-                                    SpotY = LnkT + Me.PtDataEntriesExtendeds(j).yOffset
+                                    HeliPt(fsp).FeetX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    HeliPt(fsp).FeetY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
+                                    SpotX = ObjFeetX + Me.PtDataEntriesExtendeds(j).xOffset
+                                    SpotY = ObjFeetY + Me.PtDataEntriesExtendeds(j).yOffset
                                     North = ""
                                     North = objC.FeetToCoordsBoth(SpotY, SpotX)
                                     HeliPt(fsp).North = "N" & objC.GetNorthDeg(North)
@@ -2633,8 +2633,8 @@ Public Class fclsParking
                                         fsp = RwysTemp(k).RwyPt.Length - 1
                                         RwysTemp(k).RwyPt(fsp).xOffset = m_PtDataEntriesExtended(j).xOffset
                                         RwysTemp(k).RwyPt(fsp).yOffset = m_PtDataEntriesExtended(j).yOffset
-                                        RwysTemp(k).RwyPt(fsp).FeetX = LtiT + m_PtDataEntriesExtended(j).xOffset
-                                        RwysTemp(k).RwyPt(fsp).FeetY = LnkT + m_PtDataEntriesExtended(j).yOffset
+                                        RwysTemp(k).RwyPt(fsp).FeetX = ObjFeetX + m_PtDataEntriesExtended(j).xOffset
+                                        RwysTemp(k).RwyPt(fsp).FeetY = ObjFeetY + m_PtDataEntriesExtended(j).yOffset
                                     End If
                                 Next
 
@@ -2647,8 +2647,8 @@ Public Class fclsParking
                                         fsp = RwysTemp(k).SupportPt.Length - 1
                                         RwysTemp(k).SupportPt(fsp).xOffset = m_PtDataEntriesExtended(j).xOffset
                                         RwysTemp(k).SupportPt(fsp).yOffset = m_PtDataEntriesExtended(j).yOffset
-                                        RwysTemp(k).SupportPt(fsp).FeetX = LtiT + m_PtDataEntriesExtended(j).xOffset
-                                        RwysTemp(k).SupportPt(fsp).FeetY = LnkT + m_PtDataEntriesExtended(j).yOffset
+                                        RwysTemp(k).SupportPt(fsp).FeetX = ObjFeetX + m_PtDataEntriesExtended(j).xOffset
+                                        RwysTemp(k).SupportPt(fsp).FeetY = ObjFeetY + m_PtDataEntriesExtended(j).yOffset
                                     End If
                                 Next
 
