@@ -114,7 +114,7 @@ Public Class Area
 
         Dim offset As Integer = 0
 
-        Dim numAreas As Short = CType(BitConverter.ToInt16(FullFile, offset), Short)
+        Dim numAreas As Short = BitConverter.ToInt16(FullFile, offset)
         offset += 2
         Dim AreaTable(numAreas - 1) As DatabaseStructs.Area
         For i As Integer = 0 To numAreas - 1
@@ -135,49 +135,49 @@ Public Class Area
             offset += 40
 
 
-            a.Point1_X = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point1_X = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point1_Y = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point1_Y = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point1_Z = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point1_Z = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point2_X = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point2_X = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point2_Y = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point2_Y = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point2_Z = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point2_Z = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point3_X = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point3_X = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point3_Y = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point3_Y = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point3_Z = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point3_Z = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point4_X = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point4_X = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point4_Y = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point4_Y = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point4_Z = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point4_Z = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point5_X = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point5_X = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point5_Y = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point5_Y = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
-            a.Point5_Z = CType(BitConverter.ToSingle(FullFile, offset), Single)
+            a.Point5_Z = BitConverter.ToSingle(FullFile, offset)
             offset += 4
 
             AreaTable(i) = a

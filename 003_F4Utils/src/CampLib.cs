@@ -3181,7 +3181,7 @@ namespace F4Utils
 			int intXDist = System.Math.Abs(EndX - BeginX);
 			int intYDist = System.Math.Abs(EndY - BeginY);
 
-			strReturn = System.Math.Sqrt(System.Math.Pow((double)intXDist, 2) + (double)System.Math.Pow((double)intYDist, 2));
+			strReturn = System.Math.Sqrt(System.Math.Pow((double)intXDist, 2) + System.Math.Pow((double)intYDist, 2));
 
 			return strReturn;
 		}

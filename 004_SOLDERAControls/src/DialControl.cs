@@ -359,7 +359,7 @@ namespace SOLDERA.Controls {
 
 			double dx=Math.Abs(x-cx);
 			double dy=Math.Abs(y-cy);
-			double m=(double)Math.Sqrt(dx*dx+dy*dy);
+			double m=Math.Sqrt(dx*dx+dy*dy);
 			// Each quadrant uses the atan ratio whose divisor is non-zero there, so no division by
 			// zero occurs.
 			if(x>cx){

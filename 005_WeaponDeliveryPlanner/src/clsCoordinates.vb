@@ -757,8 +757,8 @@ Public Class clsCoordinates
         If EndPoint.X = 0 And EndPoint.Y = 0 Then HalfWay.X = 0 : HalfWay.Y = 0 : Return HalfWay
         Dim X As Decimal = CDec(EndPoint.X - BeginPoint.X)
         Dim Y As Decimal = CDec(EndPoint.Y - BeginPoint.Y)
-        HalfX = CDec(X / 2)
-        HalfY = CDec(Y / 2)
+        HalfX = X / 2
+        HalfY = Y / 2
         HalfWay.X = BeginPoint.X + CSng(HalfX)
         HalfWay.Y = BeginPoint.Y + CSng(HalfY)
         Return HalfWay

@@ -19,11 +19,11 @@ Public Class clsSaveDTC
             strKey = "target_" & I
             ' "#0.000000" always gives at least one integer digit and six decimals. Example:
             ' 1234.5 becomes "1234.500000".
-            strX = CStr(Format(fclsMain.tblCampSTPT(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampSTPT(I).FalconY, "#0.000000"))
+            strX = Format(fclsMain.tblCampSTPT(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampSTPT(I).FalconY, "#0.000000")
             ' Abs then * -1 forces the altitude negative whatever sign is stored. Both 5000 and
             ' -5000 are written as "-5000.000000".
-            strZ = CStr(Format(Math.Abs(fclsMain.tblCampSTPT(I).FalconZ) * -1, "#0.000000"))
+            strZ = Format(Math.Abs(fclsMain.tblCampSTPT(I).FalconZ) * -1, "#0.000000")
             strDesignation = CStr(fclsMain.tblCampSTPT(I).Action)
             Dim strTarget = fclsMain.tblCampSTPT(I).Target
             If strX = "0" Then strX = "0.000000"
@@ -50,11 +50,11 @@ Public Class clsSaveDTC
         ' steerpoint keys.
         For I = 0 To 14
             strKey = "ppt_" & I
-            strX = CStr(Format(fclsMain.tblCampPPT(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampPPT(I).FalconY, "#0.000000"))
+            strX = Format(fclsMain.tblCampPPT(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampPPT(I).FalconY, "#0.000000")
             ' Preplanned threat altitude is written with its stored sign. Steerpoint altitudes are
             ' forced negative instead.
-            strZ = CStr(Format(fclsMain.tblCampPPT(I).FalconZ, "#0.000000"))
+            strZ = Format(fclsMain.tblCampPPT(I).FalconZ, "#0.000000")
             strRNG = CStr(fclsMain.tblCampPPT(I).FalconRNG)
             If strX = "0" Then strX = "0.000000"
             If strY = "0" Then strY = "0.000000"
@@ -86,9 +86,9 @@ Public Class clsSaveDTC
         ' field, and Z keeps its sign.
         For I = 0 To 23
             strKey = "lineSTPT_" & I
-            strX = CStr(Format(fclsMain.tblCampLine(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampLine(I).FalconY, "#0.000000"))
-            strZ = CStr(Format(fclsMain.tblCampLine(I).FalconZ, "#0.000000"))
+            strX = Format(fclsMain.tblCampLine(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampLine(I).FalconY, "#0.000000")
+            strZ = Format(fclsMain.tblCampLine(I).FalconZ, "#0.000000")
             If strX = "0" Then strX = "0.000000"
             If strY = "0" Then strY = "0.000000"
             If strZ = "0" Then strZ = "0.000000"
@@ -108,9 +108,9 @@ Public Class clsSaveDTC
         ' All 100 weapon target keys are always written, including ones that only hold zeros.
         For I = 0 To 99		' Write the 100 waypoints
             strKey = "wpntarget_" & I
-            strX = CStr(Format(fclsMain.tblCampTgt(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampTgt(I).FalconY, "#0.000000"))
-            strZ = CStr(Format(Math.Abs(fclsMain.tblCampTgt(I).FalconZ) * -1, "#0.000000"))
+            strX = Format(fclsMain.tblCampTgt(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampTgt(I).FalconY, "#0.000000")
+            strZ = Format(Math.Abs(fclsMain.tblCampTgt(I).FalconZ) * -1, "#0.000000")
             strDesignation = CStr(fclsMain.tblCampTgt(I).Action)
             target = fclsMain.tblCampTgt(I).Target
             If strX = "0" Then strX = "0.000000"
@@ -139,9 +139,9 @@ Public Class clsSaveDTC
             ' continue at target_89, so changing either count or offset makes the two ranges
             ' overlap.
             strKey = "target_" & I + 80
-            strX = CStr(Format(fclsMain.tblCampOpen(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampOpen(I).FalconY, "#0.000000"))
-            strZ = CStr(Format(Math.Abs(fclsMain.tblCampOpen(I).FalconZ) * -1, "#0.000000"))
+            strX = Format(fclsMain.tblCampOpen(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampOpen(I).FalconY, "#0.000000")
+            strZ = Format(Math.Abs(fclsMain.tblCampOpen(I).FalconZ) * -1, "#0.000000")
             strDesignation = CStr(fclsMain.tblCampOpen(I).Action)
             target = fclsMain.tblCampOpen(I).Target
             If strX = "0" Then strX = "0.000000"
@@ -169,9 +169,9 @@ Public Class clsSaveDTC
             ' Keys target_89 to target_98, directly after the open steerpoint range ending at
             ' target_88.
             strKey = "target_" & I + 89
-            strX = CStr(Format(fclsMain.tblCampHpn(I).FalconX, "#0.000000"))
-            strY = CStr(Format(fclsMain.tblCampHpn(I).FalconY, "#0.000000"))
-            strZ = CStr(Format(Math.Abs(fclsMain.tblCampHpn(I).FalconZ) * -1, "#0.000000"))
+            strX = Format(fclsMain.tblCampHpn(I).FalconX, "#0.000000")
+            strY = Format(fclsMain.tblCampHpn(I).FalconY, "#0.000000")
+            strZ = Format(Math.Abs(fclsMain.tblCampHpn(I).FalconZ) * -1, "#0.000000")
             strDesignation = CStr(fclsMain.tblCampHpn(I).Action)
             target = fclsMain.tblCampHpn(I).Target
             If strX = "0" Then strX = "0.000000"

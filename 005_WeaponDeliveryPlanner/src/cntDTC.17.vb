@@ -204,14 +204,14 @@ Partial Public Class cntDTC
 
         ' A saved mode index at or beyond the number of combo items falls back to the first entry.
         If fclsMain.CampEWS.ModeSelection < (cboMode.Items.Count) Then
-            cboMode.SelectedIndex = CInt(fclsMain.CampEWS.ModeSelection)
+            cboMode.SelectedIndex = fclsMain.CampEWS.ModeSelection
         Else
             cboMode.SelectedIndex = 0
         End If
         ' A saved program index at or beyond the number of combo items falls back to the first
         ' entry.
         If fclsMain.CampEWS.NumberSelection < (cboProgram.Items.Count) Then
-            cboProgram.SelectedIndex = CInt(fclsMain.CampEWS.NumberSelection)
+            cboProgram.SelectedIndex = fclsMain.CampEWS.NumberSelection
         Else
             cboProgram.SelectedIndex = 0
         End If

@@ -335,7 +335,7 @@ Partial Public Class cntDataCard
                 ' Only waypoints 1 to the last are searched, because waypoint 0 is the departure
                 ' point. With two waypoints or fewer (intLastSTPT <= 1) nothing is searched and
                 ' nothing moves.
-                intLastSTPT = CInt(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints.Length() - 1)
+                intLastSTPT = fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints.Length() - 1
                 tgtId = fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(0).TargetID
                 If intLastSTPT > 1 Then 'Leave the first STPT alone even it is tha same 2 ID num
                     For intSTPT As Integer = 1 To intLastSTPT

@@ -113,7 +113,7 @@ Partial Public Class cntDataCard
             If iTmp = -1 Then iTmp = 0
             txtWpn_Ripple1.Text = fclsMain.cntDTC.mxtP1_Pulse.Text
         End If
-        fclsMain.CampAGB.Profile1.Release_Pulse = CInt(iTmp)
+        fclsMain.CampAGB.Profile1.Release_Pulse = iTmp
 
         fclsMain.cntDTC.blnCallsignSaved = False
         fclsMain.cntDTC.Check_Saved_Status()
@@ -347,7 +347,7 @@ Partial Public Class cntDataCard
             If iTmp = -1 Then iTmp = 0
             txtWpn_Ripple2.Text = fclsMain.cntDTC.mxtP2_Pulse.Text
         End If
-        fclsMain.CampAGB.Profile2.Release_Pulse = CInt(iTmp)
+        fclsMain.CampAGB.Profile2.Release_Pulse = iTmp
 
         fclsMain.cntDTC.blnCallsignSaved = False
         fclsMain.cntDTC.Check_Saved_Status()

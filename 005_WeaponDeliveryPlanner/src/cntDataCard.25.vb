@@ -243,7 +243,7 @@ Partial Public Class cntDataCard
             'get TOD for trend
             TimeOfDay = Me.TimeOfDayGeneral(MovedFcstTime)
 
-            WindDir = CInt(CurrentWindDir(WxType))
+            WindDir = CurrentWindDir(WxType)
             CumulusHeight = GetCumulusHeightOld(WxType, PsnAscl)
             If CumulusHeight < 3000 Then
                 CumulusHeight = CInt(CumulusHeight / 100)

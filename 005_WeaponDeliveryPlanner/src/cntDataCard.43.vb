@@ -535,7 +535,7 @@ Partial Public Class cntDataCard
 
         ' CInt rounds halves to even: a width of 1001 gives 500, and a width of 1003 gives 502.
         Dim WidthG As Integer = CInt(BmJpgSiteA5l.Width / 2.0)
-        Dim HeightG As Integer = CInt(BmJpgSiteA5l.Height)
+        Dim HeightG As Integer = BmJpgSiteA5l.Height
 
         BmHalf = New Bitmap(WidthG, HeightG)
 
@@ -568,7 +568,7 @@ Partial Public Class cntDataCard
         Dim BmJpgSiteA5r As Bitmap = CreateJpgBriefing()
 
         Dim WidthG As Integer = CInt(BmJpgSiteA5r.Width / 2.0)
-        Dim HeightG As Integer = CInt(BmJpgSiteA5r.Height)
+        Dim HeightG As Integer = BmJpgSiteA5r.Height
 
         BmHalf = New Bitmap(WidthG, HeightG)
 

@@ -543,7 +543,7 @@ Partial Public Class cntHADB
         If Not blnLoadedFlag Then Exit Sub
         ' This converts degrees to radians with pi/180. For example, 30 degrees becomes 0.5236
         ' rad.
-        dblDiveAngleRad = CDbl(0.017453292519943295) * intDiveAngleDeg
+        dblDiveAngleRad = C.DTR * intDiveAngleDeg
         ' The steps run in this order on every slider change. Labels and nav offsets are filled
         ' before Draw, so the map is drawn from the values just computed.
         Profile()

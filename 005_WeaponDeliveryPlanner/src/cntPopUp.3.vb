@@ -1121,7 +1121,7 @@ Partial Public Class cntPopUp
         If chbOA2.CheckState = CheckState.Checked Then
 
             strPullRng1 = CStr(intAimOffDist)
-            strPullHeading1 = CStr(Format(CDbl(intAttackHeadingDeg), "##0.0"))
+            strPullHeading1 = Format(CDbl(intAttackHeadingDeg), "##0.0")
             strPullElev = CStr(intIngressAlt)
 
         ElseIf chbOA2.CheckState = CheckState.Unchecked Then

@@ -654,21 +654,21 @@ Partial Public Class cntPopUp
             'When VRP is the reference
             ' Set Bullseye labels for alternate Navigation, VRPVIP 
             lblVIPwp.Text = strWaypoint
-            lblVIPbrg.Text = CType(strVRPbrg, String)
+            lblVIPbrg.Text = strVRPbrg
             lblVIPrng.Text = strVRPrng
-            lblVIPelv.Text = CType(strVRPelv, String)
+            lblVIPelv.Text = strVRPelv
             lblVIPnm.Text = Format(((CDbl(strVRPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate Weapon PUPVIP
             lblPUPwp.Text = strWaypoint    ' strVRP
             lblPUPbrg.Text = strVRP_PUPbrg
             lblPUPrng.Text = strVRP_PUPrng
-            lblPUPelv.Text = CType(strVRP_PUPelv, String)
+            lblPUPelv.Text = strVRP_PUPelv
             lblPUPnm.Text = Format(((CDbl(strVRP_PUPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA1
             lblOA1wp.Text = strWaypoint    ' strVRP
-            lblOA1rng.Text = CType(strVRP_OA1rng, String)
-            lblOA1brg.Text = CType(strVRP_OA1brg, String)
-            lblOA1elv.Text = CType(strVRP_OA1elv, String)
+            lblOA1rng.Text = strVRP_OA1rng
+            lblOA1brg.Text = strVRP_OA1brg
+            lblOA1elv.Text = strVRP_OA1elv
             lblOA1nm.Text = Format(((CDbl(strVRP_OA1rng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA2
             lblOA2wp.Text = strWaypoint    ' strVRP
@@ -694,26 +694,26 @@ Partial Public Class cntPopUp
 
             ' Set Bullseye labels for alternate Navigation, IPVIP
             lblVIPwp.Text = strIPpoint
-            lblVIPbrg.Text = CType(strVIPbrg, String)
+            lblVIPbrg.Text = strVIPbrg
             lblVIPrng.Text = strVIPrng
             lblVIPelv.Text = strVIPelv
             lblVIPnm.Text = Format(((CDbl(strVIPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate Weapon pupvip
             lblPUPwp.Text = strIPpoint    ' strIPpoint 
-            lblPUPrng.Text = CType(strVIP_PUPrng, String)
-            lblPUPbrg.Text = CType(strVIP_PUPbrg, String)
+            lblPUPrng.Text = strVIP_PUPrng
+            lblPUPbrg.Text = strVIP_PUPbrg
             lblPUPelv.Text = strVIP_PUPelv
             lblPUPnm.Text = Format(((CDbl(strVIP_PUPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA1
             lblOA1wp.Text = strIPpoint    ' strIPpoint 
-            lblOA1rng.Text = CType(strVIP_OA1rng, String)
-            lblOA1brg.Text = CType(strVIP_OA1brg, String)
+            lblOA1rng.Text = strVIP_OA1rng
+            lblOA1brg.Text = strVIP_OA1brg
             lblOA1elv.Text = strVIP_OA1elv
             lblOA1nm.Text = Format(((CDbl(strVIP_OA1rng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA2
             lblOA2wp.Text = strIPpoint    ' strIPpoint
-            lblOA2rng.Text = CType(strVIP_OA2rng, String)
-            lblOA2brg.Text = CType(strVIP_OA2brg, String)
+            lblOA2rng.Text = strVIP_OA2rng
+            lblOA2brg.Text = strVIP_OA2brg
             lblOA2elv.Text = strVIP_OA2elv
             lblOA2nm.Text = Format(((CDbl(strVIP_OA2rng)) / NM_TO_FT), "#0.0")
 
@@ -722,28 +722,28 @@ Partial Public Class cntPopUp
             'When VRP is the reference
             ' Set Bullseye labels for alternate Navigation, VRPVIP 
             lblVIPwp.Text = strWaypoint
-            lblVIPbrg.Text = CType(strVRPbrg, String)
+            lblVIPbrg.Text = strVRPbrg
             lblVIPrng.Text = strVRPrng
-            lblVIPelv.Text = CType(strVRPelv, String)
+            lblVIPelv.Text = strVRPelv
             lblVIPnm.Text = Format(((CDbl(strVRPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate Weapon PUPVIP
             lblPUPwp.Text = strWaypoint    ' strVRP
             ' Heading rather than bearing here; the two values differ by 180 degrees.
-            lblPUPbrg.Text = CType(strVRP_PUPhdg, String)
-            lblPUPrng.Text = CType(strVRP_PUPrng, String)
-            lblPUPelv.Text = CType(strVRP_PUPelv, String)
+            lblPUPbrg.Text = strVRP_PUPhdg
+            lblPUPrng.Text = strVRP_PUPrng
+            lblPUPelv.Text = strVRP_PUPelv
             lblPUPnm.Text = Format(((CDbl(strVRP_PUPrng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA1
             lblOA1wp.Text = strWaypoint    ' strVRP
-            lblOA1rng.Text = CType(strVRP_OA1rng, String)
-            lblOA1brg.Text = CType(strVRP_OA1brg, String)
-            lblOA1elv.Text = CType(strVRP_OA1elv, String)
+            lblOA1rng.Text = strVRP_OA1rng
+            lblOA1brg.Text = strVRP_OA1brg
+            lblOA1elv.Text = strVRP_OA1elv
             lblOA1nm.Text = Format(((CDbl(strVRP_OA1rng)) / NM_TO_FT), "#0.0")
             ' Set Bullseye labels for alternate OA2
             lblOA2wp.Text = strWaypoint    ' strVRP
-            lblOA2rng.Text = CType(strVRP_OA2rng, String)
-            lblOA2brg.Text = CType(strVRP_OA2brg, String)
-            lblOA2elv.Text = CType(strVRP_OA2elv, String)
+            lblOA2rng.Text = strVRP_OA2rng
+            lblOA2brg.Text = strVRP_OA2brg
+            lblOA2elv.Text = strVRP_OA2elv
             lblOA2nm.Text = Format(((CDbl(strVRP_OA2rng)) / NM_TO_FT), "#0.0")
 
         End If

@@ -47,8 +47,7 @@ Partial Public Class cntPopUp
 #Region "Formatting"
         ' The heading is padded to three characters so the column lines up. For example, 5 gives "
         ' 5", 45 gives " 45" and 270 gives "270". A negative value also falls into the first case.
-        Dim lng As Integer = intAttackHeadingDeg
-        Select Case lng
+        Select Case intAttackHeadingDeg
             Case Is < 10
                 strAttackHeading = "  " & CStr(intAttackHeadingDeg)
             Case Is >= 100

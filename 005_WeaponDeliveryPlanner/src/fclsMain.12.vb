@@ -411,7 +411,7 @@ Partial Public Class fclsMain
         blnKoreaKto = False
         accepted = "Korea"
 
-        intTheaterID = CInt(GetTheaterID(tscTheater.Text))
+        intTheaterID = GetTheaterID(tscTheater.Text)
         intTheaterRow = GetTheaterRow(intTheaterID)
         intTheaterBase = TheaterTable(intTheaterRow).base
 
@@ -480,7 +480,7 @@ Partial Public Class fclsMain
             End If
 
             ' Recheck this if the theater id changes
-            intTheaterID = CInt(GetTheaterID(CStr(tscTheater.SelectedItem)))
+            intTheaterID = GetTheaterID(CStr(tscTheater.SelectedItem))
             ' Side is reset when the final selection is a different theater id from the one read
             ' at the start.
             If lastLoadedTheaterID <> intTheaterID Then

@@ -611,9 +611,9 @@ TryAgain:
                                 ' Both lookups are bounds-checked, so an unknown type keeps
                                 ' the status count it was read with.
                                 Dim classindex As Integer = ObjectiveTable(j).entityType - 100
-                                If classindex >= 0 And classindex < CType(classTableEntries.Length, Integer) Then
-                                    Dim dataType As Integer = classTableEntries(CInt(classindex)).dataType
-                                    If dataType >= 0 And dataType < CType(ObjectDataEntries.Length, Integer) Then
+                                If classindex >= 0 And classindex < classTableEntries.Length Then
+                                    Dim dataType As Integer = classTableEntries(classindex).dataType
+                                    If dataType >= 0 And dataType < ObjectDataEntries.Length Then
                                         Dim features As Integer = ObjectDataEntries(dataType).Features
 
                                         'Note that it does not extend to trying the M1 tank with a variable number of statuses.

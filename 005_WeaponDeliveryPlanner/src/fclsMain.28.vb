@@ -311,7 +311,7 @@ Partial Public Class fclsMain
       lblOrig.Text = "X: " & CStr(MapPoint.X) & " Y: " & CStr(MapPoint.Y)
 
       lblMouse.Text = "X: " & CStr(MousePos.X) & " Y: " & CStr(MousePos.Y)
-      Dim dblScaleFactor As Double = CDbl(CDbl(cntMap.ZoomFactor))
+      Dim dblScaleFactor As Double = cntMap.ZoomFactor
 
       Dim fltCalcX As Single = CSng(MousePos.X / dblScaleFactor)
       Dim fltCalcY As Single = CSng(MousePos.Y / dblScaleFactor)
@@ -740,7 +740,7 @@ Partial Public Class fclsMain
    Private Function SamRadarAlive(ByVal Roster As Integer, ByVal CT As Integer) As Boolean
 
       Dim blnValue As Boolean = True
-      Dim x As Integer = CInt(GetUnitNr(CT))
+      Dim x As Integer = GetUnitNr(CT)
       Dim CallSign As String = L.FixName(UnitDataEntries(x).Name)
       ' Only vehicle slot 0 decides which branch below is taken. The loops then look at every
       ' slot.

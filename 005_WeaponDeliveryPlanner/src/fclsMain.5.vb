@@ -219,7 +219,7 @@ Partial Public Class fclsMain
         clsIniFile.INIWrite(INIfile, "Performance", "Pitch", CStr(cntPerformance.cboPitch.SelectedItem))
         clsIniFile.INIWrite(INIfile, "Performance", "Power", CStr(cntPerformance.cboPower.SelectedIndex))
         clsIniFile.INIWrite(INIfile, "Performance", "TaxiFuel", CStr(cntPerformance.numTaxiFuel.Value))
-        clsIniFile.INIWrite(INIfile, "Performance", "CruiseAlt", CStr(cntPerformance.txtCruiseAlt.Text))
+        clsIniFile.INIWrite(INIfile, "Performance", "CruiseAlt", cntPerformance.txtCruiseAlt.Text)
 
         ' Both tests must pass. MinorPart 35 with Build 20776 skips the whole "Kneeboard" section,
         ' and so does MinorPart 34 with any build.

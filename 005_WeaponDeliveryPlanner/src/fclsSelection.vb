@@ -79,9 +79,8 @@ Public Class fclsSelection
 
   Private Sub btnExpand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExpand.Click
     tvwSelection.ExpandAll()
-    Dim TmpX As Integer = 0
 
-    tvwSelection.SelectedNode = tvwSelection.Nodes(TmpX)
+    tvwSelection.SelectedNode = tvwSelection.Nodes(0)
 
     ' AtoExp is stored on fclsMain, so the next Load restores the same expand state.
     fclsMain.AtoExp = True

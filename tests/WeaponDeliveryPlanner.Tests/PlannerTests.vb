@@ -120,7 +120,7 @@ Public Class PlannerTests
         Assert.True(RH > PossibleRH)
         Dim Climb As Integer = CInt((RH - PossibleRH) / Math.Tan(30 * DTR))
         Dim BR As Integer = New clsBallistics().Bombrange(30, CInt(Perf.TAS(500, RH)), RH, "Low")
-        Assert.Equal(CStr(CInt(BR + PullX + Climb)), T.lblMAPVal.Text)
+        Assert.Equal(CStr(BR + PullX + Climb), T.lblMAPVal.Text)
     End Sub
 
     <Fact>
