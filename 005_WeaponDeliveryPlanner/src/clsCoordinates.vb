@@ -346,9 +346,9 @@ Public Class clsCoordinates
         MinDegEast = Mid$(DegMinEastCoord, block + 2, Len(DegMinEastCoord))
 
         '--- convert minutes to decimal
-        DegNorthCoords = CDbl(MinDegNorth) / 60
+        DegNorthCoords = CDbl(MinDegNorth) / P.DEG_TO_MIN
         Lat = CDbl(DegNorth) + DegNorthCoords
-        DegEastCoords = CDbl(MinDegEast) / 60
+        DegEastCoords = CDbl(MinDegEast) / P.DEG_TO_MIN
         Lon = CDbl(DegEast) + DegEastCoords
 
         Lat = Lat * P.DTR

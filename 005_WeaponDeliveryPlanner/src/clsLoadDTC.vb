@@ -27,151 +27,151 @@ Partial Public Class clsLoadDTC
         Try
             GetCallsignSTPT(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 1
+            LoadError = LoadError Or fclsMain.CallsignError.Stpt
         End Try
         ' PPT
         Try
             GetCallsignPPT(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 2
+            LoadError = LoadError Or fclsMain.CallsignError.Ppt
         End Try
         ' line
         Try
             GetCallsignLine(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 4
+            LoadError = LoadError Or fclsMain.CallsignError.Line
         End Try
         ' target
         Try
             GetCallsignWpnTarget(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 8
+            LoadError = LoadError Or fclsMain.CallsignError.WpnTgt
         End Try
         ' open / closed
         Try
             GetCallsignOpen(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 16
+            LoadError = LoadError Or fclsMain.CallsignError.Open
         End Try
         ' harpoon
         Try
             GetCallsignHarpoon(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 32
+            LoadError = LoadError Or fclsMain.CallsignError.Harpoon
         End Try
         ' EWS
         Try
             GetCallsignEWS(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 64
+            LoadError = LoadError Or fclsMain.CallsignError.Ews
         End Try
         ' MFD
         Try
             GetCallsignMFD(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 128
+            LoadError = LoadError Or fclsMain.CallsignError.Mfd
         End Try
         ' Bullseye
         Try
             GetCallsignBullseye(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 256
+            LoadError = LoadError Or fclsMain.CallsignError.Bullseye
         End Try
         ' Radio
         Try
             GetCallsignRadio(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 512
+            LoadError = LoadError Or fclsMain.CallsignError.Radio
         End Try
         ' Comm
         Try
             GetCallsignComm(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 1024
+            LoadError = LoadError Or fclsMain.CallsignError.Comm
         End Try
         ' Nav offsets
         Try
             GetCallsignNavOffsets(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 2048
+            LoadError = LoadError Or fclsMain.CallsignError.NavOffset
         End Try
         ' Hud
         Try
             GetCallsignHud(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 4096
+            LoadError = LoadError Or fclsMain.CallsignError.Hud
         End Try
         'ICP
         Try
             GetCallsignIcp(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 8192
+            LoadError = LoadError Or fclsMain.CallsignError.Icp
         End Try
         'IFF
         Try
             GetCallsignIff(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 16384
+            LoadError = LoadError Or fclsMain.CallsignError.Iff
         End Try
         ' View
         Try
             GetCallsignView(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 32768
+            LoadError = LoadError Or fclsMain.CallsignError.View
         End Try
         ' OTW
         Try
             GetCallsignOtw(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 65536
+            LoadError = LoadError Or fclsMain.CallsignError.Otw
         End Try
         ' weapons
         Try
             GetCallsignWeapons(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 131072
+            LoadError = LoadError Or fclsMain.CallsignError.Weapons
         End Try
         ' harm
         Try
             GetCallsignHarm(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 262144
+            LoadError = LoadError Or fclsMain.CallsignError.Harm
         End Try
         ' laser
         Try
             GetCallsignLaser(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 524288
+            LoadError = LoadError Or fclsMain.CallsignError.Laser
         End Try
         ' AIM
         Try
             GetCallsignAIM(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 1048576
+            LoadError = LoadError Or fclsMain.CallsignError.Aim
         End Try
         ' AGM
         Try
             GetCallsignAGM(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 2097152
+            LoadError = LoadError Or fclsMain.CallsignError.Agm
         End Try
         ' AGB
         Try
             GetCallsignAGB(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 4194304
+            LoadError = LoadError Or fclsMain.CallsignError.Agb
         End Try
         ' Sensors
         Try
             GetCallsignSnsr(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 8388608
+            LoadError = LoadError Or fclsMain.CallsignError.Snsr
         End Try
         ' Light
         Try
             GetCallsignLight(fName)
         Catch ex As Exception
-            LoadError = LoadError Or 16777216
+            LoadError = LoadError Or fclsMain.CallsignError.Light
         End Try
 
         ' Runs after every section, whether or not any of them failed.

@@ -150,7 +150,7 @@ Partial Public Class cntDTC
 
     Private Sub txtRange_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRange.TextChanged
         If IsNumeric(txtRange.Text) = False Then Exit Sub
-        lblRangeKm.Text = Format(CDbl(txtRange.Text) * 1.852, "#0.0") & " km"
+        lblRangeKm.Text = Format(CDbl(txtRange.Text) * L.NM_TO_KM, "#0.0") & " km"
         lblRangeFeet.Text = Format(CDbl(txtRange.Text) * P.NM_TO_FT, "#0") & " ft"
     End Sub
 

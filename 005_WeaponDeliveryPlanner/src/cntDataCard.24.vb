@@ -695,21 +695,21 @@ Partial Public Class cntDataCard
             End If
 
 
-            ' The literals 1, 2 and 3 select night, dawn/dusk and day. Any other value leaves the
+            ' Night, dawn/dusk and day each pick their values. Any other value leaves the
             ' wind, temperature and pressure at 0.
-            If TimeOfDay = 1 Then
+            If TimeOfDay = L.TOD_NIGHT Then
 
                 WindSpd = tblWeather(WT).WindMaxSpdNight
                 Temp = tblWeather(WT).TempNight
                 QnhValue = tblWeather(WT).QnhNight
 
-            ElseIf TimeOfDay = 2 Then
+            ElseIf TimeOfDay = L.TOD_DAWNDUSK Then
 
                 WindSpd = tblWeather(WT).WindMaxSpdDawn
                 Temp = tblWeather(WT).TempDawn
                 QnhValue = tblWeather(WT).QnhDawn
 
-            ElseIf TimeOfDay = 3 Then
+            ElseIf TimeOfDay = L.TOD_DAY Then
 
                 WindSpd = tblWeather(WT).WindMaxSpdDay
                 Temp = tblWeather(WT).TempDay

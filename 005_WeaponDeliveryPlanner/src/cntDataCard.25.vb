@@ -255,13 +255,13 @@ Partial Public Class cntDataCard
             End If
             ' Only layers 1 to 3 pick a row value. Any other layer leaves WindSpeed and Temp at 0,
             ' which makes the wind group VRB03KT.
-            If TimeOfDay = 1 Then
+            If TimeOfDay = L.TOD_NIGHT Then
                 WindSpeed = CInt(tblWeather(WxType).WindMaxSpdNight)
                 Temp = CInt(tblWeather(WxType).TempNight)
-            ElseIf TimeOfDay = 2 Then
+            ElseIf TimeOfDay = L.TOD_DAWNDUSK Then
                 WindSpeed = CInt(tblWeather(WxType).WindMaxSpdDawn)
                 Temp = CInt(tblWeather(WxType).TempDawn)
-            ElseIf TimeOfDay = 3 Then
+            ElseIf TimeOfDay = L.TOD_DAY Then
                 WindSpeed = CInt(tblWeather(WxType).WindMaxSpdDay)
                 Temp = CInt(tblWeather(WxType).TempDay)
             End If

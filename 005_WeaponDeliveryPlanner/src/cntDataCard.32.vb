@@ -185,13 +185,13 @@ Partial Public Class cntDataCard
     Private Sub SelectPilotSeat()
         ' If no seat button is checked, SelPilotSeat keeps its previous value.
         If rbnLead.Checked = True Then
-            SelPilotSeat = 0
+            SelPilotSeat = Seat.Lead
         ElseIf rbnWing.Checked = True Then
-            SelPilotSeat = 1
+            SelPilotSeat = Seat.Wing
         ElseIf rbnElmLead.Checked = True Then
-            SelPilotSeat = 2
+            SelPilotSeat = Seat.ElemLead
         ElseIf rbnElmWing.Checked = True Then
-            SelPilotSeat = 3
+            SelPilotSeat = Seat.ElemWing
         End If
         ' The rebuild reuses Precision from the last flight selection.
         Me.CreateFlightplan(Me.Precision)

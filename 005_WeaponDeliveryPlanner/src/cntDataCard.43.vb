@@ -149,7 +149,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.BattalionTable.Length - 1
-            ' BatIsNotEnemy returns False when the stance is 4 or 5, or when no flight is selected,
+            ' BatIsNotEnemy returns False when the stance is Hostile or War, or when no flight is selected,
             ' so exactly those battalions are listed.
             If Not BatIsNotEnemy(j) Then
                 ' Units with bit 131072 (0x20000) set in unit_flags are left out.
@@ -209,7 +209,7 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            ' SquadIsNotEnemy returns False when the stance is 4 or 5, or when no flight is selected,
+            ' SquadIsNotEnemy returns False when the stance is Hostile or War, or when no flight is selected,
             ' so exactly those squadrons are listed.
             If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
@@ -467,7 +467,7 @@ Partial Public Class cntDataCard
         ' The stance is read from the row of the flight owner's team, at the column of the
         ' battalion's owner. If BattalionTable is empty, OwnerBat stays 0.
         Dim Stance As Byte = FclsMain.TeamTable(OwnerFlt).stance(OwnerBat)
-        If (Stance = 4) Or (Stance = 5) Then
+        If (Stance = FclsMain.RelType.Hostile) Or (Stance = FclsMain.RelType.War) Then
             Result = False
         Else
             Result = True
@@ -482,7 +482,7 @@ Partial Public Class cntDataCard
         OwnerFlt = FclsMain.FlightTable(FclsMain.SelFlightNr).owner
         OwnerSqd = FclsMain.SquadronTable(Squadron).owner
         Dim Stance As Byte = FclsMain.TeamTable(OwnerFlt).stance(OwnerSqd)
-        If (Stance = 4) Or (Stance = 5) Then
+        If (Stance = FclsMain.RelType.Hostile) Or (Stance = FclsMain.RelType.War) Then
             Result = False
         Else
             Result = True

@@ -300,10 +300,10 @@ Partial Public Class fclsMain
                     FilePointer += 4
                 Else
                     CumulusBase(y, x) = 8000
-                    If WeatherType(y, x) = 1 Then CumulusBase(y, x) = 8000
-                    If WeatherType(y, x) = 2 Then CumulusBase(y, x) = 5000
-                    If WeatherType(y, x) = 3 Then CumulusBase(y, x) = 2500
-                    If WeatherType(y, x) = 4 Then CumulusBase(y, x) = 1000
+                    If WeatherType(y, x) = CONDITIONS.SUNNY Then CumulusBase(y, x) = 8000
+                    If WeatherType(y, x) = CONDITIONS.FAIR Then CumulusBase(y, x) = 5000
+                    If WeatherType(y, x) = CONDITIONS.POOR Then CumulusBase(y, x) = 2500
+                    If WeatherType(y, x) = CONDITIONS.INCLEMENT Then CumulusBase(y, x) = 1000
                 End If
             Next
         Next
@@ -316,10 +316,10 @@ Partial Public Class fclsMain
                     FilePointer += 4
                 Else
                     CumulusDensity(y, x) = 5
-                    If WeatherType(y, x) = 1 Then CumulusDensity(y, x) = 1
-                    If WeatherType(y, x) = 2 Then CumulusDensity(y, x) = 5
-                    If WeatherType(y, x) = 3 Then CumulusDensity(y, x) = 9
-                    If WeatherType(y, x) = 4 Then CumulusDensity(y, x) = 13
+                    If WeatherType(y, x) = CONDITIONS.SUNNY Then CumulusDensity(y, x) = 1
+                    If WeatherType(y, x) = CONDITIONS.FAIR Then CumulusDensity(y, x) = 5
+                    If WeatherType(y, x) = CONDITIONS.POOR Then CumulusDensity(y, x) = 9
+                    If WeatherType(y, x) = CONDITIONS.INCLEMENT Then CumulusDensity(y, x) = 13
                 End If
             Next
         Next
@@ -332,10 +332,10 @@ Partial Public Class fclsMain
                     FilePointer += 4
                 Else
                     CumulusSize(y, x) = 5
-                    If WeatherType(y, x) = 1 Then CumulusSize(y, x) = 5
-                    If WeatherType(y, x) = 2 Then CumulusSize(y, x) = 3
-                    If WeatherType(y, x) = 3 Then CumulusSize(y, x) = 2
-                    If WeatherType(y, x) = 4 Then CumulusSize(y, x) = 1
+                    If WeatherType(y, x) = CONDITIONS.SUNNY Then CumulusSize(y, x) = 5
+                    If WeatherType(y, x) = CONDITIONS.FAIR Then CumulusSize(y, x) = 3
+                    If WeatherType(y, x) = CONDITIONS.POOR Then CumulusSize(y, x) = 2
+                    If WeatherType(y, x) = CONDITIONS.INCLEMENT Then CumulusSize(y, x) = 1
                 End If
             Next
         Next
@@ -350,10 +350,10 @@ Partial Public Class fclsMain
                     FilePointer += 4
                 Else
                     HasTowerCumulus(y, x) = 0
-                    If WeatherType(y, x) = 1 Then HasTowerCumulus(y, x) = 0
-                    If WeatherType(y, x) = 2 Then HasTowerCumulus(y, x) = 0
-                    If WeatherType(y, x) = 3 Then HasTowerCumulus(y, x) = 0
-                    If WeatherType(y, x) = 4 Then HasTowerCumulus(y, x) = 1
+                    If WeatherType(y, x) = CONDITIONS.SUNNY Then HasTowerCumulus(y, x) = 0
+                    If WeatherType(y, x) = CONDITIONS.FAIR Then HasTowerCumulus(y, x) = 0
+                    If WeatherType(y, x) = CONDITIONS.POOR Then HasTowerCumulus(y, x) = 0
+                    If WeatherType(y, x) = CONDITIONS.INCLEMENT Then HasTowerCumulus(y, x) = 1
                 End If
             Next
         Next
@@ -378,10 +378,10 @@ Partial Public Class fclsMain
                     FilePointer += 4
                 Else
                     FogEndBelowLayerMapData(y, x) = 30
-                    If WeatherType(y, x) = 1 Then FogEndBelowLayerMapData(y, x) = 80
-                    If WeatherType(y, x) = 2 Then FogEndBelowLayerMapData(y, x) = 30
-                    If WeatherType(y, x) = 3 Then FogEndBelowLayerMapData(y, x) = 10
-                    If WeatherType(y, x) = 4 Then FogEndBelowLayerMapData(y, x) = 5
+                    If WeatherType(y, x) = CONDITIONS.SUNNY Then FogEndBelowLayerMapData(y, x) = 80
+                    If WeatherType(y, x) = CONDITIONS.FAIR Then FogEndBelowLayerMapData(y, x) = 30
+                    If WeatherType(y, x) = CONDITIONS.POOR Then FogEndBelowLayerMapData(y, x) = 10
+                    If WeatherType(y, x) = CONDITIONS.INCLEMENT Then FogEndBelowLayerMapData(y, x) = 5
                 End If
             Next
         Next
