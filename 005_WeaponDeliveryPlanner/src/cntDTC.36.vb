@@ -5,7 +5,7 @@ Imports System.Drawing.Imaging
 Imports System.Runtime.InteropServices
 Imports System.Math
 Imports BMSUtils
-Imports NetGeographic
+Imports NETGeographicLib
 Imports BMSLocation
 
 Imports dbwdp

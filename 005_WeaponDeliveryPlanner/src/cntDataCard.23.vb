@@ -2,7 +2,7 @@ Imports System.Math
 Imports System.Drawing.Drawing2D
 Imports System.Media
 Imports BMSUtils
-Imports NetGeographic
+Imports NETGeographicLib
 Imports BMSLocation
 
 Partial Public Class cntDataCard

@@ -14,7 +14,7 @@ Imports System.IO
 Imports System.Drawing.Printing
 Imports System.Xml.Serialization
 
-Imports NetGeographic
+Imports NETGeographicLib
 Imports dbwdp
 
 #End Region
