@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports dbwdp
 Imports Xunit
 
-' Tests of 001_dbwdp through its public calls, on files written into a temp folder.
+' Tests of dbwdp through its public calls, on files written into a temp folder.
 Public Class DbwdpTests
     Implements IDisposable
 
