@@ -48,19 +48,19 @@ Public Class Airport
     ''' True otherwise, whatever the write produced.
     ''' </summary>
     Public Function SaveAirportSplit(ByVal AirportTable() As DatabaseStructs.Airport, ByVal CountryTable() As DatabaseStructs.Country, ByVal TheaterTable() As DatabaseStructs.Theater, ByVal ProgramDir As String, ByVal TheaterId As Integer)
-        Dim CountryPosition As Integer = -1
+        Dim TheaterPosition As Integer = -1
         If AirportTable Is Nothing Then Return False
         ProgramDir = ProgramDir & "\Database\"
         For i = 0 To TheaterTable.Length - 1
             If TheaterTable(i).id = TheaterId Then
-                CountryPosition = i
+                TheaterPosition = i
                 Exit For
             End If
         Next
-        If CountryPosition >= 0 And CountryPosition < TheaterTable.Length Then
-            Dim TheaterName As String = Trim(New String(TheaterTable(CountryPosition).name)) 'created theatername
+        If TheaterPosition >= 0 And TheaterPosition < TheaterTable.Length Then
+            Dim TheaterName As String = Trim(New String(TheaterTable(TheaterPosition).name)) 'created theatername
             Dim XmlDir As String = ProgramDir & TheaterName 'theater-directory
-            XmlDir = ProgramDir & New String(TheaterTable(CountryPosition).name) 'theater-directory
+            XmlDir = ProgramDir & New String(TheaterTable(TheaterPosition).name) 'theater-directory
             ' The theater name is a fixed char array, so padding Chr(0) chars are removed and the
             ' result is trimmed before it is used as a directory name.
             XmlDir = XmlDir.Replace(Chr(0), "")
@@ -959,7 +959,7 @@ Public Class Airport
 
         ' The written Id runs 1, 2, 3 and so on over the exported airports only. Num runs from 0.
         ' Both advance only when an airport is written.
-        Dim XmlCountryId As Short = 1
+        Dim XmlAirportId As Short = 1
 
         If Not IO.File.Exists(fName) Then
 
@@ -972,7 +972,7 @@ Public Class Airport
             writer.WriteStartElement("Airports")
 
             Dim numformat As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-            Dim XmlCountryNum As Short
+            Dim XmlAirportNum As Short
 
             For i As Integer = 0 To AirportTable.Length - 1
 
@@ -1031,8 +1031,8 @@ Public Class Airport
                 If nIata = Nothing Then nIata = " "
 
                 writer.WriteStartElement("Airport")
-                writer.WriteAttributeString("Num", CStr(XmlCountryNum))
-                writer.WriteElementString("Id", XmlCountryId.ToString)
+                writer.WriteAttributeString("Num", CStr(XmlAirportNum))
+                writer.WriteElementString("Id", XmlAirportId.ToString)
                 ' CountryId is written as the theater-local XmlID. The element is left out when
                 ' the country is not in the theater's list. In the example above, an airport of
                 ' country 12 is written with CountryId 2.
@@ -1082,8 +1082,8 @@ Public Class Airport
                     writer.WriteElementString("Rwy_" & j & "_ParkingChart", ParkingChart)
                 Next
                 writer.WriteEndElement()
-                XmlCountryNum += 1
-                XmlCountryId += 1
+                XmlAirportNum += 1
+                XmlAirportId += 1
             Next
             writer.WriteEndDocument()
             writer.Close()
