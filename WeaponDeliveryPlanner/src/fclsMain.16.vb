@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports dbwdp
 Imports WeaponDeliveryPlanner.Tools
-Imports NETGeographic
+Imports NETGeographicLib
 Imports System.Math
 
 Partial Public Class fclsMain

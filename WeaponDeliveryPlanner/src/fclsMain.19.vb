@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports BMSUtils.BMSUtils
 Imports BMSUtils.BMSUtils.Resources
-Imports NETGeographic
+Imports NETGeographicLib
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
