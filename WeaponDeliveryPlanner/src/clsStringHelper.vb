@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-' String helpers for reading the game's and the program's text files. FirstWordSpace, FirstSpace and
-' CutFirstWordSpace (an older copy stands in flcsMain.7.vb, out of the build).
+' String helpers for reading the game's and the program's text files. An older copy of FirstWordSpace,
+' FirstSpace and CutFirstWordSpace stands in flcsMain.7.vb, out of the build.
 Public Class clsStringHelper
 
     ' Overview:    Function to obtain the first word of a line
