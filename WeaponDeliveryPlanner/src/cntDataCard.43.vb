@@ -149,8 +149,8 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.BattalionTable.Length - 1
-            ' BatIsNotEnemy returns False when the stance is Hostile or War, or when no flight is selected,
-            ' so exactly those battalions are listed.
+            ' BatIsNotEnemy returns False when the stance is Hostile or War, or when no flight is
+            ' selected, so exactly those battalions are listed.
             If Not BatIsNotEnemy(j) Then
                 ' Units with bit 131072 (0x20000) set in unit_flags are left out.
                 If (FclsMain.BattalionTable(j).unit_flags And 131072) <> 131072 Then
@@ -209,8 +209,8 @@ Partial Public Class cntDataCard
             Return Str
         End If
         For j As Integer = 0 To FclsMain.SquadronTable.Length - 1
-            ' SquadIsNotEnemy returns False when the stance is Hostile or War, or when no flight is selected,
-            ' so exactly those squadrons are listed.
+            ' SquadIsNotEnemy returns False when the stance is Hostile or War, or when no flight is
+            ' selected, so exactly those squadrons are listed.
             If Not SquadIsNotEnemy(j) Then
                 If (FclsMain.SquadronTable(j).unit_flags And 131072) <> 131072 Then
                     Vehicle = FclsMain.SquadronTable(j).entityType - 100
