@@ -10,8 +10,8 @@ Public Class Airport
         ' airport, not Nothing and not an empty array.
         Dim Airports() As DatabaseStructs.Airport = New DatabaseStructs.Airport(0) {}
         If ReadXML = True Then
-            ' Replace changes every ".dat" anywhere in the path, not only the extension.
-            fName = fName.Replace(".dat", ".xml")
+            ' Replace changes every ".dat" in the file name only, not in the folder part.
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             If IO.File.Exists(fName) Then
                 Airports = ReadAirportXml(fName)
             End If
@@ -34,7 +34,7 @@ Public Class Airport
         Dim Result As Boolean = False
         If IsNothing(AirportTable) = True Then Return False
         If ReadXml = True Then
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             Result = WriteAirportXml(AirportTable, fName)
         Else
             Result = WriteAirport(AirportTable, numAirport, fName)
@@ -617,93 +617,98 @@ Public Class Airport
             settings.IndentChars = ("    ")
 
             Dim writer As Xml.XmlWriter = Xml.XmlWriter.Create(fName, settings)
-            writer.WriteStartDocument()
-            writer.WriteStartElement("Airports")
+            Try
+                writer.WriteStartDocument()
+                writer.WriteStartElement("Airports")
 
-            Dim numformat As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                Dim numformat As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 
-            For i As Integer = 0 To AirportTable.Length - 1
-                Dim nName As String
-                Dim tBand As String
-                Dim nLayout As String
-                Dim nIcao As String
-                Dim nIata As String
+                For i As Integer = 0 To AirportTable.Length - 1
+                    Dim nName As String
+                    Dim tBand As String
+                    Dim nLayout As String
+                    Dim nIcao As String
+                    Dim nIata As String
 
-                nName = New String(AirportTable(i).name)
-                ' Padding Chr(0) chars become spaces and are then trimmed. An empty result is
-                ' written as a single space, or as "Y" for tcnBand, and the readers trim that
-                ' space back to empty.
-                nName = nName.Replace(Chr(0), " "c)
-                nName = Trim(nName)
-                If nName = Nothing Then nName = " "
+                    nName = New String(AirportTable(i).name)
+                    ' Padding Chr(0) chars become spaces and are then trimmed. An empty result is
+                    ' written as a single space, or as "Y" for tcnBand, and the readers trim that
+                    ' space back to empty.
+                    nName = nName.Replace(Chr(0), " "c)
+                    nName = Trim(nName)
+                    If nName = Nothing Then nName = " "
 
-                tBand = New String(AirportTable(i).tcnBand)
-                tBand = tBand.Replace(Chr(0), " "c)
-                tBand = Trim(tBand)
-                If tBand = Nothing Then tBand = "Y"
+                    tBand = New String(AirportTable(i).tcnBand)
+                    tBand = tBand.Replace(Chr(0), " "c)
+                    tBand = Trim(tBand)
+                    If tBand = Nothing Then tBand = "Y"
 
-                nLayout = New String(AirportTable(i).layout)
-                nLayout = nLayout.Replace(Chr(0), " "c)
-                nLayout = Trim(nLayout)
-                If nLayout = Nothing Then nLayout = " "
+                    nLayout = New String(AirportTable(i).layout)
+                    nLayout = nLayout.Replace(Chr(0), " "c)
+                    nLayout = Trim(nLayout)
+                    If nLayout = Nothing Then nLayout = " "
 
-                nIcao = New String(AirportTable(i).Icao)
-                nIcao = nIcao.Replace(Chr(0), " "c)
-                nIcao = Trim(nIcao)
-                If nIcao = Nothing Then nIcao = " "
+                    nIcao = New String(AirportTable(i).Icao)
+                    nIcao = nIcao.Replace(Chr(0), " "c)
+                    nIcao = Trim(nIcao)
+                    If nIcao = Nothing Then nIcao = " "
 
-                nIata = New String(AirportTable(i).Iata)
-                nIata = nIata.Replace(Chr(0), " "c)
-                nIata = Trim(nIata)
-                If nIata = Nothing Then nIata = " "
+                    nIata = New String(AirportTable(i).Iata)
+                    nIata = nIata.Replace(Chr(0), " "c)
+                    nIata = Trim(nIata)
+                    If nIata = Nothing Then nIata = " "
 
-                writer.WriteStartElement("Airport")
-                ' Num is the array position. The readers rebuild the order from element order, not
-                ' from Num.
-                writer.WriteAttributeString("Num", i)
-                writer.WriteElementString("Id", AirportTable(i).id.ToString)
-                writer.WriteElementString("CountryId", AirportTable(i).countryId.ToString)
-                writer.WriteElementString("Name", nName)
-                writer.WriteElementString("CampId", AirportTable(i).campId.ToString)
-                writer.WriteElementString("objType", AirportTable(i).objType.ToString)
-                writer.WriteElementString("type", AirportTable(i).type.ToString)
-                writer.WriteElementString("x", AirportTable(i).x.ToString)
-                writer.WriteElementString("y", AirportTable(i).y.ToString)
-                writer.WriteElementString("z", AirportTable(i).z.ToString)
-                writer.WriteElementString("uhf", AirportTable(i).uhf.ToString)
-                writer.WriteElementString("vhf", AirportTable(i).vhf.ToString)
-                writer.WriteElementString("tcnChnl", AirportTable(i).tcnChnl.ToString)
-                writer.WriteElementString("tcnBand", tBand)
-                writer.WriteElementString("tcnCallsign", AirportTable(i).tcnCallsign.ToString)
-                writer.WriteElementString("tcnRange", AirportTable(i).tcnRange.ToString)
-                writer.WriteElementString("tcnType", AirportTable(i).tcnType.ToString)
-                writer.WriteElementString("layout", nLayout)
-                writer.WriteElementString("TL", AirportTable(i).TL.ToString)
-                writer.WriteElementString("ICAO", nIcao)
-                writer.WriteElementString("IATA", nIata)
+                    writer.WriteStartElement("Airport")
+                    ' Num is the array position. The readers rebuild the order from element order, not
+                    ' from Num.
+                    writer.WriteAttributeString("Num", i)
+                    writer.WriteElementString("Id", AirportTable(i).id.ToString)
+                    writer.WriteElementString("CountryId", AirportTable(i).countryId.ToString)
+                    writer.WriteElementString("Name", nName)
+                    writer.WriteElementString("CampId", AirportTable(i).campId.ToString)
+                    writer.WriteElementString("objType", AirportTable(i).objType.ToString)
+                    writer.WriteElementString("type", AirportTable(i).type.ToString)
+                    writer.WriteElementString("x", AirportTable(i).x.ToString)
+                    writer.WriteElementString("y", AirportTable(i).y.ToString)
+                    writer.WriteElementString("z", AirportTable(i).z.ToString)
+                    writer.WriteElementString("uhf", AirportTable(i).uhf.ToString)
+                    writer.WriteElementString("vhf", AirportTable(i).vhf.ToString)
+                    writer.WriteElementString("tcnChnl", AirportTable(i).tcnChnl.ToString)
+                    writer.WriteElementString("tcnBand", tBand)
+                    writer.WriteElementString("tcnCallsign", AirportTable(i).tcnCallsign.ToString)
+                    writer.WriteElementString("tcnRange", AirportTable(i).tcnRange.ToString)
+                    writer.WriteElementString("tcnType", AirportTable(i).tcnType.ToString)
+                    writer.WriteElementString("layout", nLayout)
+                    writer.WriteElementString("TL", AirportTable(i).TL.ToString)
+                    writer.WriteElementString("ICAO", nIcao)
+                    writer.WriteElementString("IATA", nIata)
 
-                ' The number of runway elements follows the runway array's length. The readers
-                ' keep only indexes 0 to 3.
-                For j = 0 To AirportTable(i).runway.Length - 1
-                    Dim nRun As String = New String(AirportTable(i).runway(j).nr)
-                    nRun = nRun.Replace(Chr(0), " "c)
-                    nRun = Trim(nRun)
-                    If nRun = Nothing Then nRun = " "
-                    writer.WriteElementString("Rwy_" & j & "_Nr", nRun)
-                    writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Ils", AirportTable(i).runway(j).ilsFreq.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Toda", AirportTable(i).runway(j).toda.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Lda", AirportTable(i).runway(j).lda.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Width", AirportTable(i).runway(j).width.ToString)
+                    ' The number of runway elements follows the runway array's length. The readers
+                    ' keep only indexes 0 to 3.
+                    If AirportTable(i).runway IsNot Nothing Then
+                        For j = 0 To AirportTable(i).runway.Length - 1
+                            Dim nRun As String = New String(AirportTable(i).runway(j).nr)
+                            nRun = nRun.Replace(Chr(0), " "c)
+                            nRun = Trim(nRun)
+                            If nRun = Nothing Then nRun = " "
+                            writer.WriteElementString("Rwy_" & j & "_Nr", nRun)
+                            writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Ils", AirportTable(i).runway(j).ilsFreq.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Toda", AirportTable(i).runway(j).toda.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Lda", AirportTable(i).runway(j).lda.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Width", AirportTable(i).runway(j).width.ToString)
+                        Next
+                    End If
+                    writer.WriteEndElement()
                 Next
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndDocument()
-            writer.Close()
+                writer.WriteEndDocument()
+            Finally
+                writer.Close()
+            End Try
             writer = Nothing
             ' The file is closed first, then a newline is appended after the closing tag.
             Using w As IO.StreamWriter = IO.File.AppendText(fName)

@@ -13,7 +13,7 @@ Public Class Area
 
         If ReadXML = True Then
             'try to read xml file
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             If File.Exists(fName) Then
                 tbl = ReadAreaXml(fName)
             End If
@@ -35,7 +35,7 @@ Public Class Area
         If IsNothing(AreaTable) Then Return False
         ' try to write to xml file
         If ReadXml = True Then
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             isWritten = WriteAreaXml(AreaTable, fName)
         Else
             'write to fst file

@@ -7,7 +7,7 @@ Imports System.Xml
 Public Class Country
 
     ''' <summary>
-    ''' ReadXML selects the XML file by replacing every ".dat" in the path with ".xml". If the
+    ''' ReadXML selects the XML file by replacing every ".dat" in the file name with ".xml". If the
     ''' chosen file is missing, the result is a one-element array holding a default Country, not
     ''' Nothing or an empty array.
     ''' </summary>
@@ -15,7 +15,7 @@ Public Class Country
         Dim countryList(0) As DatabaseStructs.Country
 
         If ReadXML = True Then
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             If File.Exists(fName) Then countryList = ReadCountryXml(fName)
         Else
             If File.Exists(fName) Then countryList = ReadCountry(fName)
@@ -35,7 +35,7 @@ Public Class Country
             Return False
         Else
             If ReadXml = True Then
-                fName = fName.Replace(".dat", ".xml")
+                fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
                 WriteToOk = WriteCountryXml(CountryTable, numCountry, fName)
             Else
                 WriteToOk = WriteCountry(CountryTable, numCountry, fName)

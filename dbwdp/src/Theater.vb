@@ -4,9 +4,9 @@ Public Class Theater
     Public Function LoadTheaterVersion(ByVal fName As String, ByRef ReadXML As Boolean) As Int16
         Dim ver As Integer = 0
         If ReadXML = True Then
-            ' Replace changes every ".dat" in the path, not only the extension. A path without
-            ' ".dat" is used unchanged.
-            fName = fName.Replace(".dat", ".xml")
+            ' Replace changes every ".dat" in the file name only, not in the folder part. A name
+            ' without ".dat" is used unchanged.
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             If System.IO.File.Exists(fName) = True Then
                 ver = ReadTheaterVerXml(fName)
             End If
@@ -24,7 +24,7 @@ Public Class Theater
         ' A missing file returns this single default theater, not Nothing or an empty array.
         Dim Theaters(0) As DatabaseStructs.Theater
         If ReadXML = True Then
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             If System.IO.File.Exists(fName) Then
                 Theaters = ReadTheaterXml(fName)
             End If
@@ -44,7 +44,7 @@ Public Class Theater
         ' The XML path writes every entry of TheaterTable and ignores numTheater; only the binary
         ' path uses it.
         If ReadXml = True Then
-            fName = fName.Replace(".dat", ".xml")
+            fName = IO.Path.Combine(IO.Path.GetDirectoryName(fName), IO.Path.GetFileName(fName).Replace(".dat", ".xml"))
             Saved = WriteTheaterXml(TheaterTable, ThrVer, fName)
         Else
             Saved = WriteTheater(TheaterTable, ThrVer, numTheater, fName)
