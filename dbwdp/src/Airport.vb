@@ -270,10 +270,11 @@ Public Class Airport
             Pos += 2
             Array.Copy(BitConverter.GetBytes(AirportTable(i).countryId), 0, bytes, Pos, 2)
             Pos += 2
-            ' Name and layout must hold at least 40 chars. Each char becomes one byte, so a char
-            ' code above 255 fails the conversion to Byte.
+            ' Name and layout must hold at least 40 chars. Both are encoded with the system ANSI
+            ' code page, as ReadAirport decodes them.
+            Dim nameBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).name)
             For j As Integer = 0 To 39
-                b3(j) = AscW(AirportTable(i).name(j))
+                b3(j) = nameBytes(j)
             Next
 
             Array.Copy(b3, 0, bytes, Pos, 40)
@@ -316,8 +317,9 @@ Public Class Airport
             Pos += 2
             Array.Copy(BitConverter.GetBytes(AirportTable(i).tcnType), 0, bytes, Pos, 2)
             Pos += 2
+            Dim layoutBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).layout)
             For j As Integer = 0 To 39
-                b16(j) = AscW(AirportTable(i).layout(j))
+                b16(j) = layoutBytes(j)
             Next
 
             Array.Copy(b16, 0, bytes, Pos, 40)

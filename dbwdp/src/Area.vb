@@ -258,11 +258,11 @@ Public Class Area
             System.Array.Copy(BitConverter.GetBytes(AreaTable(i).TheaterId), 0, FullFile, offset, 2)
             offset += 2
             'write area name (40)
+            Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(AreaTable(i).name)
             For tmpInt8 = 0 To 39
-                ' Each name must hold at least 40 chars, each with a code from 0 to 255; a shorter
-                ' array fails on indexing and a higher char code makes CByte throw
-                ' OverflowException.
-                tmpString(tmpInt8) = CByte(AscW(AreaTable(i).name(tmpInt8)))
+                ' Each name must hold at least 40 chars, or a shorter array fails on indexing. It
+                ' is encoded with the system ANSI code page, as ReadArea decodes it.
+                tmpString(tmpInt8) = nameBytes(tmpInt8)
             Next
             System.Array.Copy(tmpString, 0, FullFile, offset, 40)
             offset += 40

@@ -156,10 +156,11 @@ Public Class Country
 
             Dim bite() As Byte = Nothing
             Array.Resize(bite, 20)
-            ' Each name must hold at least 20 chars. The char code itself is stored as the
-            ' byte, and a code above 255 makes CByte throw.
+            ' Each name must hold at least 20 chars. It is encoded with the system ANSI code
+            ' page, as ReadCountry decodes it.
+            Dim nameBytes() As Byte = Encoding.Default.GetBytes(CountryTable(i).name)
             For j = 0 To 19
-                bite(j) = CByte(AscW(CountryTable(i).name(j)))
+                bite(j) = nameBytes(j)
             Next
             Array.Copy(bite, 0, chunk, address, 20)
             address += 20

@@ -107,10 +107,11 @@ Public Class FeatureInfo
             Array.Copy(BitConverter.GetBytes(CType(FedInfoTable(i).Ignore, Short)), 0, chunk, address, 1)
             address += 1
 
-            ' Name must hold at least 30 chars and Color at least 11, each with codes no higher
-            ' than 255, or these loops throw.
+            ' Name must hold at least 30 chars and Color at least 11, or these loops throw.
+            ' Both are encoded with the system ANSI code page, as ReadFeature decodes them.
+            Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(FedInfoTable(i).Name)
             For L = 0 To 29
-                bite1(L) = CByte(AscW(FedInfoTable(i).Name(L)))
+                bite1(L) = nameBytes(L)
             Next
             Array.Copy(bite1, 0, chunk, address, 30)
             address += 30
@@ -127,8 +128,9 @@ Public Class FeatureInfo
             Array.Copy(BitConverter.GetBytes(FedInfoTable(i).Width), 0, chunk, address, 4)
             address += 4
 
+            Dim colorBytes() As Byte = System.Text.Encoding.Default.GetBytes(FedInfoTable(i).Color)
             For L = 0 To 10
-                bite9(L) = CByte(AscW(FedInfoTable(i).Color(L)))
+                bite9(L) = colorBytes(L)
             Next
             Array.Copy(bite9, 0, chunk, address, 11)
             address += 11

@@ -233,24 +233,27 @@ Public Class Theater
             Dim tmpName() As Byte = Nothing
             Array.Resize(tmpName, 20)
             ' name, NameIdx and Map must each hold at least 20 chars, or the indexing throws.
-            ' Arrays read from XML are trimmed but not padded, so they can be shorter. A char
-            ' above code 255 makes CByte throw an OverflowException.
+            ' Arrays read from XML are trimmed but not padded, so they can be shorter. The text
+            ' is encoded with the system ANSI code page, as ReadTheater decodes it.
+            Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).name)
             For i As Integer = 0 To 19
-                tmpName(i) = CByte(AscW(TheaterTable(t).name(i)))
+                tmpName(i) = nameBytes(i)
             Next
             Array.Copy(tmpName, 0, data, offset, 20) : offset += 20
 
             Dim NameIdx() As Byte = Nothing
             Array.Resize(NameIdx, 20)
+            Dim idxBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).NameIdx)
             For i As Integer = 0 To 19
-                NameIdx(i) = CByte(AscW(TheaterTable(t).NameIdx(i)))
+                NameIdx(i) = idxBytes(i)
             Next
             Array.Copy(NameIdx, 0, data, offset, 20) : offset += 20
 
             Dim M() As Byte = Nothing
             Array.Resize(M, 20)
+            Dim mapBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).Map)
             For i As Integer = 0 To 19
-                M(i) = CByte(AscW(TheaterTable(t).Map(i)))
+                M(i) = mapBytes(i)
             Next
             Array.Copy(M, 0, data, offset, 20) : offset += 20
 
@@ -262,8 +265,9 @@ Public Class Theater
             If New String(TheaterTable(t).Directory) = Nothing Then
                 Array.Resize(TheaterTable(t).Directory, 60)
             End If
+            Dim dirBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).Directory)
             For i As Integer = 0 To 59
-                D(i) = CByte(AscW(TheaterTable(t).Directory(i)))
+                D(i) = dirBytes(i)
             Next
             Array.Copy(D, 0, data, offset, 60) : offset += 60
 
