@@ -412,99 +412,103 @@ Public Class Threats
             DocVar.IndentChars = "    " '(space character)"
 
             Dim writer As XmlWriter = XmlWriter.Create(tempFile, DocVar)
-            writer.WriteStartDocument()
-            writer.WriteStartElement("Threats")
+            Try
+                writer.WriteStartDocument()
+                writer.WriteStartElement("Threats")
 
-            Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Missileloop, Guidanceloop, RadarNameloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, RateOfFireloop, Barrelsloop, Caliberloop, RwrSymbolloop, RwrFileloop As String
-            For I = 0 To DataTable.Length - 1
+                Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Missileloop, Guidanceloop, RadarNameloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, RateOfFireloop, Barrelsloop, Caliberloop, RwrSymbolloop, RwrFileloop As String
+                For I = 0 To DataTable.Length - 1
 
-                writer.WriteStartElement("AAA")
-                ' Num is the record's zero-based position in this save, so records are renumbered
-                ' each time. For example, after deleting the second of three records, the former
-                ' third one is saved with Num 1.
-                writer.WriteAttributeString("Num", I)
+                    writer.WriteStartElement("AAA")
+                    ' Num is the record's zero-based position in this save, so records are renumbered
+                    ' each time. For example, after deleting the second of three records, the former
+                    ' third one is saved with Num 1.
+                    writer.WriteAttributeString("Num", I)
 
-                ' Write the values of the table columns
-                NatoOpforloop = DataTable(I).NatoOpfor
-                ' An empty NatoOpfor is saved as -1. The Integer is converted to the string "-1",
-                ' which the reader accepts as numeric.
-                If NatoOpforloop = "" Then NatoOpforloop = -1
-                writer.WriteElementString("NatoOpfor", NatoOpforloop)
-                Nameloop = DataTable(I).Name.ToString()
-                ' Empty fields are saved as a single space, which the reader trims back to an
-                ' empty string.
-                If Nameloop = "" Then Nameloop = " "
-                writer.WriteElementString("Name", Nameloop)
-                Codeloop = DataTable(I).Code.ToString()
-                If Codeloop = "" Then Codeloop = " "
-                writer.WriteElementString("Code", Codeloop)
-                Countryloop = DataTable(I).Country.ToString()
-                If Countryloop = "" Then Countryloop = " "
-                writer.WriteElementString("Country", Countryloop)
-                Operationalloop = DataTable(I).Operational.ToString()
-                If Operationalloop = "" Then Operationalloop = " "
-                writer.WriteElementString("Operational", Operationalloop)
-                NatoNameloop = DataTable(I).NatoName.ToString()
-                If NatoNameloop = "" Then NatoNameloop = " "
-                writer.WriteElementString("NatoName", NatoNameloop)
-                InFalconloop = DataTable(I).InFalcon.ToString()
-                If InFalconloop = "" Then InFalconloop = " "
-                writer.WriteElementString("InFalcon", InFalconloop)
-                Typeloop = DataTable(I).Type.ToString()
-                If Typeloop = "" Then Typeloop = " "
-                writer.WriteElementString("Type", Typeloop)
-                Missileloop = DataTable(I).Missile.ToString()
-                If Missileloop = "" Then Missileloop = " "
-                writer.WriteElementString("Missile", Missileloop)
-                Guidanceloop = DataTable(I).Guidance.ToString()
-                If Guidanceloop = "" Then Guidanceloop = " "
-                writer.WriteElementString("Guidance", Guidanceloop)
-                RadarNameloop = DataTable(I).RadarName.ToString()
-                If RadarNameloop = "" Then RadarNameloop = " "
-                writer.WriteElementString("RadarName", RadarNameloop)
-                MinAltloop = DataTable(I).MinAlt.ToString()
-                If MinAltloop = "" Then MinAltloop = " "
-                writer.WriteElementString("MinAlt", MinAltloop)
-                MaxAltloop = DataTable(I).MaxAlt.ToString()
-                If MaxAltloop = "" Then MaxAltloop = " "
-                writer.WriteElementString("MaxAlt", MaxAltloop)
-                MinRangeloop = DataTable(I).MinRange.ToString()
-                If MinRangeloop = "" Then MinRangeloop = " "
-                writer.WriteElementString("MinRange", MinRangeloop)
-                MaxRangeloop = DataTable(I).MaxRange.ToString()
-                If MaxRangeloop = "" Then MaxRangeloop = " "
-                writer.WriteElementString("MaxRange", MaxRangeloop)
-                RateOfFireloop = DataTable(I).RateOfFire.ToString()
-                If RateOfFireloop = "" Then RateOfFireloop = " "
-                writer.WriteElementString("RateOfFire", RateOfFireloop)
-                Barrelsloop = DataTable(I).Barrels.ToString()
-                If Barrelsloop = "" Then Barrelsloop = " "
-                writer.WriteElementString("Barrels", Barrelsloop)
-                Caliberloop = DataTable(I).Caliber.ToString()
-                If Caliberloop = "" Then Caliberloop = " "
-                writer.WriteElementString("Caliber", Caliberloop)
+                    ' Write the values of the table columns
+                    NatoOpforloop = DataTable(I).NatoOpfor
+                    ' An empty NatoOpfor is saved as -1. The Integer is converted to the string "-1",
+                    ' which the reader accepts as numeric.
+                    If NatoOpforloop = "" Then NatoOpforloop = -1
+                    writer.WriteElementString("NatoOpfor", NatoOpforloop)
+                    Nameloop = DataTable(I).Name.ToString()
+                    ' Empty fields are saved as a single space, which the reader trims back to an
+                    ' empty string.
+                    If Nameloop = "" Then Nameloop = " "
+                    writer.WriteElementString("Name", Nameloop)
+                    Codeloop = DataTable(I).Code.ToString()
+                    If Codeloop = "" Then Codeloop = " "
+                    writer.WriteElementString("Code", Codeloop)
+                    Countryloop = DataTable(I).Country.ToString()
+                    If Countryloop = "" Then Countryloop = " "
+                    writer.WriteElementString("Country", Countryloop)
+                    Operationalloop = DataTable(I).Operational.ToString()
+                    If Operationalloop = "" Then Operationalloop = " "
+                    writer.WriteElementString("Operational", Operationalloop)
+                    NatoNameloop = DataTable(I).NatoName.ToString()
+                    If NatoNameloop = "" Then NatoNameloop = " "
+                    writer.WriteElementString("NatoName", NatoNameloop)
+                    InFalconloop = DataTable(I).InFalcon.ToString()
+                    If InFalconloop = "" Then InFalconloop = " "
+                    writer.WriteElementString("InFalcon", InFalconloop)
+                    Typeloop = DataTable(I).Type.ToString()
+                    If Typeloop = "" Then Typeloop = " "
+                    writer.WriteElementString("Type", Typeloop)
+                    Missileloop = DataTable(I).Missile.ToString()
+                    If Missileloop = "" Then Missileloop = " "
+                    writer.WriteElementString("Missile", Missileloop)
+                    Guidanceloop = DataTable(I).Guidance.ToString()
+                    If Guidanceloop = "" Then Guidanceloop = " "
+                    writer.WriteElementString("Guidance", Guidanceloop)
+                    RadarNameloop = DataTable(I).RadarName.ToString()
+                    If RadarNameloop = "" Then RadarNameloop = " "
+                    writer.WriteElementString("RadarName", RadarNameloop)
+                    MinAltloop = DataTable(I).MinAlt.ToString()
+                    If MinAltloop = "" Then MinAltloop = " "
+                    writer.WriteElementString("MinAlt", MinAltloop)
+                    MaxAltloop = DataTable(I).MaxAlt.ToString()
+                    If MaxAltloop = "" Then MaxAltloop = " "
+                    writer.WriteElementString("MaxAlt", MaxAltloop)
+                    MinRangeloop = DataTable(I).MinRange.ToString()
+                    If MinRangeloop = "" Then MinRangeloop = " "
+                    writer.WriteElementString("MinRange", MinRangeloop)
+                    MaxRangeloop = DataTable(I).MaxRange.ToString()
+                    If MaxRangeloop = "" Then MaxRangeloop = " "
+                    writer.WriteElementString("MaxRange", MaxRangeloop)
+                    RateOfFireloop = DataTable(I).RateOfFire.ToString()
+                    If RateOfFireloop = "" Then RateOfFireloop = " "
+                    writer.WriteElementString("RateOfFire", RateOfFireloop)
+                    Barrelsloop = DataTable(I).Barrels.ToString()
+                    If Barrelsloop = "" Then Barrelsloop = " "
+                    writer.WriteElementString("Barrels", Barrelsloop)
+                    Caliberloop = DataTable(I).Caliber.ToString()
+                    If Caliberloop = "" Then Caliberloop = " "
+                    writer.WriteElementString("Caliber", Caliberloop)
 
-                RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
-                If RwrSymbolloop = "" Then RwrSymbolloop = " "
-                writer.WriteElementString("RwrSymbol", RwrSymbolloop)
-                RwrFileloop = DataTable(I).RwrFile.ToString()
-                If RwrFileloop = "" Then RwrFileloop = " "
-                writer.WriteElementString("RwrFile", RwrFileloop)
-                Dim RwrFileAcqLoop As String : RwrFileAcqLoop = DataTable(I).RwrFileAcq.ToString()
-                If RwrFileAcqLoop = "" Then RwrFileAcqLoop = " "
-                writer.WriteElementString("RwrFileAcq", RwrFileAcqLoop)
-                Dim Noteloop As String : Noteloop = DataTable(I).Note.ToString()
-                If Noteloop = "" Then Noteloop = " "
-                writer.WriteElementString("Note", Noteloop)
+                    RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
+                    If RwrSymbolloop = "" Then RwrSymbolloop = " "
+                    writer.WriteElementString("RwrSymbol", RwrSymbolloop)
+                    RwrFileloop = DataTable(I).RwrFile.ToString()
+                    If RwrFileloop = "" Then RwrFileloop = " "
+                    writer.WriteElementString("RwrFile", RwrFileloop)
+                    Dim RwrFileAcqLoop As String : RwrFileAcqLoop = DataTable(I).RwrFileAcq.ToString()
+                    If RwrFileAcqLoop = "" Then RwrFileAcqLoop = " "
+                    writer.WriteElementString("RwrFileAcq", RwrFileAcqLoop)
+                    Dim Noteloop As String : Noteloop = DataTable(I).Note.ToString()
+                    If Noteloop = "" Then Noteloop = " "
+                    writer.WriteElementString("Note", Noteloop)
 
-                writer.WriteEndElement()
-            Next I
+                    writer.WriteEndElement()
+                Next I
 
-            writer.WriteEndDocument()
-            ' Close flushes the buffered XML and releases the file, so it must come before
-            ' AppendText below reopens the same file.
-            writer.Close()
-            writer = Nothing
+                writer.WriteEndDocument()
+                ' Close flushes the buffered XML and releases the file, so it must come before
+                ' AppendText below reopens the same file.
+                writer.Close()
+                writer = Nothing
+            Finally
+                If writer IsNot Nothing Then writer.Close()
+            End Try
 
             ' Adds a line break after the closing root tag, since the XmlWriter ends the file
             ' without one.
@@ -547,126 +551,130 @@ Public Class Threats
             DocVar.IndentChars = "    " '(space character)"
 
             Dim writer As XmlWriter = XmlWriter.Create(tempFile, DocVar)
-            writer.WriteStartDocument()
-            writer.WriteStartElement("Threats")
+            Try
+                writer.WriteStartDocument()
+                writer.WriteStartElement("Threats")
 
-            Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Missileloop, Launcherloop, Guidanceloop, SearchRadarloop, SearchRadarSymbolloop, SearchRadarFileloop, HeightRadarloop, IffRadarloop, AcqRadarloop, AcqRadarSymbolloop, AcqRadarFileloop, FireContRadarloop, FireContRadarSymbolloop, FireContRadarFileloop, FireOnMoveloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, ReadytoFireloop, ReloadTimeloop, EngageTgtsloop, MslPerTgtloop, Noteloop As String
-            For I = 0 To DataTable.Length - 1
+                Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Missileloop, Launcherloop, Guidanceloop, SearchRadarloop, SearchRadarSymbolloop, SearchRadarFileloop, HeightRadarloop, IffRadarloop, AcqRadarloop, AcqRadarSymbolloop, AcqRadarFileloop, FireContRadarloop, FireContRadarSymbolloop, FireContRadarFileloop, FireOnMoveloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, ReadytoFireloop, ReloadTimeloop, EngageTgtsloop, MslPerTgtloop, Noteloop As String
+                For I = 0 To DataTable.Length - 1
 
-                writer.WriteStartElement("SAM")
-                ' Zero-based position in this save; records are renumbered on every save.
-                writer.WriteAttributeString("Num", I)
+                    writer.WriteStartElement("SAM")
+                    ' Zero-based position in this save; records are renumbered on every save.
+                    writer.WriteAttributeString("Num", I)
 
-                ' Write the values of the table columns
-                NatoOpforloop = DataTable(I).NatoOpfor
-                ' A blank NatoOpfor becomes -1 and every other blank field becomes a single space,
-                ' so the reader gets both back as before.
-                If NatoOpforloop = "" Then NatoOpforloop = -1
-                writer.WriteElementString("NatoOpfor", NatoOpforloop)
-                Nameloop = DataTable(I).Name.ToString()
-                If Nameloop = "" Then Nameloop = " "
-                writer.WriteElementString("Name", Nameloop)
-                Codeloop = DataTable(I).Code.ToString()
-                If Codeloop = "" Then Codeloop = " "
-                writer.WriteElementString("Code", Codeloop)
-                Countryloop = DataTable(I).Country.ToString()
-                If Countryloop = "" Then Countryloop = " "
-                writer.WriteElementString("Country", Countryloop)
-                Operationalloop = DataTable(I).Operational.ToString()
-                If Operationalloop = "" Then Operationalloop = " "
-                writer.WriteElementString("Operational", Operationalloop)
-                NatoNameloop = DataTable(I).NatoName.ToString()
-                If NatoNameloop = "" Then NatoNameloop = " "
-                writer.WriteElementString("NatoName", NatoNameloop)
-                InFalconloop = DataTable(I).InFalcon.ToString()
-                If InFalconloop = "" Then InFalconloop = " "
-                writer.WriteElementString("InFalcon", InFalconloop)
-                Typeloop = DataTable(I).Type.ToString()
-                If Typeloop = "" Then Typeloop = " "
-                writer.WriteElementString("Type", Typeloop)
-                Missileloop = DataTable(I).Missile.ToString()
-                If Missileloop = "" Then Missileloop = " "
-                writer.WriteElementString("Missile", Missileloop)
-                Launcherloop = DataTable(I).Launcher.ToString()
-                If Launcherloop = "" Then Launcherloop = " "
-                writer.WriteElementString("Launcher", Launcherloop)
-                Guidanceloop = DataTable(I).Guidance.ToString()
-                If Guidanceloop = "" Then Guidanceloop = " "
-                writer.WriteElementString("Guidance", Guidanceloop)
-                SearchRadarloop = DataTable(I).SearchRadar.ToString()
-                If SearchRadarloop = "" Then SearchRadarloop = " "
-                writer.WriteElementString("SearchRadar", SearchRadarloop)
-                SearchRadarSymbolloop = DataTable(I).SearchRadarSymbol.ToString()
-                If SearchRadarSymbolloop = "" Then SearchRadarSymbolloop = " "
-                writer.WriteElementString("SearchRadarSymbol", SearchRadarSymbolloop)
-                SearchRadarFileloop = DataTable(I).SearchRadarFile.ToString()
-                If SearchRadarFileloop = "" Then SearchRadarFileloop = " "
-                writer.WriteElementString("SearchRadarFile", SearchRadarFileloop)
-                HeightRadarloop = DataTable(I).HeightRadar.ToString()
-                If HeightRadarloop = "" Then HeightRadarloop = " "
-                writer.WriteElementString("HeightRadar", HeightRadarloop)
-                IffRadarloop = DataTable(I).IffRadar.ToString()
-                If IffRadarloop = "" Then IffRadarloop = " "
-                writer.WriteElementString("IffRadar", IffRadarloop)
-                AcqRadarloop = DataTable(I).AcqRadar.ToString()
-                If AcqRadarloop = "" Then AcqRadarloop = " "
-                writer.WriteElementString("AcqRadar", AcqRadarloop)
-                AcqRadarSymbolloop = DataTable(I).AcqRadarSymbol.ToString()
-                If AcqRadarSymbolloop = "" Then AcqRadarSymbolloop = " "
-                writer.WriteElementString("AcqRadarSymbol", AcqRadarSymbolloop)
-                AcqRadarFileloop = DataTable(I).AcqRadarFile.ToString()
-                If AcqRadarFileloop = "" Then AcqRadarFileloop = " "
-                writer.WriteElementString("AcqRadarFile", AcqRadarFileloop)
-                FireContRadarloop = DataTable(I).FireContRadar.ToString()
-                If FireContRadarloop = "" Then FireContRadarloop = " "
-                ' These element names must match the reader's lower-case names: FireControlRadar,
-                ' ReadyToFire, EngageTargets and MissilesPerTarget load into FireContRadar,
-                ' ReadytoFire, EngageTgts and MslPerTgt.
-                writer.WriteElementString("FireControlRadar", FireContRadarloop)
-                FireContRadarSymbolloop = DataTable(I).FireContRadarSymbol.ToString()
-                If FireContRadarSymbolloop = "" Then FireContRadarSymbolloop = " "
-                writer.WriteElementString("FireControlRadarSymbol", FireContRadarSymbolloop)
-                FireContRadarFileloop = DataTable(I).FireContRadarFile.ToString()
-                If FireContRadarFileloop = "" Then FireContRadarFileloop = " "
-                writer.WriteElementString("FireControlRadarFile", FireContRadarFileloop)
-                FireOnMoveloop = DataTable(I).FireOnMove.ToString()
-                If FireOnMoveloop = "" Then FireOnMoveloop = " "
-                writer.WriteElementString("FireOnMove", FireOnMoveloop)
-                MinAltloop = DataTable(I).MinAlt.ToString()
-                If MinAltloop = "" Then MinAltloop = " "
-                writer.WriteElementString("MinAlt", MinAltloop)
-                MaxAltloop = DataTable(I).MaxAlt.ToString()
-                If MaxAltloop = "" Then MaxAltloop = " "
-                writer.WriteElementString("MaxAlt", MaxAltloop)
-                MinRangeloop = DataTable(I).MinRange.ToString()
-                If MinRangeloop = "" Then MinRangeloop = " "
-                writer.WriteElementString("MinRange", MinRangeloop)
-                MaxRangeloop = DataTable(I).MaxRange.ToString()
-                If MaxRangeloop = "" Then MaxRangeloop = " "
-                writer.WriteElementString("MaxRange", MaxRangeloop)
-                ReadytoFireloop = DataTable(I).ReadytoFire.ToString()
-                If ReadytoFireloop = "" Then ReadytoFireloop = " "
-                writer.WriteElementString("ReadyToFire", ReadytoFireloop)
-                ReloadTimeloop = DataTable(I).ReloadTime.ToString()
-                If ReloadTimeloop = "" Then ReloadTimeloop = " "
-                writer.WriteElementString("ReloadTime", ReloadTimeloop)
-                EngageTgtsloop = DataTable(I).EngageTgts.ToString()
-                If EngageTgtsloop = "" Then EngageTgtsloop = " "
-                writer.WriteElementString("EngageTargets", EngageTgtsloop)
-                MslPerTgtloop = DataTable(I).MslPerTgt.ToString()
-                If MslPerTgtloop = "" Then MslPerTgtloop = " "
-                writer.WriteElementString("MissilesPerTarget", MslPerTgtloop)
-                Noteloop = DataTable(I).Note.ToString()
-                If Noteloop = "" Then Noteloop = " "
-                writer.WriteElementString("Note", Noteloop)
+                    ' Write the values of the table columns
+                    NatoOpforloop = DataTable(I).NatoOpfor
+                    ' A blank NatoOpfor becomes -1 and every other blank field becomes a single space,
+                    ' so the reader gets both back as before.
+                    If NatoOpforloop = "" Then NatoOpforloop = -1
+                    writer.WriteElementString("NatoOpfor", NatoOpforloop)
+                    Nameloop = DataTable(I).Name.ToString()
+                    If Nameloop = "" Then Nameloop = " "
+                    writer.WriteElementString("Name", Nameloop)
+                    Codeloop = DataTable(I).Code.ToString()
+                    If Codeloop = "" Then Codeloop = " "
+                    writer.WriteElementString("Code", Codeloop)
+                    Countryloop = DataTable(I).Country.ToString()
+                    If Countryloop = "" Then Countryloop = " "
+                    writer.WriteElementString("Country", Countryloop)
+                    Operationalloop = DataTable(I).Operational.ToString()
+                    If Operationalloop = "" Then Operationalloop = " "
+                    writer.WriteElementString("Operational", Operationalloop)
+                    NatoNameloop = DataTable(I).NatoName.ToString()
+                    If NatoNameloop = "" Then NatoNameloop = " "
+                    writer.WriteElementString("NatoName", NatoNameloop)
+                    InFalconloop = DataTable(I).InFalcon.ToString()
+                    If InFalconloop = "" Then InFalconloop = " "
+                    writer.WriteElementString("InFalcon", InFalconloop)
+                    Typeloop = DataTable(I).Type.ToString()
+                    If Typeloop = "" Then Typeloop = " "
+                    writer.WriteElementString("Type", Typeloop)
+                    Missileloop = DataTable(I).Missile.ToString()
+                    If Missileloop = "" Then Missileloop = " "
+                    writer.WriteElementString("Missile", Missileloop)
+                    Launcherloop = DataTable(I).Launcher.ToString()
+                    If Launcherloop = "" Then Launcherloop = " "
+                    writer.WriteElementString("Launcher", Launcherloop)
+                    Guidanceloop = DataTable(I).Guidance.ToString()
+                    If Guidanceloop = "" Then Guidanceloop = " "
+                    writer.WriteElementString("Guidance", Guidanceloop)
+                    SearchRadarloop = DataTable(I).SearchRadar.ToString()
+                    If SearchRadarloop = "" Then SearchRadarloop = " "
+                    writer.WriteElementString("SearchRadar", SearchRadarloop)
+                    SearchRadarSymbolloop = DataTable(I).SearchRadarSymbol.ToString()
+                    If SearchRadarSymbolloop = "" Then SearchRadarSymbolloop = " "
+                    writer.WriteElementString("SearchRadarSymbol", SearchRadarSymbolloop)
+                    SearchRadarFileloop = DataTable(I).SearchRadarFile.ToString()
+                    If SearchRadarFileloop = "" Then SearchRadarFileloop = " "
+                    writer.WriteElementString("SearchRadarFile", SearchRadarFileloop)
+                    HeightRadarloop = DataTable(I).HeightRadar.ToString()
+                    If HeightRadarloop = "" Then HeightRadarloop = " "
+                    writer.WriteElementString("HeightRadar", HeightRadarloop)
+                    IffRadarloop = DataTable(I).IffRadar.ToString()
+                    If IffRadarloop = "" Then IffRadarloop = " "
+                    writer.WriteElementString("IffRadar", IffRadarloop)
+                    AcqRadarloop = DataTable(I).AcqRadar.ToString()
+                    If AcqRadarloop = "" Then AcqRadarloop = " "
+                    writer.WriteElementString("AcqRadar", AcqRadarloop)
+                    AcqRadarSymbolloop = DataTable(I).AcqRadarSymbol.ToString()
+                    If AcqRadarSymbolloop = "" Then AcqRadarSymbolloop = " "
+                    writer.WriteElementString("AcqRadarSymbol", AcqRadarSymbolloop)
+                    AcqRadarFileloop = DataTable(I).AcqRadarFile.ToString()
+                    If AcqRadarFileloop = "" Then AcqRadarFileloop = " "
+                    writer.WriteElementString("AcqRadarFile", AcqRadarFileloop)
+                    FireContRadarloop = DataTable(I).FireContRadar.ToString()
+                    If FireContRadarloop = "" Then FireContRadarloop = " "
+                    ' These element names must match the reader's lower-case names: FireControlRadar,
+                    ' ReadyToFire, EngageTargets and MissilesPerTarget load into FireContRadar,
+                    ' ReadytoFire, EngageTgts and MslPerTgt.
+                    writer.WriteElementString("FireControlRadar", FireContRadarloop)
+                    FireContRadarSymbolloop = DataTable(I).FireContRadarSymbol.ToString()
+                    If FireContRadarSymbolloop = "" Then FireContRadarSymbolloop = " "
+                    writer.WriteElementString("FireControlRadarSymbol", FireContRadarSymbolloop)
+                    FireContRadarFileloop = DataTable(I).FireContRadarFile.ToString()
+                    If FireContRadarFileloop = "" Then FireContRadarFileloop = " "
+                    writer.WriteElementString("FireControlRadarFile", FireContRadarFileloop)
+                    FireOnMoveloop = DataTable(I).FireOnMove.ToString()
+                    If FireOnMoveloop = "" Then FireOnMoveloop = " "
+                    writer.WriteElementString("FireOnMove", FireOnMoveloop)
+                    MinAltloop = DataTable(I).MinAlt.ToString()
+                    If MinAltloop = "" Then MinAltloop = " "
+                    writer.WriteElementString("MinAlt", MinAltloop)
+                    MaxAltloop = DataTable(I).MaxAlt.ToString()
+                    If MaxAltloop = "" Then MaxAltloop = " "
+                    writer.WriteElementString("MaxAlt", MaxAltloop)
+                    MinRangeloop = DataTable(I).MinRange.ToString()
+                    If MinRangeloop = "" Then MinRangeloop = " "
+                    writer.WriteElementString("MinRange", MinRangeloop)
+                    MaxRangeloop = DataTable(I).MaxRange.ToString()
+                    If MaxRangeloop = "" Then MaxRangeloop = " "
+                    writer.WriteElementString("MaxRange", MaxRangeloop)
+                    ReadytoFireloop = DataTable(I).ReadytoFire.ToString()
+                    If ReadytoFireloop = "" Then ReadytoFireloop = " "
+                    writer.WriteElementString("ReadyToFire", ReadytoFireloop)
+                    ReloadTimeloop = DataTable(I).ReloadTime.ToString()
+                    If ReloadTimeloop = "" Then ReloadTimeloop = " "
+                    writer.WriteElementString("ReloadTime", ReloadTimeloop)
+                    EngageTgtsloop = DataTable(I).EngageTgts.ToString()
+                    If EngageTgtsloop = "" Then EngageTgtsloop = " "
+                    writer.WriteElementString("EngageTargets", EngageTgtsloop)
+                    MslPerTgtloop = DataTable(I).MslPerTgt.ToString()
+                    If MslPerTgtloop = "" Then MslPerTgtloop = " "
+                    writer.WriteElementString("MissilesPerTarget", MslPerTgtloop)
+                    Noteloop = DataTable(I).Note.ToString()
+                    If Noteloop = "" Then Noteloop = " "
+                    writer.WriteElementString("Note", Noteloop)
 
-                writer.WriteEndElement()
-            Next I
+                    writer.WriteEndElement()
+                Next I
 
-            writer.WriteEndDocument()
-            ' Must close before AppendText reopens the file.
-            writer.Close()
-            writer = Nothing
+                writer.WriteEndDocument()
+                ' Must close before AppendText reopens the file.
+                writer.Close()
+                writer = Nothing
+            Finally
+                If writer IsNot Nothing Then writer.Close()
+            End Try
 
             Using objWriter As System.IO.StreamWriter = System.IO.File.AppendText(tempFile)
                 objWriter.WriteLine("")
@@ -703,108 +711,112 @@ Public Class Threats
             DocVar.IndentChars = "    " '(space character)"
 
             Dim writer As XmlWriter = XmlWriter.Create(tempFile, DocVar)
-            writer.WriteStartDocument()
-            writer.WriteStartElement("Threats")
+            Try
+                writer.WriteStartDocument()
+                writer.WriteStartElement("Threats")
 
-            Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Guidanceloop, Typeloop, RadarNameloop, Stagesloop, BoostTimeloop, Lengthloop, Weightloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, MaxTgtSpeedloop, Speedloop, MaxGloop, Warheadloop, LethalRadiusloop, Fuseloop, RwrSymbolloop, RwrFileloop, Noteloop As String
-            For I = 0 To DataTable.Length - 1
+                Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Guidanceloop, Typeloop, RadarNameloop, Stagesloop, BoostTimeloop, Lengthloop, Weightloop, MinAltloop, MaxAltloop, MinRangeloop, MaxRangeloop, MaxTgtSpeedloop, Speedloop, MaxGloop, Warheadloop, LethalRadiusloop, Fuseloop, RwrSymbolloop, RwrFileloop, Noteloop As String
+                For I = 0 To DataTable.Length - 1
 
-                writer.WriteStartElement("MSL")
-                ' Zero-based position in this save; records are renumbered on every save.
-                writer.WriteAttributeString("Num", I)
+                    writer.WriteStartElement("MSL")
+                    ' Zero-based position in this save; records are renumbered on every save.
+                    writer.WriteAttributeString("Num", I)
 
-                ' Write the values of the table columns
-                NatoOpforloop = DataTable(I).NatoOpfor
-                If NatoOpforloop = "" Then NatoOpforloop = -1
-                writer.WriteElementString("NatoOpfor", NatoOpforloop)
-                Nameloop = DataTable(I).Name.ToString()
-                If Nameloop = "" Then Nameloop = " "
-                writer.WriteElementString("Name", Nameloop)
-                Codeloop = DataTable(I).Code.ToString()
-                If Codeloop = "" Then Codeloop = " "
-                writer.WriteElementString("Code", Codeloop)
-                Countryloop = DataTable(I).Country.ToString()
-                If Countryloop = "" Then Countryloop = " "
-                writer.WriteElementString("Country", Countryloop)
-                Operationalloop = DataTable(I).Operational.ToString()
-                If Operationalloop = "" Then Operationalloop = " "
-                writer.WriteElementString("Operational", Operationalloop)
-                NatoNameloop = DataTable(I).NatoName.ToString()
-                If NatoNameloop = "" Then NatoNameloop = " "
-                writer.WriteElementString("NatoName", NatoNameloop)
-                InFalconloop = DataTable(I).InFalcon.ToString()
-                If InFalconloop = "" Then InFalconloop = " "
-                writer.WriteElementString("InFalcon", InFalconloop)
-                ' Guidance is written before Type here. Order inside a record does not matter to
-                ' the reader, which matches fields by name.
-                Guidanceloop = DataTable(I).Guidance.ToString()
-                If Guidanceloop = "" Then Guidanceloop = " "
-                writer.WriteElementString("Guidance", Guidanceloop)
-                RadarNameloop = DataTable(I).RadarName.ToString()
-                If RadarNameloop = "" Then RadarNameloop = " "
-                writer.WriteElementString("RadarName", RadarNameloop)
-                Typeloop = DataTable(I).Type.ToString()
-                If Typeloop = "" Then Typeloop = " "
-                writer.WriteElementString("Type", Typeloop)
-                Stagesloop = DataTable(I).Stages.ToString()
-                If Stagesloop = "" Then Stagesloop = " "
-                writer.WriteElementString("Stages", Stagesloop)
-                BoostTimeloop = DataTable(I).BoostTime.ToString()
-                If BoostTimeloop = "" Then BoostTimeloop = " "
-                writer.WriteElementString("BoostTime", BoostTimeloop)
-                Lengthloop = DataTable(I).Length.ToString()
-                If Lengthloop = "" Then Lengthloop = " "
-                writer.WriteElementString("Length", Lengthloop)
-                Weightloop = DataTable(I).Weight.ToString()
-                If Weightloop = "" Then Weightloop = " "
-                writer.WriteElementString("Weight", Weightloop)
-                MinAltloop = DataTable(I).MinAlt.ToString()
-                If MinAltloop = "" Then MinAltloop = " "
-                writer.WriteElementString("MinAlt", MinAltloop)
-                MaxAltloop = DataTable(I).MaxAlt.ToString()
-                If MaxAltloop = "" Then MaxAltloop = " "
-                writer.WriteElementString("MaxAlt", MaxAltloop)
-                MinRangeloop = DataTable(I).MinRange.ToString()
-                If MinRangeloop = "" Then MinRangeloop = " "
-                writer.WriteElementString("MinRange", MinRangeloop)
-                MaxRangeloop = DataTable(I).MaxRange.ToString()
-                If MaxRangeloop = "" Then MaxRangeloop = " "
-                writer.WriteElementString("MaxRange", MaxRangeloop)
-                MaxTgtSpeedloop = DataTable(I).MaxTgtSpeed.ToString()
-                If MaxTgtSpeedloop = "" Then MaxTgtSpeedloop = " "
-                writer.WriteElementString("MaxTgtSpeed", MaxTgtSpeedloop)
-                Speedloop = DataTable(I).Speed.ToString()
-                If Speedloop = "" Then Speedloop = " "
-                writer.WriteElementString("Speed", Speedloop)
-                MaxGloop = DataTable(I).MaxG.ToString()
-                If MaxGloop = "" Then MaxGloop = " "
-                writer.WriteElementString("MaxG", MaxGloop)
-                Warheadloop = DataTable(I).Warhead.ToString()
-                If Warheadloop = "" Then Warheadloop = " "
-                writer.WriteElementString("Warhead", Warheadloop)
-                LethalRadiusloop = DataTable(I).LethalRadius.ToString()
-                If LethalRadiusloop = "" Then LethalRadiusloop = " "
-                writer.WriteElementString("LethalRadius", LethalRadiusloop)
-                Fuseloop = DataTable(I).Fuse.ToString()
-                If Fuseloop = "" Then Fuseloop = " "
-                writer.WriteElementString("Fuse", Fuseloop)
-                RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
-                If RwrSymbolloop = "" Then RwrSymbolloop = " "
-                writer.WriteElementString("RwrSymbol", RwrSymbolloop)
-                RwrFileloop = DataTable(I).RwrFile.ToString()
-                If RwrFileloop = "" Then RwrFileloop = " "
-                writer.WriteElementString("RwrFile", RwrFileloop)
-                Noteloop = DataTable(I).Note.ToString()
-                If Noteloop = "" Then Noteloop = " "
-                writer.WriteElementString("Note", Noteloop)
+                    ' Write the values of the table columns
+                    NatoOpforloop = DataTable(I).NatoOpfor
+                    If NatoOpforloop = "" Then NatoOpforloop = -1
+                    writer.WriteElementString("NatoOpfor", NatoOpforloop)
+                    Nameloop = DataTable(I).Name.ToString()
+                    If Nameloop = "" Then Nameloop = " "
+                    writer.WriteElementString("Name", Nameloop)
+                    Codeloop = DataTable(I).Code.ToString()
+                    If Codeloop = "" Then Codeloop = " "
+                    writer.WriteElementString("Code", Codeloop)
+                    Countryloop = DataTable(I).Country.ToString()
+                    If Countryloop = "" Then Countryloop = " "
+                    writer.WriteElementString("Country", Countryloop)
+                    Operationalloop = DataTable(I).Operational.ToString()
+                    If Operationalloop = "" Then Operationalloop = " "
+                    writer.WriteElementString("Operational", Operationalloop)
+                    NatoNameloop = DataTable(I).NatoName.ToString()
+                    If NatoNameloop = "" Then NatoNameloop = " "
+                    writer.WriteElementString("NatoName", NatoNameloop)
+                    InFalconloop = DataTable(I).InFalcon.ToString()
+                    If InFalconloop = "" Then InFalconloop = " "
+                    writer.WriteElementString("InFalcon", InFalconloop)
+                    ' Guidance is written before Type here. Order inside a record does not matter to
+                    ' the reader, which matches fields by name.
+                    Guidanceloop = DataTable(I).Guidance.ToString()
+                    If Guidanceloop = "" Then Guidanceloop = " "
+                    writer.WriteElementString("Guidance", Guidanceloop)
+                    RadarNameloop = DataTable(I).RadarName.ToString()
+                    If RadarNameloop = "" Then RadarNameloop = " "
+                    writer.WriteElementString("RadarName", RadarNameloop)
+                    Typeloop = DataTable(I).Type.ToString()
+                    If Typeloop = "" Then Typeloop = " "
+                    writer.WriteElementString("Type", Typeloop)
+                    Stagesloop = DataTable(I).Stages.ToString()
+                    If Stagesloop = "" Then Stagesloop = " "
+                    writer.WriteElementString("Stages", Stagesloop)
+                    BoostTimeloop = DataTable(I).BoostTime.ToString()
+                    If BoostTimeloop = "" Then BoostTimeloop = " "
+                    writer.WriteElementString("BoostTime", BoostTimeloop)
+                    Lengthloop = DataTable(I).Length.ToString()
+                    If Lengthloop = "" Then Lengthloop = " "
+                    writer.WriteElementString("Length", Lengthloop)
+                    Weightloop = DataTable(I).Weight.ToString()
+                    If Weightloop = "" Then Weightloop = " "
+                    writer.WriteElementString("Weight", Weightloop)
+                    MinAltloop = DataTable(I).MinAlt.ToString()
+                    If MinAltloop = "" Then MinAltloop = " "
+                    writer.WriteElementString("MinAlt", MinAltloop)
+                    MaxAltloop = DataTable(I).MaxAlt.ToString()
+                    If MaxAltloop = "" Then MaxAltloop = " "
+                    writer.WriteElementString("MaxAlt", MaxAltloop)
+                    MinRangeloop = DataTable(I).MinRange.ToString()
+                    If MinRangeloop = "" Then MinRangeloop = " "
+                    writer.WriteElementString("MinRange", MinRangeloop)
+                    MaxRangeloop = DataTable(I).MaxRange.ToString()
+                    If MaxRangeloop = "" Then MaxRangeloop = " "
+                    writer.WriteElementString("MaxRange", MaxRangeloop)
+                    MaxTgtSpeedloop = DataTable(I).MaxTgtSpeed.ToString()
+                    If MaxTgtSpeedloop = "" Then MaxTgtSpeedloop = " "
+                    writer.WriteElementString("MaxTgtSpeed", MaxTgtSpeedloop)
+                    Speedloop = DataTable(I).Speed.ToString()
+                    If Speedloop = "" Then Speedloop = " "
+                    writer.WriteElementString("Speed", Speedloop)
+                    MaxGloop = DataTable(I).MaxG.ToString()
+                    If MaxGloop = "" Then MaxGloop = " "
+                    writer.WriteElementString("MaxG", MaxGloop)
+                    Warheadloop = DataTable(I).Warhead.ToString()
+                    If Warheadloop = "" Then Warheadloop = " "
+                    writer.WriteElementString("Warhead", Warheadloop)
+                    LethalRadiusloop = DataTable(I).LethalRadius.ToString()
+                    If LethalRadiusloop = "" Then LethalRadiusloop = " "
+                    writer.WriteElementString("LethalRadius", LethalRadiusloop)
+                    Fuseloop = DataTable(I).Fuse.ToString()
+                    If Fuseloop = "" Then Fuseloop = " "
+                    writer.WriteElementString("Fuse", Fuseloop)
+                    RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
+                    If RwrSymbolloop = "" Then RwrSymbolloop = " "
+                    writer.WriteElementString("RwrSymbol", RwrSymbolloop)
+                    RwrFileloop = DataTable(I).RwrFile.ToString()
+                    If RwrFileloop = "" Then RwrFileloop = " "
+                    writer.WriteElementString("RwrFile", RwrFileloop)
+                    Noteloop = DataTable(I).Note.ToString()
+                    If Noteloop = "" Then Noteloop = " "
+                    writer.WriteElementString("Note", Noteloop)
 
-                writer.WriteEndElement()
-            Next I
+                    writer.WriteEndElement()
+                Next I
 
-            writer.WriteEndDocument()
-            ' Must close before AppendText reopens the file.
-            writer.Close()
-            writer = Nothing
+                writer.WriteEndDocument()
+                ' Must close before AppendText reopens the file.
+                writer.Close()
+                writer = Nothing
+            Finally
+                If writer IsNot Nothing Then writer.Close()
+            End Try
 
             Using objWriter As System.IO.StreamWriter = System.IO.File.AppendText(tempFile)
                 objWriter.WriteLine("")
@@ -841,109 +853,113 @@ Public Class Threats
             DocVar.IndentChars = "    " '(space character)"
 
             Dim writer As XmlWriter = XmlWriter.Create(tempFile, DocVar)
-            writer.WriteStartDocument()
-            writer.WriteStartElement("Threats")
+            Try
+                writer.WriteStartDocument()
+                writer.WriteStartElement("Threats")
 
-            Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Mountedloop, RadarTypeloop, Powerloop, Bandloop, Frequencyloop, UsedByloop, TrackTgtsloop, EngageTgtsloop, IFFloop, MinAltloop, MaxAltloop, MinRangeloop, MaxDetRangeloop, MaxTrkRangeloop, Rotationloop, RwrSymbolloop, RwrFileloop, Noteloop As String
+                Dim NatoOpforloop, Nameloop, Codeloop, Countryloop, Operationalloop, NatoNameloop, InFalconloop, Typeloop, Mountedloop, RadarTypeloop, Powerloop, Bandloop, Frequencyloop, UsedByloop, TrackTgtsloop, EngageTgtsloop, IFFloop, MinAltloop, MaxAltloop, MinRangeloop, MaxDetRangeloop, MaxTrkRangeloop, Rotationloop, RwrSymbolloop, RwrFileloop, Noteloop As String
 
-            For I = 0 To DataTable.Length - 1
+                For I = 0 To DataTable.Length - 1
 
-                writer.WriteStartElement("RAD")
-                ' Zero-based position in this save; records are renumbered on every save.
-                writer.WriteAttributeString("Num", I)
+                    writer.WriteStartElement("RAD")
+                    ' Zero-based position in this save; records are renumbered on every save.
+                    writer.WriteAttributeString("Num", I)
 
-                ' Write the values of the table columns
-                NatoOpforloop = DataTable(I).NatoOpfor
-                If NatoOpforloop = "" Then NatoOpforloop = -1
-                writer.WriteElementString("NatoOpfor", NatoOpforloop)
-                Nameloop = DataTable(I).Name.ToString()
-                If Nameloop = "" Then Nameloop = " "
-                writer.WriteElementString("Name", Nameloop)
-                Codeloop = DataTable(I).Code.ToString()
-                If Codeloop = "" Then Codeloop = " "
-                writer.WriteElementString("Code", Codeloop)
-                Countryloop = DataTable(I).Country.ToString()
-                If Countryloop = "" Then Countryloop = " "
-                writer.WriteElementString("Country", Countryloop)
-                Operationalloop = DataTable(I).Operational.ToString()
-                If Operationalloop = "" Then Operationalloop = " "
-                writer.WriteElementString("Operational", Operationalloop)
-                NatoNameloop = DataTable(I).NatoName.ToString()
-                If NatoNameloop = "" Then NatoNameloop = " "
-                writer.WriteElementString("NatoName", NatoNameloop)
-                InFalconloop = DataTable(I).InFalcon.ToString()
-                If InFalconloop = "" Then InFalconloop = " "
-                writer.WriteElementString("InFalcon", InFalconloop)
-                Typeloop = DataTable(I).Type.ToString()
-                If Typeloop = "" Then Typeloop = " "
-                writer.WriteElementString("Type", Typeloop)
-                Mountedloop = DataTable(I).Mounted.ToString()
-                If Mountedloop = "" Then Mountedloop = " "
-                writer.WriteElementString("Mounted", Mountedloop)
-                RadarTypeloop = DataTable(I).RadarType.ToString()
-                If RadarTypeloop = "" Then RadarTypeloop = " "
-                writer.WriteElementString("RadarType", RadarTypeloop)
-                Powerloop = DataTable(I).Power.ToString()
-                If Powerloop = "" Then Powerloop = " "
-                writer.WriteElementString("Power", Powerloop)
-                Bandloop = DataTable(I).Band.ToString()
-                If Bandloop = "" Then Bandloop = " "
-                writer.WriteElementString("Band", Bandloop)
-                Frequencyloop = DataTable(I).Frequency.ToString()
-                If Frequencyloop = "" Then Frequencyloop = " "
-                writer.WriteElementString("Frequency", Frequencyloop)
-                UsedByloop = DataTable(I).UsedBy.ToString()
-                If UsedByloop = "" Then UsedByloop = " "
-                writer.WriteElementString("UsedBy", UsedByloop)
-                TrackTgtsloop = DataTable(I).TrackTgts.ToString()
-                If TrackTgtsloop = "" Then TrackTgtsloop = " "
-                writer.WriteElementString("TrackTargets", TrackTgtsloop)
-                EngageTgtsloop = DataTable(I).EngageTgts.ToString()
-                If EngageTgtsloop = "" Then EngageTgtsloop = " "
-                writer.WriteElementString("EngageTargets", EngageTgtsloop)
-                IFFloop = DataTable(I).IFF.ToString()
-                If IFFloop = "" Then IFFloop = " "
-                writer.WriteElementString("IFF", IFFloop)
-                MinAltloop = DataTable(I).MinAlt.ToString()
-                If MinAltloop = "" Then MinAltloop = " "
-                writer.WriteElementString("MinAlt", MinAltloop)
-                MaxAltloop = DataTable(I).MaxAlt.ToString()
-                If MaxAltloop = "" Then MaxAltloop = " "
-                writer.WriteElementString("MaxAlt", MaxAltloop)
-                MinRangeloop = DataTable(I).MinRange.ToString()
-                If MinRangeloop = "" Then MinRangeloop = " "
-                writer.WriteElementString("MinRange", MinRangeloop)
-                MaxDetRangeloop = DataTable(I).MaxDetRange.ToString()
-                If MaxDetRangeloop = "" Then MaxDetRangeloop = " "
-                ' The long element names here are the ones ReadThreatRadXml matches for
-                ' MaxDetRange and MaxTrkRange.
-                writer.WriteElementString("MaxDetectionRange", MaxDetRangeloop)
-                MaxTrkRangeloop = DataTable(I).MaxTrkRange.ToString()
-                If MaxTrkRangeloop = "" Then MaxTrkRangeloop = " "
-                writer.WriteElementString("MaxTrackingRange", MaxTrkRangeloop)
-                Rotationloop = DataTable(I).Rotation.ToString()
-                If Rotationloop = "" Then Rotationloop = " "
-                writer.WriteElementString("Rotation", Rotationloop)
-                RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
-                If RwrSymbolloop = "" Then RwrSymbolloop = " "
-                writer.WriteElementString("RwrSymbol", RwrSymbolloop)
-                RwrFileloop = DataTable(I).RwrFile.ToString()
-                If RwrFileloop = "" Then RwrFileloop = " "
-                writer.WriteElementString("RwrFile", RwrFileloop)
-                Dim RwrFileAcqLoop As String : RwrFileAcqLoop = DataTable(I).RwrFileAcq.ToString()
-                If RwrFileAcqLoop = "" Then RwrFileAcqLoop = " "
-                writer.WriteElementString("RwrFileAcq", RwrFileAcqLoop)
-                Noteloop = DataTable(I).Note.ToString()
-                If Noteloop = "" Then Noteloop = " "
-                writer.WriteElementString("Note", Noteloop)
+                    ' Write the values of the table columns
+                    NatoOpforloop = DataTable(I).NatoOpfor
+                    If NatoOpforloop = "" Then NatoOpforloop = -1
+                    writer.WriteElementString("NatoOpfor", NatoOpforloop)
+                    Nameloop = DataTable(I).Name.ToString()
+                    If Nameloop = "" Then Nameloop = " "
+                    writer.WriteElementString("Name", Nameloop)
+                    Codeloop = DataTable(I).Code.ToString()
+                    If Codeloop = "" Then Codeloop = " "
+                    writer.WriteElementString("Code", Codeloop)
+                    Countryloop = DataTable(I).Country.ToString()
+                    If Countryloop = "" Then Countryloop = " "
+                    writer.WriteElementString("Country", Countryloop)
+                    Operationalloop = DataTable(I).Operational.ToString()
+                    If Operationalloop = "" Then Operationalloop = " "
+                    writer.WriteElementString("Operational", Operationalloop)
+                    NatoNameloop = DataTable(I).NatoName.ToString()
+                    If NatoNameloop = "" Then NatoNameloop = " "
+                    writer.WriteElementString("NatoName", NatoNameloop)
+                    InFalconloop = DataTable(I).InFalcon.ToString()
+                    If InFalconloop = "" Then InFalconloop = " "
+                    writer.WriteElementString("InFalcon", InFalconloop)
+                    Typeloop = DataTable(I).Type.ToString()
+                    If Typeloop = "" Then Typeloop = " "
+                    writer.WriteElementString("Type", Typeloop)
+                    Mountedloop = DataTable(I).Mounted.ToString()
+                    If Mountedloop = "" Then Mountedloop = " "
+                    writer.WriteElementString("Mounted", Mountedloop)
+                    RadarTypeloop = DataTable(I).RadarType.ToString()
+                    If RadarTypeloop = "" Then RadarTypeloop = " "
+                    writer.WriteElementString("RadarType", RadarTypeloop)
+                    Powerloop = DataTable(I).Power.ToString()
+                    If Powerloop = "" Then Powerloop = " "
+                    writer.WriteElementString("Power", Powerloop)
+                    Bandloop = DataTable(I).Band.ToString()
+                    If Bandloop = "" Then Bandloop = " "
+                    writer.WriteElementString("Band", Bandloop)
+                    Frequencyloop = DataTable(I).Frequency.ToString()
+                    If Frequencyloop = "" Then Frequencyloop = " "
+                    writer.WriteElementString("Frequency", Frequencyloop)
+                    UsedByloop = DataTable(I).UsedBy.ToString()
+                    If UsedByloop = "" Then UsedByloop = " "
+                    writer.WriteElementString("UsedBy", UsedByloop)
+                    TrackTgtsloop = DataTable(I).TrackTgts.ToString()
+                    If TrackTgtsloop = "" Then TrackTgtsloop = " "
+                    writer.WriteElementString("TrackTargets", TrackTgtsloop)
+                    EngageTgtsloop = DataTable(I).EngageTgts.ToString()
+                    If EngageTgtsloop = "" Then EngageTgtsloop = " "
+                    writer.WriteElementString("EngageTargets", EngageTgtsloop)
+                    IFFloop = DataTable(I).IFF.ToString()
+                    If IFFloop = "" Then IFFloop = " "
+                    writer.WriteElementString("IFF", IFFloop)
+                    MinAltloop = DataTable(I).MinAlt.ToString()
+                    If MinAltloop = "" Then MinAltloop = " "
+                    writer.WriteElementString("MinAlt", MinAltloop)
+                    MaxAltloop = DataTable(I).MaxAlt.ToString()
+                    If MaxAltloop = "" Then MaxAltloop = " "
+                    writer.WriteElementString("MaxAlt", MaxAltloop)
+                    MinRangeloop = DataTable(I).MinRange.ToString()
+                    If MinRangeloop = "" Then MinRangeloop = " "
+                    writer.WriteElementString("MinRange", MinRangeloop)
+                    MaxDetRangeloop = DataTable(I).MaxDetRange.ToString()
+                    If MaxDetRangeloop = "" Then MaxDetRangeloop = " "
+                    ' The long element names here are the ones ReadThreatRadXml matches for
+                    ' MaxDetRange and MaxTrkRange.
+                    writer.WriteElementString("MaxDetectionRange", MaxDetRangeloop)
+                    MaxTrkRangeloop = DataTable(I).MaxTrkRange.ToString()
+                    If MaxTrkRangeloop = "" Then MaxTrkRangeloop = " "
+                    writer.WriteElementString("MaxTrackingRange", MaxTrkRangeloop)
+                    Rotationloop = DataTable(I).Rotation.ToString()
+                    If Rotationloop = "" Then Rotationloop = " "
+                    writer.WriteElementString("Rotation", Rotationloop)
+                    RwrSymbolloop = DataTable(I).RwrSymbol.ToString()
+                    If RwrSymbolloop = "" Then RwrSymbolloop = " "
+                    writer.WriteElementString("RwrSymbol", RwrSymbolloop)
+                    RwrFileloop = DataTable(I).RwrFile.ToString()
+                    If RwrFileloop = "" Then RwrFileloop = " "
+                    writer.WriteElementString("RwrFile", RwrFileloop)
+                    Dim RwrFileAcqLoop As String : RwrFileAcqLoop = DataTable(I).RwrFileAcq.ToString()
+                    If RwrFileAcqLoop = "" Then RwrFileAcqLoop = " "
+                    writer.WriteElementString("RwrFileAcq", RwrFileAcqLoop)
+                    Noteloop = DataTable(I).Note.ToString()
+                    If Noteloop = "" Then Noteloop = " "
+                    writer.WriteElementString("Note", Noteloop)
 
-                writer.WriteEndElement()
-            Next I
+                    writer.WriteEndElement()
+                Next I
 
-            writer.WriteEndDocument()
-            ' Must close before AppendText reopens the file.
-            writer.Close()
-            writer = Nothing
+                writer.WriteEndDocument()
+                ' Must close before AppendText reopens the file.
+                writer.Close()
+                writer = Nothing
+            Finally
+                If writer IsNot Nothing Then writer.Close()
+            End Try
 
             Using objWriter As System.IO.StreamWriter = System.IO.File.AppendText(tempFile)
                 objWriter.WriteLine("")
