@@ -19,7 +19,8 @@ Public Class fclsMain
         FullFileName = textureDir & "\" & DdsFileName & ".dds"
         ' Collapses the doubled separator left when texdir ends in "\": "C:\tex\\wall.dds" becomes
         ' "C:\tex\wall.dds".
-        FullFileName = FullFileName.Replace("\\", "\")
+        ' A leading "\\" of a network share path is kept.
+        FullFileName = FullFileName.Substring(0, 1) & FullFileName.Substring(1).Replace("\\", "\")
 
         If File.Exists(FullFileName) Then
             tmpbmp = load_dds.GetTexture(FullFileName)
@@ -55,15 +56,18 @@ Public Class fclsMain
                 Case "-texdir"
                     ' Moves past the switch so its value is read.
                     i += 1
+                    If i > Arguments.Length - 1 Then Exit For
                     textureDir = Arguments(i)
                     ' Lets a path with spaces arrive as one argument via "%20".
                     textureDir = Replace(textureDir, "%20", " ")
                 Case "-outputdir"
                     i += 1
+                    If i > Arguments.Length - 1 Then Exit For
                     outputDir = Arguments(i)
                     outputDir = Replace(outputDir, "%20", " ")
                 Case "-filename"
                     i += 1
+                    If i > Arguments.Length - 1 Then Exit For
                     DdsFileName = Arguments(i)
             End Select
         Next

@@ -486,7 +486,7 @@ Partial Public Class fclsMain
 
         Dim strFileName As String = IO.Path.GetFileNameWithoutExtension(DdsFile)
         Dim strFileDir As String = DdsFile.Replace(strFileName, "")
-        strFileDir = strFileDir.Replace("\\", "\")
+        strFileDir = strFileDir.Substring(0, 1) & strFileDir.Substring(1).Replace("\\", "\")
         ' Spaces become %20 so each path stays a single token in the unquoted argument string.
         strFileDir = strFileDir.Replace(" ", "%20")
         ' CampaignTable(0) must exist. Output always goes under the first campaign's theater name.
