@@ -114,7 +114,7 @@ Partial Public Class cntDataCard
             btnPrint.Width = 96
             btnPrint.Height = 23
 
-            btnChangeToFlight.Location = New System.Drawing.Point(8, 258)
+            btnChangeToFlight.Location = New System.Drawing.Point(8, 277)
             btnChangeToFlight.Font = New System.Drawing.Font(btnChangeToFlight.Font.FontFamily, 8.0, System.Drawing.FontStyle.Regular)
             btnChangeToFlight.Width = 96
             btnChangeToFlight.Height = 23
@@ -296,7 +296,7 @@ Partial Public Class cntDataCard
             btnPrint.Width = 142
             btnPrint.Height = 28
 
-            btnChangeToFlight.Location = New System.Drawing.Point(8, 325)
+            btnChangeToFlight.Location = New System.Drawing.Point(8, 366)
             btnChangeToFlight.Font = New System.Drawing.Font(btnChangeToFlight.Font.FontFamily, 12.0, System.Drawing.FontStyle.Regular)
             btnChangeToFlight.Width = 142
             btnChangeToFlight.Height = 28
