@@ -70,7 +70,7 @@ Public Class clsBallistics
         While Y > 0
 
             counter = counter + 1
-            dblVelocity = Math.Sqrt(VeloX * VeloX + 0.1)
+            dblVelocity = Math.Sqrt(VeloX * VeloX + VeloY * VeloY + 0.1)
             CosDive = Math.Abs(VeloX) / dblVelocity
             dblDragForce = dblDragCoeff * Mass * CosDive
 
@@ -86,8 +86,8 @@ Public Class clsBallistics
                 VeloX = VeloX + dblDragForce * Deltat
             End If
             VeloY = VeloY + dblGravity * Deltat
-            Vx = VeloX * Deltat + 0.5 * dblDragForce * Deltat * Deltat
-            Vy = VeloY * Deltat + 0.5 * dblGravity * Deltat * Deltat
+            Vx = VeloX * Deltat - 0.5 * dblDragForce * Deltat * Deltat
+            Vy = VeloY * Deltat - 0.5 * dblGravity * Deltat * Deltat
             x = x + Vx
             Y = Y + Vy
             TOF = TOF + Deltat
@@ -95,8 +95,9 @@ Public Class clsBallistics
 
         ' Y/Vy scales the last step by how far it went below ground.
         NewTime = Y / Vy
-        TOF = TOF + NewTime * Deltat
-        Dim Range As Double = x + NewTime * Vx
+        If counter = 0 Then Deltat = 1
+        TOF = TOF - NewTime * Deltat
+        Dim Range As Double = x - NewTime * Vx
         ' Time is rounded to 0.1 s and range to whole feet.
         TOF = Math.Round(TOF, 1)
         Bombrange = Math.Round(Range, 0)
