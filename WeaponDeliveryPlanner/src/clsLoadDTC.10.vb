@@ -46,6 +46,7 @@ Partial Public Class clsLoadDTC
                 _STPT_Y = "0.000000"
                 _STPT_Code = "0.000000"
                 _Action = "-1"
+                _Name = "Not set"
                 _tmpSrc = "target_" & i
                 _tmpRead = objIni.INIRead(fName, "STPT", _tmpSrc)
                 ' A missing or empty key leaves this entry's defaults from just above in place.
@@ -99,8 +100,8 @@ Partial Public Class clsLoadDTC
                 My.Forms.fclsMain.tblMissionSTPT(i).Target = _Name
                 ' With Option Strict Off the stored values convert to Single implicitly. Like
                 ' IsNumeric, that conversion follows the current culture's decimal separator.
-                _STPT_COORD_X = My.Forms.fclsMain.tblMissionSTPT(i).FalconY
-                _STPT_COORD_Y = My.Forms.fclsMain.tblMissionSTPT(i).FalconX
+                _STPT_COORD_X = My.Forms.fclsMain.tblMissionSTPT(i).FalconX
+                _STPT_COORD_Y = My.Forms.fclsMain.tblMissionSTPT(i).FalconY
                 ' FeetToCoordsBoth returns both axes in one string, and GetNorthDeg and GetEastDeg
                 ' take the North and East parts from it.
                 _STPT_COORD = objC.FeetToCoordsBoth(_STPT_COORD_Y, _STPT_COORD_X)
@@ -410,6 +411,7 @@ Partial Public Class clsLoadDTC
                 _targetY = "0.000000"
                 _targetZ = "0.000000"
                 _target_Action = "-1"
+                _target_Name = "Not set"
                 ' Slot i reads the key target_(i + 80). For example, slot 3 reads "target_83" and
                 ' slot 8 reads "target_88".
                 _tmpSrc = "target_" & (i + 80)
