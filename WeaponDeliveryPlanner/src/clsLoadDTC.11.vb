@@ -59,6 +59,7 @@ Partial Public Class clsLoadDTC
             strFalconY = "0.000000"
             strFalconZ = "0.000000"
             strAction = "-1"
+            strTargetName = "Not set"
 
             ' Row i maps to key target_(i+89); an empty entry keeps the per-row defaults set
             ' above.
