@@ -166,6 +166,7 @@ Partial Public Class clsLoadDTC
             searchtextx = "0.000000"
             searchtextz = "0.000000"
             searchaction = "-1"
+            searchtarget = "Not set"
             wp = "target_" & b + 80
             tVal = objIni.INIRead(fName, "STPT", wp)
             If Not tVal = "" Then
@@ -189,7 +190,7 @@ Partial Public Class clsLoadDTC
             End If
             ' A point with both Y and X at zero is treated as unset, and its action is forced to
             ' -1 whatever the file says.
-            If CDbl(searchtexty) = 0 And CDbl(searchtextx) = 0 Then
+            If (Not IsNumeric(searchtexty) OrElse CDbl(searchtexty) = 0) And (Not IsNumeric(searchtextx) OrElse CDbl(searchtextx) = 0) Then
                 searchaction = -1
             End If
             If IsNumeric(searchtexty) Then
@@ -275,6 +276,7 @@ Partial Public Class clsLoadDTC
             searchtextx = "0.000000"
             searchtextz = "0.000000"
             searchaction = "-1"
+            searchtarget = "Not set"
             ' The "+" is evaluated before "&", so b = 3 reads key "target_93".
             wp = "target_" & b + 90
             tVal = objIni.INIRead(fName, "STPT", wp)
@@ -299,7 +301,7 @@ Partial Public Class clsLoadDTC
             End If
             ' A point with both Y and X at zero is treated as unset, and its action is forced to
             ' -1.
-            If CDbl(searchtexty) = 0 And CDbl(searchtextx) = 0 Then
+            If (Not IsNumeric(searchtexty) OrElse CDbl(searchtexty) = 0) And (Not IsNumeric(searchtextx) OrElse CDbl(searchtextx) = 0) Then
                 searchaction = -1
             End If
             If IsNumeric(searchtexty) Then
