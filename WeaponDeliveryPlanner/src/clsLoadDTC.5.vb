@@ -80,7 +80,7 @@ Partial Public Class clsLoadDTC
 		fclsMain.CampRadio.UHFcomment(10) = "UHF Preset 10"
 		fclsMain.CampRadio.UHFcomment(11) = "UHF Preset 11"
 		fclsMain.CampRadio.UHFcomment(12) = "UHF Preset 12"
-		fclsMain.CampRadio.UHFcomment(13) = "UHF Preset UI"
+		fclsMain.CampRadio.UHFcomment(13) = "UHF Preset 13"
 		fclsMain.CampRadio.UHFcomment(14) = "UHF Preset 14"
 		fclsMain.CampRadio.UHFcomment(15) = "UHF Preset 15"
 		fclsMain.CampRadio.UHFcomment(16) = "UHF Preset 16"
@@ -89,26 +89,26 @@ Partial Public Class clsLoadDTC
 		fclsMain.CampRadio.UHFcomment(19) = "UHF Preset 19"
 		fclsMain.CampRadio.UHFcomment(20) = "UHF Preset 20"
 		
-		fclsMain.CampRadio.VHFcomment(1) = "VHF_COMMENT_1=VHF Preset 1"
-		fclsMain.CampRadio.VHFcomment(2) = "VHF_COMMENT_2=VHF Preset 2"
-		fclsMain.CampRadio.VHFcomment(3) = "VHF_COMMENT_3=VHF Preset 3"
-		fclsMain.CampRadio.VHFcomment(4) = "VHF_COMMENT_4=VHF Preset 4"
-		fclsMain.CampRadio.VHFcomment(5) = "VHF_COMMENT_5=VHF Preset 5"
-		fclsMain.CampRadio.VHFcomment(6) = "VHF_COMMENT_6=VHF Preset 6"
-		fclsMain.CampRadio.VHFcomment(7) = "VHF_COMMENT_7=VHF Preset 7"
-		fclsMain.CampRadio.VHFcomment(8) = "VHF_COMMENT_8=VHF Preset 8"
-		fclsMain.CampRadio.VHFcomment(9) = "VHF_COMMENT_9=VHF Preset 9"
-		fclsMain.CampRadio.VHFcomment(10) = "VHF_COMMENT_10=VHF Preset 10"
-		fclsMain.CampRadio.VHFcomment(11) = "VHF_COMMENT_11=VHF Preset 11"
-		fclsMain.CampRadio.VHFcomment(12) = "VHF_COMMENT_12=VHF Preset 12"
-		fclsMain.CampRadio.VHFcomment(13) = "VHF_COMMENT_13=VHF Preset 13"
-		fclsMain.CampRadio.VHFcomment(14) = "VHF_COMMENT_14=VHF Preset 14"
-		fclsMain.CampRadio.VHFcomment(15) = "VHF_COMMENT_15=VHF Preset 15"
-		fclsMain.CampRadio.VHFcomment(16) = "VHF_COMMENT_16=VHF Preset 16"
-		fclsMain.CampRadio.VHFcomment(17) = "VHF_COMMENT_17=VHF Preset 17"
-		fclsMain.CampRadio.VHFcomment(18) = "VHF_COMMENT_18=VHF Preset 18"
-		fclsMain.CampRadio.VHFcomment(19) = "VHF_COMMENT_19=VHF Preset 19"
-		fclsMain.CampRadio.VHFcomment(20) = "VHF_COMMENT_20=VHF Preset 20"
+		fclsMain.CampRadio.VHFcomment(1) = "VHF Preset 1"
+		fclsMain.CampRadio.VHFcomment(2) = "VHF Preset 2"
+		fclsMain.CampRadio.VHFcomment(3) = "VHF Preset 3"
+		fclsMain.CampRadio.VHFcomment(4) = "VHF Preset 4"
+		fclsMain.CampRadio.VHFcomment(5) = "VHF Preset 5"
+		fclsMain.CampRadio.VHFcomment(6) = "VHF Preset 6"
+		fclsMain.CampRadio.VHFcomment(7) = "VHF Preset 7"
+		fclsMain.CampRadio.VHFcomment(8) = "VHF Preset 8"
+		fclsMain.CampRadio.VHFcomment(9) = "VHF Preset 9"
+		fclsMain.CampRadio.VHFcomment(10) = "VHF Preset 10"
+		fclsMain.CampRadio.VHFcomment(11) = "VHF Preset 11"
+		fclsMain.CampRadio.VHFcomment(12) = "VHF Preset 12"
+		fclsMain.CampRadio.VHFcomment(13) = "VHF Preset 13"
+		fclsMain.CampRadio.VHFcomment(14) = "VHF Preset 14"
+		fclsMain.CampRadio.VHFcomment(15) = "VHF Preset 15"
+		fclsMain.CampRadio.VHFcomment(16) = "VHF Preset 16"
+		fclsMain.CampRadio.VHFcomment(17) = "VHF Preset 17"
+		fclsMain.CampRadio.VHFcomment(18) = "VHF Preset 18"
+		fclsMain.CampRadio.VHFcomment(19) = "VHF Preset 19"
+		fclsMain.CampRadio.VHFcomment(20) = "VHF Preset 20"
 		
 		If File.Exists(fName) = False Then
 		Else
@@ -179,9 +179,9 @@ Partial Public Class clsLoadDTC
 			KeyName = "Comm1"
 			strTemp = objIni.INIRead(fName, "COMMS", KeyName)
 			If IsNumeric(strTemp) Then
-				' Only values strictly between 0 and 20 are kept. Anything else, including
+				' Only values above 0 and up to 20 are kept. Anything else, including
 				' non-numeric text, falls back to 1.
-				If CDbl(strTemp) > 0 And CDbl(strTemp) < 20 Then
+				If CDbl(strTemp) > 0 And CDbl(strTemp) <= 20 Then
 					fclsMain.CampComm.Comm1 = CInt(strTemp)
 				Else
 					fclsMain.CampComm.Comm1 = 1
@@ -193,7 +193,7 @@ Partial Public Class clsLoadDTC
 			KeyName = "Comm2"
 			strTemp = objIni.INIRead(fName, "COMMS", KeyName)
 			If IsNumeric(strTemp) Then
-				If CDbl(strTemp) > 0 And CDbl(strTemp) < 20 Then
+				If CDbl(strTemp) > 0 And CDbl(strTemp) <= 20 Then
 					fclsMain.CampComm.Comm2 = CInt(strTemp)
 				Else
 					fclsMain.CampComm.Comm2 = 1

@@ -136,7 +136,7 @@ Partial Public Class clsLoadDTC
 		fclsMain.CampRadio.UHFcomment(10) = "UHF Preset 10"
 		fclsMain.CampRadio.UHFcomment(11) = "UHF Preset 11"
 		fclsMain.CampRadio.UHFcomment(12) = "UHF Preset 12"
-		fclsMain.CampRadio.UHFcomment(13) = "UHF Preset UI"
+		fclsMain.CampRadio.UHFcomment(13) = "UHF Preset 13"
 		fclsMain.CampRadio.UHFcomment(14) = "UHF Preset 14"
 		fclsMain.CampRadio.UHFcomment(15) = "UHF Preset 15"
 		fclsMain.CampRadio.UHFcomment(16) = "UHF Preset 16"
