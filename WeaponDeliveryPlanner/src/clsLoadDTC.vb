@@ -221,6 +221,7 @@ Partial Public Class clsLoadDTC
             tmpFalconY = "0.000000"
             tmpFalconZ = "0.000000"
             tmpAction = "-1"
+            tmpTarget = ""
 
             objIniEntry = "target_" & CStr(I)
             ' Reads target_0 to target_23 from the STPT section as comma-separated X, Y, Z, action
@@ -245,10 +246,10 @@ Partial Public Class clsLoadDTC
                     tmpTarget = "Not set"
                 End Try
             End If
-            ' Both sides are strings, so VB converts them to numbers; a point at 0,0 is treated as
-            ' unused and its action forced to -1. Non-numeric text here throws, and LoadCallsign
-            ' then flags the whole STPT section with bit 1.
-            If tmpFalconX = 0 And tmpFalconY = 0 Then tmpAction = -1
+            ' Both sides are converted to numbers; a point at 0,0 is treated as
+            ' unused and its action forced to -1. Non-numeric text counts as 0 here, as it does
+            ' in the position checks below.
+            If If(IsNumeric(tmpFalconX), CSng(tmpFalconX), 0) = 0 And If(IsNumeric(tmpFalconY), CSng(tmpFalconY), 0) = 0 Then tmpAction = -1
 
             If IsNumeric(tmpFalconX) Then
                 ' The file lists each point's fields as first then second, but the first goes into
