@@ -347,7 +347,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise0 + ((W26_cruise5000 - W26_cruise0) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight is ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise0, W26_cruise5000, W28_cruise0, W28_cruise5000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise0, W26_cruise5000, W28_cruise0, W28_cruise5000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise0 + ((W28_cruise5000 - W28_cruise0) * x)
@@ -373,7 +373,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise0, W34_cruise5000, W36_cruise0, W36_cruise5000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise0 + ((W36_cruise5000 - W36_cruise0) * x)
 
             End If
@@ -445,7 +445,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise5000 - ((W34_cruise5000 - W36_cruise5000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise5000
 
             End If
@@ -490,7 +490,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise5000 + ((W26_cruise10000 - W26_cruise5000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight is ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise5000, W26_cruise10000, W28_cruise5000, W28_cruise10000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise5000, W26_cruise10000, W28_cruise5000, W28_cruise10000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise5000 + ((W28_cruise10000 - W28_cruise5000) * x)
@@ -516,7 +516,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise5000, W34_cruise10000, W36_cruise5000, W36_cruise10000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise5000 + ((W36_cruise10000 - W36_cruise5000) * x)
 
             End If
@@ -586,7 +586,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise10000 - ((W34_cruise10000 - W36_cruise10000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise10000
 
             End If
@@ -632,7 +632,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise10000 + ((W26_cruise15000 - W26_cruise10000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight is ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise10000, W26_cruise15000, W28_cruise10000, W28_cruise15000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise10000, W26_cruise15000, W28_cruise10000, W28_cruise15000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise10000 + ((W28_cruise15000 - W28_cruise10000) * x)
@@ -658,7 +658,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise10000, W34_cruise15000, W36_cruise10000, W36_cruise15000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise10000 + ((W36_cruise15000 - W36_cruise10000) * x)
 
             End If
@@ -727,7 +727,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise15000 - ((W34_cruise15000 - W36_cruise15000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise15000
 
             End If
@@ -772,7 +772,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise15000 + ((W26_cruise20000 - W26_cruise15000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight is ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise15000, W26_cruise20000, W28_cruise15000, W28_cruise20000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise15000, W26_cruise20000, W28_cruise15000, W28_cruise20000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise15000 + ((W28_cruise20000 - W28_cruise15000) * x)
@@ -799,7 +799,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise15000, W34_cruise20000, W36_cruise15000, W36_cruise20000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise15000 + ((W36_cruise20000 - W36_cruise15000) * x)
 
             End If
@@ -868,7 +868,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise20000 - ((W34_cruise20000 - W36_cruise20000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise20000
 
             End If
@@ -913,7 +913,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise20000 + ((W26_cruise25000 - W26_cruise20000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise20000, W26_cruise25000, W28_cruise20000, W28_cruise25000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise20000, W26_cruise25000, W28_cruise20000, W28_cruise25000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise20000 + ((W28_cruise25000 - W28_cruise20000) * x)
@@ -939,7 +939,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise20000, W34_cruise25000, W36_cruise20000, W36_cruise25000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise20000 + ((W36_cruise25000 - W36_cruise20000) * x)
 
             End If
@@ -1009,7 +1009,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise25000 - ((W34_cruise25000 - W36_cruise25000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise25000
 
             End If
@@ -1054,7 +1054,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise25000 + ((W26_cruise30000 - W26_cruise25000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise25000, W26_cruise30000, W28_cruise25000, W28_cruise30000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise25000, W26_cruise30000, W28_cruise25000, W28_cruise30000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise25000 + ((W28_cruise30000 - W28_cruise25000) * x)
@@ -1080,7 +1080,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise25000, W34_cruise30000, W36_cruise25000, W36_cruise30000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise25000 + ((W36_cruise30000 - W36_cruise25000) * x)
 
             End If
@@ -1149,7 +1149,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise30000 - ((W34_cruise30000 - W36_cruise30000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise30000
 
             End If
@@ -1193,7 +1193,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise30000 + ((W26_cruise35000 - W26_cruise30000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise30000, W26_cruise35000, W28_cruise30000, W28_cruise35000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise30000, W26_cruise35000, W28_cruise30000, W28_cruise35000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise30000 + ((W28_cruise35000 - W28_cruise30000) * x)
@@ -1220,7 +1220,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise30000, W34_cruise35000, W36_cruise30000, W36_cruise35000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise30000 + ((W36_cruise35000 - W36_cruise30000) * x)
 
             End If
@@ -1288,7 +1288,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise35000 - ((W34_cruise35000 - W36_cruise35000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise35000
 
             End If
@@ -1333,7 +1333,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise35000 + ((W26_cruise40000 - W26_cruise35000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise35000, W26_cruise40000, W28_cruise35000, W28_cruise40000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise35000, W26_cruise40000, W28_cruise35000, W28_cruise40000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ' For weight 28 with x = 0.5: 1.8 + (2.5 - 1.8) * 0.5 = 2.15.
@@ -1360,7 +1360,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise35000, W34_cruise40000, W36_cruise35000, W36_cruise40000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise35000 + ((W36_cruise40000 - W36_cruise35000) * x)
 
             End If
@@ -1429,7 +1429,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise40000 - ((W34_cruise40000 - W36_cruise40000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise40000
 
             End If
@@ -1474,7 +1474,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise40000 + ((W26_cruise45000 - W26_cruise40000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise40000, W26_cruise45000, W28_cruise40000, W28_cruise45000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise40000, W26_cruise45000, W28_cruise40000, W28_cruise45000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise40000 + ((W28_cruise45000 - W28_cruise40000) * x)
@@ -1500,7 +1500,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise40000, W34_cruise45000, W36_cruise40000, W36_cruise45000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise40000 + ((W36_cruise45000 - W36_cruise40000) * x)
 
             End If
@@ -1571,7 +1571,7 @@ Partial Public Class clsPW200
                 ' For weight 35: 6.3 - (6.3 - 7.6) * 0.5 = 6.95.
                 ABCImin = W34_cruise45000 - ((W34_cruise45000 - W36_cruise45000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise45000
 
             End If
@@ -1616,7 +1616,7 @@ Partial Public Class clsPW200
                 ABCImin = W26_cruise45000 + ((W26_cruise50000 - W26_cruise45000) * x)
 
             ElseIf GrossWeight > 26 And GrossWeight < 28 Then                           'When gross weight iS ]26-28[
-                ABCImin = Interpolate(28, 2, GrossWeight, W26_cruise45000, W26_cruise50000, W28_cruise45000, W28_cruise50000, x)
+                ABCImin = Interpolate(26, 2, GrossWeight, W26_cruise45000, W26_cruise50000, W28_cruise45000, W28_cruise50000, x)
 
             ElseIf GrossWeight = 28 Then                                                'When gross weight is 28
                 ABCImin = W28_cruise45000 + ((W28_cruise50000 - W28_cruise45000) * x)
@@ -1643,7 +1643,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then                           'When gross weight is ]34-36[
                 ABCImin = Interpolate(34, 2, GrossWeight, W34_cruise45000, W34_cruise50000, W36_cruise45000, W36_cruise50000, x)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise45000 + ((W36_cruise50000 - W36_cruise45000) * x)
 
             End If
@@ -1712,7 +1712,7 @@ Partial Public Class clsPW200
                 y = (GrossWeight - 34) / (36 - 34)
                 ABCImin = W34_cruise50000 - ((W34_cruise50000 - W36_cruise50000) * y)
 
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABCImin = W36_cruise50000
 
             End If
