@@ -466,17 +466,17 @@ Partial Public Class clsPW200
 
         Ret = 0
 
-        ' Each in-between band computes a per-unit slope, which is the Mach change over 50
-        ' drag-index units. It then subtracts slope times the distance from the band's lower edge.
-        ' Worked case: drag index 220 gives a slope of 0.05 / 50 = 0.001, and 0.80 - 0.001*20 =
-        ' 0.78.
+        ' Each in-between band computes a per-unit slope, which is the Mach change over the band's
+        ' width in drag-index units. It then subtracts slope times the distance from the band's
+        ' lower edge. Worked case: drag index 220 gives a slope of 0.05 / 50 = 0.001, and
+        ' 0.80 - 0.001*20 = 0.78.
         If DragIndex = 0 Then
             Ret = 0.88
         ElseIf ((DragIndex > 0) And (DragIndex < 100)) Then
-            ' This band divides by 50 but covers drag indices 1 to 99. At 40 the result is 0.88 -
-            ' 0.0006*40 = 0.856.
+            ' This band divides by 100 because it covers drag indices 1 to 99. At 40 the result is
+            ' 0.88 - 0.0003*40 = 0.868.
             Ret = (0.88 - 0.85)
-            Ret = Ret / 50
+            Ret = Ret / 100
             Ret = 0.88 - (Ret * (DragIndex - 0))
         ElseIf DragIndex = 100 Then
             Ret = 0.85
