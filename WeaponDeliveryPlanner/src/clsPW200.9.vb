@@ -119,7 +119,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_0(9) + (ABFITABLE_5(9) - ABFITABLE_0(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_0(9), ABFITABLE_5(9), ABFITABLE_0(10), ABFITABLE_5(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_0(10) + (ABFITABLE_5(10) - ABFITABLE_0(10)) * dterp
             End If
 
@@ -178,7 +178,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_5(9) - (ABFITABLE_5(9) - ABFITABLE_5(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_5(10)
             End If
 
@@ -228,7 +228,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_5(9) + (ABFITABLE_10(9) - ABFITABLE_5(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_5(9), ABFITABLE_10(9), ABFITABLE_5(10), ABFITABLE_10(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_5(10) + (ABFITABLE_10(10) - ABFITABLE_5(10)) * dterp
             End If
 
@@ -285,7 +285,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_10(9) - (ABFITABLE_10(9) - ABFITABLE_10(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_10(10)
             End If
 
@@ -335,7 +335,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_10(9) + (ABFITABLE_15(9) - ABFITABLE_10(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_10(9), ABFITABLE_15(9), ABFITABLE_10(10), ABFITABLE_15(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_10(10) + (ABFITABLE_15(10) - ABFITABLE_10(10)) * dterp
             End If
 
@@ -392,7 +392,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_15(9) - (ABFITABLE_15(9) - ABFITABLE_15(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_15(10)
             End If
 
@@ -442,7 +442,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_15(9) + (ABFITABLE_20(9) - ABFITABLE_15(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_15(9), ABFITABLE_20(9), ABFITABLE_15(10), ABFITABLE_20(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_15(10) + (ABFITABLE_20(10) - ABFITABLE_15(10)) * dterp
             End If
 
@@ -499,7 +499,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_20(9) - (ABFITABLE_20(9) - ABFITABLE_20(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_20(10)
             End If
 
@@ -549,7 +549,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_20(9) + (ABFITABLE_25(9) - ABFITABLE_20(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_20(9), ABFITABLE_25(9), ABFITABLE_20(10), ABFITABLE_25(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_20(10) + (ABFITABLE_25(10) - ABFITABLE_20(10)) * dterp
             End If
 
@@ -606,7 +606,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_25(9) - (ABFITABLE_25(9) - ABFITABLE_25(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_25(10)
             End If
 
@@ -656,7 +656,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_25(9) + (ABFITABLE_30(9) - ABFITABLE_25(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_25(9), ABFITABLE_30(9), ABFITABLE_25(10), ABFITABLE_30(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_25(10) + (ABFITABLE_30(10) - ABFITABLE_25(10)) * dterp
             End If
 
@@ -713,7 +713,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_30(9) - (ABFITABLE_30(9) - ABFITABLE_30(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_30(10)
             End If
 
@@ -763,7 +763,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_30(9) + (ABFITABLE_35(9) - ABFITABLE_30(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_30(9), ABFITABLE_35(9), ABFITABLE_30(10), ABFITABLE_35(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_30(10) + (ABFITABLE_35(10) - ABFITABLE_30(10)) * dterp
             End If
 
@@ -820,7 +820,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_35(9) - (ABFITABLE_35(9) - ABFITABLE_35(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_35(10)
             End If
 
@@ -870,7 +870,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_35(9) + (ABFITABLE_40(9) - ABFITABLE_35(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_35(9), ABFITABLE_40(9), ABFITABLE_35(10), ABFITABLE_40(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_35(10) + (ABFITABLE_40(10) - ABFITABLE_35(10)) * dterp
             End If
 
@@ -927,7 +927,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_40(9) - (ABFITABLE_40(9) - ABFITABLE_40(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_40(10)
             End If
 
@@ -977,7 +977,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_40(9) + (ABFITABLE_45(9) - ABFITABLE_40(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_40(9), ABFITABLE_45(9), ABFITABLE_40(10), ABFITABLE_45(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_40(10) + (ABFITABLE_45(10) - ABFITABLE_40(10)) * dterp
             End If
 
@@ -1034,7 +1034,7 @@ Partial Public Class clsPW200
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_45(9) - (ABFITABLE_45(9) - ABFITABLE_45(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_45(10)
             End If
 
@@ -1084,7 +1084,7 @@ Partial Public Class clsPW200
                 ABFuelIndex = ABFITABLE_45(9) + (ABFITABLE_50(9) - ABFITABLE_45(9)) * dterp
             ElseIf GrossWeight > 34 And GrossWeight < 36 Then
                 ABFuelIndex = Me.Interpolate(34, 2, GrossWeight, ABFITABLE_45(9), ABFITABLE_50(9), ABFITABLE_45(10), ABFITABLE_50(10), dterp)
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_45(10) + (ABFITABLE_50(10) - ABFITABLE_45(10)) * dterp
             End If
 
@@ -1143,7 +1143,7 @@ Partial Public Class clsPW200
                 ' - 0 * 0.5 = 13.4.
                 terp = (GrossWeight - 34) / 2
                 ABFuelIndex = ABFITABLE_50(9) - (ABFITABLE_50(9) - ABFITABLE_50(10)) * terp
-            ElseIf GrossWeight >= 48 Then
+            ElseIf GrossWeight >= 36 Then
                 ABFuelIndex = ABFITABLE_50(10)
             End If
 
