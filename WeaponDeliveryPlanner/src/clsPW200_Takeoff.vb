@@ -202,12 +202,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = All2(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = All2(2) - (All2(2) - All2(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = All2(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = All2(3) - (All2(3) - All2(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = All2(4)
@@ -309,12 +309,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = AllE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = AllE(2) - (AllE(2) - AllE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = AllE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = AllE(3) - (AllE(3) - AllE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = AllE(4)
@@ -407,12 +407,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = FourE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = FourE(2) - (FourE(2) - FourE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = FourE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = FourE(3) - (FourE(3) - FourE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = FourE(4)
@@ -508,12 +508,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = SixE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = SixE(2) - (SixE(2) - SixE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = SixE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = SixE(3) - (SixE(3) - SixE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = SixE(4)
@@ -606,12 +606,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = EightE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = EightE(2) - (EightE(2) - EightE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = EightE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = EightE(3) - (EightE(3) - EightE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = EightE(4)
@@ -635,7 +635,7 @@ Partial Public Class clsPW200
                     result = EightE(7)
                 End If
             ElseIf GrossWt > 32 And GrossWt < 36 Then
-                Temp = (GrossWt - 32) / 6.0
+                Temp = (GrossWt - 32) / 4.0
                 If TOFactor = 1.0 Then
                     result = EightE(0) - (EightE(0) - TenE(0)) * Temp
                 ElseIf TOFactor > 1.0 And TOFactor < 1.25 Then
@@ -703,12 +703,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = TenE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = TenE(2) - (TenE(2) - TenE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = TenE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = TenE(3) - (TenE(3) - TenE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = TenE(4)
@@ -730,7 +730,7 @@ Partial Public Class clsPW200
                     result = TenE(7)
                 End If
             ElseIf GrossWt > 36 And GrossWt < 38 Then
-                Temp = (GrossWt - 36) / 6.0
+                Temp = (GrossWt - 36) / 2.0
                 If TOFactor = 1.0 Then
                     result = TenE(0) - (TenE(0) - TwelveE(0)) * Temp
                 ElseIf TOFactor > 1.0 And TOFactor < 1.25 Then
@@ -799,12 +799,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 1.5 Then
                     result = TwelveE(2)
                 ElseIf TOFactor > 1.5 And TOFactor < 1.75 Then
-                    Temp = (TOFactor - 1.5) / 0.5
+                    Temp = (TOFactor - 1.5) / 0.25
                     result = TwelveE(2) - (TwelveE(2) - TwelveE(3)) * Temp
                 ElseIf TOFactor = 1.75 Then
                     result = TwelveE(3)
                 ElseIf TOFactor > 1.75 And TOFactor < 2.0 Then
-                    Temp = (TOFactor - 1.75) / 0.5
+                    Temp = (TOFactor - 1.75) / 0.25
                     result = TwelveE(3) - (TwelveE(3) - TwelveE(4)) * Temp
                 ElseIf TOFactor = 2.0 Then
                     result = TwelveE(4)
@@ -853,12 +853,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = All2(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = All2(3) - (All2(3) - All2(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = All2(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = All2(4) - (All2(4) - All2(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = All2(5)
@@ -914,14 +914,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = All2(3) - (All2(3) - AllE(3)) * Temp
                     Dim d2 = All2(4) - (All2(4) - AllE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = All2(4) - (All2(4) - AllE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = All2(4) - (All2(4) - AllE(4)) * Temp
                     Dim d2 = All2(5) - (All2(5) - AllE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = All2(5) - (All2(5) - AllE(5)) * Temp
@@ -940,8 +940,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = All2(7) - (All2(7) - AllE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = All2(6) - (All2(6) - AllE(6)) * Temp
-                    Dim d2 = All2(7) - (All2(7) - AllE(7)) * Temp
+                    Dim d1 = All2(7) - (All2(7) - AllE(7)) * Temp
+                    Dim d2 = All2(8) - (All2(8) - AllE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -969,12 +969,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = AllE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = AllE(3) - (AllE(3) - AllE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = AllE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = AllE(4) - (AllE(4) - AllE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = AllE(5)
@@ -1025,14 +1025,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = AllE(3) - (AllE(3) - FourE(3)) * Temp
                     Dim d2 = AllE(4) - (AllE(4) - FourE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = AllE(4) - (AllE(4) - FourE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = AllE(4) - (AllE(4) - FourE(4)) * Temp
                     Dim d2 = AllE(5) - (AllE(5) - FourE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = AllE(5) - (AllE(5) - FourE(5)) * Temp
@@ -1051,8 +1051,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = AllE(7) - (AllE(7) - FourE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = AllE(6) - (AllE(6) - FourE(6)) * Temp
-                    Dim d2 = AllE(7) - (AllE(7) - FourE(7)) * Temp
+                    Dim d1 = AllE(7) - (AllE(7) - FourE(7)) * Temp
+                    Dim d2 = AllE(8) - (AllE(8) - FourE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -1078,12 +1078,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = FourE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = FourE(3) - (FourE(3) - FourE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = FourE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = FourE(4) - (FourE(4) - FourE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = FourE(5)
@@ -1135,14 +1135,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = FourE(3) - (FourE(3) - SixE(3)) * Temp
                     Dim d2 = FourE(4) - (FourE(4) - SixE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = FourE(4) - (FourE(4) - SixE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = FourE(4) - (FourE(4) - SixE(4)) * Temp
                     Dim d2 = FourE(5) - (FourE(5) - SixE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = FourE(5) - (FourE(5) - SixE(5)) * Temp
@@ -1161,8 +1161,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = FourE(7) - (FourE(7) - SixE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = FourE(6) - (FourE(6) - SixE(6)) * Temp
-                    Dim d2 = FourE(7) - (FourE(7) - SixE(7)) * Temp
+                    Dim d1 = FourE(7) - (FourE(7) - SixE(7)) * Temp
+                    Dim d2 = FourE(8) - (FourE(8) - SixE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -1188,12 +1188,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = SixE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = SixE(3) - (SixE(3) - SixE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = SixE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = SixE(4) - (SixE(4) - SixE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = SixE(5)
@@ -1244,14 +1244,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = SixE(3) - (SixE(3) - EightE(3)) * Temp
                     Dim d2 = SixE(4) - (SixE(4) - EightE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = SixE(4) - (SixE(4) - EightE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = SixE(4) - (SixE(4) - EightE(4)) * Temp
                     Dim d2 = SixE(5) - (SixE(5) - EightE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = SixE(5) - (SixE(5) - EightE(5)) * Temp
@@ -1270,8 +1270,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = SixE(7) - (SixE(7) - EightE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = SixE(6) - (SixE(6) - EightE(6)) * Temp
-                    Dim d2 = SixE(7) - (SixE(7) - EightE(7)) * Temp
+                    Dim d1 = SixE(7) - (SixE(7) - EightE(7)) * Temp
+                    Dim d2 = SixE(8) - (SixE(8) - EightE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -1297,12 +1297,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = EightE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = EightE(3) - (EightE(3) - EightE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = EightE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = EightE(4) - (EightE(4) - EightE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = EightE(5)
@@ -1325,7 +1325,7 @@ Partial Public Class clsPW200
                     result = EightE(8)
                 End If
             ElseIf GrossWt > 32 And GrossWt < 36 Then
-                Temp = (GrossWt - 32) / 6.0
+                Temp = (GrossWt - 32) / 4.0
                 If TOFactor = 1.5 Then
                     result = EightE(0) - (EightE(0) - TenE(0)) * Temp
                 ElseIf TOFactor > 1.5 And TOFactor < 2.0 Then
@@ -1352,14 +1352,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = EightE(3) - (EightE(3) - TenE(3)) * Temp
                     Dim d2 = EightE(4) - (EightE(4) - TenE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = EightE(4) - (EightE(4) - TenE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = EightE(4) - (EightE(4) - TenE(4)) * Temp
                     Dim d2 = EightE(5) - (EightE(5) - TenE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = EightE(5) - (EightE(5) - TenE(5)) * Temp
@@ -1378,8 +1378,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = EightE(7) - (EightE(7) - TenE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = EightE(6) - (EightE(6) - TenE(6)) * Temp
-                    Dim d2 = EightE(7) - (EightE(7) - TenE(7)) * Temp
+                    Dim d1 = EightE(7) - (EightE(7) - TenE(7)) * Temp
+                    Dim d2 = EightE(8) - (EightE(8) - TenE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -1405,12 +1405,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = TenE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = TenE(3) - (TenE(3) - TenE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = TenE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = TenE(4) - (TenE(4) - TenE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = TenE(5)
@@ -1431,7 +1431,7 @@ Partial Public Class clsPW200
                     result = TenE(8)
                 End If
             ElseIf GrossWt > 36 And GrossWt < 38 Then
-                Temp = (GrossWt - 36) / 6.0
+                Temp = (GrossWt - 36) / 2.0
                 If TOFactor = 1.5 Then
                     result = TenE(0) - (TenE(0) - TwelveE(0)) * Temp
                 ElseIf TOFactor > 1.5 And TOFactor < 2.0 Then
@@ -1458,14 +1458,14 @@ Partial Public Class clsPW200
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
                     Dim d1 = TenE(3) - (TenE(3) - TwelveE(3)) * Temp
                     Dim d2 = TenE(4) - (TenE(4) - TwelveE(4)) * Temp
-                    Dim d3 = TOFactor - 3.0
+                    Dim d3 = (TOFactor - 3.0) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 3.5 Then
                     result = TenE(4) - (TenE(4) - TwelveE(4)) * Temp
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
                     Dim d1 = TenE(4) - (TenE(4) - TwelveE(4)) * Temp
                     Dim d2 = TenE(5) - (TenE(5) - TwelveE(5)) * Temp
-                    Dim d3 = TOFactor - 3.5
+                    Dim d3 = (TOFactor - 3.5) / 0.5
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 4.0 Then
                     result = TenE(5) - (TenE(5) - TwelveE(5)) * Temp
@@ -1484,8 +1484,8 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 6.0 Then
                     result = TenE(7) - (TenE(7) - TwelveE(7)) * Temp
                 ElseIf TOFactor > 6.0 And TOFactor < 7.0 Then
-                    Dim d1 = TenE(6) - (TenE(6) - TwelveE(6)) * Temp
-                    Dim d2 = TenE(7) - (TenE(7) - TwelveE(7)) * Temp
+                    Dim d1 = TenE(7) - (TenE(7) - TwelveE(7)) * Temp
+                    Dim d2 = TenE(8) - (TenE(8) - TwelveE(8)) * Temp
                     Dim d3 = TOFactor - 6.0
                     result = d1 - (d1 - d2) * d3
                 ElseIf TOFactor = 7.0 Then
@@ -1512,12 +1512,12 @@ Partial Public Class clsPW200
                 ElseIf TOFactor = 3.0 Then
                     result = TwelveE(3)
                 ElseIf TOFactor > 3.0 And TOFactor < 3.5 Then
-                    Temp = TOFactor - 3.0
+                    Temp = (TOFactor - 3.0) / 0.5
                     result = TwelveE(3) - (TwelveE(3) - TwelveE(4)) * Temp
                 ElseIf TOFactor = 3.5 Then
                     result = TwelveE(4)
                 ElseIf TOFactor > 3.5 And TOFactor < 4.0 Then
-                    Temp = TOFactor - 3.5
+                    Temp = (TOFactor - 3.5) / 0.5
                     result = TwelveE(4) - (TwelveE(4) - TwelveE(5)) * Temp
                 ElseIf TOFactor = 4.0 Then
                     result = TwelveE(5)
