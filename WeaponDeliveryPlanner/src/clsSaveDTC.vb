@@ -593,7 +593,7 @@ Public Class clsSaveDTC
         objIni.INIWrite(fName, "IFF", "Mode2 Code", fclsMain.CampIff.Mode2_Code)
 
         strValue = Format(fclsMain.CampIff.Mode3A_Code, "0000")
-        objIni.INIWrite(fName, "IFF", "Mode3A Code", fclsMain.CampIff.Mode3A_Code)
+        objIni.INIWrite(fName, "IFF", "Mode3A Code", strValue)
 
         objIni.INIWrite(fName, "IFF", "Mode4 Key", fclsMain.CampIff.Mode4_Key)
         objIni.INIWrite(fName, "IFF", "AutoChange", fclsMain.CampIff.AutoChange)
@@ -618,7 +618,7 @@ Public Class clsSaveDTC
             objIni.INIWrite(fName, "IFF", strKey, fclsMain.CampIff.posSettings(i).Mode2)
             strKey = "POS " & i & " Mode3A"
             strValue = Format(fclsMain.CampIff.posSettings(i).Mode3A, "0000")
-            objIni.INIWrite(fName, "IFF", strKey, fclsMain.CampIff.posSettings(i).Mode3A)
+            objIni.INIWrite(fName, "IFF", strKey, strValue)
             strKey = "POS " & i & " Mode4"
             objIni.INIWrite(fName, "IFF", strKey, fclsMain.CampIff.posSettings(i).Mode4)
             strKey = "POS " & i & " ModeC"
