@@ -111,10 +111,10 @@ Public Class clsSortData
         ' Only the words "Your" and "Time" store anything. Slot 0 holds the task and slot 1 the
         ' time.
         If Word = "Your" Then
-            If Task.Length > 15 Then
+            If Task.Length > 10 Then
                 ' Example: "Strike (Diverted)" has length 17. Mid from 7 gives " (Diverted)",
                 ' which trims to the tag, and the first 7 characters trim to "Strike". The length
-                ' check keeps the start of Mid at 6 or more.
+                ' check keeps the start of Mid at 1 or more.
                 If Trim(Mid(Task, Task.Length - 10, Task.Length)) = "(Diverted)" Then
                     Task = Mid(Task, 1, Task.Length - 10)
                     Task = Trim(Task)
@@ -1250,9 +1250,9 @@ Public Class clsSortData
             Dim WindDir As String = Mid(strTemp2, 1, i - 1)
             Dim WindSpd As String = Mid(strTemp2, i + 1, l)
 
-            ' Only one zero is added: "90" becomes "090", but "5" becomes "05".
+            ' Zeros are added up to three digits: "90" becomes "090" and "5" becomes "005".
             If WindDir.Length < 3 Then
-                WindDir = "0" & WindDir
+                WindDir = WindDir.PadLeft(3, "0"c)
             End If
 
             fclsMain.cntDataCard.strWeather(1) = WindDir
@@ -1292,10 +1292,10 @@ Public Class clsSortData
             Loop
             Line = Mid(Line, i, l)
             Line = Trim(Line)
-            ' On Clear the base ends as "" and strWeather(5) keeps its earlier value.
+            ' On Clear the type is stored as "Clear" and the base ends as "".
             If Line = "Clear" Then
                 strTemp = Line
-                fclsMain.cntDataCard.strWeather(4) = strTemp
+                fclsMain.cntDataCard.strWeather(5) = strTemp
                 fclsMain.cntDataCard.strWeather(4) = ""
                 Exit Sub
             End If
