@@ -459,6 +459,7 @@ Partial Public Class cntDTC
         Dim infoFormHpn As New fclsInfo
         infoFormHpn.infoText = "10 STPTs for use with the Harpoon."
         infoFormHpn.ShowDialog()
+        infoFormHpn.Dispose()
 
     End Sub
 

@@ -70,6 +70,7 @@ Partial Public Class cntDTC
         ' The form is shown modally and nothing is read back from it, so this button never changes
         ' any line data.
         frmInfo.ShowDialog()
+        frmInfo.Dispose()
 
     End Sub
 

@@ -138,6 +138,7 @@ Partial Public Class cntDTC
         fInfo.infoText &= "They show a threat circle with the given range on the HSD." & vbNewLine
         fInfo.infoText &= "The code and range come from the ppt.ini list (PPT management)."
         fInfo.ShowDialog()
+        fInfo.Dispose()
     End Sub
 
     Private Sub dgvPPT_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvPPT.SelectionChanged
@@ -226,6 +227,7 @@ Partial Public Class cntDTC
         fInfo.infoText &= "Double click a target to change it." & vbNewLine
         fInfo.infoText &= "The list can be saved as a picture for the kneeboard."
         fInfo.ShowDialog()
+        fInfo.Dispose()
     End Sub
 
     Private Sub btnSaveList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveList.Click
@@ -368,6 +370,7 @@ Partial Public Class cntDTC
         Dim fInfo As New fclsInfo
         fInfo.infoText = "9 open STPTs (81 to 89)."
         fInfo.ShowDialog()
+        fInfo.Dispose()
     End Sub
 #End Region
 

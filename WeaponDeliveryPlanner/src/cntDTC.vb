@@ -375,6 +375,7 @@ DoNone:
         fInfo.infoText &= "The precision will than be less than 1 feet."
 
         fInfo.ShowDialog()
+        fInfo.Dispose()
     End Sub
 
     Private Sub btnRebuildStptList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRebuildStptList.Click
