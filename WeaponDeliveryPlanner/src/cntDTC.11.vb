@@ -124,7 +124,7 @@ Partial Public Class cntDTC
                 writer.Flush()
                 writer.Dispose()
             Catch ex As Exception
-
+                Throw
             End Try
         End If
 

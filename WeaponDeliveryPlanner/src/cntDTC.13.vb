@@ -384,6 +384,7 @@ Partial Public Class cntDTC
                 swOpen.Flush()
                 swOpen.Dispose()
             Catch ex As Exception
+                Throw
             End Try
         End If
 

@@ -194,6 +194,7 @@ Partial Public Class cntDTC
                 wr.Flush()
                 wr.Dispose()
             Catch ex As System.Exception
+                Throw
             End Try
 
         End If

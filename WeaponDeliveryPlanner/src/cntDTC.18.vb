@@ -393,14 +393,14 @@ Partial Public Class cntDTC
             Next
             Try
                 ' CreateText truncates the existing file and writes it back as UTF-8. If the write
-                ' fails the error is swallowed, and the load goes on against the file as it then
-                ' stands.
+                ' fails the error reaches the caller, and the load does not go on.
                 Dim objFileSW As IO.StreamWriter = IO.File.CreateText(fName)
                 objFileSW.Write(strEwsText)
                 objFileSW.Flush()
                 objFileSW.Dispose()
 
             Catch ex As Exception
+                Throw
             End Try
 
         End If

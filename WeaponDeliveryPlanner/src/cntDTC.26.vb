@@ -512,15 +512,14 @@ Partial Public Class cntDTC
             For x = 0 To WholeFile.Length - 1
                 newFile = newFile & vbNewLine & WholeFile(x)
             Next
-            ' Write errors are swallowed. If writing fails, the file is left as it was and the
-            ' caller is not told.
+            ' Write errors reach the caller, so the load does not go on.
             Try
                 Dim writer As System.IO.StreamWriter = System.IO.File.CreateText(fName)
                 writer.Write(newFile)
                 writer.Flush()
                 writer.Dispose()
             Catch ex As Exception
-
+                Throw
             End Try
 
         End If

@@ -301,13 +301,14 @@ Partial Public Class cntDTC
             Next
             'Write file with [Radio] header at the beginning
             Try
-                ' CreateText truncates the file and writes UTF-8. A failed write is ignored, and
-                ' loading continues on the unchanged file.
+                ' CreateText truncates the file and writes UTF-8. A failed write reaches the
+                ' caller, and loading does not go on.
                 Dim objFile As StreamWriter = File.CreateText(fName)
                 objFile.Write(strSave)
                 objFile.Flush()
                 objFile.Dispose()
             Catch ex As Exception
+                Throw
             End Try
         End If
         Return blnRadio
