@@ -40,8 +40,8 @@ Partial Public Class cntDTC
 
         'EWS program 1
         Try
-            Dim aln As Integer = fclsMain.CampEWS.Program.Length
-            If IsNothing(fclsMain.CampEWS.Program) Or fclsMain.CampEWS.Program.Length < 6 Then
+            Dim aln As Integer = If(IsNothing(fclsMain.CampEWS.Program), 0, fclsMain.CampEWS.Program.Length)
+            If IsNothing(fclsMain.CampEWS.Program) OrElse fclsMain.CampEWS.Program.Length < 6 Then
                 ' Pads the program array to six entries so that indexes 0 to 5 exist for the
                 ' blocks below. Longer arrays are kept as they are, and entries past the sixth are
                 ' not shown.
