@@ -11,10 +11,13 @@ Partial Public Class cntDTC
         fclsMain.CampEWS.Reqctr = chbREQCTR.CheckState
         fclsMain.CampEWS.Bingo = chbBingo.CheckState
         fclsMain.CampEWS.Fdbk = chbFeedback.CheckState
-        ' Unlike the program fields below, the bingo boxes have no fallback to 0. CByte throws on
-        ' empty or non-numeric text and on values outside 0 to 255.
-        fclsMain.CampEWS.FlareBingo = CByte(mxtBingo_Flare.Text)
-        fclsMain.CampEWS.ChaffBingo = CByte(mxtBingo_Chaff.Text)
+        ' Like the program fields below, the bingo boxes fall back to 0. Empty or non-numeric text
+        ' and values outside 0 to 255 are stored as 0.
+        Dim bytBingo As Byte
+        Byte.TryParse(mxtBingo_Flare.Text, bytBingo)
+        fclsMain.CampEWS.FlareBingo = bytBingo
+        Byte.TryParse(mxtBingo_Chaff.Text, bytBingo)
+        fclsMain.CampEWS.ChaffBingo = bytBingo
         Dim strTmp As String
 
         ' Each program field starts from "0", so empty or non-numeric text is stored as 0 rather
