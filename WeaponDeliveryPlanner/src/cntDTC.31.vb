@@ -339,10 +339,10 @@ Partial Public Class cntDTC
                 ' E gives 092 M, and with 3 W (-3) gives 098 M.
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_1.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_1.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -438,10 +438,10 @@ Partial Public Class cntDTC
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_2.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_2.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -510,10 +510,10 @@ Partial Public Class cntDTC
 
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_3.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_3.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -602,10 +602,10 @@ Partial Public Class cntDTC
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_4.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = Math.Round(strRWYcrs, 0)
+                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
                 lblCRS_Val_4.Text = Format(strRWYcrs, "000") + "º"
             End If
 

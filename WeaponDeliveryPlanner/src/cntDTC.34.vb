@@ -250,7 +250,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = Math.Round(rwsV, 0)
+                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If rwy23 <> "" Then
@@ -260,7 +260,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = Math.Round(rwsV, 0)
+                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If rwy32 <> "" Then
@@ -270,7 +270,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = Math.Round(rwsV, 0)
+                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If rwy14 <> "" Then
@@ -280,7 +280,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = Math.Round(rwsV, 0)
+                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 ' When no runway has an ILS frequency, only the runway number falls back to
@@ -299,7 +299,7 @@ Partial Public Class cntDTC
                         If fclsMain.blnGotMagVar = True Then
                             rwsV -= magV
                         End If
-                        rwsV = Math.Round(rwsV, 0)
+                        rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                         fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                         Exit For
                     End If

@@ -232,7 +232,7 @@ Partial Public Class cntDTC
                     ' whole degrees.
                     coarse = coarse - magVar
                 End If
-                coarse = System.Math.Round(coarse, 0)
+                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             If rwy3 <> "" Then
@@ -242,7 +242,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = System.Math.Round(coarse, 0)
+                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             If rwy2 <> "" Then
@@ -252,7 +252,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = System.Math.Round(coarse, 0)
+                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             'nb for the moment, no sceanarios with 5 runways
@@ -263,7 +263,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = System.Math.Round(coarse, 0)
+                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             ' If RWY is still empty after the checks above, the first runway's number fills
@@ -282,7 +282,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         coarse = coarse - magVar
                     End If
-                    coarse = System.Math.Round(coarse, 0)
+                    coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
                     Exit For
                 End If
