@@ -277,14 +277,14 @@ Partial Public Class cntDTC
         TrackToDefPPt = Convert.ToSingle(objC.Track(toMatrix, fromMatrix))
 
         'Calculates correct bearing to runway ends.
-        If RunwayHdg < 90 And TrackFromDefPPt > 270 Then DiffA = Abs(RunwayHdg - (360 - TrackFromDefPPt)) _
-            Else If RunwayHdg > 270 And TrackFromDefPPt < 90 Then DiffA = Abs(360 - RunwayHdg - TrackFromDefPPt) _
+        If RunwayHdg < 90 And TrackFromDefPPt > 270 Then DiffA = Abs(RunwayHdg + (360 - TrackFromDefPPt)) _
+            Else If RunwayHdg > 270 And TrackFromDefPPt < 90 Then DiffA = Abs(360 - RunwayHdg + TrackFromDefPPt) _
             Else DiffA = Abs(RunwayHdg - TrackFromDefPPt)
 
         ' This is the same comparison for the reverse track. The first two branches handle a
         ' heading and a track that lie on opposite sides of north.
-        If RunwayHdg < 90 And TrackToDefPPt > 270 Then DiffB = Abs(RunwayHdg - (360 - TrackToDefPPt)) _
-            Else If RunwayHdg > 270 And TrackToDefPPt < 90 Then DiffB = Abs(360 - RunwayHdg - TrackToDefPPt) _
+        If RunwayHdg < 90 And TrackToDefPPt > 270 Then DiffB = Abs(RunwayHdg + (360 - TrackToDefPPt)) _
+            Else If RunwayHdg > 270 And TrackToDefPPt < 90 Then DiffB = Abs(360 - RunwayHdg + TrackToDefPPt) _
             Else DiffB = Abs(RunwayHdg - TrackToDefPPt)
 
         ' If the track from the first end's midpoint toward the second end is closer to the runway
