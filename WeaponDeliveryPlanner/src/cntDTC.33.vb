@@ -52,7 +52,7 @@ Partial Public Class cntDTC
         Dim blnAlternate As Boolean
         blnAlternate = False
 
-        btnChart.Enabled = True
+        btnChart.Enabled = False
 ' The search order is PNG then GIF in the chart folder, then PNG then GIF in Charts; the first
 ' file that exists wins. If none exists, strLayoutLoc keeps the last path tried. ProgramPath is
 ' joined with "\Charts\" directly, so it must not end in a backslash.
@@ -94,6 +94,8 @@ TryAgain:
                 GoTo TryAgain
             End If
         End If
+        ' The chart form draws a ground chart when no file is found, so the button stays enabled.
+        btnChart.Enabled = True
 
         ' Parking chart paths are resolved again on every call.
         ParkingLoc1()
