@@ -57,6 +57,8 @@ Partial Public Class cntDTC
                                 ' to feet; a cell of 12 becomes 12.5 km.
                                 AirportX = (CType(fclsMain.UnitTable(carrierUnitPtr), BMSUtils.CampaignBase).y + 0.5F) * P.KM_TO_FT
                                 AirportY = (CType(fclsMain.UnitTable(carrierUnitPtr), BMSUtils.CampaignBase).x + 0.5F) * P.KM_TO_FT
+                                fclsMain.cntDataCard.tblApt(0).X = AirportX
+                                fclsMain.cntDataCard.tblApt(0).Y = AirportY
                             End If
                         End If
                     End If
@@ -237,9 +239,10 @@ Partial Public Class cntDTC
 
             ' Rwy "0" means pick the runway automatically. The four checks run from index 3 down
             ' to 0 and each one overwrites the last, so the lowest-indexed runway with an ILS
-            ' frequency wins.
+            ' frequency wins; runway(0) is taken too when no runway has one.
             If Rwy = "0" Then
-                If rwy41 <> "" Then
+                fclsMain.cntDataCard.tblApt(0).RWY = ""
+                If rwy41 <> "" AndAlso rwy41 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(3).nr, String)
                     ' Dividing by 100 turns the stored value into MHz, e.g. 10890 becomes 108.9.
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq / 100, Single)
@@ -253,7 +256,7 @@ Partial Public Class cntDTC
                     rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
-                If rwy23 <> "" Then
+                If rwy23 <> "" AndAlso rwy23 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(2).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(2).ilsFreq / 100, Single)
                     rwsV = fclsMain.AirportTable(AptRow).runway(2).coarse
@@ -263,7 +266,7 @@ Partial Public Class cntDTC
                     rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
-                If rwy32 <> "" Then
+                If rwy32 <> "" AndAlso rwy32 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(1).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(1).ilsFreq / 100, Single)
                     rwsV = fclsMain.AirportTable(AptRow).runway(1).coarse
@@ -273,7 +276,7 @@ Partial Public Class cntDTC
                     rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
-                If rwy14 <> "" Then
+                If (rwy14 <> "" AndAlso rwy14 <> "0") OrElse fclsMain.cntDataCard.tblApt(0).RWY = "" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(0).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(0).ilsFreq / 100, Single)
                     rwsV = fclsMain.AirportTable(AptRow).runway(0).coarse
@@ -283,8 +286,8 @@ Partial Public Class cntDTC
                     rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
-                ' When no runway has an ILS frequency, only the runway number falls back to
-                ' runway(0). ILS and ILS_Crs keep whatever they held before.
+                ' RWY is still empty here only when the runway picked has no number; then only the
+                ' runway number falls back to runway(0).
                 If fclsMain.cntDataCard.tblApt(0).RWY = "" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(0).nr, String)
                 End If

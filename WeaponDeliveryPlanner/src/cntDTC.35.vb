@@ -219,9 +219,11 @@ Partial Public Class cntDTC
             magVar = fclsMain.GetMagVar(PosAirportID)
         End If
         ' Runways are checked from the fourth slot down to the first, and each hit overwrites
-        ' the card. The lowest slot with an ILS frequency therefore ends up on the card.
+        ' the card. The lowest slot with an ILS frequency therefore ends up on the card; the
+        ' first slot is taken too when no runway has one.
         If Rwy = "0" Then  'find last ils with actual ils freq
-            If rwy4 <> "" Then
+            fclsMain.cntDataCard.tblApt(1).RWY = ""
+            If rwy4 <> "" AndAlso rwy4 <> "0" Then
                 fclsMain.cntDataCard.tblApt(1).RWY = New String(fclsMain.AirportTable(AptRow).runway(3).nr)
                 ' ILS frequencies are stored scaled by 100, so 10990 becomes 109.9.
                 fclsMain.cntDataCard.tblApt(1).ILS = fclsMain.AirportTable(AptRow).runway(3).ilsFreq / 100
@@ -235,7 +237,7 @@ Partial Public Class cntDTC
                 coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
-            If rwy3 <> "" Then
+            If rwy3 <> "" AndAlso rwy3 <> "0" Then
                 fclsMain.cntDataCard.tblApt(1).RWY = New String(fclsMain.AirportTable(AptRow).runway(2).nr)
                 fclsMain.cntDataCard.tblApt(1).ILS = fclsMain.AirportTable(AptRow).runway(2).ilsFreq / 100
                 coarse = fclsMain.AirportTable(AptRow).runway(2).coarse
@@ -245,7 +247,7 @@ Partial Public Class cntDTC
                 coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
-            If rwy2 <> "" Then
+            If rwy2 <> "" AndAlso rwy2 <> "0" Then
                 fclsMain.cntDataCard.tblApt(1).RWY = New String(fclsMain.AirportTable(AptRow).runway(1).nr)
                 fclsMain.cntDataCard.tblApt(1).ILS = fclsMain.AirportTable(AptRow).runway(1).ilsFreq / 100
                 coarse = fclsMain.AirportTable(AptRow).runway(1).coarse
@@ -256,7 +258,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             'nb for the moment, no sceanarios with 5 runways
-            If rwy1 <> "" Then
+            If (rwy1 <> "" AndAlso rwy1 <> "0") OrElse fclsMain.cntDataCard.tblApt(1).RWY = "" Then
                 fclsMain.cntDataCard.tblApt(1).RWY = New String(fclsMain.AirportTable(AptRow).runway(0).nr)
                 fclsMain.cntDataCard.tblApt(1).ILS = fclsMain.AirportTable(AptRow).runway(0).ilsFreq / 100
                 coarse = fclsMain.AirportTable(AptRow).runway(0).coarse

@@ -248,10 +248,11 @@ Partial Public Class cntDTC
         End If
 
         ' Runways are checked from index 3 down to 0, and each block overwrites the card, so the
-        ' lowest-indexed runway with an ILS frequency wins. Reordering these blocks changes which
-        ' runway is shown.
+        ' lowest-indexed runway with an ILS frequency wins, and index 0 also when none has one.
+        ' Reordering these blocks changes which runway is shown.
         If Rwy = "0" Then
-            If lTemp4 <> "" Then
+            fclsMain.cntDataCard.tblApt(2).RWY = ""
+            If lTemp4 <> "" AndAlso lTemp4 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(3).nr)
                 ' The frequency string is divided numerically, so "10950" becomes 109.5.
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(3).ilsFreq / 100
@@ -263,7 +264,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
-            If lTemp3 <> "" Then
+            If lTemp3 <> "" AndAlso lTemp3 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(2).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(2).coarse
@@ -272,7 +273,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
-            If lTemp2 <> "" Then
+            If lTemp2 <> "" AndAlso lTemp2 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(1).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(1).coarse
@@ -281,7 +282,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
-            If lTemp <> "" Then
+            If (lTemp <> "" AndAlso lTemp <> "0") OrElse fclsMain.cntDataCard.tblApt(2).RWY = "" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(0).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(0).coarse
@@ -290,8 +291,8 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
-            ' With no ILS runway, only the runway number falls back to runway 0. ILS and course
-            ' keep their current values.
+            ' RWY is still empty here only when the runway picked has no number; then only the
+            ' runway number falls back to runway 0.
             If fclsMain.cntDataCard.tblApt(2).RWY = "" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(0).nr)
             End If
