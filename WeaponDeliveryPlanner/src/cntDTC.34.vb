@@ -333,7 +333,7 @@ Partial Public Class cntDTC
                 strY = Trim(strY)
             End If
             chrFirst = Mid(strX, 1, 1)
-            If IsNumeric(strX) = False Then
+            If IsNumeric(chrFirst) = False Then
                 strX = Mid(strX, 2, lngMinutes)
                 strX = Trim(strX)
             End If

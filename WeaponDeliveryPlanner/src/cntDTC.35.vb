@@ -35,6 +35,8 @@ Partial Public Class cntDTC
                         ' before scaling, so a value of 10 becomes 10.5 * KM_TO_FT feet.
                         x = (fclsMain.UnitTable(carrierRow).y + 0.5F) * P.KM_TO_FT
                         y = (fclsMain.UnitTable(carrierRow).x + 0.5F) * P.KM_TO_FT
+                        fclsMain.cntDataCard.tblApt(1).X = x
+                        fclsMain.cntDataCard.tblApt(1).Y = y
                     End If
                 End If
             Else 'reset tcn and latlon, removes them only
@@ -305,7 +307,7 @@ Partial Public Class cntDTC
             Latstring = Trim(Latstring)
         End If
         FirstCharLon = CChar(Mid(Lonstring, 1, 1))
-        If IsNumeric(Lonstring) = False Then
+        If IsNumeric(FirstCharLon) = False Then
             Lonstring = Mid(Lonstring, 2, lonLen)
             Lonstring = Trim(Lonstring)
         End If

@@ -328,8 +328,8 @@ Partial Public Class cntDTC
             strNorth = Trim(strNorth)
         End If
 
-        ' The whole string is tested here, not only its first character.
-        If IsNumeric(strEast) = False Then
+        ' The same first-character test for the longitude.
+        If IsNumeric(CChar(Mid(strEast, 1, 1))) = False Then
             strEast = Mid(strEast, 2, intLenEast)
             strEast = Trim(strEast)
         End If
