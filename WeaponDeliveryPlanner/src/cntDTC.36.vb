@@ -63,6 +63,8 @@ Partial Public Class cntDTC
 
                         sglX = (fclsMain.UnitTable(intCountryTableRow).y + 0.5) * P.KM_TO_FT
                         sglY = (fclsMain.UnitTable(intCountryTableRow).x + 0.5) * P.KM_TO_FT
+                        fclsMain.cntDataCard.tblApt(2).X = sglX
+                        fclsMain.cntDataCard.tblApt(2).Y = sglY
                     End If
                 End If
             Else
