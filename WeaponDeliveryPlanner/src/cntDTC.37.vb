@@ -49,7 +49,7 @@ Partial Public Class cntDTC
                     fclsMain.CampRadio.UHF(7) = Freqs.ApproachUHF
                     fclsMain.CampRadio.UHF(8) = Freqs.UHF
                     fclsMain.CampRadio.UHF(9) = Freqs.GroundUHF
-                    fclsMain.CampRadio.VHF(10) = Freqs.VHF
+                    fclsMain.CampRadio.VHF(7) = Freqs.VHF
                 End If
             End If
         End If
@@ -62,7 +62,7 @@ Partial Public Class cntDTC
                     fclsMain.CampRadio.UHF(10) = Freqs.ApproachUHF
                     fclsMain.CampRadio.UHF(11) = Freqs.UHF
                     fclsMain.CampRadio.UHF(12) = Freqs.GroundUHF
-                    fclsMain.CampRadio.VHF(3) = Freqs.VHF
+                    fclsMain.CampRadio.VHF(10) = Freqs.VHF
                 End If
             End If
         End If
