@@ -308,14 +308,14 @@ Partial Public Class cntDTC
 
     ''' <summary>
     ''' Returns the heading of the objective whose campId matches, folded into the range -180 to 180
-    ''' and rounded to whole degrees. It returns 0 when there is no objective table or the version
-    ''' gate fails.
+    ''' and rounded to whole degrees. It returns 0 when there is no objective table, no objective
+    ''' matches or the version gate fails.
     ''' </summary>
     Private Function GetAbRotation(ByVal CampId As Integer) As Single
         ' Nothing gives a Single its default value of 0, which is the fallback result.
         Dim sngRot As Single = Nothing
         Dim sngRotBMS As Single
-        Dim intArrayNr As Integer
+        Dim intArrayNr As Integer = -1
 
         If fclsMain.ObjectiveTable Is Nothing Then
             Return sngRot
