@@ -13,9 +13,11 @@ Partial Public Class cntDTC
         ' Every branch sets all four buttons and the label, so the screen never keeps the previous
         ' profile's button disabled.
         Select Case strProfile
-            ' Clears the offsets rather than copying from a stored profile. Modesel is not
-            ' assigned here, so it keeps the value left by the previously applied profile.
+            ' Clears the offsets rather than copying from a stored profile. Modesel is reset to
+            ' its default value, so no mode from the previously applied profile remains.
             Case "None"
+                fclsMain.CampNavOffsets.Modesel = Nothing
+
                 fclsMain.CampNavOffsets.VIP.Stpt = 0
                 fclsMain.CampNavOffsets.VIP.Bearing = 0
                 fclsMain.CampNavOffsets.VIP.Range = 0
