@@ -30,7 +30,7 @@ Partial Public Class cntDTC
         Else
             cboPower.SelectedIndex = 0
         End If
-        If fclsMain.CampAGM.Mav_AutoPwrDir > 0 Then
+        If fclsMain.CampAGM.Mav_AutoPwrDir > 0 And fclsMain.CampAGM.Mav_AutoPwrDir < 5 Then
             ' The stored direction is one-based and the list is zero-based. A stored 1 selects
             ' item 0 and a stored 4 selects item 3. Zero or a negative value selects the first
             ' item.
@@ -175,6 +175,7 @@ Partial Public Class cntDTC
         Else
             cboP2_SGL_PAIR.SelectedIndex = 0
         End If
+        fclsMain.cntDataCard.strSglPair2 = cboP2_SGL_PAIR.Text
         ' This copies the profile 2 fuze text chosen above.
         fclsMain.cntDataCard.strFuse2 = cboP2_Fuze.Text
 
