@@ -552,7 +552,7 @@ Partial Public Class cntDTC
             lblVelocity.ForeColor = Color.White
             lblAlt.ForeColor = Color.White
             cboColor.Enabled = True
-            txtBrightness.ForeColor = Color.Gray
+            txtBrightness.Enabled = True
             cboSymWheelPos.Enabled = True
             cboScales.Enabled = True
             cboFPM.Enabled = True
@@ -569,7 +569,7 @@ Partial Public Class cntDTC
             lblVelocity.ForeColor = Color.Gray
             lblAlt.ForeColor = Color.Gray
             cboColor.Enabled = False
-            txtBrightness.ForeColor = Color.Gray
+            txtBrightness.Enabled = False
             cboSymWheelPos.Enabled = False
             cboScales.Enabled = False
             cboFPM.Enabled = False
