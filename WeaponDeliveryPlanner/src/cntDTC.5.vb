@@ -41,6 +41,8 @@ Partial Public Class cntDTC
             Call fclsMain.Draw(False)
         End If
 
+        frmC.Dispose()
+
     End Sub
 
     ''' <summary>
@@ -115,6 +117,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -161,6 +164,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -204,6 +208,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -247,6 +252,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -290,6 +296,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -332,6 +339,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -374,6 +382,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -417,6 +426,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -460,6 +470,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -503,6 +514,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -546,6 +558,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -589,6 +602,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -632,6 +646,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -675,6 +690,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -718,6 +734,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -761,6 +778,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -804,6 +822,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then
@@ -851,6 +870,7 @@ Partial Public Class cntDTC
         End If
 
         Call LabelVisCheckLine()
+        If Not blnDialogOK Then Exit Sub
 
         'Remark the change
         If blnCamp_TE Then

@@ -43,8 +43,10 @@ Partial Public Class cntDTC
             End If
 
         End If
-        ' Runs whether or not ChangeLine reported a change, as does the save-flag update below.
+        ' Runs whether or not ChangeLine reported a change; the save-flag update below runs only on
+        ' a change.
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -82,6 +84,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -119,6 +122,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -156,6 +160,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -193,6 +198,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -230,6 +236,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
+        If Not y Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
