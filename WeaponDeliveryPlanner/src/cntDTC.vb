@@ -294,13 +294,12 @@ DoNone:
                         ' A line needs at least three comma-separated fields, and any fields after
                         ' the third are ignored. For example, "ABC,12,X" gives System "ABC", Code
                         ' 12 and Symbol "X".
-                        If strArray.Count >= 3 Then
+                        If strArray.Count >= 3 AndAlso IsNumeric(strArray(1)) Then
                             '//Add line to array
                             ReDim Preserve HarmSystems(HarmSystems.Length)
                             HarmSystems(HarmSystems.Length - 1).System = strArray(0)
-                            ' CInt throws on a code that is not numeric. The empty Catch then ends
-                            ' the whole read. Entries added before that line are kept, and all
-                            ' later lines are silently dropped.
+                            ' A line whose code is not numeric is skipped, and reading goes on
+                            ' with the next line.
                             HarmSystems(HarmSystems.Length - 1).Code = CInt(strArray(1))
                             HarmSystems(HarmSystems.Length - 1).Symbol = strArray(2)
                         End If
@@ -308,10 +307,10 @@ DoNone:
                 Loop
 
             Catch ex As Exception
-
+                MsgBox("Error reading " & strPath & ": " & ex.Message)
             End Try
 
-            ' This is reached even after a parse error, because the Catch swallows the exception.
+            ' This is reached even after a read error, because the Catch handles the exception.
             fileData.Flush()
             fileData.Close()
         End If
