@@ -1592,9 +1592,9 @@ Partial Public Class cntDataCard
             ' Dive Angle
             ' *****************************
             Text = INI.INIRead(fName, "Attack", "DA") '#DA
-            ' Only the last two characters are kept; for example "045" gives "45". The text needs
-            ' at least two characters, because Mid requires a start of 1 or more.
-            Text = Mid(Text, Text.Length - 1, 2)
+            ' Only the last two characters are kept; for example "045" gives "45". Shorter text
+            ' is taken as it is, because Mid requires a start of 1 or more.
+            Text = Mid(Text, Math.Max(Text.Length - 1, 1), 2)
             If IsNumeric(Text) Then
                 ' A non-numeric remainder leaves the bar as it was. ChangeDiveAngle still runs
                 ' either way, like every Change call after the other bars.
@@ -1648,8 +1648,8 @@ Partial Public Class cntDataCard
             ' *****************************
             Text = INI.INIRead(fName, "Attack", "G") '#G
             ' Only the last character is used, multiplied by 10. So a stored 6 gives 60 and a
-            ' stored 12 gives 20. The text must not be empty, since Mid rejects a start of 0.
-            Text = Mid(Text, Text.Length, 1)
+            ' stored 12 gives 20. Empty text stays empty, since Mid rejects a start of 0.
+            Text = Mid(Text, Math.Max(Text.Length, 1), 1)
             If IsNumeric(Text) Then
                 fclsMain.cntPopUp.trbG.Value = CInt(Text * 10)
             End If
@@ -1660,10 +1660,10 @@ Partial Public Class cntDataCard
             ' *****************************
             Text = INI.INIRead(fName, "Attack", "Turn") '#Turn
             ' LastIndexOf returns -1 when there is no slash, and Mid rejects a negative count, so
-            ' the Turn value must contain a slash. Only the trimmed part before the slash is
-            ' compared.
+            ' a Turn value without a slash gives empty text. Only the trimmed part before the
+            ' slash is compared.
             intText = Text.LastIndexOf("/")
-            strPush = Trim(Mid(Text, 1, intText))
+            strPush = Trim(Mid(Text, 1, Math.Max(intText, 0)))
             ' Only exactly "Right" gives 1; any other text gives 0.
             If strPush = "Right" Then
                 fclsMain.cntPopUp.trbTurn.Value = 1
