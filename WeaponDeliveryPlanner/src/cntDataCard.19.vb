@@ -12,7 +12,7 @@ Partial Public Class cntDataCard
     Inherits UserControl
 
     Private Sub btnDepChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepChart.Click
-        Dim oChart As New fclsChart
+        Dim oChart As fclsChart
         Dim intAptID As Integer
         Dim intAptRow As Integer
         Dim strChartFolder As String
@@ -28,6 +28,7 @@ Partial Public Class cntDataCard
             fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(0).Name
+            oChart = New fclsChart
             ' Charts are looked up under ProgramPath\Charts\<country>\<airport>\, using the name
             ' exactly as it appears in tblApt.
             strChartFolder = fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & strAirportName & "\"
@@ -48,7 +49,7 @@ Partial Public Class cntDataCard
         End If
     End Sub
     Private Sub btnArrChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArrChart.Click
-        Dim oChart As New fclsChart
+        Dim oChart As fclsChart
         Dim intAptID As Integer
         Dim intAptRow As Integer
         Dim strChartFolder As String
@@ -65,6 +66,7 @@ Partial Public Class cntDataCard
             fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(1).Name
+            oChart = New fclsChart
             strChartFolder = fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & strAirportName & "\"
             fclsMain.strLayoutLoc = strChartFolder & L.FixName(fclsMain.AirportTable(intAptRow).layout) & ".png"
             fclsMain.strParkingLoc1 = strChartFolder & L.FixName(fclsMain.AirportTable(intAptRow).runway(0).ParkingChart) & ".png"
@@ -78,7 +80,7 @@ Partial Public Class cntDataCard
         End If
     End Sub
     Private Sub btnAltnChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAltnChart.Click
-        Dim oChart As New fclsChart
+        Dim oChart As fclsChart
         Dim intAptID As Integer
         Dim intAptRow As Integer
         Dim strChartFolder As String
@@ -95,6 +97,7 @@ Partial Public Class cntDataCard
             fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(2).Name
+            oChart = New fclsChart
             strChartFolder = fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & strAirportName & "\"
             fclsMain.strLayoutLoc = strChartFolder & L.FixName(fclsMain.AirportTable(intAptRow).layout) & ".png"
             fclsMain.strParkingLoc1 = strChartFolder & L.FixName(fclsMain.AirportTable(intAptRow).runway(0).ParkingChart) & ".png"
