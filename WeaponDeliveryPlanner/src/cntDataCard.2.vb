@@ -225,8 +225,13 @@ Partial Public Class cntDataCard
         Grafik.DrawString("APP", fntPrinter, brsBlack, 494, 88)
 
         ' Assigning the new bitmap makes the panel repaint with the renamed columns.
+        Dim imgOld As Image = pnlPage_1.BackgroundImage
         pnlPage_1.BackgroundImage = bmpDatacardtemp
         Grafik.Dispose()
+        brsBlack.Dispose()
+        brsGrey.Dispose()
+        fntPrinter.Dispose()
+        If imgOld IsNot Nothing AndAlso imgOld IsNot bmpDatacardtemp Then imgOld.Dispose()
     End Sub
 
 
