@@ -451,10 +451,14 @@ Partial Public Class cntDataCard
         If PriStrikeStpt = -1 Then
             Dim fTgtSel As New fclsTargetSelection
             Dim Ergebnis As DialogResult = fTgtSel.ShowDialog()
-            If Not Ergebnis = Windows.Forms.DialogResult.OK Then Exit Sub
+            If Not Ergebnis = Windows.Forms.DialogResult.OK Then
+                fTgtSel.Dispose()
+                Exit Sub
+            End If
             objID = fclsMain.ObjectiveTable(fTgtSel.SelObjective).id
             ObjNrF = fclsMain.GetObjNr(objID)
             objTgtBld = fTgtSel.TgtBld
+            fTgtSel.Dispose()
             blnTarget = False
         Else
             ' With a strike steerpoint, the target comes from that waypoint's TargetID, and the
