@@ -33,11 +33,15 @@ Partial Public Class cntDataCard
         If Not SecStrikeStpt <> -1 Then
             Dim fclsSecStrike As fclsTargetSelection
             fclsSecStrike = New fclsTargetSelection
-            If fclsSecStrike.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+            If fclsSecStrike.ShowDialog <> Windows.Forms.DialogResult.OK Then
+                fclsSecStrike.Dispose()
+                Exit Sub
+            End If
 
             id = CType(fclsMain.ObjectiveTable(fclsSecStrike.SelObjective), CampaignBase).id
             intTgtNr = fclsMain.GetObjNr(id)
             intFeature = fclsSecStrike.TgtBld
+            fclsSecStrike.Dispose()
             blnCampTarget = False
         Else
             id = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(SecStrikeStpt).TargetID
