@@ -73,7 +73,7 @@ Partial Public Class cntDataCard
         lblAtis2.Text = ""
 
         ' Exceptions are swallowed here. The steps after End Try still run, and Atis1 and Atis2
-        ' keep whatever they held before, because only the labels are cleared above.
+        ' are cleared in the Catch so no earlier report is shown as current.
         Try
 
             With TargetCell
@@ -295,6 +295,8 @@ Partial Public Class cntDataCard
             End If
 
         Catch ex As Exception
+            Atis1 = ""
+            Atis2 = ""
         End Try
 
         ' These calls are outside the Try, so the performance control is recalculated even when
@@ -544,6 +546,8 @@ Partial Public Class cntDataCard
             End If
 
         Catch ex As Exception
+            Atis1 = ""
+            Atis2 = ""
         End Try
 
         fclsMain.cntPerformance.QnhHpa()
@@ -583,7 +587,7 @@ Partial Public Class cntDataCard
         If HedDez >= 5 Then RNr = RNr + 1
 
         ' Results below 10 get a leading zero so the runway name always has two digits.
-        If TempHed >= 0.5 And TempHed < 10 Then
+        If TempHed >= 0.5 And RNr < 10 Then
             RName = "0" & RNr
         ElseIf TempHed < 0.5 Or TempHed > 35.5 Then
             RName = "36"
@@ -726,7 +730,7 @@ Partial Public Class cntDataCard
 
             ' TMP
             Dewpoint = GetDPOld(WT, Temp)
-            TMP = Temp & "/ " & Dewpoint & " "
+            TMP = Temp & "/" & Dewpoint & " "
 
             If blnVersion = True Then
 
