@@ -440,6 +440,11 @@ Partial Public Class cntDataCard
             MovedFcstTime = Time - (31 * L.CampaignMinutes)
 
             AtisTime = Me.AtisTime(MovedFcstTime)
+            If (fclsMain.MinorPart >= 35) And (fclsMain.Build >= 20383) Then
+                AtisTime = AtisTime & "Z "
+            Else
+                AtisTime = AtisTime & "LT "
+            End If
             TimeOfDay = Me.TimeOfDayGeneral(MovedFcstTime)
 
             CumulusHeight = GetCumulusHeight(WxType, PsnAscl, LocalWx)
@@ -538,7 +543,7 @@ Partial Public Class cntDataCard
         PsnAscl.Y = (GridLoc.Y + 0.5F) * L.KM_TO_FT
         'dont shift any thing, if no edge is adjecent to player psn
         'return unchanged gridloc
-        Dim SecondsFmap2Now As Single = CSng(currTime - MapTime)
+        Dim SecondsFmap2Now As Single = CSng(CLng(currTime) - CLng(MapTime))
         Dim MinutesFmap2Now As Single = SecondsFmap2Now / L.CampaignSeconds
         Dim NmToTravel As Single = MinutesFmap2Now / (1 / L.KNOTS_TO_FTPSEC)
         Dim moveKnots = Me.BasicWeather
@@ -594,6 +599,15 @@ Partial Public Class cntDataCard
         If sMinute < 25 Then
             sMinute = "55"
             sHour = sHour - 1
+            If sHour < 0 Then
+                sHour = 23
+                day = day - 1
+                If day < 10 Then
+                    str = "0" & day
+                Else
+                    str = day
+                End If
+            End If
             If sHour < 10 Then
                 sHour = "0" & sHour
             End If
@@ -630,6 +644,15 @@ Partial Public Class cntDataCard
         End If
         If sMinute < 25 Then
             sHour = sHour - 1
+            If sHour < 0 Then
+                sHour = 23
+                day = day - 1
+                If day < 10 Then
+                    str = "0" & day
+                Else
+                    str = day
+                End If
+            End If
             If sHour < 10 Then
                 sHour = "0" & sHour
             End If
@@ -639,7 +662,7 @@ Partial Public Class cntDataCard
     End Function
     ''' <summary>
     ''' Picks the 12-hour validity period whose start is the last 6-hour boundary. Hour 14 on day 5
-    ''' gives "0512/0524 ". Hours 19 to 23 run into day+1, which is not wrapped at month end.
+    ''' gives "0512/0524 ". Hours 18 to 23 run into day+1, which is not wrapped at month end.
     ''' </summary>
     Private Function TafMainTime(ByVal Time As UInteger) As String
         'time must be sent in fcstime time
@@ -670,14 +693,14 @@ Partial Public Class cntDataCard
             nextday = nday
         End If
 
-        ' Hour 00 falls in no band, so the result is an empty string.
-        If hour > 0 And hour < 7 Then
+        ' Each band starts at a 6-hour boundary, so hour 00 opens the first band.
+        If hour >= 0 And hour < 6 Then
             MainTime = str & "00" & "/" & str & "12" & " "
-        ElseIf hour > 6 And hour < 13 Then
+        ElseIf hour >= 6 And hour < 12 Then
             MainTime = str & "06" & "/" & str & "18" & " "
-        ElseIf hour > 12 And hour < 19 Then
+        ElseIf hour >= 12 And hour < 18 Then
             MainTime = str & "12" & "/" & str & "24" & " "
-        ElseIf hour > 18 And hour < 24 Then
+        ElseIf hour >= 18 And hour < 24 Then
             MainTime = str & "18" & "/" & nextday & "06" & " "
         End If
 
