@@ -21,8 +21,7 @@ Partial Public Class cntDataCard
         If SelFltInPack = 1 Then
             rbnCallsign1.Checked = True
             lblCallsign1.Text = rbnCallsign1.Text
-            ' Only this first slot calls TypeChange after setting the aircraft type. In the other
-            ' four blocks the combo text is set without that call.
+            ' Every slot calls TypeChange after setting the aircraft type, as this first slot does.
             If Packages(0).F16 Then
                 'If it's a F-16, than fill the cntPerformance
                 fclsMain.cntPerformance.cboType.Text = Packages(0).AC_Type
@@ -127,6 +126,7 @@ Partial Public Class cntDataCard
             If Packages(1).F16 Then
                 'If it's a F-16, than fill the cntPerformance
                 fclsMain.cntPerformance.cboType.Text = Packages(1).AC_Type
+                fclsMain.cntPerformance.TypeChange()
             End If 'End If Flight(2).F16 Then
 
             'ATO Info
@@ -211,6 +211,7 @@ Partial Public Class cntDataCard
             If Packages(2).F16 Then
                 'If it's a F-16, than fill the cntPerformance
                 fclsMain.cntPerformance.cboType.Text = Packages(2).AC_Type
+                fclsMain.cntPerformance.TypeChange()
             End If 'End If Flight(2).F16 Then
 
             'ATO Info
@@ -292,6 +293,7 @@ Partial Public Class cntDataCard
             If Packages(3).F16 Then
                 'If it's a F-16, than fill the cntPerformance
                 fclsMain.cntPerformance.cboType.Text = Packages(3).AC_Type
+                fclsMain.cntPerformance.TypeChange()
             End If 'End If Flight(2).F16 Then
 
             'ATO Info
@@ -374,6 +376,7 @@ Partial Public Class cntDataCard
             If Packages(4).F16 Then
                 'If it's a F-16, than fill the cntPerformance
                 fclsMain.cntPerformance.cboType.Text = Packages(4).AC_Type
+                fclsMain.cntPerformance.TypeChange()
             End If 'End If Flight(2).F16 Then
 
             'ATO Info
