@@ -782,10 +782,10 @@ Fill_WP9_Card:
 
         'check for RTB
         If FlightPlan(7).Action = WPAction.RTB Then
-            ' Time, speed and formation are blanked when FlightPlan(7) is RTB.
+            ' Time, speed, altitude and formation are blanked when FlightPlan(7) is RTB.
             lblTOS9.Text = "---"
             txtKias9.Text = "     ---"
-            lblAlt9.Text = lblAltnElv.Text
+            lblAlt9.Text = "---"
             txtFormation9.Text = "     ---"
         Else
 
@@ -795,7 +795,7 @@ Fill_WP9_Card:
                 strTOT = L.GetTime(FlightPlan(8).Arrive)
                 strTOS = L.GetTime(FlightPlan(8).Depart)
                 strTOS = Mid(strTOS, 4, strTOT.Length)
-                lblTOS9.Text = "m" & strTOT & "-" & strTOS
+                lblTOS9.Text = strTOT & "-" & strTOS
             Else
                 lblTOS9.Text = "  " & L.GetTime(FlightPlan(8).Depart)
             End If
@@ -981,7 +981,7 @@ Fill_WP11_Card:
                 strTOT = L.GetTime(FlightPlan(10).Arrive)
                 strTOS = L.GetTime(FlightPlan(10).Depart)
                 strTOS = Mid(strTOS, 4, strTOT.Length)
-                lblTOS11.Text = "m" & strTOT & "-" & strTOS
+                lblTOS11.Text = strTOT & "-" & strTOS
             Else
                 lblTOS11.Text = "  " & L.GetTime(FlightPlan(10).Depart)
             End If
