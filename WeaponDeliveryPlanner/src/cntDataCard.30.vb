@@ -176,9 +176,9 @@ Partial Public Class cntDataCard
             ' 1200 becomes "  1200".
             If fclsMain.cntPerformance.intTakeoffFuel < 1000 Then
                 lblTOFuel.Text = "   " & fclsMain.cntPerformance.intTakeoffFuel
-            ElseIf fclsMain.cntPerformance.intTakeoffFuel > 999 And fclsMain.cntPerformance.intTakeoffFuel < 9999 Then
+            ElseIf fclsMain.cntPerformance.intTakeoffFuel > 999 And fclsMain.cntPerformance.intTakeoffFuel < 10000 Then
                 lblTOFuel.Text = "  " & fclsMain.cntPerformance.intTakeoffFuel
-            ElseIf fclsMain.cntPerformance.intTakeoffFuel > 9999 And fclsMain.cntPerformance.intTakeoffFuel < 99999 Then
+            ElseIf fclsMain.cntPerformance.intTakeoffFuel > 9999 And fclsMain.cntPerformance.intTakeoffFuel < 100000 Then
                 lblTOFuel.Text = " " & fclsMain.cntPerformance.intTakeoffFuel
             Else
                 lblTOFuel.Text = fclsMain.cntPerformance.intTakeoffFuel
@@ -187,9 +187,9 @@ Partial Public Class cntDataCard
 
         If fclsMain.cntPerformance.intBlockFuel < 1000 Then
             lblIntFuel.Text = "   " & fclsMain.cntPerformance.intBlockFuel
-        ElseIf fclsMain.cntPerformance.intBlockFuel > 999 And fclsMain.cntPerformance.intBlockFuel < 9999 Then
+        ElseIf fclsMain.cntPerformance.intBlockFuel > 999 And fclsMain.cntPerformance.intBlockFuel < 10000 Then
             lblIntFuel.Text = "  " & fclsMain.cntPerformance.intBlockFuel
-        ElseIf fclsMain.cntPerformance.intBlockFuel > 9999 And fclsMain.cntPerformance.intBlockFuel < 99999 Then
+        ElseIf fclsMain.cntPerformance.intBlockFuel > 9999 And fclsMain.cntPerformance.intBlockFuel < 100000 Then
             lblIntFuel.Text = " " & fclsMain.cntPerformance.intBlockFuel
         Else
             lblIntFuel.Text = fclsMain.cntPerformance.intBlockFuel
