@@ -394,10 +394,10 @@ Partial Public Class cntDataCard
                 ClassID = fclsMain.FlightTable(fclsMain.SelFlightNr).loadout(0).WeaponID(i)
                 WCount = fclsMain.FlightTable(fclsMain.SelFlightNr).loadout(0).WeaponCount(i)
                 WdIndex = fclsMain.WeaponDataEntries(ClassID).Index
-                ' Only items whose classInfo_(2) is 4 add their Strength to the external fuel.
+                ' Only items whose classInfo_(2) is 4 add their Strength times their count to the external fuel.
                 ' Only loadout(0) is read.
                 If fclsMain.classTableEntries(WdIndex).vuClassData.classInfo_(2) = 4 Then
-                    FInt = FInt + (fclsMain.WeaponDataEntries(ClassID).Strength)
+                    FInt = FInt + (fclsMain.WeaponDataEntries(ClassID).Strength * WCount)
                 End If
             Next
         End If
