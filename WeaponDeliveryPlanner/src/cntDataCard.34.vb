@@ -34,7 +34,7 @@ Partial Public Class cntDataCard
             Me.FlightPlan(i).Formation = -1
         Next i
         'reset CST table
-        Array.Clear(fclsMain.tblCampSTPT, 0, 23)
+        Array.Clear(fclsMain.tblCampSTPT, 0, 24)
         'now write data
         Me.PriStrikeStpt = -1
         Me.SecStrikeStpt = -1
@@ -467,7 +467,7 @@ Partial Public Class cntDataCard
         Angle = CInt(FlightPlan(Wpt).Heading)
         DirWind = CInt(tblWeather(Index).WindDir)
         Speed = CInt(tblWeather(Index).WindMaxSpdDay)
-        WindComponent = CInt(Math.Cos(Angle - DirWind) * Speed)
+        WindComponent = CInt(Math.Cos((Angle - DirWind) * Math.PI / 180) * Speed)
         Return WindComponent
     End Function
     ''' <summary>
@@ -517,7 +517,7 @@ Partial Public Class cntDataCard
         End If
 
         ' Hier, ganz am ende
-        myBitmap.Dispose()
+        If IsNothing(myBitmap) = False Then myBitmap.Dispose()
     End Function
     ''' <summary>
     ''' saves the left a5 part of the datacard
@@ -562,6 +562,7 @@ Partial Public Class cntDataCard
 
         ' Hier, ganz am ende
         oBitmap.Dispose()
+        nBitmap.Dispose()
     End Function
 
 
