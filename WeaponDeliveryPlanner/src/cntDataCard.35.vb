@@ -250,7 +250,7 @@ Partial Public Class cntDataCard
         ' and the label text after the number is the member's callsign.
         line = line + 28
         If rbnCallsign1.Checked = True Then
-            canCard.DrawString("* 1:" & rbnCallsign1.Text, fntType, sbBlack, x3, line + x2)
+            canCard.DrawString("* 1: " & rbnCallsign1.Text, fntType, sbBlack, x3, line + x2)
         Else
             canCard.DrawString("  1: " & rbnCallsign1.Text, fntType, sbBlack, x3, line + x2)
         End If
@@ -714,6 +714,9 @@ Partial Public Class cntDataCard
 
         ' Ends drawing on the card. The bitmap itself stays valid for the caller.
         canCard.Dispose()
+        fntType.Dispose()
+        sbBlack.Dispose()
+        sbRed.Dispose()
 
         ' Returns the bitmap drawn on the template copy, with the profile picture included when
         ' one was produced.
