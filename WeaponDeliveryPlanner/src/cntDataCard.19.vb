@@ -22,10 +22,10 @@ Partial Public Class cntDataCard
         intAptID = fclsMain.GetAirportID(tblApt(0).Name, fclsMain.ThrDatabaseName)
         intAptRow = fclsMain.GetAirportRow(intAptID)
 
-        ' GetCountryRow stores its result in fclsMain.intCountryRow, so it must run before
+        ' GetCountryRow's result goes to fclsMain.intCountryRow, so it must run before
         ' GetCountryName reads that field.
         If intAptRow >= 0 And intAptRow <= fclsMain.AirportTable.Length Then
-            fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
+            fclsMain.intCountryRow = fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(0).Name
             oChart = New fclsChart
@@ -63,7 +63,7 @@ Partial Public Class cntDataCard
 
         ' Same lookup as the departure chart, but for tblApt(1).
         If intAptRow >= 0 And intAptRow <= fclsMain.AirportTable.Length Then
-            fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
+            fclsMain.intCountryRow = fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(1).Name
             oChart = New fclsChart
@@ -94,7 +94,7 @@ Partial Public Class cntDataCard
 
         ' Same lookup as the departure chart, but for tblApt(2).
         If intAptRow >= 0 And intAptRow <= fclsMain.AirportTable.Length Then
-            fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
+            fclsMain.intCountryRow = fclsMain.GetCountryRow(fclsMain.AirportTable(intAptRow).countryId)
             strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
             strAirportName = tblApt(2).Name
             oChart = New fclsChart

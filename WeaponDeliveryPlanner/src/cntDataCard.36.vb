@@ -217,7 +217,7 @@ Partial Public Class cntDataCard
                 intAptRow = fclsMain.GetAirportRow(intApt)
                 intCountry = fclsMain.AirportTable(intAptRow).countryId
                 intCountryRow = fclsMain.GetCountryRow(intCountry)
-                strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
+                strCountryName = fclsMain.GetCountryName(intCountryRow)
                 ' The chart path is ProgramPath\Charts\<country>\<airport
                 ' name>\<FixName(layout)>.png.
                 If IO.File.Exists(fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & tblApt(0).Name & "\" & L.FixName(fclsMain.AirportTable(intAptRow).layout) & ".png") = True Then btnDepChart.Visible = True
@@ -236,7 +236,7 @@ Partial Public Class cntDataCard
                 intAptRow = fclsMain.GetAirportRow(intApt)
                 intCountry = fclsMain.AirportTable(intAptRow).countryId
                 intCountryRow = fclsMain.GetCountryRow(intCountry)
-                strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
+                strCountryName = fclsMain.GetCountryName(intCountryRow)
                 If IO.File.Exists(fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & tblApt(1).Name & "\" & L.FixName(fclsMain.AirportTable(intAptRow).layout) & ".png") = True Then btnArrChart.Visible = True
 
                 btnArrChart.Visible = True
@@ -253,7 +253,7 @@ Partial Public Class cntDataCard
                 intAptRow = fclsMain.GetAirportRow(intApt)
                 intCountry = fclsMain.AirportTable(intAptRow).countryId
                 intCountryRow = fclsMain.GetCountryRow(intCountry)
-                strCountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
+                strCountryName = fclsMain.GetCountryName(intCountryRow)
                 If IO.File.Exists(fclsMain.ProgramPath & "\Charts\" & strCountryName & "\" & tblApt(2).Name & "\" & L.FixName(fclsMain.AirportTable(intAptRow).layout) & ".png") = True Then btnAltnChart.Visible = True
 
                 btnAltnChart.Visible = True
@@ -315,7 +315,7 @@ Partial Public Class cntDataCard
                 value = 360 - WindDir + Rwy1
             Else
                 If Rwy1 > 270 Then
-                    value = 360 - Rwy1
+                    value = Math.Abs(Rwy1 - WindDir)
                 Else
                     value = Math.Abs(Rwy1 - WindDir)
                 End If
@@ -325,7 +325,7 @@ Partial Public Class cntDataCard
                 value2 = 360 - WindDir + Rwy2
             Else
                 If Rwy2 > 270 Then
-                    value2 = 360 - Rwy2
+                    value2 = Math.Abs(Rwy2 - WindDir)
                 Else
                     value2 = Math.Abs(Rwy2 - WindDir)
                 End If
@@ -341,7 +341,7 @@ Partial Public Class cntDataCard
                     value3 = 360 - WindDir + Rwy3
                 Else
                     If Rwy3 > 270 Then
-                        value3 = 360 - Rwy3
+                        value3 = Math.Abs(Rwy3 - WindDir)
                     Else
                         value3 = Math.Abs(Rwy3 - WindDir)
                     End If
@@ -355,7 +355,7 @@ Partial Public Class cntDataCard
                     value4 = 360 - WindDir + Rwy4
                 Else
                     If Rwy4 > 270 Then
-                        value4 = 360 - Rwy4
+                        value4 = Math.Abs(Rwy4 - WindDir)
                     Else
                         value4 = Math.Abs(Rwy4 - WindDir)
                     End If
@@ -462,6 +462,7 @@ Partial Public Class cntDataCard
             txtTanker1_Notes.Text = ""
             txtTanker1_TCN.Text = ""
             txtTanker1_Loc.Text = ""
+            txtTanker1_UHF.Text = ""
         Else
             Tcn = fclsMain.tblTankerTrack(FirstTanker).Tcn
 
@@ -519,15 +520,15 @@ Partial Public Class cntDataCard
                     num = num + 63
                 End If
                 Tcn2 = num & "Y"
-
-                N = fclsMain.GetFltComm(fclsMain.tblTankerTrack(SecondTanker).Name)
-                If N <> -1 Then
-                    txtTanker2_UHF.Text = Format(CDbl(fclsMain.FltRadio(N).Uhf) / 1000, "#.000")
-                Else
-                    txtTanker2_UHF.Text = ""
-                End If
-
             End If
+
+            N = fclsMain.GetFltComm(fclsMain.tblTankerTrack(SecondTanker).Name)
+            If N <> -1 Then
+                txtTanker2_UHF.Text = Format(CDbl(fclsMain.FltRadio(N).Uhf) / 1000, "#.000")
+            Else
+                txtTanker2_UHF.Text = ""
+            End If
+
             txtTanker2.Text = fclsMain.tblTankerTrack(SecondTanker).Name & " - " & fclsMain.tblTankerTrack(SecondTanker).VehType
 
 
