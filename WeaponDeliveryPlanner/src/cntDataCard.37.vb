@@ -46,7 +46,10 @@ Partial Public Class cntDataCard
             ' The target rectangle is one pixel larger than the bitmap, so the scaled edges reach
             ' the last row and column instead of leaving a faint border.
             g.DrawImage(Picture, 0, 0, bmpPic.Width + 1, bmpPic.Height + 1)
+            g.Dispose()
+            Dim oldImage As Image = picMap.Image
             picMap.Image = bmpPic
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Picture Then oldImage.Dispose()
         End If
     End Sub
 
@@ -324,6 +327,11 @@ Partial Public Class cntDataCard
             fltCounter = fltCounter + font1.Height * 2
         End If
 
+        fbmp.Dispose()
+        BlackBrush.Dispose()
+        font1.Dispose()
+        font2.Dispose()
+        fontHead.Dispose()
         CreateAptSchedule = bmpAll
     End Function
 
@@ -363,7 +371,7 @@ Partial Public Class cntDataCard
                 Packages(0).PushAlt = fclsMain.FlightTable(Packages(0).FltNr).waypoints(Packages(0).PushStpt).GridZ * 10
                 Packages(0).TargetTime = fclsMain.FlightTable(Packages(0).FltNr).waypoints(Packages(0).TargetStpt).Arrive
                 ' A negative hold steerpoint makes CByte throw. That lands in the Catch below,
-                ' which zeroes the push and target values already set.
+                ' which zeroes the push, target and hold values.
                 Packages(0).HoldStpt = CByte(GetFlightHoldStpt(Packages(0).FltNr))
                 ' Index 0 counts as no hold, so a hold on the first steerpoint is reported as
                 ' none.
@@ -381,6 +389,9 @@ Partial Public Class cntDataCard
                 Packages(0).PushTime = 0
                 Packages(0).PushAlt = 0
                 Packages(0).TargetTime = 0
+                Packages(0).HoldStpt = 0
+                Packages(0).HoldStptStr = ""
+                Packages(0).HoldAlt = 0
             End Try
         End If
         If Packages(1).Callsign = Nothing Or Packages(1).Callsign = "" Then
@@ -405,6 +416,9 @@ Partial Public Class cntDataCard
                 Packages(1).PushTime = 0
                 Packages(1).PushAlt = 0
                 Packages(1).TargetTime = 0
+                Packages(1).HoldStpt = 0
+                Packages(1).HoldStptStr = ""
+                Packages(1).HoldAlt = 0
             End Try
         End If
         If Packages(2).Callsign = Nothing Or Packages(2).Callsign = "" Then
@@ -429,6 +443,9 @@ Partial Public Class cntDataCard
                 Packages(2).PushTime = 0
                 Packages(2).PushAlt = 0
                 Packages(2).TargetTime = 0
+                Packages(2).HoldStpt = 0
+                Packages(2).HoldStptStr = ""
+                Packages(2).HoldAlt = 0
             End Try
         End If
         If Packages(3).Callsign = Nothing Or Packages(3).Callsign = "" Then
@@ -453,6 +470,9 @@ Partial Public Class cntDataCard
                 Packages(3).PushTime = 0
                 Packages(3).PushAlt = 0
                 Packages(3).TargetTime = 0
+                Packages(3).HoldStpt = 0
+                Packages(3).HoldStptStr = ""
+                Packages(3).HoldAlt = 0
             End Try
         End If
         If Packages(4).Callsign = Nothing Or Packages(4).Callsign = "" Then
@@ -477,6 +497,9 @@ Partial Public Class cntDataCard
                 Packages(4).PushTime = 0
                 Packages(4).PushAlt = 0
                 Packages(4).TargetTime = 0
+                Packages(4).HoldStpt = 0
+                Packages(4).HoldStptStr = ""
+                Packages(4).HoldAlt = 0
             End Try
         End If
     End Sub
