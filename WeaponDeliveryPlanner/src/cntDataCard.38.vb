@@ -82,6 +82,8 @@ Partial Public Class cntDataCard
                 If Packages(0).TakeOffTime = Nothing Then
                     lblCommTO1.Text = ""
                     lblCommTaxi1.Text = ""
+                    txtCommHoldPt1.Text = ""
+                    txtCommHoldAlt1.Text = ""
                 Else
                     lblCommTO1.Text = L.GetTime(Packages(0).TakeOffTime)
                     ' Taxi time is the take-off time minus TaxiTime, so TaxiTime must be in the
@@ -149,6 +151,8 @@ Partial Public Class cntDataCard
                 If Packages(1).TakeOffTime = Nothing Then
                     lblCommTO2.Text = ""
                     lblCommTaxi2.Text = ""
+                    txtCommHoldPt2.Text = ""
+                    txtCommHoldAlt2.Text = ""
                 Else
                     lblCommTO2.Text = L.GetTime(Packages(1).TakeOffTime)
                     lblCommTaxi2.Text = L.GetTime(Packages(1).TakeOffTime - TaxiTime)
@@ -199,6 +203,8 @@ Partial Public Class cntDataCard
                 If Packages(2).TakeOffTime = Nothing Then
                     lblCommTO3.Text = ""
                     lblCommTaxi3.Text = ""
+                    txtCommHoldPt3.Text = ""
+                    txtCommHoldAlt3.Text = ""
                 Else
                     lblCommTO3.Text = L.GetTime(Packages(2).TakeOffTime)
                     lblCommTaxi3.Text = L.GetTime(Packages(2).TakeOffTime - TaxiTime)
@@ -249,6 +255,8 @@ Partial Public Class cntDataCard
                 If Packages(3).TakeOffTime = Nothing Then
                     lblCommTO4.Text = ""
                     lblCommTaxi4.Text = ""
+                    txtCommHoldPt4.Text = ""
+                    txtCommHoldAlt4.Text = ""
                 Else
                     lblCommTO4.Text = L.GetTime(Packages(3).TakeOffTime)
                     lblCommTaxi4.Text = L.GetTime(Packages(3).TakeOffTime - TaxiTime)
@@ -299,6 +307,8 @@ Partial Public Class cntDataCard
                 If Packages(4).TakeOffTime = Nothing Then
                     lblCommTO5.Text = ""
                     lblCommTaxi5.Text = ""
+                    txtCommHoldPt5.Text = ""
+                    txtCommHoldAlt5.Text = ""
                 Else
                     lblCommTO5.Text = L.GetTime(Packages(4).TakeOffTime)
                     lblCommTaxi5.Text = L.GetTime(Packages(4).TakeOffTime - TaxiTime)
