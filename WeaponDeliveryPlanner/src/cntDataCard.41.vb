@@ -538,8 +538,12 @@ Partial Class cntDataCard
         End If
 
 
-        ' Only the Graphics is released here. The bitmap stays usable and is handed to the caller.
+        ' The Graphics and the drawing objects are released here. The bitmap stays usable and is handed to the caller.
         oGraphic.Dispose()
+        oFont.Dispose()
+        rightTextAlign.Dispose()
+        oBrush.Dispose()
+        oBrushRed.Dispose()
         GC.Collect()
 
         Return oBitmap
