@@ -72,12 +72,12 @@ Partial Public Class cntDataCard
 
         Do
             Minutes = TimeOfDay.Minute : Sec = TimeOfDay.Second
-            TimeToMinutes = Minutes * 60 + Sec - StartTime
-            ' The minute also ends early when the clock passes the hour, because the difference
-            ' then goes negative.
+            TimeToMinutes = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
+            ' The difference is taken within the hour, so passing the hour does not end the
+            ' minute.
             Do Until TimeToMinutes >= 60 Or TimeToMinutes < 0
                 Minutes = TimeOfDay.Minute : Sec = TimeOfDay.Second
-                TimeToMinutes = Minutes * 60 + Sec - StartTime
+                TimeToMinutes = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
                 ' From 51 seconds elapsed the remainder has one digit, so a leading 0 keeps the
                 ' seconds in the last two places: at 55 seconds elapsed SecText is 05 and the
                 ' report is 205.
@@ -85,7 +85,7 @@ Partial Public Class cntDataCard
                     SecText = "0" & CStr(60 - TimeToMinutes)
                 Else
                     ' At 5 seconds elapsed SecText is 54, reported as 254 while i is 2.
-                    SecText = CStr(59 - TimeToMinutes)
+                    SecText = Format(59 - TimeToMinutes, "00")
                 End If
                 Timer = i & SecText
                 ' ReportProgress carries the packed value, not a percentage.
@@ -249,7 +249,7 @@ Partial Public Class cntDataCard
         ElseIf (Dec >= 25 And Dec < 30) Then
             ' In the five seconds before the 30 mark the button shows Saving.
             btnTimer.Text = "Saving " & Timer
-        ElseIf (Dec >= 55 And Dec < 0) Then
+        ElseIf (Dec >= 55 And Dec < 60) Then
             btnTimer.Text = "Saving " & Timer
         Else
             btnTimer.Text = "Time to go " & Timer
@@ -289,6 +289,7 @@ Partial Public Class cntDataCard
         lblBrfCallsign.Text = ""
         lblBrfAirbase.Text = ""
         lblBrfAircraft.Text = ""
+        lblBrfSquad.Text = ""
         txtBrfDescription.Text = ""
         txtBrfYourTask.Text = ""
         lblBrfTakeOff.Text = ""
@@ -473,10 +474,10 @@ Partial Public Class cntDataCard
         ' items 0 to 3 go on the first line and 4 to 7 on the second, each followed by a comma and
         ' a space.
         If result.Length > 7 Then
-            For i = 0 To result.Length / 2 - 1
+            For i = 0 To result.Length \ 2 - 1
                 Intel2 = Intel2 & result(i) + ", "
             Next
-            For i = result.Length / 2 To result.Length - 1
+            For i = result.Length \ 2 To result.Length - 1
                 Intel3 = Intel3 & result(i) + ", "
             Next
             If Intel2 <> "" Then
