@@ -557,6 +557,7 @@ Partial Public Class cntDataCard
             Result = True
         End If
         BmJpgSiteA5l.Dispose()
+        BmHalf.Dispose()
         Return Result
     End Function
 
@@ -592,6 +593,7 @@ Partial Public Class cntDataCard
             Result = True
         End If
         BmJpgSiteA5r.Dispose()
+        BmHalf.Dispose()
         Return Result
     End Function
 
