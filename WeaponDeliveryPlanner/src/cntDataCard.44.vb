@@ -158,6 +158,14 @@ Partial Public Class cntDataCard
             ' When CreateWeatherList returns Nothing, the right half stays unpainted.
             TotGraph.DrawImage(Bit2, PosX, 0, Bit.Width + 1, TotBit.Height + 1)
         End If
+        TotGraph.Dispose()
+        MemGraph.Dispose()
+        Bit.Dispose()
+        If Bit2 IsNot Nothing Then Bit2.Dispose()
+        Font.Dispose()
+        Format.Dispose()
+        BlackBrush.Dispose()
+        RedBrush.Dispose()
         Return TotBit
 
     End Function
@@ -179,6 +187,7 @@ Partial Public Class cntDataCard
             If Not File.Exists(fName) Then fName = fclsMain.DefaultObjectdir & "KoreaObj\" & "1988" & ".dds"
             UpdateKneeboardM2K(Kneeboard.BoardLeft, Kneeboard.BoardRight, fName, True)
         End If
+        Kneeboard.Dispose()
 
     End Sub
 
@@ -208,6 +217,7 @@ Partial Public Class cntDataCard
 
         ' LastFile is copied back even when the dialog is cancelled.
         KneeboardLastFile = Kneeboard.LastFile
+        Kneeboard.Dispose()
     End Sub
 
     ''' <summary>
@@ -267,14 +277,15 @@ Partial Public Class cntDataCard
             Size.Width = 976 : Size.Height = 1518
             ' If ResizeImage throws, the assignment is skipped and the unscaled card is drawn at
             ' its own size.
-            Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
-            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 32, 116)
+            Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
+            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 32, 116) : Bit.Dispose()
         Else
             Size.Width = 934 : Size.Height = 1490
-            Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
-            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 64, 138)
+            Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
+            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 64, 138) : Bit.Dispose()
         End If
 
+        Bit = Nothing
         Select Case RightBrd
             Case 0 'Right Datacard
                 Bit = GetOrigRight()
@@ -298,12 +309,12 @@ Partial Public Class cntDataCard
         ' cards at 915x1500 from (1080,120).
         If RightBrd = 6 Then
             Size.Width = 954 : Size.Height = 1528
-            Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
-            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1049, 99)
+            Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
+            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1049, 99) : Bit.Dispose()
         Else
             Size.Width = 915 : Size.Height = 1500
-            Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
-            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1080, 120)
+            Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
+            If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1080, 120) : Bit.Dispose()
         End If
 
         KneeboardGraph.Dispose()
@@ -323,6 +334,7 @@ Partial Public Class cntDataCard
         Catch ex As Exception
             If Report Then MessageBox.Show("KneeBoard could NOT be saved!", "Kneeboard", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
+        Kneeboard.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -367,13 +379,14 @@ Partial Public Class cntDataCard
         ' This size is before rotation. After turning 270 degrees, the card occupies 689x380 at
         ' (1349,10).
         Size.Width = 380 : Size.Height = 689
-        Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
+        Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
         ' Rotation follows resizing, so the target size stays in portrait terms. A Nothing Bit
         ' throws here and the exception is swallowed.
         Try : Bit.RotateFlip(RotateFlipType.Rotate270FlipNone) : Catch ex As Exception : End Try
 
-        If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1349, 10)
+        If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 1349, 10) : Bit.Dispose()
 
+        Bit = Nothing
         Select Case RightBrd
             Case 0 'Right Datacard
                 Bit = GetOrigRight()
@@ -394,9 +407,9 @@ Partial Public Class cntDataCard
         End Select
 
         Size.Width = 642 : Size.Height = 908
-        Try : Bit = fclsMain.ResizeImage(Bit, Size, False) : Catch ex As Exception : End Try
+        Try : Bit = ResizeCard(Bit, Size) : Catch ex As Exception : End Try
 
-        If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 710, 1093)
+        If Not Bit Is Nothing Then KneeboardGraph.DrawImage(Bit, 710, 1093) : Bit.Dispose()
         KneeboardGraph.Dispose()
 
         If File.Exists(fName) Then File.Delete(fName)
@@ -412,8 +425,15 @@ Partial Public Class cntDataCard
         Catch ex As Exception
             If Report Then MessageBox.Show("KneeBoard could NOT be saved!", "Kneeboard", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
+        Kneeboard.Dispose()
         Me.Cursor = Cursors.Arrow
     End Sub
+
+    Private Function ResizeCard(ByVal Card As Bitmap, ByVal Size As System.Drawing.Size) As Bitmap
+        Dim Resized As Bitmap = fclsMain.ResizeImage(Card, Size, False)
+        If Card IsNot Nothing AndAlso Resized IsNot Card Then Card.Dispose()
+        Return Resized
+    End Function
 
     ''' <summary>
     ''' Writes 16 textures, numbered 7982 to 7997, one per page index 0-15. Each is a 2048x2048
@@ -424,6 +444,7 @@ Partial Public Class cntDataCard
         Dim IsBlank As Boolean
         Dim IsBlank2 As Boolean
         Dim BaseKneeboardNr As Integer = 7982
+        Dim AllSaved As Boolean = True
 
         Me.Cursor = Cursors.WaitCursor
         Dim Picture1 As Integer, Picture2 As Integer
@@ -448,6 +469,7 @@ Partial Public Class cntDataCard
             ' An existing texture is reused as the base, so a half with choice 0 or no entry keeps
             ' its previous content.
             If File.Exists(fName) Then
+                KneeboardBusy.Dispose()
                 KneeboardBusy = LoadBitmap(fName)
 
                 ' If loading fails, GetBlank(0) supplies the base, and it is scaled to 2048x2048
@@ -605,7 +627,11 @@ Partial Public Class cntDataCard
 
             If File.Exists(fName) Then File.Delete(fName)
             ' Save errors are swallowed per page, so the remaining pages are still written.
-            Try : SaveBitmap(fName, KneeboardBusy) : Catch ex As Exception : End Try
+            Try
+                If Not SaveBitmap(fName, KneeboardBusy) Then AllSaved = False
+            Catch ex As Exception
+                AllSaved = False
+            End Try
             KneeboardGraph.Dispose()
             If Not KneeboardBusy Is Nothing Then KneeboardBusy.Dispose()
             ' Each pass creates a new 2048x2048 bitmap, about 16 MiB at 32 bits per pixel.
@@ -614,7 +640,8 @@ Partial Public Class cntDataCard
         Next
 
         Me.Cursor = Cursors.Arrow
-        If Report Then MessageBox.Show("Kneeboards have been saved.", "Infomation", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If Report AndAlso AllSaved Then MessageBox.Show("Kneeboards have been saved.", "Infomation", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If Report AndAlso Not AllSaved Then MessageBox.Show("Not all Kneeboards could be saved!", "Kneeboard", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
 
