@@ -50,6 +50,9 @@ Partial Public Class cntDataCard
         ' words above it.
         y = y + 2 * fntCourier.Height + 10
         g.DrawString("Page " & Nr, fntCourier, sbrCourier, x, y)
+        g.Dispose()
+        sbrCourier.Dispose()
+        fntCourier.Dispose()
         Return bmpBlank
     End Function
 
@@ -69,6 +72,7 @@ Partial Public Class cntDataCard
             Dim rcDst As New Rectangle(0, 0, x, y)
             g.DrawImage(bmpIntel, rcDst, rcSrc, GraphicsUnit.Pixel)
             g.Dispose()
+            bmpIntel.Dispose()
             Return bmpTemp
         Else
             Return bmpIntel
@@ -87,10 +91,11 @@ Partial Public Class cntDataCard
                 Dim g As Graphics = Graphics.FromImage(bmpTemp)
                 ' The weather page takes the right half of the source, not the left as the intel
                 ' page does.
-                Dim rcSrc As New Rectangle(x + 15, 0, x - 10, y)
+                Dim rcSrc As New Rectangle(x + 15, 0, x - 17, y)
                 Dim rcDst As New Rectangle(0, 0, x, y)
                 g.DrawImage(bmpWeather, rcDst, rcSrc, GraphicsUnit.Pixel)
                 g.Dispose()
+                bmpWeather.Dispose()
                 Return bmpTemp
             Else
                 Return bmpWeather
@@ -117,6 +122,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpData, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpData.Dispose()
         Return bmpLeft
     End Function
 
@@ -134,6 +140,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpData, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpData.Dispose()
         Return bmpRight
     End Function
 
@@ -150,6 +157,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpComm, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpComm.Dispose()
         Return bmpLeft
     End Function
 
@@ -164,6 +172,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpComm, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpComm.Dispose()
         Return bmpRight
     End Function
 
@@ -186,6 +195,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpData, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpData.Dispose()
         Return bmpTemp
     End Function
 
@@ -201,6 +211,7 @@ Partial Public Class cntDataCard
         Dim rcDst As New Rectangle(0, 0, x, y)
         g.DrawImage(bmpData, rcDst, rcSrc, GraphicsUnit.Pixel)
         g.Dispose()
+        bmpData.Dispose()
         Return bmpTemp
     End Function
 

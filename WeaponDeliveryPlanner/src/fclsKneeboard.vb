@@ -229,8 +229,8 @@ Public Class fclsKneeboard
 
             g = System.Drawing.Graphics.FromImage(SmallBitMap)
             ' The right half starts 15 pixels past the middle. With w = 500, the source begins at
-            ' x = 515 and is 490 wide.
-            rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 10, h)
+            ' x = 515 and is 483 wide.
+            rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 17, h)
             rectDes = New System.Drawing.Rectangle(0, 0, w, h)
 
             g.DrawImage(BigBitmap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
@@ -289,7 +289,7 @@ Public Class fclsKneeboard
         SmallBitmap = New System.Drawing.Bitmap(w, h)
 
         g = System.Drawing.Graphics.FromImage(SmallBitmap)
-        rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 10, h)
+        rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 17, h)
         rectDes = New System.Drawing.Rectangle(0, 0, w, h)
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
@@ -346,7 +346,7 @@ Public Class fclsKneeboard
         SmallBitmap = New System.Drawing.Bitmap(w, h)
         g = System.Drawing.Graphics.FromImage(SmallBitmap)
 
-        rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 10, h)
+        rectSrc = New System.Drawing.Rectangle(w + 15, 0, w - 17, h)
         rectDes = New System.Drawing.Rectangle(0, 0, w, h)
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)

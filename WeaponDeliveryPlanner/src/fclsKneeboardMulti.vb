@@ -1326,6 +1326,7 @@ Public Class fclsKneeboardMulti
             Dim DestRect As New Rectangle(0, 0, h, w)
             gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
             gr.Dispose()
+            x.Dispose()
             Return y1
         Else
             Return x
@@ -1347,12 +1348,13 @@ Public Class fclsKneeboardMulti
                 Dim w As Integer = x.Height
                 Dim y1 As New Bitmap(h, w)
                 Dim gr As Graphics = Graphics.FromImage(y1)
-                ' The right column starts 15 px past the middle and is 10 px narrower than half,
-                ' then stretched to half width. Example: width 1700 gives source x 865, width 840.
-                Dim SrcRect As New Rectangle(h + 15, 0, h - 10, w)
+                ' The right column starts 15 px past the middle and is 17 px narrower than half,
+                ' then stretched to half width. Example: width 1700 gives source x 865, width 833.
+                Dim SrcRect As New Rectangle(h + 15, 0, h - 17, w)
                 Dim DestRect As New Rectangle(0, 0, h, w)
                 gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
                 gr.Dispose()
+                x.Dispose()
                 Return y1
             Else
                 Return x
@@ -1379,6 +1381,7 @@ Public Class fclsKneeboardMulti
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
 
     End Function
@@ -1392,12 +1395,13 @@ Public Class fclsKneeboardMulti
         Dim w As Integer = x.Height
         Dim y As New Bitmap(h, w)
         Dim gr As Graphics = Graphics.FromImage(y)
-        ' Right column from 15 px past the middle, 10 px narrower than half, stretched to half
+        ' Right column from 15 px past the middle, 17 px narrower than half, stretched to half
         ' width.
-        Dim SrcRect As New Rectangle(h + 15, 0, h - 10, w)
+        Dim SrcRect As New Rectangle(h + 15, 0, h - 17, w)
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
     End Function
 
@@ -1416,6 +1420,7 @@ Public Class fclsKneeboardMulti
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
 
     End Function
@@ -1430,10 +1435,11 @@ Public Class fclsKneeboardMulti
         Dim y As New Bitmap(h, w)
         Dim gr As Graphics = Graphics.FromImage(y)
         ' Same right-column crop as the data card.
-        Dim SrcRect As New Rectangle(h + 15, 0, h - 10, w)
+        Dim SrcRect As New Rectangle(h + 15, 0, h - 17, w)
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
     End Function
 
@@ -1456,6 +1462,7 @@ Public Class fclsKneeboardMulti
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
 
     End Function
@@ -1472,6 +1479,7 @@ Public Class fclsKneeboardMulti
         Dim DestRect As New Rectangle(0, 0, h, w)
         gr.DrawImage(x, DestRect, SrcRect, GraphicsUnit.Pixel)
         gr.Dispose()
+        x.Dispose()
         Return y
     End Function
 
