@@ -384,6 +384,9 @@ Partial Public Class cntDataCard
         X = 450
         Y += (2 * font.Height) + 10
         gfx.DrawString("Page " & Nr, font, brush, X, Y)
+        gfx.Dispose()
+        brush.Dispose()
+        font.Dispose()
         ChartNotFound = B
     End Function
 
@@ -413,6 +416,9 @@ Partial Public Class cntDataCard
         X = 450
         Y += (2 * font.Height) + 10
         gfx.DrawString("Page " & Nr, font, brush, X, Y)
+        gfx.Dispose()
+        brush.Dispose()
+        font.Dispose()
         WxNotFound = B
     End Function
 #End Region
