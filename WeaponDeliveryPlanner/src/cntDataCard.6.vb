@@ -497,7 +497,7 @@ Partial Public Class cntDataCard
         Me.lblAC2.Location = New System.Drawing.Point(145, 311)
         Me.lblAC2.Font = New System.Drawing.Font(lblAC2.Font.FontFamily, 9, System.Drawing.FontStyle.Regular)
         Me.lblAC2.Width = 114
-        Me.lblAC2.Height = 12
+        Me.lblAC2.Height = 18
 
         'Section D - Flight Data - Initialize the control
         Me.txtC2_UHF.Location = New System.Drawing.Point(251, 310)
