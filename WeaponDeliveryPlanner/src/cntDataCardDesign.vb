@@ -43,6 +43,7 @@ Partial Public Class cntDataCard
         End If
 
         _jpgBitmap.Dispose()
+        _croppedBitmap.Dispose()
 
         Return returnVal
     End Function
