@@ -91,55 +91,56 @@ Partial Public Class cntDataCard
         End If
     End Sub
     Private Sub btnWeather_Click(sender As Object, e As EventArgs) Handles btnWeather.Click
-        Dim f As New OpenFileDialog
-        f.Title = "Load WX FMAP File"
-        f.InitialDirectory = IO.Path.GetDirectoryName(fclsMain.WeatherFile)
-        f.FileName = IO.Path.GetFileName(fclsMain.WeatherFile)
-        f.DefaultExt = ".fmap"
-        f.Filter = "FMAP(*.fmap)|*.fmap|TWX(*.twx)|*.twx"
-        Dim Result As Integer
-        If f.ShowDialog() = DialogResult.OK Then
-            ' The extension is lowercased so ".FMAP" and ".fmap" follow the same branch.
-            Select Case LCase(IO.Path.GetExtension(f.FileName))
-                Case ".twx"
-                    fclsMain.WeatherFile = f.FileName
-                Case ".fmap"
-                    fclsMain.WxFmapFile = f.FileName
-                    ' The newer FMAP reader is used only when both limits hold. For example,
-                    ' MinorPart 34 with Build 17666 uses it, but Build 17665 does not.
-                    If fclsMain.MinorPart >= 34 And fclsMain.Build > 17665 Then
-                        Result = fclsMain.ReadFMapDataNew(fclsMain.WxFmapFile, True)
-                    Else
-                        Result = fclsMain.ReadFMapData(fclsMain.WxFmapFile, True)
-                    End If
-                    ' ATIS and the weather list are rebuilt only for a negative result.
-                    If Result < 0 Then
-                        CreateAtis()
-                        pnlWx.BackgroundImage = CreateWeatherList()
-                    End If
-                    ' An FMAP file never reaches the weather-file steps below. Only ".twx" falls
-                    ' through.
-                    Exit Sub
-            End Select
-            ' When blnVersion is False, blnWth keeps its earlier value, and that value alone
-            ' decides the refresh below.
-            If blnVersion Then 'UpDate weather file and environment file
-                blnWth = fclsMain.ReadWeather(fclsMain.WeatherFile)
-                If blnWth Then 'Get wx variables only if a weather file
-                    If BasicWeather.Model = 3 Then
-                        Result = fclsMain.GetFmap()
-                        ' A positive GetFmap result moves the model from 3 to 1.
-                        If Result > 0 Then
-                            BasicWeather.Model = 1
+        Using f As New OpenFileDialog
+            f.Title = "Load WX FMAP File"
+            f.InitialDirectory = IO.Path.GetDirectoryName(fclsMain.WeatherFile)
+            f.FileName = IO.Path.GetFileName(fclsMain.WeatherFile)
+            f.DefaultExt = ".fmap"
+            f.Filter = "FMAP(*.fmap)|*.fmap|TWX(*.twx)|*.twx"
+            Dim Result As Integer
+            If f.ShowDialog() = DialogResult.OK Then
+                ' The extension is lowercased so ".FMAP" and ".fmap" follow the same branch.
+                Select Case LCase(IO.Path.GetExtension(f.FileName))
+                    Case ".twx"
+                        fclsMain.WeatherFile = f.FileName
+                    Case ".fmap"
+                        fclsMain.WxFmapFile = f.FileName
+                        ' The newer FMAP reader is used only when both limits hold. For example,
+                        ' MinorPart 34 with Build 17666 uses it, but Build 17665 does not.
+                        If fclsMain.MinorPart >= 34 And fclsMain.Build > 17665 Then
+                            Result = fclsMain.ReadFMapDataNew(fclsMain.WxFmapFile, True)
+                        Else
+                            Result = fclsMain.ReadFMapData(fclsMain.WxFmapFile, True)
+                        End If
+                        ' ATIS and the weather list are rebuilt only for a negative result.
+                        If Result < 0 Then
+                            CreateAtis()
+                            pnlWx.BackgroundImage = CreateWeatherList()
+                        End If
+                        ' An FMAP file never reaches the weather-file steps below. Only ".twx" falls
+                        ' through.
+                        Exit Sub
+                End Select
+                ' When blnVersion is False, blnWth keeps its earlier value, and that value alone
+                ' decides the refresh below.
+                If blnVersion Then 'UpDate weather file and environment file
+                    blnWth = fclsMain.ReadWeather(fclsMain.WeatherFile)
+                    If blnWth Then 'Get wx variables only if a weather file
+                        If BasicWeather.Model = 3 Then
+                            Result = fclsMain.GetFmap()
+                            ' A positive GetFmap result moves the model from 3 to 1.
+                            If Result > 0 Then
+                                BasicWeather.Model = 1
+                            End If
                         End If
                     End If
                 End If
+                If blnWth Then 'Get wx variables only if a weather file
+                    CreateAtis()
+                    pnlWx.BackgroundImage = CreateWeatherList()
+                End If
             End If
-            If blnWth Then 'Get wx variables only if a weather file
-                CreateAtis()
-                pnlWx.BackgroundImage = CreateWeatherList()
-            End If
-        End If
+        End Using
     End Sub
 
 
@@ -300,8 +301,8 @@ Partial Public Class cntDataCard
                 LoadCommCard(fName)
             End If
             FillMap()
-            Ofd.Dispose()
         End If
+        Ofd.Dispose()
     End Sub
 #End Region
 End Class
