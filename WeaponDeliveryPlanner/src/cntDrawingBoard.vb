@@ -82,8 +82,10 @@ Public Class cntDrawingBoard
 
                 ' r holds the source size. Premultiplied ARGB is the format GDI+ draws fastest.
                 ' The clone replaces the copy made above.
-                m_OriginalImage = m_OriginalImage.Clone(r, _
+                Dim copy As Bitmap = m_OriginalImage
+                m_OriginalImage = copy.Clone(r, _
                     System.Drawing.Imaging.PixelFormat.Format32bppPArgb)
+                copy.Dispose()
 
             Catch ex As Exception
 
@@ -198,7 +200,7 @@ Public Class cntDrawingBoard
 
         ' Keep the view centered on the previous center point. 
         m_Origin.X = m_centerpoint.X - (fclsMain.ScreenWidth / m_ZoomFactor) / 2
-        m_Origin.Y = m_centerpoint.Y - (fclsMain.ScreenWidth / m_ZoomFactor) / 2
+        m_Origin.Y = m_centerpoint.Y - (Me.ClientSize.Height / m_ZoomFactor) / 2
 
         CheckBounds()
         ' Distance markers are hidden because their screen positions no longer match the map after
@@ -250,6 +252,8 @@ Public Class cntDrawingBoard
             gr.DrawImage(m_OriginalImage, rect, 0, 0, _
                 m_OriginalImage.Width, m_OriginalImage.Height, _
                 GraphicsUnit.Pixel, attributes)
+            gr.Dispose()
+            attributes.Dispose()
 
             ' Refresh. 
             Me.Invalidate()
@@ -532,16 +536,18 @@ Public Class cntDrawingBoard
                 If PanMode Then
                     ' Dividing by the zoom turns the screen drag into image pixels. A 40-pixel
                     ' drag at zoom 2 moves the origin 20 image pixels.
-                    m_Origin.X += XDiff / m_ZoomFactor
-                    m_Origin.Y += YDiff / m_ZoomFactor
+                    Dim StepX As Integer = CInt(XDiff / m_ZoomFactor)
+                    Dim StepY As Integer = CInt(YDiff / m_ZoomFactor)
+                    m_Origin.X += StepX
+                    m_Origin.Y += StepY
 
                     '== Make sure the image is properly aligned to
                     '== the side or top after the pan occurs
                     CheckBounds()
 
                     '== Store off the new start position
-                    m_StartPoint.X = e.X
-                    m_StartPoint.Y = e.Y
+                    If StepX <> 0 Then m_StartPoint.X = e.X
+                    If StepY <> 0 Then m_StartPoint.Y = e.Y
 
                     '== Force redraw
                     Me.Invalidate()
