@@ -123,15 +123,15 @@ Partial Public Class cntDTC
             lblHpn_Elv_7.Text = StptTemp.FalconZ
             lblHpnAction7.Text = L.ActionString(StptTemp.Action)
             If blnCamp_TE Then
-                fclsMain.tblCampHpn(7).FalconX = StptTemp.FalconX
-                fclsMain.tblCampHpn(7).FalconY = StptTemp.FalconY
-                fclsMain.tblCampHpn(7).FalconZ = StptTemp.FalconZ
-                fclsMain.tblCampHpn(7).Action = StptTemp.Action
+                fclsMain.tblCampHpn(6).FalconX = StptTemp.FalconX
+                fclsMain.tblCampHpn(6).FalconY = StptTemp.FalconY
+                fclsMain.tblCampHpn(6).FalconZ = StptTemp.FalconZ
+                fclsMain.tblCampHpn(6).Action = StptTemp.Action
             Else
-                fclsMain.tblMissionHpn(7).FalconX = StptTemp.FalconX
-                fclsMain.tblMissionHpn(7).FalconY = StptTemp.FalconY
-                fclsMain.tblMissionHpn(7).FalconZ = StptTemp.FalconZ
-                fclsMain.tblMissionHpn(7).Action = StptTemp.Action
+                fclsMain.tblMissionHpn(6).FalconX = StptTemp.FalconX
+                fclsMain.tblMissionHpn(6).FalconY = StptTemp.FalconY
+                fclsMain.tblMissionHpn(6).FalconZ = StptTemp.FalconZ
+                fclsMain.tblMissionHpn(6).Action = StptTemp.Action
             End If
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
@@ -166,15 +166,15 @@ Partial Public Class cntDTC
             lblHpn_Elv_8.Text = StptTemp.FalconZ
             lblHpnAction8.Text = L.ActionString(StptTemp.Action)
             If blnCamp_TE Then
-                fclsMain.tblCampHpn(8).FalconX = StptTemp.FalconX
-                fclsMain.tblCampHpn(8).FalconY = StptTemp.FalconY
-                fclsMain.tblCampHpn(8).FalconZ = StptTemp.FalconZ
-                fclsMain.tblCampHpn(8).Action = StptTemp.Action
+                fclsMain.tblCampHpn(7).FalconX = StptTemp.FalconX
+                fclsMain.tblCampHpn(7).FalconY = StptTemp.FalconY
+                fclsMain.tblCampHpn(7).FalconZ = StptTemp.FalconZ
+                fclsMain.tblCampHpn(7).Action = StptTemp.Action
             Else
-                fclsMain.tblMissionHpn(8).FalconX = StptTemp.FalconX
-                fclsMain.tblMissionHpn(8).FalconY = StptTemp.FalconY
-                fclsMain.tblMissionHpn(8).FalconZ = StptTemp.FalconZ
-                fclsMain.tblMissionHpn(8).Action = StptTemp.Action
+                fclsMain.tblMissionHpn(7).FalconX = StptTemp.FalconX
+                fclsMain.tblMissionHpn(7).FalconY = StptTemp.FalconY
+                fclsMain.tblMissionHpn(7).FalconZ = StptTemp.FalconZ
+                fclsMain.tblMissionHpn(7).Action = StptTemp.Action
             End If
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
@@ -209,15 +209,15 @@ Partial Public Class cntDTC
             lblHpn_Elv_9.Text = StptTemp.FalconZ
             lblHpnAction9.Text = L.ActionString(StptTemp.Action)
             If blnCamp_TE Then
-                fclsMain.tblCampHpn(9).FalconX = StptTemp.FalconX
-                fclsMain.tblCampHpn(9).FalconY = StptTemp.FalconY
-                fclsMain.tblCampHpn(9).FalconZ = StptTemp.FalconZ
-                fclsMain.tblCampHpn(9).Action = StptTemp.Action
+                fclsMain.tblCampHpn(8).FalconX = StptTemp.FalconX
+                fclsMain.tblCampHpn(8).FalconY = StptTemp.FalconY
+                fclsMain.tblCampHpn(8).FalconZ = StptTemp.FalconZ
+                fclsMain.tblCampHpn(8).Action = StptTemp.Action
             Else
-                fclsMain.tblMissionHpn(9).FalconX = StptTemp.FalconX
-                fclsMain.tblMissionHpn(9).FalconY = StptTemp.FalconY
-                fclsMain.tblMissionHpn(9).FalconZ = StptTemp.FalconZ
-                fclsMain.tblMissionHpn(9).Action = StptTemp.Action
+                fclsMain.tblMissionHpn(8).FalconX = StptTemp.FalconX
+                fclsMain.tblMissionHpn(8).FalconY = StptTemp.FalconY
+                fclsMain.tblMissionHpn(8).FalconZ = StptTemp.FalconZ
+                fclsMain.tblMissionHpn(8).Action = StptTemp.Action
             End If
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
@@ -252,15 +252,15 @@ Partial Public Class cntDTC
             lblHpn_Elv_10.Text = StptTemp.FalconZ
             lblHpnAction10.Text = L.ActionString(StptTemp.Action)
             If blnCamp_TE Then
-                fclsMain.tblCampHpn(0).FalconX = StptTemp.FalconX
-                fclsMain.tblCampHpn(0).FalconY = StptTemp.FalconY
-                fclsMain.tblCampHpn(0).FalconZ = StptTemp.FalconZ
-                fclsMain.tblCampHpn(0).Action = StptTemp.Action
+                fclsMain.tblCampHpn(9).FalconX = StptTemp.FalconX
+                fclsMain.tblCampHpn(9).FalconY = StptTemp.FalconY
+                fclsMain.tblCampHpn(9).FalconZ = StptTemp.FalconZ
+                fclsMain.tblCampHpn(9).Action = StptTemp.Action
             Else
-                fclsMain.tblMissionHpn(0).FalconX = StptTemp.FalconX
-                fclsMain.tblMissionHpn(0).FalconY = StptTemp.FalconY
-                fclsMain.tblMissionHpn(0).FalconZ = StptTemp.FalconZ
-                fclsMain.tblMissionHpn(0).Action = StptTemp.Action
+                fclsMain.tblMissionHpn(9).FalconX = StptTemp.FalconX
+                fclsMain.tblMissionHpn(9).FalconY = StptTemp.FalconY
+                fclsMain.tblMissionHpn(9).FalconZ = StptTemp.FalconZ
+                fclsMain.tblMissionHpn(9).Action = StptTemp.Action
             End If
             LabelVisCheckHpn()
             If Not blnCamp_TE Then
