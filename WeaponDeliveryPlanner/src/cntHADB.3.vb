@@ -102,7 +102,7 @@ Partial Public Class cntHADB
                 strWaypoiont = objIni.INIRead(strIniFile, "HADB", "Waypoint")
             Catch ex As Exception
                 MessageBox.Show("An error has occurred with reading HADB setup! Error: " & ex.Message, "Setup", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                strBomb = objIni.INIRead(strIniFile, "HADB", "Bomb")
+                strBomb = ""
                 strDiveAngle = "30"
                 strCAS = "500"
                 strReleaseHeight = "3000"
