@@ -219,7 +219,7 @@ Partial Public Class cntPopUp
         If (IsNumeric(strG)) Then
             ' The G slider holds tenths of g, so "3" becomes 30. Any rejected value falls back to
             ' 30, which is 3.0 g.
-            If (CDbl(strG) * 10 >= trbG.Minimum) And (CDbl(strG) <= trbG.Maximum) Then
+            If (CDbl(strG) * 10 >= trbG.Minimum) And (CDbl(strG) * 10 <= trbG.Maximum) Then
                 trbG.Value = CInt(CDbl(strG) * 10)
             Else
                 trbG.Value = 30
