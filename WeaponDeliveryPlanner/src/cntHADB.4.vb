@@ -473,13 +473,14 @@ Partial Public Class cntHADB
 
         Try
             ' Create or overwrite the file. 
-            Dim fs As System.IO.StreamWriter = System.IO.File.CreateText(fName)
-            fs.Write(strDocument)
+            Using fs As System.IO.StreamWriter = System.IO.File.CreateText(fName)
+                fs.Write(strDocument)
 
-            'Flush the filestream
-            fs.Flush()
-            'Close the filestream
-            fs.Close()
+                'Flush the filestream
+                fs.Flush()
+                'Close the filestream
+                fs.Close()
+            End Using
         Catch Excep As Exception
             ' Let the user know what went wrong.
             MsgBox("File could not be created or written to." & vbNewLine & "Please verify that the fName is correct, and that you have write permissions for the desired directory." & vbNewLine & vbNewLine & "Exception: " & Excep.Message)

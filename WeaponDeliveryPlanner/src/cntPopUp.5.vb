@@ -165,9 +165,11 @@ Partial Public Class cntPopUp
         Dim objSWriter As IO.StreamWriter
         Try
             objSWriter = IO.File.CreateText(strFName)
-            objSWriter.Write(strDocument)
-            objSWriter.Flush()
-            objSWriter.Close()
+            Using objSWriter
+                objSWriter.Write(strDocument)
+                objSWriter.Flush()
+                objSWriter.Close()
+            End Using
         Catch ex As Exception
             MsgBox("File could not be created or written to." & vbNewLine & "Please verify that the fName is correct, and that you have write permissions for the desired directory." & vbNewLine & vbNewLine & "Exception: " & ex.Message)
         End Try

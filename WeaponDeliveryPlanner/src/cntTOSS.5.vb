@@ -80,12 +80,13 @@ Partial Public Class cntTOSS
         fName = ProgramPath & "\TOSS.txt"
 
         Try
-            Dim sw As StreamWriter = File.CreateText(fName)
+            Using sw As StreamWriter = File.CreateText(fName)
 
-            sw.Write(strDocument)
+                sw.Write(strDocument)
 
-            sw.Flush()
-            sw.Close()
+                sw.Flush()
+                sw.Close()
+                End Using
         Catch ex As Exception
             MsgBox("File could not be created or written to." & vbNewLine & _
                     "Please verify that the fName is correct, and that you have write permissions for the desired directory." & _
