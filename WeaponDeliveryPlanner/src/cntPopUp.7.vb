@@ -141,7 +141,10 @@ Partial Public Class cntPopUp
 
         'Change size from 400x400 to satview size
         Dim bitImage As New Bitmap(cropImage, picSatView.Width, picSatView.Height)
+        cropImage.Dispose()
         Dim g As Graphics = Graphics.FromImage(bitImage)
+        ' Overlay drawing follows the crop when clamping or pullback moved it away from the target.
+        g.TranslateTransform((Y_loc - intOrig_Img_Left * fclsMain.FeetPerPixel) * decZoomFactor, ((fclsMain.CampH - X_loc) - intOrig_Img_Top * fclsMain.FeetPerPixel) * decZoomFactor)
 
         Dim greenPen As New Pen(Color.Red)
         Dim yellowPen As New Pen(Color.Yellow)
@@ -229,6 +232,8 @@ Partial Public Class cntPopUp
                 End If
             End If
 
+            drawFont.Dispose()
+
             ' Both coordinates must be nonzero, so a previous point lying on either image axis is
             ' not joined.
             If ptNow.X <> 0 And ptNow.Y <> 0 Then
@@ -307,6 +312,7 @@ Partial Public Class cntPopUp
                         End If
                     End If
                     g.DrawString(PPTstr, drawFont, Brushes.Red, ptPPT.X - PPTwith, ptPPT.Y + 5)
+                    drawFont.Dispose()
                 End If
                 x += 1
             End While
@@ -361,6 +367,10 @@ Partial Public Class cntPopUp
         ' is displayed.
         picSatView.Image = bitImage
         g.Dispose()
+        greenPen.Dispose()
+        yellowPen.Dispose()
+        whitePen.Dispose()
+        GreyPen.Dispose()
         Cursor = Cursors.Arrow
         Return bitImage
 
@@ -390,8 +400,8 @@ Partial Public Class cntPopUp
         intZoomFactor = intNewZoom
 
         Draw(False)
-        ' Draw leaves its crop and the previous picture bitmap to the collector; forcing a
-        ' collection reclaims them after each zoom step.
+        ' Draw leaves the previous picture bitmap to the collector; forcing a
+        ' collection reclaims it after each zoom step.
         GC.Collect()
     End Sub
 
