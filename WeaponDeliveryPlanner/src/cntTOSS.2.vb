@@ -322,7 +322,7 @@ Partial Public Class cntTOSS
             dblVIP_PUPHeadingDeg = dblVIP_PUPBearingDeg - 180 'This will give the JTAC opposite value of dblJTacBearingDeg'
             If (dblVIP_PUPHeadingDeg < 0) Then
                 dblVIP_PUPHeadingDeg = dblVIP_PUPHeadingDeg + 360
-            ElseIf (dblVIP_PUPHeadingDeg >= 359.9) Then
+            ElseIf (dblVIP_PUPHeadingDeg >= 360) Then
                 dblVIP_PUPHeadingDeg = dblVIP_PUPHeadingDeg - 360
             End If
 
@@ -359,14 +359,14 @@ Partial Public Class cntTOSS
             'Modify the brg for the JTAC to OA1 angle for easy use.
             If (dblVIP_OA1BearingDeg < 0) Then
                 dblVIP_OA1BearingDeg = dblVIP_OA1BearingDeg + 360
-            ElseIf (dblVIP_OA1BearingDeg >= 359.9) Then
+            ElseIf (dblVIP_OA1BearingDeg >= 360) Then
                 dblVIP_OA1BearingDeg = dblVIP_OA1BearingDeg - 360
             End If
 
             dblVIP_OA1HeadingDeg = dblVIP_OA1BearingDeg - 180 'This will give the JTAC opposite value of dblJTacBearingDeg'
             If (dblVIP_OA1HeadingDeg < 0) Then
                 dblVIP_OA1HeadingDeg = dblVIP_OA1HeadingDeg + 360
-            ElseIf (dblVIP_OA1HeadingDeg >= 359.9) Then
+            ElseIf (dblVIP_OA1HeadingDeg >= 360) Then
                 dblVIP_OA1HeadingDeg = dblVIP_OA1HeadingDeg - 360
             End If
 
@@ -402,14 +402,14 @@ Partial Public Class cntTOSS
             'Modify the brg for the JTAC to OA2 angle for easy use.
             If (dblVIP_OA2BearingDeg < 0) Then
                 dblVIP_OA2BearingDeg = dblVIP_OA2BearingDeg + 360
-            ElseIf (dblVIP_OA2BearingDeg >= 359.9) Then
+            ElseIf (dblVIP_OA2BearingDeg >= 360) Then
                 dblVIP_OA2BearingDeg = dblVIP_OA2BearingDeg - 360
             End If
 
             dblVIP_OA2HeadingDeg = dblVIP_OA2BearingDeg - 180 'This will give the JTAC opposite value of dblJTacBearingDeg'
             If (dblVIP_OA2HeadingDeg < 0) Then
                 dblVIP_OA2HeadingDeg = dblVIP_OA2HeadingDeg + 360
-            ElseIf (dblVIP_OA2HeadingDeg >= 359.9) Then
+            ElseIf (dblVIP_OA2HeadingDeg >= 360) Then
                 dblVIP_OA2HeadingDeg = dblVIP_OA2HeadingDeg - 360
             End If
             'Set the brg, rng and hdg for the strings and labels for the correct lable dispaly. 

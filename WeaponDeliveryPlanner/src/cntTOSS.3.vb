@@ -44,10 +44,10 @@ Partial Public Class cntTOSS
             ' halves going to the even value.
             dblVRPnm = CInt(intVrpToTgt / C.NM_TO_FT)
         End If
-        ' Any equal pair of legs takes this branch, both zero included, which keeps 0/0 (NaN) out
+        ' Only a pair of zero legs takes this branch, which keeps 0/0 (NaN) out
         ' of Atan. A zero along-track leg with a non-zero yx divides to infinity, and Atan returns
         ' π/2, i.e. 90°.
-        If yx = ingToVRP_Dif_ft Then
+        If yx = 0 AndAlso ingToVRP_Dif_ft = 0 Then
             temp = 0
         Else
             temp = Math.Atan(yx / ingToVRP_Dif_ft)
@@ -264,9 +264,8 @@ Partial Public Class cntTOSS
         If degVIPPUP < 0 Then
             degVIPPUP = degVIPPUP + 360
         End If
-        ' The cut here is 359.9 rather than 360, so a value such as 359.94 comes out as -0.06
-        ' before formatting.
-        If degVIPPUP > 359.9 Then
+        ' Values of 360 and above wrap back into [0, 360) before formatting.
+        If degVIPPUP >= 360 Then
             degVIPPUP = degVIPPUP - 360
         End If
 
@@ -376,7 +375,7 @@ Partial Public Class cntTOSS
         strIP_VIPOA2brg = 0
         dblOA2BearingDeg = 0
         intOA2ToTgt = 0
-        intVRPelv = 0
+        intOA2elv = 0
     End Sub
 
     Private Sub FillLabelsBMS()
@@ -408,7 +407,7 @@ Partial Public Class cntTOSS
             lblOA1wp.Text = strIPpoint
             lblOA1rng.Text = strVIP_OA1rng
             lblOA1brg.Text = strVIP_OA1brg
-            lblOA1elv.Text = intOA2elv
+            lblOA1elv.Text = intOA1elv
             lblOA1nm.Text = Format(CDbl(strVIP_OA1rng) / C.NM_TO_FT, "#0.0")
 
             lblOA2wp.Text = strIPpoint
@@ -430,10 +429,10 @@ Partial Public Class cntTOSS
             lblPUPnm.Text = Format(CDbl(strVRP_PUPrng) / C.NM_TO_FT, "#0.0")
 
             lblOA1wp.Text = numWaypoint.Value
-            lblOA1brg.Text = strVRP_PUPbrg
-            lblOA1rng.Text = strVRP_PUPrng
-            lblOA1elv.Text = strVRP_PUPelv
-            lblOA1nm.Text = Format(CDbl(strVRP_PUPrng) / C.NM_TO_FT, "#0.0")
+            lblOA1brg.Text = strVRP_OA1brg
+            lblOA1rng.Text = strVRP_OA1rng
+            lblOA1elv.Text = strVRP_OA1elv
+            lblOA1nm.Text = Format(CDbl(strVRP_OA1rng) / C.NM_TO_FT, "#0.0")
 
             lblOA2wp.Text = numWaypoint.Value
             lblOA2brg.Text = strVRP_OA2brg
@@ -473,7 +472,7 @@ Partial Public Class cntTOSS
             lblOA1wp.Text = strIPpoint
             lblOA1rng.Text = strVIP_OA1rng
             lblOA1brg.Text = strVIP_OA1brg
-            lblOA1elv.Text = intOA2elv
+            lblOA1elv.Text = intOA1elv
             lblOA1nm.Text = Format(CDbl(strVIP_OA1rng) / C.NM_TO_FT, "#0.0")
 
             lblOA2wp.Text = strIPpoint
