@@ -248,6 +248,7 @@ Partial Public Class cntTOSS
         b = fclsMain.bitThrMap.Clone(mRect, pxlFormat)
 
         f = New System.Drawing.Bitmap(b, picSatView.Width, picSatView.Height)
+        b.Dispose()
 
         'erzeugung graphic variable
         g = Graphics.FromImage(f)
@@ -343,6 +344,7 @@ Partial Public Class cntTOSS
                     g.DrawString(an + 1, font, Brushes.White, pxy.X + 5, pxy.Y + 5)
                 End If
             End If
+            font.Dispose()
 
             'LINES CONNECTING EVERY STPT
             If pxx.X <> 0 And pxx.Y <> 0 Then
@@ -370,7 +372,7 @@ Partial Public Class cntTOSS
             End If
 
             If Not (dummyX = 0 And dummyY = 0) Then
-                ppt_pos = ScalePointToMap(mtop, mleft, dummyX, dummyY, mZoom)
+                ppt_pos = ScalePointToMap(mtop, mleft, dummyY, dummyX, mZoom)
                 'PLAN + SPAR RANGE
 
                 If blnCampTE Then
@@ -420,6 +422,7 @@ Partial Public Class cntTOSS
                 End If
 
                 g.DrawString(PptText, PptFont, Brushes.Red, ppt_pos.X - StrPositionAdjust, ppt_pos.Y + 5)
+                PptFont.Dispose()
             End If
 
             an = an + 1
@@ -470,6 +473,10 @@ Partial Public Class cntTOSS
         picSatView.Image = f
 
         g.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        p3.Dispose()
+        ppt_pen.Dispose()
 
 
         Me.Cursor = Cursors.Arrow
