@@ -127,6 +127,7 @@ Public Class fclsAptSchedule
 
                 Buffer = CType(pnlSchedule.BackgroundImage, Drawing.Bitmap)
                 If Not IsNothing(Buffer) Then
+                    Buffer = New Bitmap(Buffer)
                     Buffer.Save(Saver.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
                     Buffer.Dispose()
                 End If
@@ -354,6 +355,11 @@ Public Class fclsAptSchedule
         ' The panel stretches the 600x1200 bitmap to fit itself. The saved JPG uses the bitmap's
         ' full size.
         pnlSchedule.BackgroundImage = B
+        G.Dispose()
+        sb.Dispose()
+        HalfIcon.Dispose()
+        LineHeader.Dispose()
+        Header.Dispose()
 
     End Sub
 End Class
