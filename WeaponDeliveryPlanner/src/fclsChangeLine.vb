@@ -39,27 +39,27 @@ Public Class fclsChangeLine
 
         ' Select Area 1
         Try
-            ' If setting the text throws, the line falls back to the first entry of the sorted
-            ' list.
-            cboArea1.SelectedText = strLine1
+            ' If the stored line is not in the list, the line falls back to the first entry of
+            ' the sorted list.
+            cboArea1.SelectedItem = cboArea1.Items(cboArea1.Items.IndexOf(strLine1))
         Catch ex As Exception
             cboArea1.SelectedIndex = 0
         End Try
 
         Try
-            cboArea2.SelectedText = strLine2
+            cboArea2.SelectedItem = cboArea2.Items(cboArea2.Items.IndexOf(strLine2))
         Catch ex As Exception
             cboArea2.SelectedIndex = 0
         End Try
 
         Try
-            cboArea3.SelectedText = strLine3
+            cboArea3.SelectedItem = cboArea3.Items(cboArea3.Items.IndexOf(strLine3))
         Catch ex As Exception
             cboArea3.SelectedIndex = 0
         End Try
 
         Try
-            cboArea4.SelectedText = strLine4
+            cboArea4.SelectedItem = cboArea4.Items(cboArea4.Items.IndexOf(strLine4))
         Catch ex As Exception
             cboArea4.SelectedIndex = 0
         End Try
@@ -139,6 +139,7 @@ Public Class fclsChangeLine
                     ReDim Preserve fclsMain.AreaTable(fclsMain.numAreas + fclsMain.TankerNR - 1)
                     ' Leggo Nome e Punti nelle Tracce del Mission File
                     fclsMain.AreaTable(fclsMain.numAreas).name = fclsMain.tblTankerTrack(i).Name
+                    fclsMain.AreaTable(fclsMain.numAreas).TheaterId = fclsMain.intTheaterID
                     ' Each area X takes the track's FalconY and each Y takes FalconX, so the axes
                     ' are swapped on purpose here.
                     fclsMain.AreaTable(fclsMain.numAreas).Point1_X = Convert.ToSingle(fclsMain.tblTankerTrack(i).FalconY_1)
