@@ -111,7 +111,7 @@ Public Class fclsChangeLineSTPT
             If LatMinDec >= 60 Then
                 LatMinDec = LatMinDec - 60
                 LatDeg = LatDeg + 1
-                Latitude = CStr(LatDeg) & "," & Format(LatMinDec, "#0.000")
+                Latitude = Format(LatDeg, "00") & "," & Format(LatMinDec, "00.000")
                 mxtSTPT_N.Text = Latitude
                 LatitudeDecimal = LatDeg + LatMinDec / 60
             Else
@@ -127,7 +127,7 @@ Public Class fclsChangeLineSTPT
             If LonMinDec >= 60 Then
                 LonMinDec = LonMinDec - 60
                 LonDeg = LonDeg + 1
-                Longitude = CStr(LonDeg) & "," & Format(LonMinDec, "#0.000")
+                Longitude = Format(LonDeg, "000") & "," & Format(LonMinDec, "00.000")
                 mxtSTPT_E.Text = Longitude
                 LongitudeDecimal = LonDeg + LonMinDec / 60
             Else

@@ -79,7 +79,7 @@ Public Class fclsChangeTgt
             If min >= 60 Then
                 min = min - 60
                 deg = deg + 1
-                tmpN = deg & "," & Format(min, "#0.000")
+                tmpN = Format(deg, "00") & "," & Format(min, "00.000")
                 mxtSTPT_N.Text = tmpN
                 lat = CDbl(tmpN)
             Else
@@ -99,7 +99,7 @@ Public Class fclsChangeTgt
             If min >= 60 Then
                 min -= 60
                 degE = degE + 1
-                tmpE = degE & "," & Format(min, "#0.000")
+                tmpE = Format(degE, "000") & "," & Format(min, "00.000")
                 mxtSTPT_E.Text = tmpE
                 lon = CDbl(tmpE)
             Else
