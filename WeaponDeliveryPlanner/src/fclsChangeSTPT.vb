@@ -100,7 +100,7 @@ Public Class fclsChangeSTPT
             If MinX >= 60 Then
                 MinX = MinX - 60
                 DegX = DegX + 1
-                STPT_N = DegX & "," & Format(MinX, "#0.000")
+                STPT_N = Format(DegX, "00") & "," & Format(MinX, "00.000")
                 Me.mxtSTPT_N.Text = STPT_N
                 X = STPT_N
             Else
@@ -117,7 +117,7 @@ Public Class fclsChangeSTPT
             If MinY >= 60 Then
                 MinY = MinY - 60
                 DegY = DegY + 1
-                STPT_E = DegY & "," & Format(MinY, "#0.000")
+                STPT_E = Format(DegY, "000") & "," & Format(MinY, "00.000")
                 Me.mxtSTPT_E.Text = STPT_E
                 Y = STPT_E
             Else
