@@ -17,11 +17,11 @@ Public Class fclsChangeTgt
     Public UseBuilding As String = "Random location"
 
     Private Sub fclsChangeTgt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call SetCoords()    'Call SetCoords() to set converted FalconX and FalconY values to global variables
         lblTarget.Text = "Target: " & TargetNr
         mxtSTPT_N.Text = UseNorth
         mxtSTPT_E.Text = UseEast
         mxtSTPT_elv.Text = UseElv
+        Call SetCoords()    'Call SetCoords() to set converted FalconX and FalconY values to global variables
         mxtSTPT_N.Select()
     End Sub
 
