@@ -62,7 +62,7 @@ Public Class fclsDTCFiles
         Else
             With obj
                 .Title = "Open DTC File"
-                .InitialDirectory = txtFileName.Text
+                .InitialDirectory = If(txtFileName.Text = "", "", Path.GetDirectoryName(txtFileName.Text))
                 .FileName = Path.GetFileName(txtFileName.Text)
                 .DefaultExt = ".ini"
                 .Filter = "Mission DTC File|*.ini"
