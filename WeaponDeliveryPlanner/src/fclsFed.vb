@@ -347,14 +347,24 @@ Nxt:
                     ' every row present.
                     Me.chbShowAll.CheckState = CheckState.Checked
                 Else
-                    Me.dgvFed.FirstDisplayedScrollingRowIndex = Me.TgtBld
+                    ScrollToTgt()
                 End If
             Else
                 If Me.TgtBld < Me.dgvFed.RowCount Then
-                    Me.dgvFed.FirstDisplayedScrollingRowIndex = Me.TgtBld
+                    ScrollToTgt()
                 End If
             End If
         End If
+    End Sub
+
+    Private Sub ScrollToTgt()
+        Dim Num As Integer = fclsMain.ObjectDataEntries(SelObj).FirstFeature + Me.TgtBld
+        For R As Integer = 0 To Me.dgvFed.RowCount - 1
+            If CInt(Me.dgvFed.Rows(R).Cells(0).Value) = Num Then
+                Me.dgvFed.FirstDisplayedScrollingRowIndex = R
+                Exit Sub
+            End If
+        Next R
     End Sub
 
     Private Sub DrawRecon()
@@ -411,6 +421,9 @@ Nxt:
 
             If Me.chbShowAll.CheckState = 0 Then
                 Dim val As Integer = fclsMain.FeatureEntryDataTable(FeatureNumber).Value
+                If val <= 0 Then
+                    GoTo NextCount
+                End If
             End If
 
             Nr = fclsMain.FeatureEntryDataTable(FeatureNumber).Index
@@ -531,6 +544,8 @@ Nxt:
                         End If
                     End If
                     picDraw.DrawPath(p2, path)
+                    path.Dispose()
+                    matrix.Dispose()
                 ElseIf ModeNumber = 2 Then
                     picDraw.DrawEllipse(p2, FeatX - W, FeatY - H, W * 2, H * 2)
                 ElseIf ModeNumber = 3 Then
@@ -554,7 +569,9 @@ Nxt:
                             picDraw.FillPath(bFill, path)
                         End If
                     End If
-                    picDraw.DrawPath(p2, path)
+                    picDraw.DrawPath(p, path)
+                    path.Dispose()
+                    matrix.Dispose()
 
                 ElseIf ModeNumber = 2 Then
                     picDraw.DrawEllipse(p, FeatX - W, FeatY - H, W * 2, H * 2)
@@ -567,12 +584,22 @@ Nxt:
                     picDraw.DrawString(Name, dfont, b, FeatX + 4, FeatY - 6)
                 End If
             End If
+            bFill.Dispose()
 NextCount:
         Next I
+        picDraw.Dispose()
+        dfont.Dispose()
+        dfont2.Dispose()
+        b.Dispose()
+        b2.Dispose()
+        p.Dispose()
+        p2.Dispose()
 
         ' Zoom and origin are reapplied from fclsMain. Callers that first copy the current Origin
         ' into MapPoint keep the user's pan; the others snap back to the last saved point.
         Me.cntImageControl.BackgroundImage = newBit
+        ' The drawing board keeps its own copy and disposes its previous one, so newBit can go.
+        newBit.Dispose()
         Me.cntImageControl.ZoomFactor = fclsMain.MapZoom * fclsMain.ZoomLimit
         Me.cntImageControl.DrawingBoard1.Origin = fclsMain.MapPoint
     End Sub
@@ -670,10 +697,12 @@ NextCount:
                     ' One extra pixel each way avoids gaps from rounding between neighbouring
                     ' tiles.
                     picDraw.DrawImage(B, nOffsetX, nOffsetY, nScaleW + 1, nScaleH + 1)
+                    B.Dispose()
 
                 End If
             Next Q
         Next O
+        picDraw.Dispose()
         Return newBit
     End Function
 
@@ -904,11 +933,12 @@ NextCount:
 
     ''' <summary>
     ''' Recursive step for neighbour propagation. from is the feature that called it, so the chain
-    ''' runs outward in one direction only. The chain stops where Flags bit 2 is clear or the status
-    ''' already equals n.
+    ''' runs outward in one direction only. The chain stops where Flags bit 2 is clear, the status
+    ''' already equals n, or f lies outside the objective's features.
     ''' </summary>
     Private Sub ObjectiveClass_SetFeatureStatus(f As Integer, n As Integer, from As Integer)
         Dim I As Integer = f \ 4
+        If f < 0 OrElse f >= fclsMain.ObjectDataEntries(SelObj).Features Then Exit Sub
 
         If GetFeatureStatus(f) <> n Then
             If n = 3 OrElse n = 1 Then
@@ -1042,6 +1072,7 @@ Skip:
         ' before it shows again.
         fclsMain.SelectObj = False
         Me.lblInfo.Visible = False
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub ShowSelectList()
