@@ -101,7 +101,9 @@ Public Class fclsKneeboard
         End Select
 
         ' pnlLeft uses the Stretch layout, so any bitmap size is scaled to the 350 by 525 panel.
+        Dim oldImage As System.Drawing.Image = pnlLeft.BackgroundImage
         pnlLeft.BackgroundImage = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub SetRightPic()
         Dim bm As System.Drawing.Bitmap = Nothing
@@ -126,7 +128,9 @@ Public Class fclsKneeboard
 
         End Select
 
+        Dim oldImage As System.Drawing.Image = pnlRight.BackgroundImage
         pnlRight.BackgroundImage = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Function GetOrigLeft() As System.Drawing.Bitmap
         Dim bm As System.Drawing.Bitmap = Nothing
@@ -200,6 +204,7 @@ Public Class fclsKneeboard
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
         g.Dispose()
+        BigBitMap.Dispose()
 
         bm = SmallBitmap
 
@@ -235,6 +240,7 @@ Public Class fclsKneeboard
 
             g.DrawImage(BigBitmap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
             g.Dispose()
+            BigBitmap.Dispose()
 
             bm = SmallBitMap
         Else
@@ -266,6 +272,7 @@ Public Class fclsKneeboard
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
         g.Dispose()
+        BigBitMap.Dispose()
 
         bm = SmallBitmap
 
@@ -294,6 +301,7 @@ Public Class fclsKneeboard
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
         g.Dispose()
+        BigBitMap.Dispose()
 
         bm = SmallBitmap
 
@@ -324,6 +332,7 @@ Public Class fclsKneeboard
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
         g.Dispose()
+        BigBitMap.Dispose()
 
         bm = SmallBitmap
 
@@ -351,6 +360,7 @@ Public Class fclsKneeboard
 
         g.DrawImage(BigBitMap, rectDes, rectSrc, System.Drawing.GraphicsUnit.Pixel)
         g.Dispose()
+        BigBitMap.Dispose()
 
         bm = SmallBitmap
 
