@@ -126,12 +126,12 @@ Partial Public Class fclsLines
                     fclsMain.tblMissionLine(5).FalconY = fclsMain.tblMissionLine(4).FalconY
                     fclsMain.tblMissionLine(5).FalconZ = fclsMain.tblMissionLine(4).FalconZ
 
-                    fclsMain.tblCampLine(4).FalconX = fclsMain.tblCampLine(3).FalconX
-                    fclsMain.tblCampLine(4).FalconY = fclsMain.tblCampLine(3).FalconY
-                    fclsMain.tblCampLine(4).FalconZ = fclsMain.tblCampLine(3).FalconZ
-                    fclsMain.tblMissionLine(4).FalconX = fclsMain.tblMissionLine(3).FalconX
-                    fclsMain.tblMissionLine(4).FalconY = fclsMain.tblMissionLine(3).FalconY
-                    fclsMain.tblMissionLine(4).FalconZ = fclsMain.tblMissionLine(3).FalconZ
+                    fclsMain.tblCampLine(4).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblCampLine(4).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblCampLine(4).FalconZ = 0
+                    fclsMain.tblMissionLine(4).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblMissionLine(4).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblMissionLine(4).FalconZ = 0
                 End If
             Case 2
                 If chbAdd_P2.CheckState = CheckState.Checked Then
@@ -223,19 +223,19 @@ Partial Public Class fclsLines
                     fclsMain.tblMissionLine(11).FalconZ = 0
                 End If
                 If chbAdd_P5.CheckState = CheckState.Checked Then
-                    fclsMain.tblCampLine(13).FalconX = fclsMain.tblCampLine(12).FalconX
-                    fclsMain.tblCampLine(13).FalconY = fclsMain.tblCampLine(12).FalconY
-                    fclsMain.tblCampLine(13).FalconZ = fclsMain.tblCampLine(12).FalconZ
-                    fclsMain.tblMissionLine(13).FalconX = fclsMain.tblMissionLine(12).FalconX
-                    fclsMain.tblMissionLine(13).FalconY = fclsMain.tblMissionLine(12).FalconY
-                    fclsMain.tblMissionLine(13).FalconZ = fclsMain.tblMissionLine(12).FalconZ
+                    fclsMain.tblCampLine(11).FalconX = fclsMain.tblCampLine(10).FalconX
+                    fclsMain.tblCampLine(11).FalconY = fclsMain.tblCampLine(10).FalconY
+                    fclsMain.tblCampLine(11).FalconZ = fclsMain.tblCampLine(10).FalconZ
+                    fclsMain.tblMissionLine(11).FalconX = fclsMain.tblMissionLine(10).FalconX
+                    fclsMain.tblMissionLine(11).FalconY = fclsMain.tblMissionLine(10).FalconY
+                    fclsMain.tblMissionLine(11).FalconZ = fclsMain.tblMissionLine(10).FalconZ
 
-                    fclsMain.tblCampLine(12).FalconX = fclsMain.tblCampLine(11).FalconX
-                    fclsMain.tblCampLine(12).FalconY = fclsMain.tblCampLine(11).FalconY
-                    fclsMain.tblCampLine(12).FalconZ = fclsMain.tblCampLine(11).FalconZ
-                    fclsMain.tblMissionLine(12).FalconX = fclsMain.tblMissionLine(11).FalconX
-                    fclsMain.tblMissionLine(12).FalconY = fclsMain.tblMissionLine(11).FalconY
-                    fclsMain.tblMissionLine(12).FalconZ = fclsMain.tblMissionLine(11).FalconZ
+                    fclsMain.tblCampLine(10).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblCampLine(10).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblCampLine(10).FalconZ = 0
+                    fclsMain.tblMissionLine(10).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblMissionLine(10).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblMissionLine(10).FalconZ = 0
                 End If
             Case 3
                 If chbAdd_P2.CheckState = CheckState.Checked Then
@@ -326,19 +326,19 @@ Partial Public Class fclsLines
                     fclsMain.tblMissionLine(16).FalconZ = 0
                 End If
                 If chbAdd_P5.CheckState = CheckState.Checked Then
-                    fclsMain.tblCampLine(18).FalconX = fclsMain.tblCampLine(17).FalconX
-                    fclsMain.tblCampLine(18).FalconY = fclsMain.tblCampLine(17).FalconY
-                    fclsMain.tblCampLine(18).FalconZ = fclsMain.tblCampLine(17).FalconZ
-                    fclsMain.tblMissionLine(18).FalconX = fclsMain.tblMissionLine(17).FalconX
-                    fclsMain.tblMissionLine(18).FalconY = fclsMain.tblMissionLine(17).FalconY
-                    fclsMain.tblMissionLine(18).FalconZ = fclsMain.tblMissionLine(17).FalconZ
-
                     fclsMain.tblCampLine(17).FalconX = fclsMain.tblCampLine(16).FalconX
                     fclsMain.tblCampLine(17).FalconY = fclsMain.tblCampLine(16).FalconY
                     fclsMain.tblCampLine(17).FalconZ = fclsMain.tblCampLine(16).FalconZ
                     fclsMain.tblMissionLine(17).FalconX = fclsMain.tblMissionLine(16).FalconX
                     fclsMain.tblMissionLine(17).FalconY = fclsMain.tblMissionLine(16).FalconY
                     fclsMain.tblMissionLine(17).FalconZ = fclsMain.tblMissionLine(16).FalconZ
+
+                    fclsMain.tblCampLine(16).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblCampLine(16).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblCampLine(16).FalconZ = 0
+                    fclsMain.tblMissionLine(16).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblMissionLine(16).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblMissionLine(16).FalconZ = 0
                 End If
             Case 4
                 If chbAdd_P2.CheckState = CheckState.Checked Then
@@ -436,12 +436,12 @@ Partial Public Class fclsLines
                     fclsMain.tblMissionLine(23).FalconY = fclsMain.tblMissionLine(22).FalconY
                     fclsMain.tblMissionLine(23).FalconZ = fclsMain.tblMissionLine(22).FalconZ
 
-                    fclsMain.tblCampLine(22).FalconX = fclsMain.tblCampLine(21).FalconX
-                    fclsMain.tblCampLine(22).FalconY = fclsMain.tblCampLine(21).FalconY
-                    fclsMain.tblCampLine(22).FalconZ = fclsMain.tblCampLine(21).FalconZ
-                    fclsMain.tblMissionLine(22).FalconX = fclsMain.tblMissionLine(21).FalconX
-                    fclsMain.tblMissionLine(22).FalconY = fclsMain.tblMissionLine(21).FalconY
-                    fclsMain.tblMissionLine(22).FalconZ = fclsMain.tblMissionLine(21).FalconZ
+                    fclsMain.tblCampLine(22).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblCampLine(22).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblCampLine(22).FalconZ = 0
+                    fclsMain.tblMissionLine(22).FalconX = fclsMain.CurFeet.X
+                    fclsMain.tblMissionLine(22).FalconY = fclsMain.CurFeet.Y
+                    fclsMain.tblMissionLine(22).FalconZ = 0
                 End If
         End Select
         ' These calls come after the Select, so the cartridge coordinates are refreshed only once
