@@ -260,7 +260,7 @@ Partial Public Class fclsLoadout
             Next
         Next
 
-        If cboType.Items.Count >= 4 Then
+        If cboType.Items.Count > 4 Then
             cboType.SelectedIndex = 4
         Else
             cboType.SelectedIndex = 1
