@@ -33,7 +33,7 @@ Partial Public Class fclsMain
         Dim bytes((FileToOpen.Length - 1)) As Byte
         Try
             ' Any exception while opening or reading the file is reported as code 5.
-            Using f As FileStream = New FileStream(FileName, FileMode.Open)
+            Using f As FileStream = New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 f.Seek(0, SeekOrigin.Begin)
                 f.Read(bytes, 0, bytes.Length)
                 f.Close()
@@ -414,7 +414,7 @@ Partial Public Class fclsMain
         Dim FileToOpen As IO.FileInfo = New IO.FileInfo(fName)
         Dim bytes((FileToOpen.Length - 1)) As Byte
         Try
-            Using f As FileStream = New FileStream(fName, FileMode.Open)
+            Using f As FileStream = New FileStream(fName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 f.Seek(0, SeekOrigin.Begin)
                 f.Read(bytes, 0, bytes.Length)
                 f.Close()

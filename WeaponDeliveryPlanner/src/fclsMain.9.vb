@@ -360,7 +360,7 @@ RedoFmapResize:
         ' Upper bound Length - 1 makes the buffer exactly the file's size.
         Dim FileBytes(FI.Length - 1) As Byte
         Try
-            Using fs As New FileStream(fName, FileMode.Open)
+            Using fs As New FileStream(fName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 fs.Seek(0, SeekOrigin.Begin)
                 fs.Read(FileBytes, 0, FileBytes.Length)
                 fs.Close()
