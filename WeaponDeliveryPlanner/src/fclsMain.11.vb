@@ -73,7 +73,7 @@ Partial Public Class fclsMain
 
             ' The eight team records take 8 × 222 = 1776 bytes. Encoding.Default is the machine's
             ' ANSI code page, so names decode according to local settings.
-            TeamBasicInfoTable(index).teamName = Trim(System.Text.Encoding.Default.GetString(uncompressedCampFile, offset, 20))
+            TeamBasicInfoTable(index).teamName = Trim(System.Text.Encoding.Default.GetString(uncompressedCampFile, offset, 20).Split(ChrW(0))(0))
             offset += 20
 
             TeamBasicInfoTable(index).teamMotto = Trim(New String(System.Text.Encoding.Default.GetChars(uncompressedCampFile, offset, 200)))
@@ -414,7 +414,7 @@ Partial Public Class fclsMain
         ' length, so it grows in step with the lines read.
         If arrAcList IsNot Nothing Then Array.Clear(arrAcList, 0, arrAcList.Length)
 
-        Dim fs As New System.IO.FileStream(strFileName, IO.FileMode.Open)
+        Dim fs As New System.IO.FileStream(strFileName, IO.FileMode.Open, IO.FileAccess.Read)
         Dim r As New System.IO.StreamReader(fs)
         Dim sLength As Integer
         Dim arrTempList() As String
@@ -474,7 +474,7 @@ Partial Public Class fclsMain
         strFileName = simdatadir & "acdata\" & strSimAcName & ".dat"
         If System.IO.File.Exists(strFileName) = False Then Exit Sub
         ReDim arrTempList(-1)
-        fs = New System.IO.FileStream(strFileName, IO.FileMode.Open)
+        fs = New System.IO.FileStream(strFileName, IO.FileMode.Open, IO.FileAccess.Read)
         r = New System.IO.StreamReader(fs)
         sLength = 0
         Try

@@ -22,7 +22,7 @@ Partial Public Class fclsMain
 
         Dim Len As UInt64
         Try
-            Using fs As New BinaryReader(System.IO.File.Open(HeightmapFile, FileMode.Open))
+            Using fs As New BinaryReader(System.IO.File.Open(HeightmapFile, FileMode.Open, FileAccess.Read))
                 Len = fs.BaseStream.Length
                 fs.Close()
             End Using
@@ -365,7 +365,7 @@ Partial Public Class fclsMain
 
         If File.Exists(filename) Then
 
-            fs = New FileStream(filename, FileMode.Open)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             sr = New StreamReader(fs)
 
             Try
@@ -522,7 +522,7 @@ Partial Public Class fclsMain
             Dim row As UInt32, column As UInt32
 
 
-            Using fs As New BinaryReader(File.Open(filepath, FileMode.Open))
+            Using fs As New BinaryReader(File.Open(filepath, FileMode.Open, FileAccess.Read))
                 fs.ReadUInt16()
                 HALF_P_U = Math.Sqrt(CType(fs.BaseStream.Length, UInt32) / 2)
                 ' Row 0 is the northern edge and column 0 the western edge. Example: side 2048,

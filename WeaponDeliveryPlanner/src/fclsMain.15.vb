@@ -43,7 +43,7 @@ Partial Public Class fclsMain
             Dim FS As FileStream
             Dim SR As StreamReader
 
-            FS = New FileStream(radiomap, FileMode.Open)
+            FS = New FileStream(radiomap, FileMode.Open, FileAccess.Read)
 
             SR = New StreamReader(FS)
 
@@ -544,7 +544,7 @@ Partial Public Class fclsMain
         ' The whole file is read into memory at once. The array has exactly fi.Length bytes
         ' because VB array bounds are inclusive.
         Dim buffer(CInt(fi.Length - 1)) As Byte
-        Using fs As New FileStream(fName, FileMode.Open)
+        Using fs As New FileStream(fName, FileMode.Open, FileAccess.Read)
             fs.Seek(0, SeekOrigin.Begin)
             fs.Read(buffer, 0, buffer.Length)
             fs.Close()
@@ -827,7 +827,7 @@ TryAgain:
             Dim SR As StreamReader
             Dim strLine As String, tmpStringArray() As String
             Dim Z As Integer
-            FS = New FileStream(MagVarFile, FileMode.Open)
+            FS = New FileStream(MagVarFile, FileMode.Open, FileAccess.Read)
 
             SR = New StreamReader(FS)
 

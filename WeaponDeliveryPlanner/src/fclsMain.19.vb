@@ -43,7 +43,7 @@ Partial Public Class fclsMain
         End If
 
         If IO.File.Exists(strfile) = True Then
-            Dim fsCtsLoad As New FileStream(strfile, FileMode.Open)
+            Dim fsCtsLoad As New FileStream(strfile, FileMode.Open, FileAccess.Read)
             Dim FStreamCtsLoad As New StreamReader(fsCtsLoad)
             Dim strdum As String
 

@@ -27,7 +27,7 @@ Partial Public Class fclsMain
             Dim blnSecondTry As Boolean = False
 retryOption:
             Try
-                Dim fileReader As New IO.FileStream(TDF, IO.FileMode.Open)
+                Dim fileReader As New IO.FileStream(TDF, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim strReader As New System.IO.StreamReader(fileReader)
                 Dim text As String
                 ReDim Preserve arrTdf(0)
@@ -51,9 +51,8 @@ retryOption:
                                                MessageBoxButtons.OK,
                                                MessageBoxIcon.Error)
                 Else
-                    ' One retry after a one-second pause. This FileStream overload asks for
-                    ' read-write access, so the open fails while another process holds the file
-                    ' locked or if the file is read-only.
+                    ' One retry after a one-second pause, as the open fails while another
+                    ' process holds the file locked.
                     Threading.Thread.Sleep(1000)
                     blnSecondTry = True
                     GoTo retryOption
@@ -76,7 +75,7 @@ retryOption:
             If IO.File.Exists(TheaterPath) Then
                 ReDim Preserve arrTheaters(arrTheaters.Length)
                 TheaterNr += 1
-                Dim fileReader As New IO.FileStream(TheaterPath, IO.FileMode.Open)
+                Dim fileReader As New IO.FileStream(TheaterPath, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim strReader As New System.IO.StreamReader(fileReader)
 
                 ' Defaults are set before parsing, so any key absent from the theatre file keeps

@@ -19,7 +19,7 @@ Public Class fclsNames
         cboWing4.Items.Add("")
         If IO.File.Exists(fName) Then
             Dim sLine As String, sTest As String
-            Dim oFile As New IO.FileStream(fName, IO.FileMode.Open)
+            Dim oFile As New IO.FileStream(fName, IO.FileMode.Open, IO.FileAccess.Read)
             Dim ois As New IO.StreamReader(oFile)
             Try
                 Do While Not ois.EndOfStream
