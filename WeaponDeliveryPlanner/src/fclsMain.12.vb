@@ -466,7 +466,7 @@ Partial Public Class fclsMain
                     ElseIf blnKoreaKto Then
                         tscTheater.SelectedItem = accepted
                     Else
-                        tscTheater.SelectedItem = CampaignTable(0).TheaterName
+                        tscTheater.SelectedItem = CurTheater
                     End If
                 Else
                     If blnKoreaKto Then
@@ -502,7 +502,7 @@ Partial Public Class fclsMain
                     ' Seek the directory
 
                     If InStr(LCase$(dbp), accepted) > 0 Then
-                        If i <= arrTheaters.Length Then
+                        If i < arrTheaters.Length Then
                             ' Directory found. Set it.
                             SetDirectories(i)
                             blnThrFound = True
