@@ -374,10 +374,10 @@ Partial Public Class fclsMain
                     strMessage = sr.ReadLine
 
                     strCompare = Mid(strMessage, 1, 1)
-                    If strCompare <> "#" Then
+                    st = strMessage.IndexOf("=")
+                    If strCompare <> "#" AndAlso st >= 0 Then
 
                         ReDim Preserve arrStupidThr(StupidCount)
-                        st = strMessage.IndexOf("=")
                         strStupid = Mid(strMessage, 1, st)
                         strStupid = Trim(strStupid)
                         strGood = Mid(strMessage, st + 2, strMessage.Length)
@@ -534,11 +534,11 @@ Partial Public Class fclsMain
                 column = (feetEast / CampW) * HALF_P_U
 
                 'Double Check
-                If row > HALF_P_U Then
-                    row = HALF_P_U
+                If row >= HALF_P_U Then
+                    row = HALF_P_U - 1
                 End If
-                If column > HALF_P_U Then
-                    column = HALF_P_U
+                If column >= HALF_P_U Then
+                    column = HALF_P_U - 1
                 End If
                 ' Samples are two bytes each in row-major order, and BinaryReader reads them as
                 ' little-endian Int16.
