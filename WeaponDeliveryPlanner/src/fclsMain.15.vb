@@ -59,6 +59,7 @@ Partial Public Class fclsMain
                 MessageBox.Show("An error has occurred with reading file:" & Constants.vbCrLf & radiomap _
                      & Constants.vbCrLf & "Error: " & ex.Message, "Open File", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' A failed read leaves FltRadio empty, since it was cleared above.
+                FS.Close()
                 Exit Sub
             End Try
             FS.Flush()
@@ -107,7 +108,7 @@ Partial Public Class fclsMain
                                 ' The fourth field is only read for MinorPart 36 and later
                                 ' with Build 23140 or later. Older builds keep an empty
                                 ' backup.
-                                If MinorPart >= 36 And Build >= 23140 Then
+                                If MinorPart >= 36 And Build >= 23140 And intCommaLoc > 1 And intCommaLoc < strLine.Length Then
                                     strLine = Mid(strLine, intCommaLoc + 1, strLine.Length)
                                     strLine = Trim(strLine)
                                     strUHFBackup = Mid(strLine, 1, strLine.Length)
@@ -213,7 +214,7 @@ Partial Public Class fclsMain
                                 If IsNumeric(strNumberOf) Then
                                     I = CInt(strNumberOf)
                                 Else
-                                    I = I + I
+                                    I = I + 1
                                 End If
 
                                 FillGroup(I, strRackLine)
@@ -227,7 +228,7 @@ Partial Public Class fclsMain
                                 If IsNumeric(strNumberOf) Then
                                     J = CInt(strNumberOf)
                                 Else
-                                    J = J + J
+                                    J = J + 1
                                 End If
 
                                 FillRack(J, strRackLine)
@@ -240,6 +241,7 @@ Partial Public Class fclsMain
 
             Catch
             End Try
+            SR.Close()
 
         Else
             MessageBox.Show("File not found:" & Constants.vbCrLf & rckFileName, "Caution")
@@ -844,7 +846,7 @@ TryAgain:
                         ' Lines starting with "#" are skipped. A data line needs a numeric
                         ' first field, which is not stored; values are taken from field 1
                         ' onward.
-                        If tmpStringArray.Length >= dim2 Then
+                        If tmpStringArray.Length > dim2 Then
                             If IsNumeric(tmpStringArray(0)) Then
                                 For n As Integer = 0 To dim2 - 1
                                     MagVar(Z, n) = CSng(tmpStringArray(n + 1))
