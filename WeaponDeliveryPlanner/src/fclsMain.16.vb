@@ -119,6 +119,7 @@ Partial Public Class fclsMain
 
             vectorObj.x = (CType(BattalionTable(k), BMSUtils.CampaignBase).x + 0.5F) * L.FEET_PER_KM
             vectorObj.y = (CType(BattalionTable(k), BMSUtils.CampaignBase).y + 0.5F) * L.FEET_PER_KM
+            vectorObj.z = 0
 
             For j = 0 To ObjectiveTable.Length() - 1
 
