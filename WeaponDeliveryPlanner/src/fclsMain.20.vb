@@ -75,7 +75,7 @@ Partial Public Class fclsMain
 		' that is not found, leaves ObjImage as Nothing, and the plain marker is drawn instead.
 		FoundObjData = ObjectiveTable(objNr).entityType - 100
 
-		If FoundObjData > 0 And FoundObjData < classTableEntries.Length Then
+		If FoundObjData >= 0 And FoundObjData < classTableEntries.Length Then
 			ObjZero = classTableEntries(FoundObjData).dataType
 			If ObjZero >= 0 And ObjZero < ObjectDataEntries.Length Then
 				IconNr = ObjectDataEntries(ObjZero).IconIndex
@@ -156,8 +156,11 @@ Partial Public Class fclsMain
 			Dim Font10 As New Font(FF, MapFontSize, FontStyle.Regular)
 			ObjName = GetObjTName(ObjectiveTable(objNr).id)
 			G.DrawString(ObjName, Font10, NameBrush, ObjX, ObjY)
+			Font10.Dispose()
 		End If
 
+		NameBrush.Dispose()
+		G.Dispose()
 		Return Map
 	End Function
 
@@ -179,11 +182,11 @@ Partial Public Class fclsMain
 				'we found a matching ID
 				'get the imagename
 				IconImageName = ImageIds(Index).Name
-
+				Exit For
 			End If
 		Next
 
-		If tColor = 0 Then
+		If tColor = 0 AndAlso IconsWhite IsNot Nothing Then
 			For Index As Integer = 0 To IconsWhite.Length - 1
 				If IconsWhite(Index).Name = IconImageName Then
 					'we found a match
@@ -191,7 +194,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 1 Then
+		ElseIf tColor = 1 AndAlso IconsGreen IsNot Nothing Then
 			For Index As Integer = 0 To IconsGreen.Length - 1
 				If IconsGreen(Index).Name = IconImageName Then
 					'we found a match
@@ -199,7 +202,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 2 Then
+		ElseIf tColor = 2 AndAlso IconsBlue IsNot Nothing Then
 			For Index As Integer = 0 To IconsBlue.Length - 1
 				If IconsBlue(Index).Name = IconImageName Then
 					'we found a match
@@ -207,7 +210,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 3 Then
+		ElseIf tColor = 3 AndAlso IconsBrown IsNot Nothing Then
 			For Index As Integer = 0 To IconsBrown.Length - 1
 				If IconsBrown(Index).Name = IconImageName Then
 					'we found a match
@@ -215,7 +218,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 4 Then
+		ElseIf tColor = 4 AndAlso IconsOrange IsNot Nothing Then
 			For Index As Integer = 0 To IconsOrange.Length - 1
 				If IconsOrange(Index).Name = IconImageName Then
 					'we found a match
@@ -223,7 +226,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 5 Then
+		ElseIf tColor = 5 AndAlso IconsYellow IsNot Nothing Then
 			For Index As Integer = 0 To IconsYellow.Length - 1
 				If IconsYellow(Index).Name = IconImageName Then
 					'we found a match
@@ -231,7 +234,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 6 Then
+		ElseIf tColor = 6 AndAlso IconsRed IsNot Nothing Then
 			For Index As Integer = 0 To IconsRed.Length - 1
 				If IconsRed(Index).Name = IconImageName Then
 					'we found a match
@@ -239,7 +242,7 @@ Partial Public Class fclsMain
 					Exit For
 				End If
 			Next
-		ElseIf tColor = 7 Then
+		ElseIf tColor = 7 AndAlso IconsGray IsNot Nothing Then
 			For Index As Integer = 0 To IconsGray.Length - 1
 				If IconsGray(Index).Name = IconImageName Then
 					'we found a match
@@ -468,8 +471,10 @@ Partial Public Class fclsMain
 			Dim FontSize As Integer = 10
 			Dim Font10 As New Font(FF, FontSize, FontStyle.Regular)
 			G.DrawString(UnitName, Font10, Brushes.White, grpX, grpY)
+			Font10.Dispose()
 		End If
 
+		G.Dispose()
 		Return Map
 	End Function
 
@@ -556,8 +561,10 @@ Partial Public Class fclsMain
 			Dim FontSize As Integer = 10
 			Dim Font10 As New Font(FF, FontSize, FontStyle.Regular)
 			G.DrawString(UnitName, Font10, Brushes.White, grpX, grpY)
+			Font10.Dispose()
 		End If
 
+		G.Dispose()
 		Return Map
 	End Function
 
@@ -644,8 +651,10 @@ Partial Public Class fclsMain
 			Dim FontSize As Integer = 10
 			Dim Font10 As New Font(FF, FontSize, FontStyle.Regular)
 			G.DrawString(UnitName, Font10, Brushes.White, grpX, grpY)
+			Font10.Dispose()
 		End If
 
+		G.Dispose()
 		Return Map
 	End Function
 

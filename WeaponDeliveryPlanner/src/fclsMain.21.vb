@@ -121,9 +121,11 @@ Partial Public Class fclsMain
             ' The label's top-left corner is at the unit position, so it starts just below the
             ' marker and overlaps the lower half of an icon. It is white for every team.
             picture.DrawString(str, FntMsg, System.Drawing.Brushes.White, PosX, PosY)
+            FntMsg.Dispose()
         End If
         ' Drawing happens in place on the caller's bitmap. The same instance comes back, so calls
         ' can be chained over one map.
+        picture.Dispose()
         Return Map
     End Function
 
@@ -204,7 +206,9 @@ Partial Public Class fclsMain
             Dim sz As Integer = 10
             Dim FntMsg As System.Drawing.Font = New System.Drawing.Font(FF, sz, System.Drawing.FontStyle.Regular)
             picture.DrawString(str, FntMsg, System.Drawing.Brushes.White, PosX, PosY)
+            FntMsg.Dispose()
         End If
+        picture.Dispose()
         Return Map
     End Function
 
@@ -282,7 +286,9 @@ Partial Public Class fclsMain
             Dim sz As Integer = 10
             Dim FntMsg As System.Drawing.Font = New System.Drawing.Font(FF, sz, System.Drawing.FontStyle.Regular)
             picture.DrawString(str, FntMsg, System.Drawing.Brushes.White, PosX, PosY)
+            FntMsg.Dispose()
         End If
+        picture.Dispose()
         Return Map
     End Function
 
@@ -360,7 +366,9 @@ Partial Public Class fclsMain
             Dim sz As Integer = 10
             Dim FntMsg As System.Drawing.Font = New System.Drawing.Font(FF, sz, System.Drawing.FontStyle.Regular)
             picture.DrawString(str, FntMsg, System.Drawing.Brushes.White, PosX, PosY)
+            FntMsg.Dispose()
         End If
+        picture.Dispose()
         Return Map
     End Function
 
@@ -438,7 +446,9 @@ Partial Public Class fclsMain
             Dim sz As Integer = 10
             Dim FntMsg As System.Drawing.Font = New System.Drawing.Font(FF, sz, System.Drawing.FontStyle.Regular)
             picture.DrawString(str, FntMsg, System.Drawing.Brushes.White, PosX, PosY)
+            FntMsg.Dispose()
         End If
+        picture.Dispose()
         Return Map
     End Function
 
