@@ -134,6 +134,11 @@ Public Class DbwdpTests
             Assert.Equal(18, back.TL)
         Next
         Assert.True(ap.LoadAirport(F("Airport.dat"), False)(0).runway(0).ThresholdInDb)
+
+        ' The default airport that LoadAirport gives for a missing file has no runways.
+        Dim def = ap.LoadAirport(F("none.dat"), True)
+        Assert.True(ap.SaveAirportTable(def, 1, F("Default.dat"), True))
+        Assert.Single(ap.LoadAirport(F("Default.dat"), True))
     End Sub
 
     <Fact>
