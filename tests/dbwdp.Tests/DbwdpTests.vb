@@ -244,6 +244,11 @@ Public Class DbwdpTests
         Assert.Equal(21.0F, back(1).Lenght)
         Assert.Equal(4.25F, back(1).Width)
         Assert.Equal("Red", Txt(back(1).Color))
+
+        ' A name with a letter outside ASCII reads back as it was written.
+        tbl(0).Name = Pad("Caf" & ChrW(&HE9), 30)
+        fi.WriteFeatureInfo(tbl, 2, F("FedInfo.dat"))
+        Assert.Equal("Caf" & ChrW(&HE9), Txt(fi.ReadFeature(F("FedInfo.dat"))(0).Name))
     End Sub
 
     <Fact>
