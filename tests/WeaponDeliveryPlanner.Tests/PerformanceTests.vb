@@ -226,6 +226,23 @@ Public Class PerformanceTests
         Assert.True(Shown)
     End Sub
 
+    ''' <summary>
+    ''' A heavy jet (40000 lb, above the tables' top weight column of 36000 lb) climbing in full
+    ''' afterburner to 25000 ft: the AB fuel and climb indices are the 36000 lb cells of the 25000 ft
+    ''' rows, 5.7 and 1.3.
+    ''' </summary>
+    <Fact>
+    Public Sub HeavyJetAfterburnerClimbUsesTheTopWeightColumn()
+        SetAirport(9000)
+        SetAircraft(200, 40000 - 7162, 48000)
+        Perf.txtCruiseAlt.Text = "25000"
+        Perf.ProgramFlow()
+        Dim Table As New clsPW200
+        Dim ISADev As Integer = New clsMeteo().IsaDev(500, 15)
+        Assert.EndsWith(" / " & CStr(Table.ABFuelUsed(5.7, 0, ISADev)) & " lbs", Perf.lblClimbFuel_Val.Text)
+        Assert.EndsWith(" / " & CStr(Math.Round(Table.ABClimbTime(1.3, 0, ISADev), 1)) & " min", Perf.lblClimbTime_Val.Text)
+    End Sub
+
     <Fact>
     Public Sub OverweightOnlyAboveMaxWeight()
         SetAirport(9000)
