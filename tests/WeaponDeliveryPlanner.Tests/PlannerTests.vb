@@ -145,6 +145,18 @@ Public Class PlannerTests
         Assert.Equal(CStr(BR + CInt(Math.Cos(19 * DTR) * R)), T.lblMAPVal.Text)
     End Sub
 
+    ''' <summary>
+    ''' A level release of a bomb without drag (no drag table for its type) from 1000 ft at 500 kt
+    ''' falls as in vacuum: t = sqrt(2h / g), range = speed * t.
+    ''' </summary>
+    <Fact>
+    Public Sub LevelReleaseWithoutDragFallsAsInVacuum()
+        Dim Ball As New clsBallistics
+        Dim T As Double = Math.Sqrt(2 * 1000 / 32.177)
+        Assert.Equal(Math.Round(500 * 1.687778 * T, 0), Ball.Bombrange(0, 500, 1000, "None"))
+        Assert.Equal(Math.Round(T, 1), Ball.TOF)
+    End Sub
+
     <Fact>
     Public Sub TossInputsWrittenToSetupIniAreReadBack()
         Dim T As cntTOSS = Main.cntTOSS
