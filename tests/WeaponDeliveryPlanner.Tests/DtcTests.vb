@@ -315,10 +315,12 @@ Public Class DtcTests
         Assert.Equal("", Ini.INIRead(f, "IFF", "Mode1 On"))
 
         Main.Build = 16500
+        Main.CampIff.Mode3A_Code = 400
         Save.SaveCallsign_OpenSTPT(f)
         Save.SaveCallsign_IFF(f)
         Assert.NotEqual("", Ini.INIRead(f, "STPT", "target_80"))
         Assert.NotEqual("", Ini.INIRead(f, "IFF", "Mode1 On"))
+        Assert.Equal("0400", Ini.INIRead(f, "IFF", "Mode3A Code"))
     End Sub
 
     <Fact>
