@@ -336,4 +336,45 @@ Public Class DtcTests
         Assert.Equal("Data NOT Loaded", Dtc.lblCampLoaded.Text)
     End Sub
 
+    ''' <summary>
+    ''' Harpoon STPT 99 (row 10) changed in its dialog: N 36,00.000, E 127,00.000, 1200 ft, then Apply
+    ''' (any question it asks is closed). The change lands in slot 9; STPT 90 in slot 0 keeps its place.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangedHarpoonRowIsStoredInItsOwnSlot()
+        Dim Kept() As Object = {Main.FALCON_ORIGIN_LAT, Main.FALCON_ORIGIN_LONG}
+        Main.FALCON_ORIGIN_LAT = 33
+        Main.FALCON_ORIGIN_LONG = 124
+        Main.tblCampHpn(0).FalconZ = 500
+        Main.tblCampHpn(9).FalconZ = 0
+        Dim Applied As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim Dlg As fclsChangeSTPT = Nothing
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                   If TypeOf f Is fclsChangeSTPT Then
+                                       Dlg = CType(f, fclsChangeSTPT)
+                                   ElseIf f.Modal Then
+                                       f.Close()
+                                       Exit Sub
+                                   End If
+                               Next
+                               If Dlg Is Nothing Then Exit Sub
+                               If Applied Then Dlg.Close() : Exit Sub
+                               Applied = True
+                               Dlg.mxtSTPT_N.Text = "36,00.000"
+                               Dlg.mxtSTPT_E.Text = "127,00.000"
+                               Dlg.mxtSTPT_elv.Text = "1200"
+                               Dlg.BeginInvoke(New MethodInvoker(AddressOf Dlg.btnApply.PerformClick))
+                           End Sub
+        t.Start()
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Dtc.btnHpnChange_10, {EventArgs.Empty})
+        t.Dispose()
+        Main.FALCON_ORIGIN_LAT = Kept(0) : Main.FALCON_ORIGIN_LONG = Kept(1)
+
+        Assert.True(Applied)
+        Assert.Equal(1200.0F, Main.tblCampHpn(9).FalconZ)
+        Assert.Equal(500.0F, Main.tblCampHpn(0).FalconZ)
+    End Sub
+
 End Class
