@@ -377,4 +377,29 @@ Public Class DtcTests
         Assert.Equal(500.0F, Main.tblCampHpn(0).FalconZ)
     End Sub
 
+    ''' <summary>
+    ''' The mission's radios with a callsign file loaded: the tower VHF of the departure, divert and
+    ''' recovery airfields goes to the presets labelled DEP, ARR and ALT Tower (3, 7 and 10).
+    ''' </summary>
+    <Fact>
+    Public Sub AirfieldTowersGoToTheirLabelledVhfPresets()
+        Dim Kept() As Object = {Main.arrStatIls, Main.tblAwacsTrack, Dtc.blnCallsignDtcLoaded}
+        Main.arrStatIls = {New fclsMain.StationsIls With {.CampId = 1, .UHF = 251000, .VHF = 126200},
+                           New fclsMain.StationsIls With {.CampId = 2, .UHF = 252000, .VHF = 127200},
+                           New fclsMain.StationsIls With {.CampId = 3, .UHF = 253000, .VHF = 128200}}
+        Main.tblAwacsTrack = {}
+        For i As Integer = 0 To 2
+            Main.cntDataCard.tblApt(i).CampId = i + 1
+        Next
+        Dtc.blnCallsignDtcLoaded = True
+
+        Dtc.SetRadios()
+        Main.arrStatIls = Kept(0) : Main.tblAwacsTrack = Kept(1) : Dtc.blnCallsignDtcLoaded = Kept(2)
+
+        Assert.Equal(126200, Main.CampRadio.VHF(3))
+        Assert.Equal(127200, Main.CampRadio.VHF(7))
+        Assert.Equal(128200, Main.CampRadio.VHF(10))
+        Assert.Equal("ALT Tower", Main.CampRadio.VHFcomment(10))
+    End Sub
+
 End Class
