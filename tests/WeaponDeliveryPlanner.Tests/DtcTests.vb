@@ -402,4 +402,44 @@ Public Class DtcTests
         Assert.Equal("ALT Tower", Main.CampRadio.VHFcomment(10))
     End Sub
 
+    ''' <summary>
+    ''' The departure airfield picked with runway "0" (automatic): Kunsan (id 7) with runway 09 without
+    ''' an ILS and runway 27 with one on 110.30 shows runway 27 and its ILS on the card. Osan (id 8),
+    ''' with no ILS at all, shows its first runway afterwards.
+    ''' </summary>
+    <Fact>
+    Public Sub AutomaticDepartureRunwayIsTheOneWithAnIls()
+        Dim Kept() As Object = {Main.CountryTable, Main.AirportTable, Main.numAirports, Main.blnAirports, Main.intTheaterBase}
+        Dim Cty As New dbwdp.DatabaseStructs.Country With {.id = 1, .theaterId = 1}
+        Main.CountryTable = {Cty}
+        Main.intTheaterBase = 1
+        Dim Apts(1) As dbwdp.DatabaseStructs.Airport
+        For a As Integer = 0 To 1
+            Apts(a).id = 7 + a
+            Apts(a).countryId = 1
+            Apts(a).campId = 1
+            Apts(a).name = If(a = 0, "Kunsan", "Osan").ToCharArray
+            Apts(a).tcnBand = "X".ToCharArray
+            ReDim Apts(a).runway(3)
+            For r As Integer = 0 To 3
+                Apts(a).runway(r).nr = If(r > 1, "", If(a = 0, If(r = 0, "09", "27"), If(r = 0, "10", "28"))).ToCharArray
+            Next
+        Next
+        Apts(0).runway(1).ilsFreq = 11030
+        Main.AirportTable = Apts
+        Main.numAirports = 2
+        Main.blnAirports = True
+
+        Dtc.Departure(7, "0")
+        Dim Kunsan As cntDataCard.Airport = Main.cntDataCard.tblApt(0)
+        Dtc.Departure(8, "0")
+        Dim Osan As cntDataCard.Airport = Main.cntDataCard.tblApt(0)
+        Main.CountryTable = Kept(0) : Main.AirportTable = Kept(1) : Main.numAirports = Kept(2) : Main.blnAirports = Kept(3) : Main.intTheaterBase = Kept(4)
+
+        Assert.Equal("27", Kunsan.RWY)
+        Assert.Equal(110.3F, Kunsan.ILS)
+        Assert.Equal("10", Osan.RWY)
+        Assert.Equal(0.0F, Osan.ILS)
+    End Sub
+
 End Class
