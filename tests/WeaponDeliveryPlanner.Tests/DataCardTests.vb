@@ -232,6 +232,28 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub LateRowsShowTheirTimesAndAltitudesLikeTheFirstRows()
+        OpenMission(30)
+        Dim L As New F4Utils.CampLib
+        ' The flight given eleven waypoints; rows 3, 9 and 11 each arrive at 09:00 and leave at 09:05.
+        Main.FlightTable(Main.SelFlightNr).numWaypoints = 11
+        Card.blnSwingFlpn = False
+        For Each i As Integer In {2, 8, 10}
+            Card.FlightPlan(i).Arrive = CUInt(9 * L.CampaignHours)
+            Card.FlightPlan(i).Depart = CUInt(9 * L.CampaignHours + 5 * L.CampaignMinutes)
+        Next
+        Card.FillFlightplan()
+        Assert.Equal("09:00:00-05:00", Card.lblTOS3.Text)
+        Assert.Equal(Card.lblTOS3.Text, Card.lblTOS9.Text)
+        Assert.Equal(Card.lblTOS3.Text, Card.lblTOS11.Text)
+        ' Waypoint 8 is the RTB: the row after it is blanked, as after any RTB.
+        Card.FlightPlan(7).Action = BMSUtils.WPAction.RTB
+        Card.FillFlightplan()
+        Assert.Equal("---", Card.lblTOS9.Text)
+        Assert.Equal("---", Card.lblAlt9.Text)
+    End Sub
+
+    <Fact>
     Public Sub FeatureEditorBuildsOnTheFeatureRecordsOfTheDatabase()
         OpenMission(30)
         Main.ReadFedInfo()
