@@ -551,6 +551,19 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub TafJustAfterMidnightIsIssuedTheDayBeforeAndValidFromMidnight()
+        OpenMission(30)
+        Dim L As New F4Utils.CampLib
+        Card.BasicWeather.ShiftTime = New Long() {0, 0, 0, 0, 0}
+        Card.BasicWeather.ShiftType = New Long() {1, 1, 1, 1, 1}
+        ' The weather list's TAF of Kunsan for a take-off at 00:40 on day 2: issued 31 minutes
+        ' earlier (the 23:55 slot of day 1), valid from 00 to 12 of day 2.
+        Dim Taf As String = DirectCast(CallPrivate(Card, "CreateTaf", Point.Empty, Main.GetObjNrFromCampId(Card.tblApt(0).CampId),
+                                                   CUInt(24 * L.CampaignHours + 40 * L.CampaignMinutes)), String)
+        Assert.StartsWith("  FC" & vbTab & "RKJK 012355LT 0200/0212 ", Taf)
+    End Sub
+
+    <Fact>
     Public Sub AirportRowShowsFrequenciesAndClearsForNoAirport()
         Card.tblApt(0).Name = "Kunsan"
         Card.tblApt(0).TCN = "75 X"
