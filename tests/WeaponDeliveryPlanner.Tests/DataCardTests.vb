@@ -254,6 +254,31 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub AtisNamesTheRunwayTheWindBlowsDown()
+        OpenMission(30)
+        ' Kunsan with runways 30, 35, 12 and 17, and a 10 kt wind from 300 in every weather type.
+        Dim Rwys() As Integer = {300, 350, 120, 170}
+        For r As Integer = 0 To 3
+            Main.AirportTable(0).runway(r).nr = CStr(Rwys(r) \ 10).PadRight(3, ChrW(0)).ToCharArray
+            Main.AirportTable(0).runway(r).coarse = Rwys(r)
+        Next
+        For w As Integer = 0 To 4
+            Card.tblWeather(w).WindDir = 300
+            Card.tblWeather(w).WindMaxSpdDay = 10
+        Next
+        Card.BasicWeather.Model = 1
+        Card.BasicWeather.ShiftTime = New Long(4) {}
+        Card.BasicWeather.ShiftType = New Long(4) {}
+        Card.blnAtis = False
+        Card.blnWth = True
+        ' The ATIS button, as a click raises it (it turns the civil ATIS on).
+        CallPrivate(Card.btnATIS, "OnClick", EventArgs.Empty)
+        Card.blnWth = False
+        Assert.StartsWith("RKJK ", Card.lblAtis1.Text)
+        Assert.Contains(" RWY30 ", Card.lblAtis1.Text)
+    End Sub
+
+    <Fact>
     Public Sub FeatureEditorBuildsOnTheFeatureRecordsOfTheDatabase()
         OpenMission(30)
         Main.ReadFedInfo()
