@@ -211,6 +211,9 @@ Public Class DataCardTests
     <Fact>
     Public Sub DifferentFlightRefillsTheCardForIt()
         OpenMission(30)
+        ' Steerpoint 24 as a flight of 24 waypoints leaves it.
+        Main.tblCampSTPT(23).FalconX = 400000
+        Main.tblCampSTPT(23).Action = 7
         Dim Shown As New List(Of String)
         Dim t As Timer = AnswerSelection(31, Shown)
         ' The Click event of "Different Flight", as a mouse click raises it.
@@ -221,6 +224,9 @@ Public Class DataCardTests
         Assert.Equal(2, Card.SelFltInPack)
         Assert.True(Card.rbnCallsign2.Checked)
         Assert.Equal("  07:55:00", Card.lblTOS1.Text)
+        ' Its 3 waypoints leave no steerpoint 24 for the DTC.
+        Assert.Equal(0.0F, Main.tblCampSTPT(23).FalconX)
+        Assert.Equal(0, Main.tblCampSTPT(23).Action)
     End Sub
 
     <Fact>
