@@ -244,6 +244,33 @@ Public Class PlannerTests
     End Sub
 
     <Fact>
+    Public Sub TossVrpOffsetPointRowShowsItsOwnRange()
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        Dim Version As Boolean = T.blnVersion, Ref As Boolean = T.blnRef
+        T.blnVersion = True : T.blnRef = False      ' the BMS layout, ranges from the target (VRP)
+        Try
+            T.trbIngrSpd.Value = 45 : T.ChangeIngressSpeed()
+            T.trbIngrHeight.Value = 10 : T.ChangeIngressHeight()
+            T.trbG.Value = 4 : T.ChangePullingG()
+            T.trbTurn.Value = 1 : T.ChangeTurn()
+            T.trbAngleOff.Value = 30 : T.ChangeAngleOff()
+            T.ProgramFlow(True)
+
+            ' OA1 is the turn point: the OA2 range plus the 6000 ft line-up, squared with the turn
+            ' radius, plus Cos(Sin(angle-off)) of the radius.
+            Dim Perf As New cntPerformance
+            Dim R As Integer = CInt(Perf.TurnRadius(4, CInt(Perf.IngressTAS(450, 1000))))
+            Dim Adj As Integer = CInt(T.lblOA2rng.Text) + 6000
+            Dim OA1 As Integer = CInt(Math.Sqrt(Adj ^ 2 + R ^ 2))
+            OA1 = CInt(OA1 + Math.Cos(Math.Sin(30 * DTR)) * R)
+            Assert.Equal(CStr(OA1), T.lblOA1rng.Text)
+        Finally
+            T.blnVersion = Version : T.blnRef = Ref
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub HadbZoomSliderSetsTheZoom()
         Dim H As cntHADB = Main.cntHADB
         LoadOnce(H)
