@@ -403,6 +403,14 @@ Public Class PlannerTests
         Assert.Equal("8", Pack.Package)
         Assert.Equal(DialogResult.OK, Pack.DialogResult)
 
+        ' The target dialog opens on the coordinates the caller handed in.
+        Dim Tgt As New fclsChangeTgt
+        Tgt.SetCoordData()
+        Tgt.UseNorth = "37,30.000" : Tgt.UseEast = "127,15.000"
+        RaiseLoad(Tgt)
+        Assert.Equal("37,30.000", Tgt.mxtSTPT_N.Text)
+        Assert.Equal("127,15.000", Tgt.UseEast)
+
         File.WriteAllLines(Path.Combine(AppDir, "Names.ini"), {"/ pilots", "Alpha", "Bravo"})
         Main.ProgramPath = AppDir
         Dim Names As New fclsNames
