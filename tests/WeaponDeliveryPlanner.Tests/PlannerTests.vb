@@ -381,6 +381,16 @@ Public Class PlannerTests
         Assert.Equal(1000.0, CDbl(Main.tblCampLine(8).FalconX))
         Assert.Equal(2000.0, CDbl(Main.tblMissionLine(8).FalconY))
         Assert.Equal(DialogResult.OK, F.DialogResult)
+
+        ' Insert at P5 of line 2 (slots 6-11): the new point takes slot 10 and the old P5 moves to P6.
+        Main.tblCampLine(10).FalconX = 5000 : Main.tblMissionLine(10).FalconX = 5000
+        F.chbAdd_P3.Checked = False
+        F.chbAdd_P5.Checked = True
+        Click(F.btnInsert)
+        Assert.Equal(1000.0, CDbl(Main.tblCampLine(10).FalconX))
+        Assert.Equal(2000.0, CDbl(Main.tblMissionLine(10).FalconY))
+        Assert.Equal(5000.0, CDbl(Main.tblCampLine(11).FalconX))
+        Assert.Equal(5000.0, CDbl(Main.tblMissionLine(11).FalconX))
     End Sub
 
     <Fact>
