@@ -221,6 +221,31 @@ Public Class ReadersTests
     End Sub
 
     <Fact>
+    Public Sub NewTerrainHeightAtTheTheatersSouthernAndEasternEdges()
+        ' A 4 x 4 heightmap (row 0 north, column 0 west), each sample 100 ft x (4 x row + column).
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "readers_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Dir, "NewTerrain", "Heightmaps"))
+        Using w As New BinaryWriter(File.Create(Path.Combine(Dir, "NewTerrain", "Heightmaps", "Heightmap.raw")))
+            For i As Short = 0 To 15
+                w.Write(CShort(100 * i))
+            Next
+        End Using
+        Dim OldH As Double = Main.CampH, OldW As Double = Main.CampW
+        Main.terraindir = Dir & Path.DirectorySeparatorChar
+        Main.CampH = 4000 : Main.CampW = 4000
+        Main.terrainLoaded = True
+        Main.NewTerrainElvLoaded = True
+        Try
+            ' The southern edge lies in the last row, the eastern edge in the last column.
+            Assert.Equal(1300.0F, Main.GetTerrainHeight(0.0F, 1000.0F))
+            Assert.Equal(700.0F, Main.GetTerrainHeight(3000.0F, 4000.0F))
+        Finally
+            Main.NewTerrainElvLoaded = False
+            Main.CampH = OldH : Main.CampW = OldW
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MissingXmlTableFallsBackToTheBinaryFormWithAWarning()
         ' A copy of the game's objects folder whose weapon table is there only in the binary form
         ' (the stand-in's binary form holds the same text).
