@@ -221,6 +221,21 @@ Public Class ReadersTests
     End Sub
 
     <Fact>
+    Public Sub WeatherMapIsReadWhileTheGameHoldsItOpen()
+        ' A version 4 map of one cell: sunny (2) at 1013 hPa, the rest zero.
+        Dim f As String = Path.Combine(Path.GetTempPath(), "readers_" & Guid.NewGuid().ToString("N") & ".fmap")
+        Using w As New BinaryWriter(File.Create(f))
+            w.Write(4) : w.Write(1) : w.Write(1) : w.Write(2) : w.Write(1013.0F) : w.Write(New Byte(1023) {})
+        End Using
+        ' The game keeps the file open for reading. A read map answers -1 (5 is not accessible).
+        Using Game As New FileStream(f, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Assert.Equal(-1, Main.ReadFMapDataNew(f, True))
+        End Using
+        Assert.Equal(2, Main.WeatherType(0, 0))
+        Assert.Equal(1013, Main.Pressure(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub NewTerrainHeightAtTheTheatersSouthernAndEasternEdges()
         ' A 4 x 4 heightmap (row 0 north, column 0 west), each sample 100 ft x (4 x row + column).
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "readers_" & Guid.NewGuid().ToString("N"))
