@@ -286,11 +286,6 @@ Partial Public Class cntDTC
                     rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
-                ' RWY is still empty here only when the runway picked has no number; then only the
-                ' runway number falls back to runway(0).
-                If fclsMain.cntDataCard.tblApt(0).RWY = "" Then
-                    fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(0).nr, String)
-                End If
             Else
                 For r As Integer = 0 To 3
                     ' The runway is chosen by its FixName-normalised number, and the first match

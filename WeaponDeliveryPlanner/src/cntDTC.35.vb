@@ -270,11 +270,6 @@ Partial Public Class cntDTC
                 coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
-            ' If RWY is still empty after the checks above, the first runway's number fills
-            ' it.
-            If fclsMain.cntDataCard.tblApt(1).RWY = "" Then
-                fclsMain.cntDataCard.tblApt(1).RWY = New String(fclsMain.AirportTable(AptRow).runway(0).nr)
-            End If
         Else 'find ils with selected runway nr
             ' Only four runway slots are searched, and the requested number is compared after
             ' FixName. If nothing matches, RWY, ILS and course are left as they were.

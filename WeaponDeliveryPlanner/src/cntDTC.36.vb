@@ -293,12 +293,6 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
-            ' RWY is still empty here only when the runway picked has no number; then only the
-            ' runway number falls back to runway 0.
-            If fclsMain.cntDataCard.tblApt(2).RWY = "" Then
-                fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(0).nr)
-            End If
-
         Else
             For i As Integer = 0 To 3
                 ' The first runway whose cleaned number equals Rwy is used. With no match, RWY,
