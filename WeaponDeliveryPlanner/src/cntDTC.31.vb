@@ -339,10 +339,10 @@ Partial Public Class cntDTC
                 ' E gives 092 M, and with 3 W (-3) gives 098 M.
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_1.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_1.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -438,10 +438,10 @@ Partial Public Class cntDTC
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_2.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_2.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -510,10 +510,10 @@ Partial Public Class cntDTC
 
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_3.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_3.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -602,10 +602,10 @@ Partial Public Class cntDTC
             If fclsMain.blnGotMagVar = True Then
                 strRWYcrs -= MagVarDeg
 
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_4.Text = Format(strRWYcrs, "000") + "º M"
             Else
-                strRWYcrs = ((Math.Round(strRWYcrs, 0) Mod 360) + 360) Mod 360
+                strRWYcrs = WrapCourse(strRWYcrs)
                 lblCRS_Val_4.Text = Format(strRWYcrs, "000") + "º"
             End If
 
@@ -683,6 +683,14 @@ Partial Public Class cntDTC
         CheckAptElv(AptID)
 
     End Sub
+
+    ''' <summary>
+    ''' Rounds a course to whole degrees and wraps it into 0 to 359, as magnetic variation can take it
+    ''' below 0 or past 359.
+    ''' </summary>
+    Private Function WrapCourse(ByVal Course As Double) As Double
+        Return ((Math.Round(Course, 0) Mod 360) + 360) Mod 360
+    End Function
 
 #End Region
 

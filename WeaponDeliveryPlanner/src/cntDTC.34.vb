@@ -253,7 +253,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
+                    rwsV = WrapCourse(rwsV)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If rwy23 <> "" AndAlso rwy23 <> "0" Then
@@ -263,7 +263,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
+                    rwsV = WrapCourse(rwsV)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If rwy32 <> "" AndAlso rwy32 <> "0" Then
@@ -273,7 +273,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
+                    rwsV = WrapCourse(rwsV)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
                 If (rwy14 <> "" AndAlso rwy14 <> "0") OrElse fclsMain.cntDataCard.tblApt(0).RWY = "" Then
@@ -283,7 +283,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         rwsV -= magV
                     End If
-                    rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
+                    rwsV = WrapCourse(rwsV)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                 End If
             Else
@@ -297,7 +297,7 @@ Partial Public Class cntDTC
                         If fclsMain.blnGotMagVar = True Then
                             rwsV -= magV
                         End If
-                        rwsV = ((Math.Round(rwsV, 0) Mod 360) + 360) Mod 360
+                        rwsV = WrapCourse(rwsV)
                         fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
                         Exit For
                     End If

@@ -236,7 +236,7 @@ Partial Public Class cntDTC
                     ' whole degrees.
                     coarse = coarse - magVar
                 End If
-                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
+                coarse = WrapCourse(coarse)
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             If rwy3 <> "" AndAlso rwy3 <> "0" Then
@@ -246,7 +246,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
+                coarse = WrapCourse(coarse)
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             If rwy2 <> "" AndAlso rwy2 <> "0" Then
@@ -256,7 +256,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
+                coarse = WrapCourse(coarse)
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
             'nb for the moment, no sceanarios with 5 runways
@@ -267,7 +267,7 @@ Partial Public Class cntDTC
                 If fclsMain.blnGotMagVar = True Then
                     coarse = coarse - magVar
                 End If
-                coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
+                coarse = WrapCourse(coarse)
                 fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
             End If
         Else 'find ils with selected runway nr
@@ -281,7 +281,7 @@ Partial Public Class cntDTC
                     If fclsMain.blnGotMagVar = True Then
                         coarse = coarse - magVar
                     End If
-                    coarse = ((System.Math.Round(coarse, 0) Mod 360) + 360) Mod 360
+                    coarse = WrapCourse(coarse)
                     fclsMain.cntDataCard.tblApt(1).ILS_Crs = CStr(coarse)
                     Exit For
                 End If

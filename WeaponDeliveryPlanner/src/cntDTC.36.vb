@@ -262,7 +262,7 @@ Partial Public Class cntDTC
                 ' The stored course is true, so magnetic variation is subtracted. For example, 270
                 ' with a variation of 5 gives 265 after rounding.
                 If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(((Math.Round(Blue, 0) Mod 360) + 360) Mod 360)
+                Blue = CSng(WrapCourse(Blue))
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
@@ -271,7 +271,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(2).coarse
                 If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(((Math.Round(Blue, 0) Mod 360) + 360) Mod 360)
+                Blue = CSng(WrapCourse(Blue))
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
@@ -280,7 +280,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(1).coarse
                 If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(((Math.Round(Blue, 0) Mod 360) + 360) Mod 360)
+                Blue = CSng(WrapCourse(Blue))
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
@@ -289,7 +289,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq / 100
                 Blue = fclsMain.AirportTable(intAirportRow).runway(0).coarse
                 If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(((Math.Round(Blue, 0) Mod 360) + 360) Mod 360)
+                Blue = CSng(WrapCourse(Blue))
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
             End If
 
@@ -302,7 +302,7 @@ Partial Public Class cntDTC
                     fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(i).ilsFreq / 100
                     Blue = fclsMain.AirportTable(intAirportRow).runway(i).coarse
                     If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                    Blue = CSng(((Math.Round(Blue, 0) Mod 360) + 360) Mod 360)
+                    Blue = CSng(WrapCourse(Blue))
                     fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
                     Exit For
                 End If
