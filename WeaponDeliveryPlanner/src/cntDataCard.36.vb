@@ -314,21 +314,13 @@ Partial Public Class cntDataCard
             If Rwy1 < 90 Then
                 value = 360 - WindDir + Rwy1
             Else
-                If Rwy1 > 270 Then
-                    value = Math.Abs(Rwy1 - WindDir)
-                Else
-                    value = Math.Abs(Rwy1 - WindDir)
-                End If
+                value = Math.Abs(Rwy1 - WindDir)
             End If
 
             If Rwy2 < 90 Then
                 value2 = 360 - WindDir + Rwy2
             Else
-                If Rwy2 > 270 Then
-                    value2 = Math.Abs(Rwy2 - WindDir)
-                Else
-                    value2 = Math.Abs(Rwy2 - WindDir)
-                End If
+                value2 = Math.Abs(Rwy2 - WindDir)
             End If
 
 
@@ -340,11 +332,7 @@ Partial Public Class cntDataCard
                 If Rwy3 > 0 And Rwy3 < 90 Then
                     value3 = 360 - WindDir + Rwy3
                 Else
-                    If Rwy3 > 270 Then
-                        value3 = Math.Abs(Rwy3 - WindDir)
-                    Else
-                        value3 = Math.Abs(Rwy3 - WindDir)
-                    End If
+                    value3 = Math.Abs(Rwy3 - WindDir)
                 End If
             End If
 
@@ -354,11 +342,7 @@ Partial Public Class cntDataCard
                 If Rwy4 > 0 And Rwy4 < 90 Then
                     value4 = 360 - WindDir + Rwy4
                 Else
-                    If Rwy4 > 270 Then
-                        value4 = Math.Abs(Rwy4 - WindDir)
-                    Else
-                        value4 = Math.Abs(Rwy4 - WindDir)
-                    End If
+                    value4 = Math.Abs(Rwy4 - WindDir)
                 End If
             End If
 
