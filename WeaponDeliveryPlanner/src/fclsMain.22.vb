@@ -114,11 +114,13 @@ Partial Public Class fclsMain
             Dim fontSize As Integer = 10
             Dim textFont As Font = New Font(FF, fontSize, FontStyle.Regular)
             g.DrawString(myString, textFont, Brushes.White, CSng(x), CSng(y))
+            textFont.Dispose()
         End If
 
 
         ' Drawing goes into the caller's bitmap. The returned reference is that same Map, so the
         ' return value can be ignored or used to chain calls.
+        g.Dispose()
         Return Map
 
     End Function
@@ -205,8 +207,10 @@ Partial Public Class fclsMain
             Dim fontSize As Integer = 10
             Dim textFont As Font = New Font(FF, fontSize, FontStyle.Regular)
             g.DrawString(myString, textFont, Brushes.White, CSng(x), CSng(y))
+            textFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
 
     End Function
@@ -293,9 +297,11 @@ Partial Public Class fclsMain
             Dim fontSize As Integer = 10
             Dim textFont As Font = New Font(FF, fontSize, FontStyle.Regular)
             g.DrawString(myString, textFont, Brushes.White, CSng(x), CSng(y))
+            textFont.Dispose()
         End If
 
 
+        g.Dispose()
         Return Map
 
     End Function
@@ -379,8 +385,10 @@ Partial Public Class fclsMain
             Dim fontSize As Integer = 10
             Dim textFont As Font = New Font(FF, fontSize, FontStyle.Regular)
             g.DrawString(myString, textFont, Brushes.White, CSng(x), CSng(y))
+            textFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
 
     End Function
@@ -466,9 +474,11 @@ Partial Public Class fclsMain
             Dim fontSize As Integer = 10
             Dim textFont As Font = New Font(FF, fontSize, FontStyle.Regular)
             g.DrawString(myString, textFont, Brushes.White, CSng(x), CSng(y))
+            textFont.Dispose()
         End If
 
 
+        g.Dispose()
         Return Map
 
     End Function
