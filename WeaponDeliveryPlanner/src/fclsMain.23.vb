@@ -121,7 +121,10 @@ Partial Public Class fclsMain
             ' The text's top-left corner is the unit point, so the label starts at the icon's
             ' centre and overlaps its lower right part.
             Grafics.DrawString(UnitName, UnitNameFont, System.Drawing.Brushes.White, UnitDrawPosX, UnitDrawPosY)
+            UnitNameFont.Dispose()
         End If
+
+        Grafics.Dispose()
 
         ' The bitmap passed in is drawn on in place and returned as the same object. Units
         ' drawn by later calls paint over earlier ones.
@@ -227,7 +230,10 @@ Partial Public Class fclsMain
             Dim UnitNameFont As Font = New Font(Me.FF, DrawFontSize, FontStyle.Regular)
             ' The label's top-left corner sits on the unit point, overlapping the icon.
             Grafics.DrawString(UnitName, UnitNameFont, System.Drawing.Brushes.White, UnitDrawPosX, UnitDrawPosY)
+            UnitNameFont.Dispose()
         End If
+
+        Grafics.Dispose()
 
         ' The bitmap passed in is returned after being drawn on in place.
         Return Map
@@ -330,7 +336,10 @@ Partial Public Class fclsMain
             Dim DrawFontSize As Integer = 10
             Dim UnitNameFont As Font = New Font(Me.FF, DrawFontSize, FontStyle.Regular)
             Grafics.DrawString(UnitName, UnitNameFont, System.Drawing.Brushes.White, UnitDrawPosX, UnitDrawPosY)
+            UnitNameFont.Dispose()
         End If
+
+        Grafics.Dispose()
 
         ' The same bitmap is returned, so the caller's drawing order decides which unit ends
         ' up on top.
@@ -433,7 +442,10 @@ Partial Public Class fclsMain
             Dim DrawFontSize As Integer = 10
             Dim UnitNameFont As Font = New Font(Me.FF, DrawFontSize, FontStyle.Regular)
             Grafics.DrawString(UnitName, UnitNameFont, System.Drawing.Brushes.White, UnitDrawPosX, UnitDrawPosY)
+            UnitNameFont.Dispose()
         End If
+
+        Grafics.Dispose()
 
         ' The bitmap passed in is returned after being drawn on in place.
         Return Map
@@ -537,7 +549,10 @@ Partial Public Class fclsMain
             ' The label's top-left corner sits on the unit point, so it starts at the icon's
             ' centre.
             Grafics.DrawString(UnitName, UnitNameFont, System.Drawing.Brushes.White, UnitDrawPosX, UnitDrawPosY)
+            UnitNameFont.Dispose()
         End If
+
+        Grafics.Dispose()
 
         ' The same bitmap object comes back, drawn on in place, so later units paint over this
         ' one.
