@@ -132,8 +132,10 @@ Partial Public Class fclsMain
             ' The label's top-left corner is the unit position, so the text starts at the marker
             ' centre and runs down and to the right.
             Call TankerGraphics.DrawString(UnitName, F, Brushes.White, intX, intY)
+            F.Dispose()
         End If
 
+        TankerGraphics.Dispose()
         Return Map
 
     End Function
@@ -218,8 +220,10 @@ Partial Public Class fclsMain
             Dim FontSize As Integer = 10
             Dim F = New Font(FF, FontSize, FontStyle.Regular)
             Call TankerGraphics.DrawString(UnitName, F, Brushes.White, intX, intY)
+            F.Dispose()
         End If
 
+        TankerGraphics.Dispose()
         Return Map
 
     End Function
@@ -414,6 +418,13 @@ Partial Public Class fclsMain
                 End If
             Next
         Next
+
+        F.Dispose()
+        FBold.Dispose()
+        B.Dispose()
+        PenMarker.Dispose()
+        PenFineMarker.Dispose()
+        MapGraphics.Dispose()
 
         ' The same bitmap is returned, so the caller's Map already holds the grid.
         Return Map
