@@ -176,7 +176,7 @@ Partial Public Class fclsMain
             g.DrawEllipse(pAux, Centre.X, Centre.Y, twoHundred * 2, twoHundred * 2)
             Centre.X = BullX - threeHundred
             Centre.Y = BullY - threeHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, threeHundred * 2, tenNMradio * 20)
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, threeHundred * 2, threeHundred * 2)
             Centre.X = BullX - fourHundred
             Centre.Y = BullY - fourHundred
             g.DrawEllipse(pAux, Centre.X, Centre.Y, fourHundred * 2, fourHundred * 2)
@@ -565,6 +565,13 @@ Partial Public Class fclsMain
         g.DrawString("120nm", fn, sb, BullX - fourEighty, BullY)
         g.DrawString("150nm", fn, sb, BullX - thousand, BullY)
 
+        fnBold.Dispose()
+        fn.Dispose()
+        pAux.Dispose()
+        pMain.Dispose()
+        sb.Dispose()
+        g.Dispose()
+
         Return rotatedImage
 
     End Function
@@ -657,7 +664,7 @@ Partial Public Class fclsMain
                 x = GetAirportRow(LocIndex)
                 ' CampId -1 marks an airbase with no usable airport row. The elevation then stays
                 ' empty.
-                If x > 0 And x < AirportTable.Length - 1 Then
+                If x > 0 And x < AirportTable.Length Then
                     CampId = AirportTable(x).campId
                     ' The elevation gets a trailing apostrophe as a feet mark.
                     ZCoord = CType(AirportTable(x).z, String) + "'"
@@ -789,6 +796,13 @@ Partial Public Class fclsMain
             Next
 
         End If
+
+        ss.Dispose()
+        sb.Dispose()
+        fnNames.Dispose()
+        fnTexts.Dispose()
+        fnName.Dispose()
+        g.Dispose()
 
         Return Map
     End Function
