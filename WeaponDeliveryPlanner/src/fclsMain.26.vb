@@ -112,9 +112,9 @@ Partial Public Class fclsMain
 				ILS = -1
 				CampaignID = tblABCoords(Counter).ID
 				AirportID = GetAirportRow(CampaignID)
-				' Only indices strictly between 0 and the last row are accepted. Otherwise
-				' CampaignID becomes -1 before the ILS search.
-				If AirportID > 0 And AirportID < AirportTable.Length - 1 Then  'airfield table is loaded
+				' GetAirportRow returns 0 when no row matches, so only rows 1 to the last are
+				' accepted. Otherwise CampaignID becomes -1 before the ILS search.
+				If AirportID > 0 And AirportID < AirportTable.Length Then  'airfield table is loaded
 					CampaignID = AirportTable(AirportID).campId        'airfield campaign-ID
 				Else
 					CampaignID = -1
@@ -204,6 +204,13 @@ Partial Public Class fclsMain
 				End If
 			End If
 		Next
+
+		g.Dispose()
+		F1.Dispose()
+		F2.Dispose()
+		F3.Dispose()
+		TextBaseBrush1.Dispose()
+		TextBaseBrush2.Dispose()
 
 		Dim ObjectiveTypeId As Integer
 		If blnThrFound = True Then
@@ -306,6 +313,9 @@ Partial Public Class fclsMain
             End If
         Next
 
+		g.Dispose()
+		TcnSolidBrush.Dispose()
+		TcnColorPen.Dispose()
 		Return Map
 
 	End Function
@@ -397,6 +407,13 @@ Partial Public Class fclsMain
 		Counter = GetPackageNr(FlightTable(SelFlightNr).package)
 
 		If Counter = -1 Then
+			g.Dispose()
+			WayBaseBrush1.Dispose()
+			WayBaseBrush2.Dispose()
+			WayBasePen1.Dispose()
+			WayBasePen2.Dispose()
+			WayBaseFont1.Dispose()
+			WayBaseFont2.Dispose()
 			Return Map
 		End If
 
@@ -526,6 +543,13 @@ Partial Public Class fclsMain
 				End If
 			Next
 		End With
+		g.Dispose()
+		WayBaseBrush1.Dispose()
+		WayBaseBrush2.Dispose()
+		WayBasePen1.Dispose()
+		WayBasePen2.Dispose()
+		WayBaseFont1.Dispose()
+		WayBaseFont2.Dispose()
 		Return Map
 	End Function
     Private Function DrawMapStpt(Map As Bitmap) As Bitmap
@@ -740,6 +764,13 @@ Partial Public Class fclsMain
             End If
         Next
 
+        g.Dispose()
+        WayBaseBrush1.Dispose()
+        WayBaseBrush2.Dispose()
+        WayBasePen1.Dispose()
+        WayBasePen2.Dispose()
+        WayBaseFont1.Dispose()
+        WayBaseFont2.Dispose()
         Return Map
 
     End Function
@@ -882,6 +913,9 @@ Partial Public Class fclsMain
 				End If
 			End If
 		Next
+        g.Dispose()
+        StptFont.Dispose()
+        BaseBrush.Dispose()
         Return Map
     End Function
 End Class
