@@ -848,6 +848,7 @@ Partial Public Class fclsMain
         cntMap.Image = target
         cntMap.ZoomFactor = MapZoom * ZoomLimit
         cntMap.Origin = MapPoint
+        g.Dispose()
         srcImage.Dispose()
         target.Dispose()
         GC.Collect()

@@ -70,7 +70,7 @@ Partial Public Class fclsMain
         Dim botEndY As Integer
         Dim DC As Point
         ' With no flights loaded, the map is returned untouched and no tanker tracks are drawn.
-        If FlightNR = 0 Then Return Map
+        If FlightNR = 0 Then DisposeDrawingObjects(MapDC, brushB, backB, P1, drawFont, drawFontB) : Return Map
         Dim std As Integer
         Dim edt As Integer
         ' If SelFlightNr or SelFlightArrStpt is out of range, the exception is swallowed and std
@@ -135,6 +135,7 @@ Partial Public Class fclsMain
             ' The label is anchored 10 pixels up and left of the track centre.
             MapDC.DrawString(Text, drawFont, DrawBrush, CInt(DC.X - 10), CInt(DC.Y - 10))
         Next
+        DisposeDrawingObjects(MapDC, brushB, backB, P1, drawFont, drawFontB)
         Return Map
     End Function
 
@@ -181,6 +182,7 @@ Partial Public Class fclsMain
                 MapDC.DrawEllipse(P1, rect)
             End If
         Next
+        DisposeDrawingObjects(MapDC, brushB, backB, P1)
         Return Map
     End Function
     Private Sub DrawRuler()
@@ -376,6 +378,8 @@ Partial Public Class fclsMain
         cntMap.ZoomFactor = MapZoom * ZoomLimit
         cntMap.Origin = MapPoint
 
+        DisposeDrawingObjects(MapDC, DrawBrushA, DrawBrushB, DrawBrushC, DrawBrushD, DrawBrushE, DrawBrushP, DrawBrushP0, DrawBrushS, DrawBrushS1, DrawBrushS2, DrawBrushP1, DrawBrushPD, DrawBrushIP, DrawBrushWT, DrawBrushTxT)
+        DisposeDrawingObjects(PenA, PenB, PenC, PenD, PenE, PenF, PenG, PenH, PenI, PenJ, PenK, DLPen, DLLine, DLSeading, isRunway, ApTon, GridPen, drawFont, drawFontB, DefaultTextFont)
         bitMap.Dispose()
         GC.Collect()
         Me.Cursor = Cursors.Arrow
@@ -395,6 +399,7 @@ Partial Public Class fclsMain
         Dim CloneRect As New Rectangle(0, 0, patternCloneRect.Width, patternCloneRect.Height)
         Dim cloneBitmap As Bitmap = patternCloneRect.Clone(CloneRect, Imaging.PixelFormat.Format32bppRgb)
         Dim CloneImage As New Bitmap(cloneBitmap, patternCloneRect.Width, patternCloneRect.Height)
+        cloneBitmap.Dispose()
         Dim DC As Graphics = Graphics.FromImage(CloneImage)
         Dim X As Integer
         Dim Y As Integer
@@ -415,6 +420,7 @@ Partial Public Class fclsMain
             Loc.Y = Y - R
             Dim rect As New Rectangle(Loc.X, Loc.Y, R * 2, R * 2)
             DC.FillEllipse(TxtBackBrush, rect)
+            DC.Dispose()
             ' ZoomLimit is the control width over the image width, e.g. 800 over 4000 gives 0.2.
             ZoomLimit = cntMap.Width / CloneImage.Width
             If MapZoom < 1 Then MapZoom = 1
@@ -422,6 +428,9 @@ Partial Public Class fclsMain
             cntMap.ZoomFactor = MapZoom * ZoomLimit
             cntMap.Origin = MapPoint
             patternCloneRect.Dispose()
+            CloneImage.Dispose()
+        Else
+            DC.Dispose()
             CloneImage.Dispose()
         End If
     End Sub
@@ -688,6 +697,12 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub chbElm1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbElm5.Click, chbElm4.Click, chbElm3.Click, chbElm2.Click, chbElm1.Click
         Call Draw(True)
+    End Sub
+
+    Private Sub DisposeDrawingObjects(ByVal ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            If item IsNot Nothing Then item.Dispose()
+        Next
     End Sub
 
 End Class

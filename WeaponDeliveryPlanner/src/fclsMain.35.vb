@@ -681,7 +681,8 @@ skipThisOne8:
 skipThisOne:
         Next n
 
-
+        DisposeDrawingObjects(g, b_friendlySearchRadar, b_tSearchRadar, b_enemySearchRadar, b_tenemySearchRadar, b_cheatNoSpot, b_cheatOnMove, b_tsamPpt, b_cheatPpt, b_samDefPpt, b_tsamDefPpt, b_FriendlySam, b_tFriendlySam)
+        DisposeDrawingObjects(p_friendlySearchRadar, p_enemySearchRadar, p_cheatNoSpot, p_cheatOnMove, p_samPpt, p_cheatPpt, p_samDefPpt, p_FriendlySam, drawFontLight, drawFontBold)
         Return Map
     End Function
 
@@ -778,6 +779,7 @@ skipThisOne2:
 
         Next n
 
+        DisposeDrawingObjects(g, p_myLine, p_clrMark)
         Return Map
     End Function
 
