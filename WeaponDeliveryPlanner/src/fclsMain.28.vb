@@ -789,7 +789,8 @@ Partial Public Class fclsMain
                   Else
                      blnValue = False
                   End If
-                  If Name = "SA-17" Or Name = "SA-17 (9K37-M2)" Then
+                  If Name = "SA-17" Or Name = "SA-17 (9K37-M2)" Or InStr(Name, "SA-13") > 0 Or _
+                     InStr(Name, "SA-15") > 0 Or InStr(Name, "Chapparal") > 0 Then
                      If (UnitRoster(k * 2) = True) Or (UnitRoster(k * 2 + 1) = True) Then ' Main And Sub Are Operating
                         blnValue = True
                         Return blnValue
