@@ -563,7 +563,7 @@ Partial Public Class fclsMain
                                     Else
                                         tcn = "TCN: " & AirportTable(i).tcnChnl & AirportTable(i).tcnBand
                                     End If
-                                    rng = " Rng: " & 0 & "nm"
+                                    rng = " Rng: " & AirportTable(i).tcnRange & "nm"
                                 Else
                                     If arrStatIls(iD).TCN_Band = "Y" Then
                                         tcn = "TCN: ---"
