@@ -741,6 +741,7 @@ Partial Public Class fclsMain
                 FriendlyStationListImage.Save(sFile & "_" & CStr(m + 1) & ".png", System.Drawing.Imaging.ImageFormat.Png)
                 SaveFriendlyStationList = True
             End If
+            FriendlyStationListImage.Dispose()
         Next
 
         Return SaveFriendlyStationList
@@ -788,9 +789,9 @@ Partial Public Class fclsMain
 
 
         Count = 0
-        ' MaxLines is reused as the exclusive end of this page's window. Rows are drawn only for
-        ' own-side stations whose running Count is at least FirstLine, and the loop stops as soon
-        ' as Count reaches that end.
+        ' MaxLines is reused as the inclusive end of this page's window. Rows are drawn only for
+        ' own-side stations whose running Count is above FirstLine, and the loop stops as soon
+        ' as Count passes that end.
         FirstLine = Page * MaxLines
         MaxLines = FirstLine + MaxLines
 
@@ -836,8 +837,8 @@ Partial Public Class fclsMain
             If ObjNr <> -1 Then
                 If CheckOwnSideObj(ObjNr) Then
                     Count += 1
-                    If Count >= FirstLine Then
-                        If Count = MaxLines Then
+                    If Count > FirstLine Then
+                        If Count > MaxLines Then
                             Exit For
                         Else
                             LineStartY += 24
@@ -984,9 +985,10 @@ Partial Public Class fclsMain
         pointTo = New Point(910, 1265)
         MissionBoardGraphics.DrawLine(Pens.Black, startFrom, pointTo)
 
-        ' Only the Graphics object is disposed here. The caller owns the returned bitmap and must
+        ' The Graphics object and the font are disposed here. The caller owns the returned bitmap and must
         ' dispose it.
         MissionBoardGraphics.Dispose()
+        StationListFont.Dispose()
 
         GC.Collect()
 
