@@ -306,7 +306,6 @@ Partial Public Class fclsMain
         Else
             ofdlg.InitialDirectory = "C:\"
             ofdlg.FileName = "Launcher.exe"
-            ofdlg.InitialDirectory = CStr(Me.Focused)
         End If
 
         If ofdlg.ShowDialog() = DialogResult.OK Then
@@ -445,7 +444,7 @@ Partial Public Class fclsMain
             End If
         End If
 
-        If Not strFalconLoc = "" Then
+        If blnFalconFound Then
             ' strFalconDir is rebuilt from the executable path, so it has no trailing separator.
             ' The "\..." suffixes used elsewhere rely on that.
             strFalconDir = Path.GetDirectoryName(strFalconLoc)
