@@ -506,7 +506,7 @@ Public Class fclsParking
                 AddParkingChart(NewBit, SelRwy, CenterOffsetFeet, dFeetPerPx)
             End If
         End If
-        If chbTaxiLetter.Checked = True Then
+        If chbTaxiLetter.Checked = True And chbAllTaxiways.Checked = True Then
             For i = 0 To Rwys.Length - 1
                 AddTaxiLetter(NewBit, i, CenterOffsetFeet, dFeetPerPx)
             Next
@@ -528,6 +528,7 @@ Public Class fclsParking
         ' scales the map into the area right of the 962 px spot table, keeps a 54 px right margin
         ' and centres it vertically.
         If m_GroundChart = True Then
+            FullChart.Dispose()
             FullChart = CType(NewBit.Clone(), Bitmap)
             AddListChart(FullChart)
             If chbAtcBox.Checked = True Then
@@ -554,6 +555,7 @@ Public Class fclsParking
             End If
             AddMagVarChart(FullChart)
         End If
+        NewBit.Dispose()
         ' The wait cursor set in SetRunway is reset here, once the bitmap is complete.
         Me.Cursor = Cursors.Arrow
 
@@ -1523,8 +1525,8 @@ Public Class fclsParking
             gr.DrawLine(grPen, xLu, yOb, xLu, pp.Y)
             gr.DrawLine(grPen, xLu, pp.Y, xRO, pp.Y)
             gr.DrawLine(grPen, xRO, yOb, xRO, pp.Y)
-            gr.Dispose()
         End If
+        gr.Dispose()
     End Sub
     ''' <summary>
     ''' Draws variation and field elevation 300 px above the bottom. On parking charts the block
@@ -2389,7 +2391,7 @@ Public Class fclsParking
                         ' the end.
                         fo = m_PtHeaderDataEntries(i).first
                         fc = m_PtHeaderDataEntries(i).count
-                        For j = fo To fo + fc
+                        For j = fo To fo + fc - 1
 
                             If j < Me.m_PtDataEntriesExtended.Length Then
                                 If Me.PtDataEntriesExtendeds(j).type = 16 Then
@@ -2424,7 +2426,7 @@ Public Class fclsParking
                         fc = m_PtHeaderDataEntries(i).count
                         Dim RunProdId As Integer
                         RunProdId = m_PtHeaderDataEntries(i).runwayNum
-                        For j = fo To fo + fc
+                        For j = fo To fo + fc - 1
                             If m_PtDataEntriesExtended(j).type = 8 Then
                                 For k = 0 To Rwys.Length - 1
                                     If Rwys(k).Prio = RunProdId Then
@@ -2593,7 +2595,7 @@ Public Class fclsParking
                     ElseIf m_PtHeaderDataEntries(i).type = 14 Then
                         fo = m_PtHeaderDataEntries(i).first
                         fc = m_PtHeaderDataEntries(i).count
-                        For j = fo To fo + fc
+                        For j = fo To fo + fc - 1
 
                             If j < Me.m_PtDataEntriesExtended.Length Then
                                 If Me.PtDataEntriesExtendeds(j).type = 16 Then
@@ -2625,7 +2627,7 @@ Public Class fclsParking
                         fc = m_PtHeaderDataEntries(i).count
                         Dim RunProdId As Integer
                         RunProdId = m_PtHeaderDataEntries(i).runwayNum
-                        For j = fo To fo + fc
+                        For j = fo To fo + fc - 1
                             If m_PtDataEntriesExtended(j).type = 8 Then
                                 For k = 0 To RwysTemp.Length - 1
                                     If RwysTemp(k).Prio = RunProdId Then
@@ -2681,7 +2683,8 @@ Public Class fclsParking
 
     End Sub
     ''' <summary>
-    ''' Sets the parking chart bounds. The box starts at the selected runway's first spot. With Full
+    ''' Sets the parking chart bounds. The box starts at the selected runway's first spot, or at the
+    ''' objective with Full Apt in View applied when that runway has no spots. With Full
     ''' Apt in View it grows over every runway's corners, taxi points and helipads. Without it, it
     ''' grows over the selected runway's spots padded by 200 ft on each side.
     ''' </summary>
@@ -2701,12 +2704,19 @@ Public Class fclsParking
             y1 = (m_ObjectiveTable(m_ObjNr).y + 0.5) * P.KM_TO_FT
         End If
 
-        m_Left = Rwys(m_SelRwy).Spots(0).FeetX
-        m_Right = Rwys(m_SelRwy).Spots(0).FeetX
-        m_Top = Rwys(m_SelRwy).Spots(0).FeetY
-        m_Bottom = Rwys(m_SelRwy).Spots(0).FeetY
+        If Rwys(m_SelRwy).Spots.Length = 0 Then
+            m_Left = x1
+            m_Right = x1
+            m_Top = y1
+            m_Bottom = y1
+        Else
+            m_Left = Rwys(m_SelRwy).Spots(0).FeetX
+            m_Right = Rwys(m_SelRwy).Spots(0).FeetX
+            m_Top = Rwys(m_SelRwy).Spots(0).FeetY
+            m_Bottom = Rwys(m_SelRwy).Spots(0).FeetY
+        End If
 
-        If chbFullRwyInView.Checked = True Then
+        If chbFullRwyInView.Checked = True Or Rwys(m_SelRwy).Spots.Length = 0 Then
             For i = 0 To Rwys.Length - 1
                 For j = 0 To Rwys(i).RwyPt.Length - 1
                     m_Left = Math.Min(m_Left, Rwys(i).RwyPt(j).FeetX)
@@ -2876,7 +2886,9 @@ Public Class fclsParking
 
     End Function
     Private Sub SetPanel()
-        Dim BmpTile As New Bitmap(CreateParkingChart())
+        Dim Chart As Bitmap = CreateParkingChart()
+        Dim BmpTile As New Bitmap(Chart)
+        Chart.Dispose()
         Dim origin As Point
         origin.X = 0
         origin.Y = 0

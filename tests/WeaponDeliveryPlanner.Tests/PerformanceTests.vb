@@ -192,7 +192,7 @@ Public Class PerformanceTests
         Dim Hdr(2) As BMSUtils.F4Structs.PtHeaderDataType
         Hdr(0).type = 1 : Hdr(0).data = 90 : Hdr(0).nextHeader = 1
         Hdr(1).type = 1 : Hdr(1).data = 270 : Hdr(1).nextHeader = 2
-        Hdr(2).type = 8 : Hdr(2).first = 0 : Hdr(2).count = 3 : Hdr(2).nextHeader = 0
+        Hdr(2).type = 8 : Hdr(2).first = 0 : Hdr(2).count = 4 : Hdr(2).nextHeader = 0
         Main.PtHeaderDataEntries = Hdr
         Dim Pts(3) As BMSUtils.F4Structs.PtDataTypeExtended
         For i As Integer = 0 To 3
