@@ -50,7 +50,7 @@ Public Class fclsSelection
     If fclsMain.AtoExp Then
       tvwSelection.ExpandAll()
       ' Selecting Nodes(0) needs at least one root node in the tree.
-      tvwSelection.SelectedNode = tvwSelection.Nodes(0)
+      If tvwSelection.Nodes.Count > 0 Then tvwSelection.SelectedNode = tvwSelection.Nodes(0)
     Else
       tvwSelection.CollapseAll()
     End If
@@ -96,6 +96,7 @@ Public Class fclsSelection
   Private Sub btnAtoTargetList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtoTargetList.Click
     Dim frm As New fclsAtoTargetList()
     frm.ShowDialog()
+    frm.Dispose()
   End Sub
 
   Private Sub tvwSelection_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvwSelection.NodeMouseClick
@@ -177,11 +178,17 @@ Public Class fclsSelection
     PackageFind = CInt(txtPackage.Text)
     'Set Country (tree top node)
 
-    SetCountry()
+    If tvwSelection.SelectedNode Is Nothing Then
+      SetCountry()
+    Else
+      Do While tvwSelection.SelectedNode.Parent IsNot Nothing
+        tvwSelection.SelectedNode = tvwSelection.SelectedNode.Parent
+      Loop
+    End If
 
 
-    ' SetCountry leaves the first root node that has children selected. Only that country's
-    ' packages are searched.
+    ' The root node of the current selection is used, or the first root node that has children
+    ' when nothing is selected. Only that country's packages are searched.
     TempI = tvwSelection.SelectedNode.Nodes.Count
     nodes = tvwSelection.SelectedNode.Nodes
 
@@ -309,6 +316,10 @@ Public Class fclsSelection
               End If
 
             Next
+            If Objnr = -1 Then 'No matching objective so exit with empty string
+              R = ""
+              Exit For
+            End If
 
           Else
             R = fclsMain.UnitTable(UnitNr).name_id & L.GetNumExt(fclsMain.UnitTable(UnitNr).name_id) & " " & L.FixName(fclsMain.UnitDataEntries(DataTypeData).Name) & " " & L.TypeToString(fclsMain.classTableEntries(ClassDataTableNr).vuClassData.classInfo_(0), fclsMain.classTableEntries(ClassDataTableNr).vuClassData.classInfo_(1), fclsMain.classTableEntries(ClassDataTableNr).vuClassData.classInfo_(2))
