@@ -272,9 +272,10 @@ CheckCheat:
                     ' blnCheat True means the battalion's position may be shown. False means it is
                     ' only logged.
                     If blnCheat Then
-                        ' This block runs for every displayable battalion. Whether it lands in
-                        ' tblSamNoRadar is decided only by the radar test below.
-                        If tmpVehDTName <> "SA-13" Or tmpVehDTName <> "SA-15" Or tmpVehDTName <> "SA-17" Then
+                        ' This block runs for every displayable battalion except SA-13, SA-15 and
+                        ' SA-17. For the others, whether it lands in tblSamNoRadar is decided only
+                        ' by the radar test below.
+                        If tmpVehDTName <> "SA-13" And tmpVehDTName <> "SA-15" And tmpVehDTName <> "SA-17" Then
                             ' A displayable battalion with no live radar goes only into
                             ' tblSamNoRadar. The checkbox blocks below repeat the same
                             ' SamRadarAlive test, so they add nothing for it and it appears in
