@@ -18,10 +18,13 @@ Partial Public Class flcsMain
         If IsNothing(artdir) Then Return
         ' The white fill runs before the bundle is located, so FlagBlank is cleared even when no
         ' bundle is found and the method returns early.
-        Dim g As Graphics = Graphics.FromImage(FlagBlank)
-        ' Only the 53 by 31 pixel area from the top-left corner is painted; any part of FlagBlank
-        ' outside it stays as it was.
-        g.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using g As Graphics = Graphics.FromImage(FlagBlank)
+            ' Only the 53 by 31 pixel area from the top-left corner is painted; any part of FlagBlank
+            ' outside it stays as it was.
+            Using br As New SolidBrush(Color.White)
+                g.FillRectangle(br, New Rectangle(0, 0, 53, 31))
+            End Using
+        End Using
         ' b is reused by every block below. Each field keeps its own reference to the bitmap it
         ' was given, so later reassignments of b leave fields already set unchanged.
         Dim b As Bitmap = Nothing
