@@ -23,8 +23,9 @@ Partial Public Class flcsMain
         ' FlagBlank has to be assigned before this runs. It is painted white even when neither
         ' bundle file exists further down. The fill covers 53 by 31 pixels from the top-left
         ' corner, so if FlagBlank is larger, it keeps its old pixels outside that area.
-        Dim gFlagBlank As Graphics = Graphics.FromImage(FlagBlank)
-        gFlagBlank.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using gFlagBlank As Graphics = Graphics.FromImage(FlagBlank), whiteBrush As New SolidBrush(Color.White)
+            gFlagBlank.FillRectangle(whiteBrush, New Rectangle(0, 0, 53, 31))
+        End Using
 
         Dim imgx As Bitmap = Nothing
         Dim dir As String = artdir
