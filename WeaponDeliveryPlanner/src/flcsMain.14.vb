@@ -46,7 +46,10 @@ Partial Public Class flcsMain
 
         ' The white rectangle starts at the top-left corner and is 53 by 31 pixels. Any part of it
         ' beyond the bitmap's edges is clipped.
-        g.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using whiteBrush As New SolidBrush(Color.White)
+            g.FillRectangle(whiteBrush, New Rectangle(0, 0, 53, 31))
+        End Using
+        g.Dispose()
 
         f = Nothing
 
