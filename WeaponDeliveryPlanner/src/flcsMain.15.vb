@@ -53,8 +53,11 @@ Partial Public Class flcsMain
         ' FlagBlank is whitened over a 53 by 31 pixel area from its top-left corner. This
         ' happens before any file check, so FlagBlank is reset even when the bundle is missing
         ' and the method exits early. Pixels outside that area keep their old content.
-        Dim g As Graphics = Graphics.FromImage(FlagBlank)
-        g.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using g As Graphics = Graphics.FromImage(FlagBlank)
+            Using br As New SolidBrush(Color.White)
+                g.FillRectangle(br, New Rectangle(0, 0, 53, 31))
+            End Using
+        End Using
 
         Dim img As System.Drawing.Bitmap = Nothing
 
