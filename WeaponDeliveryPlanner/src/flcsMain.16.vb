@@ -20,7 +20,10 @@ Partial Public Class flcsMain
         ' This runs before the bundle file is checked, so FlagBlank is whitened even when no icons
         ' are loaded. Only the area from (0, 0), 53 pixels wide and 31 high, is painted. Any
         ' pixels beyond that keep their earlier contents.
-        mygraphics.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using whiteBrush As New SolidBrush(Color.White)
+            mygraphics.FillRectangle(whiteBrush, New Rectangle(0, 0, 53, 31))
+        End Using
+        mygraphics.Dispose()
 
         ' Create our FlightLine icon variables to be loaded from the Icons file
         Dim IconImages As System.Drawing.Bitmap = Nothing
