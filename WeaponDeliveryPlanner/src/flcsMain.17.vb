@@ -28,8 +28,11 @@ Partial Public Class flcsMain
         ' FlagBlank is painted before any of the file checks, so it is whitened even when the
         ' method later exits for want of a bundle. The 53 by 31 rectangle starts at the origin,
         ' and any pixels of FlagBlank outside it keep their previous contents.
-        Dim g As Graphics = Graphics.FromImage(FlagBlank)
-        g.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using g As Graphics = Graphics.FromImage(FlagBlank)
+            Using brWhite As New SolidBrush(Color.White)
+                g.FillRectangle(brWhite, New Rectangle(0, 0, 53, 31))
+            End Using
+        End Using
 
         ' tmpIcon is shared by every block. Only the field assigned in the matching block keeps a
         ' reference to each loaded bitmap.
