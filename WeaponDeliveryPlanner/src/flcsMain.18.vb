@@ -23,10 +23,11 @@ Partial Public Class flcsMain
 
         ' FlagBlank is painted before any file check. It turns white even when no bundle is found
         ' and the method exits early.
-        Dim g As Graphics = Graphics.FromImage(FlagBlank)
-        ' Only the 53 by 31 area at the top-left corner is filled. If FlagBlank is larger, the
-        ' pixels outside that area keep their previous contents.
-        g.FillRectangle(New SolidBrush(System.Drawing.Color.White), New Rectangle(0, 0, 53, 31))
+        Using g As Graphics = Graphics.FromImage(FlagBlank), br As New SolidBrush(System.Drawing.Color.White)
+            ' Only the 53 by 31 area at the top-left corner is filled. If FlagBlank is larger, the
+            ' pixels outside that area keep their previous contents.
+            g.FillRectangle(br, New Rectangle(0, 0, 53, 31))
+        End Using
 
         ' Temporary holder only. The field each block assigns it to is what later drawing uses.
         Dim bmp As Bitmap = Nothing
