@@ -26,8 +26,9 @@ Partial Public Class flcsMain
 
         ' FlagBlank is painted white over 0,0 to 53,31 before any file check. This happens even
         ' when the method returns early because no bundle is found.
-        Dim ayGraphics As Graphics = Graphics.FromImage(FlagBlank)
-        ayGraphics.FillRectangle(New SolidBrush(Color.White), New Rectangle(0, 0, 53, 31))
+        Using ayGraphics As Graphics = Graphics.FromImage(FlagBlank), ayBrush As New SolidBrush(Color.White)
+            ayGraphics.FillRectangle(ayBrush, New Rectangle(0, 0, 53, 31))
+        End Using
 
         Dim ayBitmap As System.Drawing.Bitmap = Nothing
         Dim strFile As String
