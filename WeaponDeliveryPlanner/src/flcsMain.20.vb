@@ -371,11 +371,13 @@ Partial Public Class flcsMain
             propObjName = GetObjTName(ObjectiveTable(objNr).id)
             propObjFont = New Font(FF, 10, FontStyle.Regular)
             MapG.DrawString(propObjName, propObjFont, Brushes.White, xOrg, yOrg)
+            propObjFont.Dispose()
             If propObjName = "Mirim Airbase" Then
                 Debug.WriteLine("Stop")
             End If
         End If
 
+        MapG.Dispose()
         Return Map
 
     End Function
