@@ -115,7 +115,9 @@ Partial Public Class flcsMain
             ' The label's top-left corner is the map point, so the text hangs below and right of
             ' the symbol.
             g.DrawString(ObjText, NFont, Brushes.White, X, Y)
+            NFont.Dispose()
         End If
+        g.Dispose()
         Return Map
     End Function
 
@@ -242,7 +244,9 @@ Partial Public Class flcsMain
             Else
                 g.DrawString(tcnText, NFont, Brushes.White, X, Y)
             End If
+            NFont.Dispose()
         End If
+        g.Dispose()
         Return Map
     End Function
 
@@ -339,8 +343,10 @@ Partial Public Class flcsMain
             Dim FontSize As Integer = 10
             Dim NFont As Font = New Font(FF, FontSize, FontStyle.Regular)
             g.DrawString(UnitText, NFont, Brushes.White, X, Y)
+            NFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
@@ -429,8 +435,10 @@ Partial Public Class flcsMain
             Dim FontSize As Integer = 10
             Dim NFont As Font = New Font(FF, FontSize, FontStyle.Regular)
             g.DrawString(UnitText, NFont, Brushes.White, X, Y)
+            NFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
