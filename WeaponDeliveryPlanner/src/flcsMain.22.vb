@@ -122,8 +122,10 @@ Partial Public Class flcsMain
 
             ' The text is white with no outline or background, whatever the team.
             g.DrawString(UnitName, stringFont, Brushes.White, xCoord, yCoord)
+            stringFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
@@ -217,8 +219,10 @@ Partial Public Class flcsMain
             stringFont = New Font(FF, Type, FontStyle.Regular)
 
             g.DrawString(UnitName, stringFont, Brushes.White, xCoord, yCoord)
+            stringFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
@@ -312,8 +316,10 @@ Partial Public Class flcsMain
             stringFont = New Font(FF, Type, FontStyle.Regular)
 
             g.DrawString(UnitName, stringFont, Brushes.White, xCoord, yCoord)
+            stringFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
@@ -407,8 +413,10 @@ Partial Public Class flcsMain
             stringFont = New Font(FF, Type, FontStyle.Regular)
 
             g.DrawString(UnitName, stringFont, Brushes.White, xCoord, yCoord)
+            stringFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
@@ -502,8 +510,10 @@ Partial Public Class flcsMain
             stringFont = New Font(FF, Type, FontStyle.Regular)
 
             g.DrawString(UnitName, stringFont, Brushes.White, xCoord, yCoord)
+            stringFont.Dispose()
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
