@@ -105,13 +105,15 @@ Partial Public Class flcsMain
             Dim ze As Integer = 10
             ' The size is in points, so the label's pixel height follows the bitmap's resolution
             ' and does not change with the map scale the way positions do.
-            Dim ff1 As New Font(FF, ze, FontStyle.Regular)
-            ' The text's top-left corner sits on the unit's point. It therefore starts at the
-            ' icon's centre and overlaps its lower-right quarter, or starts directly under the
-            ' fallback square.
-            g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            Using ff1 As New Font(FF, ze, FontStyle.Regular)
+                ' The text's top-left corner sits on the unit's point. It therefore starts at the
+                ' icon's centre and overlaps its lower-right quarter, or starts directly under the
+                ' fallback square.
+                g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            End Using
         End If
 
+        g.Dispose()
         Return Map
     End Function
     ''' <summary>
@@ -191,10 +193,12 @@ Partial Public Class flcsMain
         If Names Then
             Dim s As String = CStr(UnitTable(UnitNr).name_id) & L.GetNumExt(UnitTable(UnitNr).name_id) & " " & L.FixName(UnitDataEntries(Kind).Name)
             Dim ze As Integer = 10
-            Dim ff1 As New Font(FF, ze, FontStyle.Regular)
-            g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            Using ff1 As New Font(FF, ze, FontStyle.Regular)
+                g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            End Using
         End If
 
+        g.Dispose()
         Return Map
     End Function
     ''' <summary>
@@ -273,10 +277,12 @@ Partial Public Class flcsMain
         If Names Then
             Dim s As String = CStr(UnitTable(UnitNr).name_id) & L.GetNumExt(UnitTable(UnitNr).name_id) & " " & L.FixName(UnitDataEntries(Kind).Name)
             Dim ze As Integer = 10
-            Dim ff1 As New Font(FF, ze, FontStyle.Regular)
-            g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            Using ff1 As New Font(FF, ze, FontStyle.Regular)
+                g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            End Using
         End If
 
+        g.Dispose()
         Return Map
     End Function
     ''' <summary>
@@ -355,10 +361,12 @@ Partial Public Class flcsMain
         If Names Then
             Dim s As String = CStr(UnitTable(UnitNr).name_id) & L.GetNumExt(UnitTable(UnitNr).name_id) & " " & L.FixName(UnitDataEntries(Kind).Name)
             Dim ze As Integer = 10
-            Dim ff1 As New Font(FF, ze, FontStyle.Regular)
-            g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            Using ff1 As New Font(FF, ze, FontStyle.Regular)
+                g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            End Using
         End If
 
+        g.Dispose()
         Return Map
     End Function
     ''' <summary>
@@ -437,10 +445,12 @@ Partial Public Class flcsMain
         If Names Then
             Dim s As String = CStr(UnitTable(UnitNr).name_id) & L.GetNumExt(UnitTable(UnitNr).name_id) & " " & L.FixName(UnitDataEntries(Kind).Name)
             Dim ze As Integer = 10
-            Dim ff1 As New Font(FF, ze, FontStyle.Regular)
-            g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            Using ff1 As New Font(FF, ze, FontStyle.Regular)
+                g.DrawString(s, ff1, System.Drawing.Brushes.White, x, y)
+            End Using
         End If
 
+        g.Dispose()
         Return Map
     End Function
 
