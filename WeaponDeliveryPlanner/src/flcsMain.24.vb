@@ -123,7 +123,9 @@ Partial Public Class flcsMain
             Dim f As Font = New Font(FF, fs, FontStyle.Regular)
             ' The label is white for every team colour.
             Grafic.DrawString(buffer, f, Brushes.White, x, y)
+            f.Dispose()
         End If
+        Grafic.Dispose()
         ' The same Bitmap that was passed in is drawn on and returned, so callers can chain draws
         ' on one map.
         Return Map
@@ -216,7 +218,9 @@ Partial Public Class flcsMain
             Dim fs As Integer = 10
             Dim f As Font = New Font(FF, fs, FontStyle.Regular)
             Grafic.DrawString(buffer, f, Brushes.White, x, y)
+            f.Dispose()
         End If
+        Grafic.Dispose()
         Return Map
     End Function
 
@@ -299,7 +303,9 @@ Partial Public Class flcsMain
             Dim fs As Integer = 10
             Dim f As Font = New Font(FF, fs, FontStyle.Regular)
             Grafic.DrawString(buffer, f, Brushes.White, x, y)
+            f.Dispose()
         End If
+        Grafic.Dispose()
         Return Map
     End Function
 
@@ -388,7 +394,9 @@ Partial Public Class flcsMain
             Dim fs As Integer = 10
             Dim f As Font = New Font(FF, fs, FontStyle.Regular)
             Grafic.DrawString(buffer, f, Brushes.White, x, y)
+            f.Dispose()
         End If
+        Grafic.Dispose()
         Return Map
     End Function
 
@@ -470,7 +478,9 @@ Partial Public Class flcsMain
             Dim fs As Integer = 10
             Dim f As Font = New Font(FF, fs, FontStyle.Regular)
             Grafic.DrawString(buffer, f, Brushes.White, x, y)
+            f.Dispose()
         End If
+        Grafic.Dispose()
         Return Map
     End Function
 
