@@ -90,7 +90,9 @@ Partial Public Class flcsMain
             ' The text's top-left corner is at the unit's point, so the name hangs below and right
             ' of the marker and overlaps the lower half of an icon.
             G.DrawString(Name, objFont, Brushes.White, pX, pY)
+            objFont.Dispose()
         End If
+        G.Dispose()
         ' Drawing happens in place, so the returned bitmap is the same object that was passed in.
         Return Map
     End Function
@@ -170,7 +172,9 @@ Partial Public Class flcsMain
             Dim NameFontSize As Integer = 10
             Dim objFont As New Font(FF, NameFontSize, FontStyle.Regular)
             G.DrawString(Name, objFont, Brushes.White, pX, pY)
+            objFont.Dispose()
         End If
+        G.Dispose()
         Return Map
     End Function
     ''' <summary>
@@ -249,7 +253,9 @@ Partial Public Class flcsMain
             Dim NameFontSize As Integer = 10
             Dim objFont As New Font(FF, NameFontSize, FontStyle.Regular)
             G.DrawString(Name, objFont, Brushes.White, pX, pY)
+            objFont.Dispose()
         End If
+        G.Dispose()
         Return Map
     End Function
     Private Function DrawMapGrid(ByVal Map As Bitmap) As Bitmap
@@ -403,6 +409,12 @@ Partial Public Class flcsMain
                 End If
             Next
         Next
+        objPen.Dispose()
+        objFinePen.Dispose()
+        objFontBrush.Dispose()
+        sFont.Dispose()
+        aFont.Dispose()
+        G.Dispose()
         Return Map
     End Function
 End Class
