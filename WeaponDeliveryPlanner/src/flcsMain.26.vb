@@ -424,6 +424,12 @@ Partial Public Class flcsMain
         g.DrawString("90nm", aFont1, BrushColor, CSng(feetPP - grdcosToY50), CSng(theaterH))
         g.DrawString("120nm", aFont1, BrushColor, CSng(feetPP - grdcosToX10), CSng(theaterH))
         g.DrawString("150nm", aFont1, BrushColor, CSng(feetPP - grdcosToX50), CSng(theaterH))
+        aFont1.Dispose()
+        aFont2.Dispose()
+        redPen.Dispose()
+        dashedPen.Dispose()
+        BrushColor.Dispose()
+        g.Dispose()
         Return Map
     End Function
 
@@ -591,6 +597,12 @@ Partial Public Class flcsMain
 
             Next
         End If
+        VHFFontBOLD.Dispose()
+        VHFFont.Dispose()
+        NameFont.Dispose()
+        BrushColor.Dispose()
+        AptPen.Dispose()
+        G.Dispose()
         Return Map
     End Function
 
