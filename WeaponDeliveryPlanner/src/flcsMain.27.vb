@@ -157,6 +157,7 @@ Partial Public Class flcsMain
                 End If
             End If
         Next objIndex
+        DisposeDrawingObjects(objGrafic, fntABnumber, fntABtext, fntABnumberBold, FlagBrushColor, FlagTextColor)
 
         ' In this mode the plain flag squares above are not drawn.
         If blnThrFound Then
@@ -293,6 +294,7 @@ Partial Public Class flcsMain
                 End If
             End If
         Next Posi
+        DisposeDrawingObjects(objGrafic, pnFlag, FlagFill)
         Return Map
     End Function
 
@@ -401,7 +403,10 @@ Partial Public Class flcsMain
         ' Without a package for the selected flight the map is returned unchanged, as it is when
         ' FlightTable is Nothing.
         pkgNr = GetPackageNr(FlightTable(SelFlightNr).package)
-        If pkgNr = -1 Then Return Map
+        If pkgNr = -1 Then
+            DisposeDrawingObjects(objGrafic, FontStpt, FontStptBold, pnLine, pnRoute, fillB, fillF)
+            Return Map
+        End If
 
         For Posi As Integer = 0 To PackageTable(pkgNr).element.Length - 1
             FltNr = GetFlightNr(PackageTable(pkgNr).element(Posi))
@@ -542,6 +547,7 @@ Partial Public Class flcsMain
 
 Flugextrahier:
         Next Posi
+        DisposeDrawingObjects(objGrafic, FontStpt, FontStptBold, pnLine, pnRoute, fillB, fillF)
         Return Map
 
     End Function
@@ -769,9 +775,16 @@ Flugextrahier:
 
 
         Next Posi
+        DisposeDrawingObjects(objGrafic, FontStpt, FontStptBold, pnLine, pnRoute, fillB, fillF)
         Return Map
 
     End Function
+
+    Private Sub DisposeDrawingObjects(ByVal ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            If item IsNot Nothing Then item.Dispose()
+        Next
+    End Sub
 #End Region
 
 
