@@ -66,6 +66,7 @@ Partial Public Class flcsMain
         FalconTimeFont = New Font(FF, FontSize, FontStyle.Regular)
         FalconTimeFontBold = New Font(FF, FontSize, FontStyle.Bold)
         Dim g As Graphics = Graphics.FromImage(Map)
+        If FlightNR = 0 Then DisposeDrawingObjects(g, TrackBrush, FalconBrush, DTCpen, FalconTimeFont, FalconTimeFontBold)
         If FlightNR = 0 Then Return Map
         Try
             intTempTime1 = FlightTable(SelFlightNr).waypoints(0).Depart
@@ -124,6 +125,7 @@ Partial Public Class flcsMain
 
             g.DrawString(FalconText, FalconTimeFont, TrackBrush, TrackIntX - 10, TrackIntY - 10)
         Next
+        DisposeDrawingObjects(g, TrackBrush, FalconBrush, DTCpen, FalconTimeFont, FalconTimeFontBold)
         Return Map
     End Function
 #End Region
@@ -166,6 +168,7 @@ Partial Public Class flcsMain
                 End If
             End If
         Next
+        DisposeDrawingObjects(g, StationBrush, TrackBrush, CampaignPen)
         Return Map
     End Function
 #End Region
@@ -437,6 +440,11 @@ Partial Public Class flcsMain
         cntMap.ZoomFactor = MapZoom
         cntMap.Origin = MapPoint
 
+        DisposeDrawingObjects(g, OwnSideBrush, FriendlyBrush, UnknownBrush, AirAttackBrush, SensorBrush, ThreadBrush, DTCbrush, _
+                              FalconBrush, GroundAttackBrush, AirDefenseBrush, HostileBrush, TargetBrush, OtherBrush, NeutralBrush, JstarBrush, _
+                              HostilePen, ThreadPen, DTCpen, FalconPen, GroundAttackPen, AirDefensePen, SensorPen, OtherPen, NeutralPen, _
+                              JstarPen, GridPen3, OwnSidePen, TargetPen, GridPen1, GridPen2, IntrestPen, UnknownPen, _
+                              FalconFont, FalconFontBold, ScaleFont)
         rulerBitmap.Dispose()
         GC.Collect()
         Cursor = Cursors.Arrow
@@ -493,6 +501,7 @@ Partial Public Class flcsMain
             TcnPoint.Y = TcnKoord_Y - pixCircleDiameter_Y
             CircleRectangle = New Rectangle(TcnPoint.X, TcnPoint.Y, pixCircleDiameter_Y * 2, pixCircleDiameter_Y * 2)
             TcnGraphic.FillEllipse(AreaBrush, CircleRectangle)
+            TcnGraphic.Dispose()
             ZoomLimit = cntMap.Width / TcnBitmap.Width
             If MapZoom < 1 Then MapZoom = 1
             cntMap.Image = TcnBitmap
@@ -500,7 +509,11 @@ Partial Public Class flcsMain
             cntMap.Origin = MapPoint
             tmpTcnBitmap.Dispose()
             TcnBitmap.Dispose()
+        Else
+            TcnGraphic.Dispose()
+            TcnBitmap.Dispose()
         End If
+        DisposeDrawingObjects(TcnClone, AreaBrush, CirclePen)
     End Sub
 #End Region
 
