@@ -178,7 +178,7 @@ Partial Public Class flcsMain
 
         'performance
         INI.INIWrite(INIPath, "Performance", "Apt", cntPerformance.lblAPT_VAL.Text)
-        INI.INIWrite(INIPath, "Performance", "Rwy", cntPerformance.cboRWY.SelectedText)
+        INI.INIWrite(INIPath, "Performance", "Rwy", cntPerformance.cboRWY.Text)
         INI.INIWrite(INIPath, "Performance", "Temp", cntPerformance.txtTemp.Text)
         ' SelectedIndex is -1 when no entry is chosen, so "-1" can be saved and the loader must
         ' accept it.
