@@ -243,7 +243,8 @@ Partial Public Class flcsMain
         Dim PointY As Integer = CInt(MousePos.Y / ZoomFactor)
 
         Dim MapScaleX As Integer
-        Dim MapSizeX, MapSizeY, MapScale As Integer
+        Dim MapSizeX, MapSizeY As Integer
+        Dim MapScale As Double
 
         'Image.Width changes according to .DTC and MapZoom
         'SO PPT DOES NOT STAY CONSISTENT 
@@ -279,7 +280,7 @@ Partial Public Class flcsMain
         MapSizeY = MapSizeX
         'SO WE CAN STAY CONSISTENT NO MATTER WHICH
         'MAPSCALE IS 1 !!!!
-        MapScale = CInt(MapScaleX / MapSizeX)
+        MapScale = MapScaleX / MapSizeX
 
         'GET POINTER POSITION ON THE MILDIAL SQUARE
         'AND THEN CONVERT IT TO MAP PIXEL POSITION
