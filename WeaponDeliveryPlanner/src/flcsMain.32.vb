@@ -493,9 +493,8 @@ Partial Public Class flcsMain
                                         tcnString = "TCN: " & AirportTable(i).tcnChnl & AirportTable(i).tcnBand
                                     End If
                                 End If
-                                ' Without an ILS record the range is always shown as 0 nm, even
-                                ' when the airport has a TACAN range.
-                                RngString = " Rng: " & 0 & "nm"
+                                ' Without an ILS record the airport's own TACAN range is shown.
+                                RngString = " Rng: " & AirportTable(i).tcnRange & "nm"
                             Else
                                 If arrStatIls(mapIlsIndex).TcnBand = "Y" Then
                                     tcnString = "TCN: ---"
