@@ -198,18 +198,17 @@ Partial Public Class fclsMain
             Next
         Else
             ' An empty package returns -1. A single-member package returns that member unranked.
-            ' Several members with none ranked return 0.
             ImpFlt = -1
         End If
         If MemFlt.Length = 1 Then
             ImpFlt = MemFlt(0)
         Else
-            MemImp = 10
+            MemImp = 11
             For i = 0 To MemFlt.Length - 1
                 If MemFlt(i) > 0 Then
-                    ' A lower importance value ranks higher. Because MemImp starts at 10, a flight
-                    ' scoring 10 is never picked. On ties the first flight wins, and only flight
-                    ' numbers above zero are ranked.
+                    ' A lower importance value ranks higher. MemImp starts above the lowest rank,
+                    ' 10, so a flight scoring 10 is picked when none ranks higher. On ties the first
+                    ' flight wins, and only flight numbers above zero are ranked.
                     Imp = GetImportance(FlightTable(MemFlt(i)).mission)
                     If Imp < MemImp Then
                         MemImp = Imp

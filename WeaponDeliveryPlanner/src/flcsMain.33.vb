@@ -262,9 +262,11 @@ Partial Public Class flcsMain
             Return -1
         End If
         ' The starting threshold of 10 equals the score GetImportance gives to unlisted missions.
-        ' Because the comparison is strict, a flight with such a mission is never chosen.
+        ' Because the comparison is strict, such a flight is chosen only when no flight scores lower,
+        ' and then the last one found in FlightTable is returned.
         iPhase = 10
         iter = MaxFlights - 1
+        GetImportantFlight = FlightArray(iter)
 
         ' With exactly one flight there is nothing to compare, so its FlightTable index is
         ' returned directly.
