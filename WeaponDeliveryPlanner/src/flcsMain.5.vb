@@ -453,7 +453,7 @@ Reload:
                 Dim fstr As FileStream
                 Dim fsr As StreamReader
 
-                fstr = New System.IO.FileStream(strname, FileMode.Open)
+                fstr = New System.IO.FileStream(strname, FileMode.Open, FileAccess.Read)
                 fsr = New System.IO.StreamReader(fstr)
 
                 'Cycle through lines for requested info
@@ -519,7 +519,7 @@ Reload:
                             Dim p, tst As String
                             p = arrTheaters(intcat).artdir & "resource\campmap.idx"
                             tst = ""
-                            If arrTheaters(intcat).artdir.Length > 4 Then tst = Mid(arrTheaters(intcat).artdir, arrTheaters(intcat).artdir.Length - 4, 4)
+                            If arrTheaters(intcat).artdir.Length > 4 Then tst = Mid(arrTheaters(intcat).artdir, arrTheaters(intcat).artdir.Length - 3, 4)
                             If arrTheaters(intcat).artdir.Length <= 4 Then tst = Mid(arrTheaters(intcat).artdir, arrTheaters(intcat).artdir.Length - 3, 3)
 
                             ' Whether resource\campmap.idx exists decides if artdir gets an extra
@@ -561,7 +561,7 @@ Reload:
         Dim fs As System.IO.FileStream
 
         If System.IO.File.Exists(filename) Then
-            fs = New System.IO.FileStream(filename, System.IO.FileMode.Open)
+            fs = New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             sr = New System.IO.StreamReader(fs)
             intArray = 0
             ' Preserve keeps element 0 of any earlier table; the first record overwrites it, but
