@@ -450,6 +450,8 @@ Get24:
                 ' Any exception ends reading at that line. Groups and racks filled before it are
                 ' kept, and the user is not told.
                 Debug.WriteLine("Catch in OpenRackData")
+            Finally
+                RackReader.Close()
             End Try
         Else
             Debug.WriteLine("Rack.dat not found")
