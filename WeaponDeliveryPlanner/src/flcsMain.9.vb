@@ -60,14 +60,14 @@ Partial Public Class flcsMain
         offset += 4
 
         ' Each team record is 1 + 1 + 20 + 200 = 222 bytes, so the eight records span 1776 bytes,
-        ' ending at byte 1904. Trim removes spaces only, so NUL padding inside the fixed field
-        ' stays in the string.
+        ' ending at byte 1904. Trim removes spaces only, so trailing NUL padding is stripped from
+        ' the name first, while NUL padding in the motto field stays in the string.
         For i As Integer = 0 To 7
             TeamBasicInfoTable(i).teamFlag = Buffer.GetByte(uncompressedCampFile, offset)
             offset += 1
             TeamBasicInfoTable(i).teamColor = Buffer.GetByte(uncompressedCampFile, offset)
             offset += 1
-            TeamBasicInfoTable(i).teamName = Trim(System.Text.Encoding.Default.GetString(uncompressedCampFile, offset, 20))
+            TeamBasicInfoTable(i).teamName = Trim(System.Text.Encoding.Default.GetString(uncompressedCampFile, offset, 20).TrimEnd(ChrW(0)))
             offset += 20
             TeamBasicInfoTable(i).teamMotto = Trim(New String(System.Text.Encoding.Default.GetChars(uncompressedCampFile, offset, 200)))
             offset += 200
