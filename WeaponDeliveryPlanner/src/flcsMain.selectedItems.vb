@@ -1123,6 +1123,8 @@ Partial Public Class flcsMain
 
         ' The caller's own Map is returned after drawing. Successive calls on the same bitmap
         ' layer their output on top of earlier bases.
+        objFont.Dispose()
+        g.Dispose()
         Return Map
     End Function
 
