@@ -242,10 +242,11 @@ retryOption:
 
         ReDim Preserve arrStatIls(-1)
         If File.Exists(StationsIlsFile) Then 'Read file
+            Dim fileReader As IO.FileStream = Nothing
             Try
                 ' FileShare.ReadWrite lets the file be read while another process has it open for
                 ' writing.
-                Dim fileReader As New IO.FileStream(StationsIlsFile, IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                fileReader = New IO.FileStream(StationsIlsFile, IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 Dim strReader As New System.IO.StreamReader(fileReader)
                 Dim VorCount As Integer
                 Dim Comment1 As String = ""
@@ -334,6 +335,7 @@ retryOption:
 
 
             Catch ex As Exception
+                If fileReader IsNot Nothing Then fileReader.Close()
                 MessageBox.Show("An error has occurred with reading " & vbCrLf & StationsIlsFile & vbCrLf & ex.ToString, "Error",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
@@ -375,7 +377,7 @@ retryOption:
                 fileReader.Close()
                 fileReader.Dispose()
                 Idx = Linia.IndexOf(" ")
-                If CountCharacter(Linia, " "c) <> 2 AndAlso (Idx <= 0 And Idx > 3) Then
+                If CountCharacter(Linia, " "c) <> 2 AndAlso (Idx <= 0 Or Idx > 3) Then
                     MessageBox.Show(pptFile & vbCrLf & "is not a correct ppt.ini file", "Error", MessageBoxButtons.OK)
                     Exit Sub
                 End If

@@ -384,8 +384,8 @@ RedoFmapResize:
             Return 2
         End If
 
-        ' Five grids of 4-byte cells; e.g. 64 x 64 cells need 5 * 4096 * 4 = 81920 bytes.
-        Dim reqBytes As Integer = (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4)
+        ' The 8-byte header and five grids of 4-byte cells; e.g. 64 x 64 cells need 81928 bytes.
+        Dim reqBytes As Integer = 8 + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4) + (XCELLS * YCELLS * 4)
 
         If FileBytes.Length < reqBytes Then
             Return 4
