@@ -233,6 +233,12 @@ Public Class ReadersTests
         End Using
         Assert.Equal(2, Main.WeatherType(0, 0))
         Assert.Equal(1013, Main.Pressure(0, 0))
+
+        ' An older map of one cell that ends 4 bytes short of its fifth grid is refused as too short (4).
+        Using w As New BinaryWriter(File.Create(f))
+            w.Write(1) : w.Write(1) : w.Write(New Byte(15) {})
+        End Using
+        Assert.Equal(4, Main.ReadFMapData(f, True))
     End Sub
 
     <Fact>
