@@ -211,7 +211,7 @@ Public Class PerformanceTests
         Main.strChartDir = "\Charts\"
         Main.strAPTLayout = ""
         Main.strLayoutLoc = ""
-        Main.strParkingChart1 = "-" : Main.strParkingChart2 = "-" : Main.strParkingChart3 = "-" : Main.strParkingChart4 = "-"
+        Main.strParkingChart1 = "" : Main.strParkingChart2 = "-" : Main.strParkingChart3 = "-" : Main.strParkingChart4 = "-"
 
         Dim Chart As New fclsChart
         Chart.AptRow = 0
@@ -224,6 +224,8 @@ Public Class PerformanceTests
         Assert.True(IO.File.Exists(Main.strLayoutLoc))
         Assert.EndsWith("Testfield_ACG.png", Main.strLayoutLoc)
         Assert.True(Shown)
+        ' Runway 09 has no parking spots; its parking chart frames the whole airbase.
+        Assert.True(IO.File.Exists(IO.Path.Combine(Dir, "Charts", "Testfield_APC_RWY09.png")))
     End Sub
 
     ''' <summary>
