@@ -407,13 +407,7 @@ Partial Public Class fclsMain
 		Counter = GetPackageNr(FlightTable(SelFlightNr).package)
 
 		If Counter = -1 Then
-			g.Dispose()
-			WayBaseBrush1.Dispose()
-			WayBaseBrush2.Dispose()
-			WayBasePen1.Dispose()
-			WayBasePen2.Dispose()
-			WayBaseFont1.Dispose()
-			WayBaseFont2.Dispose()
+			DisposeDrawingObjects(g, WayBaseBrush1, WayBaseBrush2, WayBasePen1, WayBasePen2, WayBaseFont1, WayBaseFont2)
 			Return Map
 		End If
 
@@ -543,13 +537,7 @@ Partial Public Class fclsMain
 				End If
 			Next
 		End With
-		g.Dispose()
-		WayBaseBrush1.Dispose()
-		WayBaseBrush2.Dispose()
-		WayBasePen1.Dispose()
-		WayBasePen2.Dispose()
-		WayBaseFont1.Dispose()
-		WayBaseFont2.Dispose()
+		DisposeDrawingObjects(g, WayBaseBrush1, WayBaseBrush2, WayBasePen1, WayBasePen2, WayBaseFont1, WayBaseFont2)
 		Return Map
 	End Function
     Private Function DrawMapStpt(Map As Bitmap) As Bitmap
@@ -764,13 +752,7 @@ Partial Public Class fclsMain
             End If
         Next
 
-        g.Dispose()
-        WayBaseBrush1.Dispose()
-        WayBaseBrush2.Dispose()
-        WayBasePen1.Dispose()
-        WayBasePen2.Dispose()
-        WayBaseFont1.Dispose()
-        WayBaseFont2.Dispose()
+        DisposeDrawingObjects(g, WayBaseBrush1, WayBaseBrush2, WayBasePen1, WayBasePen2, WayBaseFont1, WayBaseFont2)
         Return Map
 
     End Function
