@@ -209,7 +209,7 @@ Public Class Country
                     End If
 
                     If reader.NodeType = XmlNodeType.Element Then
-                        Dim _local As String = reader.Name
+                        Dim ElementName As String = reader.Name
                         ' Moves onto the element's text. For elements that hold children, the
                         ' next node is indented whitespace containing a newline, which is read
                         ' as empty.
@@ -218,11 +218,11 @@ Public Class Country
 
                         ' A non-numeric Id leaves the field at 0, and a value outside the
                         ' Int16 range makes the conversion throw.
-                        If _local = "Id" AndAlso IsNumeric(DataVal) Then
+                        If ElementName = "Id" AndAlso IsNumeric(DataVal) Then
                             countries(i - 1).id = CType(DataVal, Short)
                         End If
 
-                        If _local = "Name" Then
+                        If ElementName = "Name" Then
                             xmlName = Trim(DataVal)
                             ' Longer names are cut to 20 chars; shorter ones are not padded.
                             If xmlName.Length <= 20 Then
@@ -232,7 +232,7 @@ Public Class Country
                             End If
                         End If
 
-                        If _local = "TheaterId" AndAlso IsNumeric(DataVal) Then
+                        If ElementName = "TheaterId" AndAlso IsNumeric(DataVal) Then
                             countries(i - 1).theaterId = CType(DataVal, Short)
                         End If
 
@@ -336,16 +336,16 @@ Public Class Country
                     End If
 
                     If reader.NodeType = XmlNodeType.Element Then
-                        Dim _local As String = reader.Name
+                        Dim ElementName As String = reader.Name
                         reader.Read()
                         DataVal = If(String.IsNullOrEmpty(reader.Value) OrElse reader.Value.Contains(Environment.NewLine), "", reader.Value)
 
-                        If _local = "Id" AndAlso IsNumeric(DataVal) Then
+                        If ElementName = "Id" AndAlso IsNumeric(DataVal) Then
                             countries(i - 1).id = CType(DataVal, Short)
                             countries(i - 1).XmlID = CType(DataVal, Short)
                         End If
 
-                        If _local = "Name" Then
+                        If ElementName = "Name" Then
                             xmlName = Trim(DataVal)
                             If xmlName.Length <= 20 Then
                                 countries(i - 1).name = xmlName

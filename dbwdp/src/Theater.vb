@@ -310,7 +310,7 @@ Public Class Theater
 
         Dim ver As New Integer
         Using xmlR As System.Xml.XmlReader = System.Xml.XmlReader.Create(TheaterFile)
-            Dim thing As String
+            Dim Value As String
             Do While (xmlR.Read())
                 If (xmlR.IsStartElement()) Then
                     If xmlR.Name = "Theaters" Then
@@ -321,10 +321,10 @@ Public Class Theater
                     ' Same extra Read as in ReadTheaterXml: the element's first child gives the
                     ' value.
                     xmlR.Read()
-                    thing = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
+                    Value = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
                     ' If ThrVer appears more than once, the last value wins; with none the result
                     ' stays 0.
-                    If name = "ThrVer" AndAlso IsNumeric(thing) Then ver = CInt(thing)
+                    If name = "ThrVer" AndAlso IsNumeric(Value) Then ver = CInt(Value)
                 End If
             Loop
         End Using
@@ -340,7 +340,7 @@ Public Class Theater
         ' of zero or Nothing.
         Dim theaters(-1) As DatabaseStructs.Theater
 
-        Dim thing As String
+        Dim Value As String
         Dim i As Integer
 
         Using xmlR As System.Xml.XmlReader = System.Xml.XmlReader.Create(TheaterFile)
@@ -364,17 +364,17 @@ Public Class Theater
                     ' past that child's tag and its field is lost. So the indented layout the
                     ' writers produce is relied on.
                     xmlR.Read()
-                    thing = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
+                    Value = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
 
                     ' A field element before the first Theater element would index slot -1 and
                     ' throw. ThrVer is not matched here, so the Main block passes through.
-                    If name = "Id" AndAlso IsNumeric(thing) Then theaters(i - 1).id = CShort(thing)
-                    If name = "Base" AndAlso IsNumeric(thing) Then theaters(i - 1).base = CShort(thing)
+                    If name = "Id" AndAlso IsNumeric(Value) Then theaters(i - 1).id = CShort(Value)
+                    If name = "Base" AndAlso IsNumeric(Value) Then theaters(i - 1).base = CShort(Value)
                     ' Text fields are trimmed and cut to 20 chars (60 for Location), but they are
                     ' not padded to that length.
                     If name = "Name" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 20 Then
                             theaters(i - 1).name = tmpStr.ToCharArray
                         Else
@@ -383,7 +383,7 @@ Public Class Theater
                     End If
                     If name = "NameIdx" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 20 Then
                             theaters(i - 1).NameIdx = tmpStr.ToCharArray
                         Else
@@ -392,7 +392,7 @@ Public Class Theater
                     End If
                     If name = "Map" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 20 Then
                             theaters(i - 1).Map = tmpStr.ToCharArray
                         Else
@@ -401,22 +401,22 @@ Public Class Theater
                     End If
                     If name = "Location" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 60 Then
                             theaters(i - 1).Directory = tmpStr.ToCharArray
                         Else
                             theaters(i - 1).Directory = Mid(tmpStr, 1, 60).ToCharArray
                         End If
                     End If
-                    If name = "DefLat" AndAlso IsNumeric(thing) Then theaters(i - 1).defLat = CSng(thing)
-                    If name = "DefLong" AndAlso IsNumeric(thing) Then theaters(i - 1).defLong = CSng(thing)
-                    If name = "ThrSize" AndAlso IsNumeric(thing) Then theaters(i - 1).ThrSize = CShort(thing)
-                    If name = "Height" AndAlso IsNumeric(thing) Then theaters(i - 1).height = CDbl(thing)
-                    If name = "Width" AndAlso IsNumeric(thing) Then theaters(i - 1).width = CDbl(thing)
-                    If name = "North" AndAlso IsNumeric(thing) Then theaters(i - 1).north = CSng(thing)
-                    If name = "South" AndAlso IsNumeric(thing) Then theaters(i - 1).south = CSng(thing)
-                    If name = "East" AndAlso IsNumeric(thing) Then theaters(i - 1).east = CSng(thing)
-                    If name = "West" AndAlso IsNumeric(thing) Then theaters(i - 1).west = CSng(thing)
+                    If name = "DefLat" AndAlso IsNumeric(Value) Then theaters(i - 1).defLat = CSng(Value)
+                    If name = "DefLong" AndAlso IsNumeric(Value) Then theaters(i - 1).defLong = CSng(Value)
+                    If name = "ThrSize" AndAlso IsNumeric(Value) Then theaters(i - 1).ThrSize = CShort(Value)
+                    If name = "Height" AndAlso IsNumeric(Value) Then theaters(i - 1).height = CDbl(Value)
+                    If name = "Width" AndAlso IsNumeric(Value) Then theaters(i - 1).width = CDbl(Value)
+                    If name = "North" AndAlso IsNumeric(Value) Then theaters(i - 1).north = CSng(Value)
+                    If name = "South" AndAlso IsNumeric(Value) Then theaters(i - 1).south = CSng(Value)
+                    If name = "East" AndAlso IsNumeric(Value) Then theaters(i - 1).east = CSng(Value)
+                    If name = "West" AndAlso IsNumeric(Value) Then theaters(i - 1).west = CSng(Value)
                 End If
 
             Loop
@@ -527,7 +527,7 @@ Public Class Theater
     ''' </summary>
     Public Function ReadTheaterXmlSplit(ByVal fName As String) As DatabaseStructs.Theater
         Dim theater As New DatabaseStructs.Theater
-        Dim thing As String
+        Dim Value As String
         Using xmlR As System.Xml.XmlReader = System.Xml.XmlReader.Create(fName)
             Do While (xmlR.Read())
 
@@ -536,13 +536,13 @@ Public Class Theater
                     ' Same extra Read as in ReadTheaterXml: the element's first child gives the
                     ' value.
                     xmlR.Read()
-                    thing = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
+                    Value = If(String.IsNullOrEmpty(xmlR.Value) OrElse xmlR.Value.Contains(Environment.NewLine), "", xmlR.Value)
 
-                    If name = "Id" AndAlso IsNumeric(thing) Then theater.id = CShort(thing)
-                    If name = "Base" AndAlso IsNumeric(thing) Then theater.base = CShort(thing)
+                    If name = "Id" AndAlso IsNumeric(Value) Then theater.id = CShort(Value)
+                    If name = "Base" AndAlso IsNumeric(Value) Then theater.base = CShort(Value)
                     If name = "Name" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 20 Then
                             theater.name = tmpStr.ToCharArray
                         Else
@@ -551,7 +551,7 @@ Public Class Theater
                     End If
                     If name = "NameIdx" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 20 Then
                             theater.NameIdx = tmpStr.ToCharArray
                         Else
@@ -564,20 +564,20 @@ Public Class Theater
                     ' their defaults.
                     If name = "Directory" Then
                         Dim tmpStr As String
-                        tmpStr = Trim(thing)
+                        tmpStr = Trim(Value)
                         If tmpStr.Length <= 60 Then
                             theater.Directory = tmpStr.ToCharArray
                         Else
                             theater.Directory = Mid(tmpStr, 1, 60).ToCharArray
                         End If
                     End If
-                    If name = "DefLat" AndAlso IsNumeric(thing) Then theater.defLat = CSng(thing)
-                    If name = "DefLong" AndAlso IsNumeric(thing) Then theater.defLong = CSng(thing)
-                    If name = "ThrSizeKm" AndAlso IsNumeric(thing) Then theater.ThrSize = CShort(thing)
-                    If name = "North" AndAlso IsNumeric(thing) Then theater.north = CSng(thing)
-                    If name = "South" AndAlso IsNumeric(thing) Then theater.south = CSng(thing)
-                    If name = "East" AndAlso IsNumeric(thing) Then theater.east = CSng(thing)
-                    If name = "West" AndAlso IsNumeric(thing) Then theater.west = CSng(thing)
+                    If name = "DefLat" AndAlso IsNumeric(Value) Then theater.defLat = CSng(Value)
+                    If name = "DefLong" AndAlso IsNumeric(Value) Then theater.defLong = CSng(Value)
+                    If name = "ThrSizeKm" AndAlso IsNumeric(Value) Then theater.ThrSize = CShort(Value)
+                    If name = "North" AndAlso IsNumeric(Value) Then theater.north = CSng(Value)
+                    If name = "South" AndAlso IsNumeric(Value) Then theater.south = CSng(Value)
+                    If name = "East" AndAlso IsNumeric(Value) Then theater.east = CSng(Value)
+                    If name = "West" AndAlso IsNumeric(Value) Then theater.west = CSng(Value)
                 End If
             Loop
         End Using
