@@ -198,36 +198,18 @@ Public Class Theater
         Dim data(DataLen) As Byte
         Dim offset As Integer = 0
 
-        Dim tmparr(2) As Byte
-        tmparr = BitConverter.GetBytes(ThrVer)
-        Array.Copy(tmparr, 0, data, offset, 2) : offset += 2
+        Array.Copy(BitConverter.GetBytes(ThrVer), 0, data, offset, 2) : offset += 2
 
-        Dim tmparr1(2) As Byte
-        tmparr1 = BitConverter.GetBytes(numTheater)
-        Array.Copy(tmparr1, 0, data, offset, 2) : offset += 2
-
-        Dim tmparr2(2) As Byte
-        Dim tmparr3(2) As Byte
-        Dim tmparr4(4) As Byte
-        Dim tmparr5(4) As Byte
-        Dim tmparr6(2) As Byte
-        Dim tmparr7(8) As Byte
-        Dim tmparr8(8) As Byte
-        Dim tmparr9(4) As Byte
-        Dim tmparr10(4) As Byte
-        Dim tmparr11(4) As Byte
-        Dim tmparr12(4) As Byte
+        Array.Copy(BitConverter.GetBytes(numTheater), 0, data, offset, 2) : offset += 2
 
         ' Only the first numTheater entries are written, matching the count in the header, so
         ' TheaterTable must hold at least that many.
         For t As Integer = 0 To numTheater - 1
 
 
-            tmparr2 = BitConverter.GetBytes(TheaterTable(t).id)
-            Array.Copy(tmparr2, 0, data, offset, 2) : offset += 2
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).id), 0, data, offset, 2) : offset += 2
 
-            tmparr3 = BitConverter.GetBytes(TheaterTable(t).base)
-            Array.Copy(tmparr3, 0, data, offset, 2) : offset += 2
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).base), 0, data, offset, 2) : offset += 2
 
 
             Dim tmpName() As Byte = Nothing
@@ -271,29 +253,20 @@ Public Class Theater
             Next
             Array.Copy(D, 0, data, offset, 60) : offset += 60
 
-            tmparr4 = BitConverter.GetBytes(TheaterTable(t).defLat)
-            Array.Copy(tmparr4, 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).defLat), 0, data, offset, 4) : offset += 4
 
-            tmparr5 = BitConverter.GetBytes(TheaterTable(t).defLong)
-            Array.Copy(tmparr5, 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).defLong), 0, data, offset, 4) : offset += 4
 
-            tmparr6 = BitConverter.GetBytes(TheaterTable(t).ThrSize)
-            Array.Copy(tmparr6, 0, data, offset, 2) : offset += 2
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).ThrSize), 0, data, offset, 2) : offset += 2
 
-            tmparr7 = BitConverter.GetBytes(TheaterTable(t).height)
-            Array.Copy(tmparr7, 0, data, offset, 8) : offset += 8
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).height), 0, data, offset, 8) : offset += 8
 
-            tmparr8 = BitConverter.GetBytes(TheaterTable(t).width)
-            Array.Copy(tmparr8, 0, data, offset, 8) : offset += 8
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).width), 0, data, offset, 8) : offset += 8
 
-            tmparr9 = BitConverter.GetBytes(TheaterTable(t).north)
-            Array.Copy(tmparr9, 0, data, offset, 4) : offset += 4
-            tmparr10 = BitConverter.GetBytes(TheaterTable(t).south)
-            Array.Copy(tmparr10, 0, data, offset, 4) : offset += 4
-            tmparr11 = BitConverter.GetBytes(TheaterTable(t).west)
-            Array.Copy(tmparr11, 0, data, offset, 4) : offset += 4
-            tmparr12 = BitConverter.GetBytes(TheaterTable(t).east)
-            Array.Copy(tmparr12, 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).north), 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).south), 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).west), 0, data, offset, 4) : offset += 4
+            Array.Copy(BitConverter.GetBytes(TheaterTable(t).east), 0, data, offset, 4) : offset += 4
 
         Next
 
