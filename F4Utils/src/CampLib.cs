@@ -2359,9 +2359,7 @@ namespace F4Utils
 
 			string strHour = Strings.Format(intHold, "00");
 
-			string strReturn = strHour;
-
-			return strReturn;
+			return strHour;
 		}
 		/// <summary>
 		/// Minute field only. There is no 59.9999 carry here, so near a minute boundary this can
@@ -2386,9 +2384,7 @@ namespace F4Utils
 
 			string strMin = Strings.Format(intMin, "00");
 
-			string strReturn = strMin;
-
-			return strReturn;
+			return strMin;
 		}
 		public string GetSec(uint intTime)
 		{
@@ -2414,9 +2410,7 @@ namespace F4Utils
 
 			string strSec = Strings.Format(intSec, "00");
 
-			string strReturn = strSec;
-
-			return strReturn;
+			return strSec;
 		}
 		/// <summary>
 		/// Milliseconds within the current second, always three digits through the "000" format.
