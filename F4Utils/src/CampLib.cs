@@ -2990,7 +2990,7 @@ namespace F4Utils
 		public bool HaveTaget(int Flag)
 		{
 
-			bool takeOff = false;
+			bool haveTarget = false;
 
 			string str = Convert.ToString(Flag, 2); // convert to binary
 
@@ -3011,20 +3011,20 @@ namespace F4Utils
 				{
 					if (bits[1])
 					{
-						takeOff = true;
+						haveTarget = true;
 					}
 					else
 					{
-						takeOff = false;
+						haveTarget = false;
 					}
 				}
 				catch (System.Exception excep)
 				{
-					takeOff = false;
+					haveTarget = false;
 				}
 			}
 
-			return takeOff;
+			return haveTarget;
 		}
 		/// <summary>
 		/// Reports whether the lowest bit of Flag is set. Example: 5 is "101" in binary and gives
@@ -3033,7 +3033,7 @@ namespace F4Utils
 		public bool HaveDepart(int Flag)
 		{
 
-			bool takeOff;
+			bool haveDepart;
 
 			string str = Convert.ToString(Flag, 2); // convert to binary
 
@@ -3059,19 +3059,19 @@ namespace F4Utils
 			{
 				if (bits[0])
 				{
-					takeOff = true;
+					haveDepart = true;
 				}
 				else
 				{
-					takeOff = false;
+					haveDepart = false;
 				}
 			}
 			catch (System.Exception excep)
 			{
-				takeOff = false;
+				haveDepart = false;
 			}
 
-			return takeOff;
+			return haveDepart;
 		}
 		/// <summary>
 		/// English ordinal suffix for Number. Values ending in 11, 12 or 13 get "th", for example
