@@ -47,12 +47,10 @@ Public Class fclsMain
     Private Sub CommandLine()
 
         Dim Arguments() As String = System.Environment.GetCommandLineArgs()
-        Dim indexedString As String = ""
 
         ' Switches match in any case; unrecognised arguments are skipped.
         For i As Integer = 1 To Arguments.Length - 1
-            indexedString = LCase(Arguments(i))
-            Select Case indexedString
+            Select Case LCase(Arguments(i))
                 Case "-texdir"
                     ' Moves past the switch so its value is read.
                     i += 1
