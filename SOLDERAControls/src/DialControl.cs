@@ -384,9 +384,6 @@ namespace SOLDERA.Controls {
 				}else if(y>cy) {
 					angle=180;
 				}else{
-					// Returns the first stepped level whose angle exceeds the pointer angle, so
-					// the result rounds up to the next step; if none exceeds it, the loop ends
-					// with i at or past Maximum, which the Level setter clamps.
 					return mLevel;
 				}
 			}
@@ -415,6 +412,9 @@ namespace SOLDERA.Controls {
 			//ミニマムから角度を計算
 			double a=0;
 			int i=0;
+			// Returns the first stepped level whose angle exceeds the pointer angle, so
+			// the result rounds up to the next step; if none exceeds it, the loop ends
+			// with i at or past Maximum, which the Level setter clamps.
 			for(i=mMinimum;i<mMaximum;i+=interval){
 				a=(double)mAngle/(double)(mMaximum-mMinimum)*(i-mMinimum);
 				if(a>angle)break;
