@@ -132,8 +132,6 @@ Public Class Airport
                 ' Every airport gets exactly four runway slots, matching the fixed record layout.
                 ReDim Preserve .runway(3)
                 For j = 0 To 3
-                    Dim temp() As Byte = Nothing
-                    ReDim Preserve temp(2)
                     .runway(j).nr = Encoding.Default.GetString(fBuffer, Pos, 3) : Pos += 3
                     .runway(j).thresholdX = BitConverter.ToSingle(fBuffer, Pos) : Pos += 4
                     .runway(j).thresholdY = BitConverter.ToSingle(fBuffer, Pos) : Pos += 4
@@ -168,8 +166,6 @@ Public Class Airport
                 .Icao = Encoding.Default.GetString(fBuffer, Pos, 4) : Pos += 4
 
                 ReDim Preserve .Iata(2)
-                Dim temp2() As Byte = Nothing
-                ReDim Preserve temp2(2)
                 .Iata = Encoding.Default.GetString(fBuffer, Pos, 3) : Pos += 3
 
             End With
@@ -230,37 +226,12 @@ Public Class Airport
 
         Dim bytes(blen) As Byte
         Dim Pos As Integer = 0
-        Dim b = New Byte(2) {}
         Array.Copy(BitConverter.GetBytes(numAirport), 0, bytes, 0, 2)
         Pos += 2
-        Dim b1 = New Byte(2) {}
-        Dim b2 = New Byte(2) {}
         Dim b3 = New Byte(40) {}
-        Dim b4 = New Byte(2) {}
-        Dim b5 = New Byte(1) {}
-        Dim b5b = New Byte(1) {}
-        Dim b6 = New Byte(4) {}
-        Dim b7 = New Byte(4) {}
-        Dim b8 = New Byte(2) {}
-        Dim b9 = New Byte(4) {}
-        Dim b10 = New Byte(4) {}
-        Dim b11 = New Byte(2) {}
         Dim b12(1) As Byte
-        Dim b13(2) As Byte
-        Dim b14(2) As Byte
-        Dim b15(2) As Byte
         Dim b16 = New Byte(40) {}
         Dim b17 = New Byte(3) {}
-        Dim b18 = New Byte(4) {}
-        Dim b19 = New Byte(4) {}
-        Dim b20 = New Byte(4) {}
-        Dim b21 = New Byte(4) {}
-        Dim b22 = New Byte(4) {}
-        Dim b23 = New Byte(2) {}
-        Dim b24 = New Byte(2) {}
-        Dim b25 = New Byte(2) {}
-        Dim b26 = New Byte(2) {}
-        Dim b27 = New Byte(1) {}
         Dim b28 = New Byte(3) {}
         Dim b29 = New Byte(2) {}
 

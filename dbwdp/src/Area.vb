@@ -223,7 +223,6 @@ Public Class Area
         Dim offset As Integer = 0
 
 
-        Dim tmp1(2) As Byte
         'write number of Areas
         System.Array.Copy(BitConverter.GetBytes(numAreas), 0, FullFile, offset, 2)
         offset += 2
@@ -231,8 +230,6 @@ Public Class Area
         Dim tmpInt8 As Integer = 0
 
         'variables used to hold the byte info before transfer to the save file array.
-        Dim tmp1_AreaId(2) As Byte
-        Dim tmp1_TheatreId(2) As Byte
         Dim tmpString(39) As Byte
         Dim Point1_X(4) As Byte
         Dim Point1_Y(4) As Byte

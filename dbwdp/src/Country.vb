@@ -144,12 +144,9 @@ Public Class Country
         Next
         Dim chunk(fileSize) As Byte
         Dim address As Int32 = 0
-        Dim tmp(2) As Byte
 
         Array.Copy(BitConverter.GetBytes(numCountry), 0, chunk, 0, 2)
         address += 2
-        Dim byt1(2) As Byte
-        Dim byt2(2) As Byte
         For i = 0 To numCountry - 1
             Array.Copy(BitConverter.GetBytes(CountryTable(i).id), 0, chunk, address, 2)
             address += 2

@@ -87,17 +87,11 @@ Public Class FeatureInfo
         ' ReadFeature ignores the extra byte.
         Dim chunk(fileSize) As Byte
         Dim address As Int32 = 0
-        Dim tmp(2) As Byte
 
         Array.Copy(BitConverter.GetBytes(numFedInfo), 0, chunk, 0, 2)
         address += 2
 
-        Dim byt2(1) As Byte
         Dim bite1(30) As Byte
-        Dim byt5(1) As Byte
-        Dim byt6(1) As Byte
-        Dim byt7(4) As Byte
-        Dim byt8(4) As Byte
         Dim bite9(11) As Byte
 
         For i = 0 To numFedInfo - 1
