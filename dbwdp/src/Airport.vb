@@ -228,12 +228,12 @@ Public Class Airport
         Dim Pos As Integer = 0
         Array.Copy(BitConverter.GetBytes(numAirport), 0, bytes, 0, 2)
         Pos += 2
-        Dim b3 = New Byte(40) {}
-        Dim b12(1) As Byte
-        Dim b16 = New Byte(40) {}
-        Dim b17 = New Byte(3) {}
-        Dim b28 = New Byte(3) {}
-        Dim b29 = New Byte(2) {}
+        Dim nameBuf = New Byte(40) {}
+        Dim tcnBandBuf(1) As Byte
+        Dim layoutBuf = New Byte(40) {}
+        Dim rwyNrBuf = New Byte(3) {}
+        Dim icaoBuf = New Byte(3) {}
+        Dim iataBuf = New Byte(2) {}
 
         For i As Integer = 0 To numAirport - 1
 
@@ -245,10 +245,10 @@ Public Class Airport
             ' code page, as ReadAirport decodes them.
             Dim nameBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).name)
             For j As Integer = 0 To 39
-                b3(j) = nameBytes(j)
+                nameBuf(j) = nameBytes(j)
             Next
 
-            Array.Copy(b3, 0, bytes, Pos, 40)
+            Array.Copy(nameBuf, 0, bytes, Pos, 40)
 
             Pos += 40
             Array.Copy(BitConverter.GetBytes(AirportTable(i).campId), 0, bytes, Pos, 2)
@@ -276,11 +276,11 @@ Public Class Airport
             ' If tcnBand is Nothing or empty, indexing it throws and a fixed byte is written
             ' instead. The XML writers use "Y" for the same case.
             Try
-                b12(0) = AscW(AirportTable(i).tcnBand(0))
+                tcnBandBuf(0) = AscW(AirportTable(i).tcnBand(0))
             Catch ex As Exception
-                b12(0) = 89
+                tcnBandBuf(0) = 89
             End Try
-            Array.Copy(b12, 0, bytes, Pos, 1)
+            Array.Copy(tcnBandBuf, 0, bytes, Pos, 1)
             Pos += 1
             Array.Copy(BitConverter.GetBytes(AirportTable(i).tcnCallsign), 0, bytes, Pos, 2)
             Pos += 2
@@ -290,17 +290,17 @@ Public Class Airport
             Pos += 2
             Dim layoutBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).layout)
             For j As Integer = 0 To 39
-                b16(j) = layoutBytes(j)
+                layoutBuf(j) = layoutBytes(j)
             Next
 
-            Array.Copy(b16, 0, bytes, Pos, 40)
+            Array.Copy(layoutBuf, 0, bytes, Pos, 40)
             Pos += 40
 
             For j As Integer = 0 To 3
                 For k As Integer = 0 To 2
-                    b17(k) = AscW(AirportTable(i).runway(j).nr(k))
+                    rwyNrBuf(k) = AscW(AirportTable(i).runway(j).nr(k))
                 Next
-                Array.Copy(b17, 0, bytes, Pos, 3)
+                Array.Copy(rwyNrBuf, 0, bytes, Pos, 3)
                 Pos += 3
                 Array.Copy(BitConverter.GetBytes(AirportTable(i).runway(j).thresholdX), 0, bytes, Pos, 4)
                 Pos += 4
@@ -327,17 +327,17 @@ Public Class Airport
             ' shared with the caller, so the caller's entries are resized too.
             ReDim Preserve AirportTable(i).Icao(3)
             For j As Integer = 0 To 3
-                b28(j) = AscW(AirportTable(i).Icao(j))
+                icaoBuf(j) = AscW(AirportTable(i).Icao(j))
             Next
-            Array.Copy(b28, 0, bytes, Pos, 4)
+            Array.Copy(icaoBuf, 0, bytes, Pos, 4)
             Pos += 4
 
             ' The same rule applies to IATA, which is fixed at 3 chars.
             ReDim Preserve AirportTable(i).Iata(2)
             For j As Integer = 0 To 2
-                b29(j) = AscW(AirportTable(i).Iata(j))
+                iataBuf(j) = AscW(AirportTable(i).Iata(j))
             Next
-            Array.Copy(b29, 0, bytes, Pos, 3)
+            Array.Copy(iataBuf, 0, bytes, Pos, 3)
             Pos += 3
         Next
         Dim fWriter As New IO.FileStream(fName, IO.FileMode.Create, IO.FileAccess.Write)

@@ -91,8 +91,8 @@ Public Class FeatureInfo
         Array.Copy(BitConverter.GetBytes(numFedInfo), 0, chunk, 0, 2)
         address += 2
 
-        Dim bite1(30) As Byte
-        Dim bite9(11) As Byte
+        Dim nameBuf(30) As Byte
+        Dim colorBuf(11) As Byte
 
         For i = 0 To numFedInfo - 1
 
@@ -105,9 +105,9 @@ Public Class FeatureInfo
             ' Both are encoded with the system ANSI code page, as ReadFeature decodes them.
             Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(FedInfoTable(i).Name)
             For L = 0 To 29
-                bite1(L) = nameBytes(L)
+                nameBuf(L) = nameBytes(L)
             Next
-            Array.Copy(bite1, 0, chunk, address, 30)
+            Array.Copy(nameBuf, 0, chunk, address, 30)
             address += 30
 
             Array.Copy(BitConverter.GetBytes(CType(FedInfoTable(i).Shape, Short)), 0, chunk, address, 1)
@@ -124,9 +124,9 @@ Public Class FeatureInfo
 
             Dim colorBytes() As Byte = System.Text.Encoding.Default.GetBytes(FedInfoTable(i).Color)
             For L = 0 To 10
-                bite9(L) = colorBytes(L)
+                colorBuf(L) = colorBytes(L)
             Next
-            Array.Copy(bite9, 0, chunk, address, 11)
+            Array.Copy(colorBuf, 0, chunk, address, 11)
             address += 11
 
         Next
