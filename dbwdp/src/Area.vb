@@ -227,10 +227,10 @@ Public Class Area
         System.Array.Copy(BitConverter.GetBytes(numAreas), 0, FullFile, offset, 2)
         offset += 2
         'loop index
-        Dim tmpInt8 As Integer = 0
+        Dim j As Integer = 0
 
         'variables used to hold the byte info before transfer to the save file array.
-        Dim tmpString(39) As Byte
+        Dim nameBuf(39) As Byte
         Dim Point1_X(4) As Byte
         Dim Point1_Y(4) As Byte
         Dim Point1_Z(4) As Byte
@@ -256,12 +256,12 @@ Public Class Area
             offset += 2
             'write area name (40)
             Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(AreaTable(i).name)
-            For tmpInt8 = 0 To 39
+            For j = 0 To 39
                 ' Each name must hold at least 40 chars, or a shorter array fails on indexing. It
                 ' is encoded with the system ANSI code page, as ReadArea decodes it.
-                tmpString(tmpInt8) = nameBytes(tmpInt8)
+                nameBuf(j) = nameBytes(j)
             Next
-            System.Array.Copy(tmpString, 0, FullFile, offset, 40)
+            System.Array.Copy(nameBuf, 0, FullFile, offset, 40)
             offset += 40
             'write point 1 x as floating point (4)
             Point1_X = BitConverter.GetBytes(AreaTable(i).Point1_X)
