@@ -33,7 +33,7 @@ Partial Public Class fclsMain
         ' The heightmap is a square of 16-bit samples, so the side is the square root of half the
         ' byte count. A length that is not twice a perfect square is rounded by the conversion to
         ' UInt32. Example: 8,388,608 bytes hold 4,194,304 samples, a side of 2048.
-        HEIGHTMAP_SAMPLES_UINT = Math.Sqrt(CType(Len / 2, Double))
+        HEIGHTMAP_SAMPLES_UINT = Math.Sqrt(Len / 2)
         HEIGHTMAP_SAMPLES = HEIGHTMAP_SAMPLES_UINT
         HEIGHTMAP_TOTAL_SAMPLES = HEIGHTMAP_SAMPLES_UINT * HEIGHTMAP_SAMPLES_UINT
         TransverseMercatorMeta.HEIGHTMAP_SIZE = HEIGHTMAP_SAMPLES - 1

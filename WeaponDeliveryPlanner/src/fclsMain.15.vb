@@ -594,7 +594,7 @@ Partial Public Class fclsMain
                 ReDim Preserve ObjectiveTable(ObjectivesInFile - 1)
 
 
-                Dim objdata(CInt(objectivedatasize + 10)) As Byte
+                Dim objdata(objectivedatasize + 10) As Byte
                 Array.Copy(buffer, Offset, objdata, 0, objectivedatasize + 10)
                 ' After each exception the parse is retried with tries raised by one, and
                 ' tries is passed to ObjFile as its sub-version. There are at most five

@@ -133,7 +133,7 @@ Partial Public Class fclsMain
             Text = Name & vbNewLine & DrawText1 & " - " & DrawText2
             Dim DrawBrush As Brush = brushB
             ' The label is anchored 10 pixels up and left of the track centre.
-            MapDC.DrawString(Text, drawFont, DrawBrush, CInt(DC.X - 10), CInt(DC.Y - 10))
+            MapDC.DrawString(Text, drawFont, DrawBrush, DC.X - 10, DC.Y - 10)
         Next
         DisposeDrawingObjects(MapDC, brushB, backB, P1, drawFont, drawFontB)
         Return Map
@@ -166,8 +166,8 @@ Partial Public Class fclsMain
             topStartX = CInt(topStartX / FeetPerPixel)
             topStartY = CInt((CampH - topStartY) / FeetPerPixel)
 
-            MapDC.DrawRectangle(Pens.Black, CInt(topStartX - 2), CInt(topStartY - 2), 2, 2)
-            MapDC.FillRectangle(brushB, CInt(topStartX - 1), CInt(topStartY - 1), 1, 1)
+            MapDC.DrawRectangle(Pens.Black, topStartX - 2, topStartY - 2, 2, 2)
+            MapDC.FillRectangle(brushB, topStartX - 1, topStartY - 1, 1, 1)
 
             If chbJstars.Checked Then
                 ' The range is in nautical miles. It is converted to feet and then to pixels, so

@@ -672,10 +672,10 @@ Partial Public Class fclsMain
 
          ' X and Y are swapped, so objC.Track and objC.Distance receive the north value in X and
          ' the east value in Y.
-         ptTemp1.X = CSng(Point1.Y)
-         ptTemp1.Y = CSng(Point1.X)
-         ptTemp2.X = CSng(Point2.Y)
-         ptTemp2.Y = CSng(Point2.X)
+         ptTemp1.X = Point1.Y
+         ptTemp1.Y = Point1.X
+         ptTemp2.X = Point2.Y
+         ptTemp2.Y = Point2.X
 
          Trk = CSng(Math.Round(objC.Track(ptTemp1, ptTemp2), 1))
          Dist = CSng(objC.Distance(ptTemp1, ptTemp2))

@@ -1937,7 +1937,7 @@ Public Class fclsParking
                                     Dim RunwayIcsGapHalf As Integer = RunwayIcsGapMid / 2
                                     rdSpot = 20 / FeetPerPx
                                     rdSpotr = rdSpot / 2
-                                    f = "CH " & CStr(CInt(m_StationIls(StationIndex).TCN_Channel)) & m_StationIls(StationIndex).TCN_Band
+                                    f = "CH " & CStr(m_StationIls(StationIndex).TCN_Channel) & m_StationIls(StationIndex).TCN_Band
                                     ptext.Y = drawfont.Size * -1.5
                                     If f.Length > 2 Then
                                         ptext.X = drawfont.Size * f.Length / 2
