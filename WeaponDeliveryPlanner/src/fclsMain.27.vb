@@ -131,9 +131,8 @@ Partial Public Class fclsMain
             DrawText3 = Char1 & "Y"
             Name = tblTankerTrack(i).Name & "/" & DrawText3
             Text = Name & vbNewLine & DrawText1 & " - " & DrawText2
-            Dim DrawBrush As Brush = brushB
             ' The label is anchored 10 pixels up and left of the track centre.
-            MapDC.DrawString(Text, drawFont, DrawBrush, DC.X - 10, DC.Y - 10)
+            MapDC.DrawString(Text, drawFont, brushB, DC.X - 10, DC.Y - 10)
         Next
         DisposeDrawingObjects(MapDC, brushB, backB, P1, drawFont, drawFontB)
         Return Map

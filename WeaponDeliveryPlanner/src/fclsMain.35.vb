@@ -153,8 +153,7 @@ Partial Public Class fclsMain
             Dim rect As New Rectangle(cp.X, cp.Y, cw, ch)
 
             ' Clone a portion of the Bitmap object.
-            Dim format As Imaging.PixelFormat = bmp.PixelFormat
-            target = bmp.Clone(rect, format)
+            target = bmp.Clone(rect, bmp.PixelFormat)
 
             ' A separate bitmap is made so target can be disposed before returning.
             Dim tar As Bitmap = New Bitmap(target, cw, ch)
