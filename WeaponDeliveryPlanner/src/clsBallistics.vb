@@ -31,7 +31,7 @@ Public Class clsBallistics
         Dim CosDive, SinDive As Double
 
 
-        DiveAngleRad = DiveAngle * (Math.PI / 180)
+        DiveAngleRad = DiveAngle * clsPhyconst.DTR
         VeloX = TAS * dblKTStoFeet_Sec
         VeloY = Math.Round(Math.Sin(DiveAngleRad) * VeloX, 2)
         VeloX = Math.Round(Math.Cos(DiveAngleRad) * VeloX, 2)

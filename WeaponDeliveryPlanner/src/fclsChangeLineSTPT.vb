@@ -113,9 +113,9 @@ Public Class fclsChangeLineSTPT
                 LatDeg = LatDeg + 1
                 Latitude = Format(LatDeg, "00") & "," & Format(LatMinDec, "00.000")
                 mxtSTPT_N.Text = Latitude
-                LatitudeDecimal = LatDeg + LatMinDec / 60
+                LatitudeDecimal = LatDeg + LatMinDec / clsPhyconst.DEG_TO_MIN
             Else
-                LatitudeDecimal = LatDeg + LatMinDec / 60
+                LatitudeDecimal = LatDeg + LatMinDec / clsPhyconst.DEG_TO_MIN
             End If
         Catch
         End Try
@@ -129,9 +129,9 @@ Public Class fclsChangeLineSTPT
                 LonDeg = LonDeg + 1
                 Longitude = Format(LonDeg, "000") & "," & Format(LonMinDec, "00.000")
                 mxtSTPT_E.Text = Longitude
-                LongitudeDecimal = LonDeg + LonMinDec / 60
+                LongitudeDecimal = LonDeg + LonMinDec / clsPhyconst.DEG_TO_MIN
             Else
-                LongitudeDecimal = LonDeg + LonMinDec / 60
+                LongitudeDecimal = LonDeg + LonMinDec / clsPhyconst.DEG_TO_MIN
             End If
         Catch
 
