@@ -47,14 +47,14 @@ Partial Public Class fclsMain
             Dim FStreamCtsLoad As New StreamReader(fsCtsLoad)
             Dim strdum As String
 
-            Dim intPosCR As Char = vbTab
-            Dim intPosLF As Char = " "
+            Dim TabChar As Char = vbTab
+            Dim SpaceChar As Char = " "
 
             While Not FStreamCtsLoad.EndOfStream
                 strdum = FStreamCtsLoad.ReadLine
                 ' Tabs become spaces so tab-separated and space-separated columns split the same
                 ' way.
-                strdum = strdum.Replace(intPosCR, intPosLF)
+                strdum = strdum.Replace(TabChar, SpaceChar)
                 strdum = strdum.Replace(vbTab, " ")
                 strdum = Trim(strdum)
                 Dim strline() As String, cnt1 As Integer
