@@ -86,54 +86,54 @@ Partial Public Class fclsMain
         ' that ring. At 1000 ft per pixel, it gives 182 px. FeetPerPixel must be positive, or
         ' every radius overflows on conversion.
         tenNMradio = CType((60762 / FeetPerPixel), Integer)
+        Dim fifteenNMradio As Integer
+        fifteenNMradio = CType((91143 / FeetPerPixel), Integer)
         Dim twentyNMradio As Integer
-        twentyNMradio = CType((91143 / FeetPerPixel), Integer)
+        twentyNMradio = CType((121524 / FeetPerPixel), Integer)
         Dim thirtyNMradio As Integer
-        thirtyNMradio = CType((121524 / FeetPerPixel), Integer)
+        thirtyNMradio = CType((182288 / FeetPerPixel), Integer)
+        Dim fortyNMradio As Integer
+        fortyNMradio = CType((243048 / FeetPerPixel), Integer)
         Dim fortyFiveNMradio As Integer
-        fortyFiveNMradio = CType((182288 / FeetPerPixel), Integer)
+        fortyFiveNMradio = CType((273429 / FeetPerPixel), Integer)
+        Dim fiftyNMradio As Integer
+        fiftyNMradio = CType((303810 / FeetPerPixel), Integer)
         Dim sixtyNMradio As Integer
-        sixtyNMradio = CType((243048 / FeetPerPixel), Integer)
+        sixtyNMradio = CType((364576 / FeetPerPixel), Integer)
+        Dim seventyNMradio As Integer
+        seventyNMradio = CType((425334 / FeetPerPixel), Integer)
         Dim seventyFiveNMradio As Integer
-        seventyFiveNMradio = CType((273429 / FeetPerPixel), Integer)
+        seventyFiveNMradio = CType((455715 / FeetPerPixel), Integer)
+        Dim eightyNMradio As Integer
+        eightyNMradio = CType((486096 / FeetPerPixel), Integer)
         Dim ninetyNMradio As Integer
-        ninetyNMradio = CType((303810 / FeetPerPixel), Integer)
+        ninetyNMradio = CType((546864 / FeetPerPixel), Integer)
+        Dim oneHundredNMradio As Integer
+        oneHundredNMradio = CType((607621 / FeetPerPixel), Integer)
+        Dim oneHundredFiveNMradio As Integer
+        oneHundredFiveNMradio = CType((638002 / FeetPerPixel), Integer)
+        Dim oneHundredTenNMradio As Integer
+        oneHundredTenNMradio = CType((668383 / FeetPerPixel), Integer)
         Dim oneTwentyNMradio As Integer
-        oneTwentyNMradio = CType((364576 / FeetPerPixel), Integer)
+        oneTwentyNMradio = CType((729152 / FeetPerPixel), Integer)
+        Dim oneThirtyNMradio As Integer
+        oneThirtyNMradio = CType((789907 / FeetPerPixel), Integer)
+        Dim oneThirtyFiveNMradio As Integer
+        oneThirtyFiveNMradio = CType((820288 / FeetPerPixel), Integer)
+        Dim oneFortyNMradio As Integer
+        oneFortyNMradio = CType((850669 / FeetPerPixel), Integer)
         Dim oneFiftyNMradio As Integer
-        oneFiftyNMradio = CType((425334 / FeetPerPixel), Integer)
-        Dim oneEighty As Integer
-        oneEighty = CType((455715 / FeetPerPixel), Integer)
-        Dim twoHundred As Integer
-        twoHundred = CType((486096 / FeetPerPixel), Integer)
-        Dim twoFourty As Integer
-        twoFourty = CType((546864 / FeetPerPixel), Integer)
-        Dim threeHundred As Integer
-        threeHundred = CType((607621 / FeetPerPixel), Integer)
-        Dim threeSixty As Integer
-        threeSixty = CType((638002 / FeetPerPixel), Integer)
-        Dim fourHundred As Integer
-        fourHundred = CType((668383 / FeetPerPixel), Integer)
-        Dim fourEighty As Integer
-        fourEighty = CType((729152 / FeetPerPixel), Integer)
-        Dim sixHundred As Integer
-        sixHundred = CType((789907 / FeetPerPixel), Integer)
-        Dim sevenHundred As Integer
-        sevenHundred = CType((820288 / FeetPerPixel), Integer)
-        Dim eightHundred As Integer
-        eightHundred = CType((850669 / FeetPerPixel), Integer)
-        Dim thousand As Integer
-        thousand = CType((911431 / FeetPerPixel), Integer)
-        Dim thousandsixty As Integer
-        thousandsixty = CType((972193 / FeetPerPixel), Integer)
-        Dim thousandHundred As Integer
-        thousandHundred = CType((1002574 / FeetPerPixel), Integer)
-        Dim thousandNintyFive As Integer
-        thousandNintyFive = CType((1032955 / FeetPerPixel), Integer)
-        Dim twoThousand As Integer
+        oneFiftyNMradio = CType((911431 / FeetPerPixel), Integer)
+        Dim oneSixtyNMradio As Integer
+        oneSixtyNMradio = CType((972193 / FeetPerPixel), Integer)
+        Dim oneSixtyFiveNMradio As Integer
+        oneSixtyFiveNMradio = CType((1002574 / FeetPerPixel), Integer)
+        Dim oneSeventyNMradio As Integer
+        oneSeventyNMradio = CType((1032955 / FeetPerPixel), Integer)
+        Dim oneEightyNMradio As Integer
         ' This 180 NM radius (1093717 ft) sets the outer end of every spoke, so the spokes reach
         ' past the outermost labelled ring.
-        twoThousand = CType((1093717 / FeetPerPixel), Integer)
+        oneEightyNMradio = CType((1093717 / FeetPerPixel), Integer)
 
         Dim BullX As Integer
         Dim TempY As Integer
@@ -159,51 +159,51 @@ Partial Public Class fclsMain
             Centre.X = BullX - tenNMradio
             Centre.Y = BullY - tenNMradio
             g.DrawEllipse(pAux, Centre.X, Centre.Y, tenNMradio * 2, tenNMradio * 2)
-            Centre.X = BullX - thirtyNMradio
-            Centre.Y = BullY - thirtyNMradio
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, thirtyNMradio * 2, thirtyNMradio * 2)
-            Centre.X = BullX - sixtyNMradio
-            Centre.Y = BullY - sixtyNMradio
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, sixtyNMradio * 2, sixtyNMradio * 2)
-            Centre.X = BullX - ninetyNMradio
-            Centre.Y = BullY - ninetyNMradio
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, ninetyNMradio * 2, ninetyNMradio * 2)
-            Centre.X = BullX - oneFiftyNMradio
-            Centre.Y = BullY - oneFiftyNMradio
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, oneFiftyNMradio * 2, oneFiftyNMradio * 2)
-            Centre.X = BullX - twoHundred
-            Centre.Y = BullY - twoHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, twoHundred * 2, twoHundred * 2)
-            Centre.X = BullX - threeHundred
-            Centre.Y = BullY - threeHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, threeHundred * 2, threeHundred * 2)
-            Centre.X = BullX - fourHundred
-            Centre.Y = BullY - fourHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, fourHundred * 2, fourHundred * 2)
-            Centre.X = BullX - sixHundred
-            Centre.Y = BullY - sixHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, sixHundred * 2, sixHundred * 2)
-            Centre.X = BullX - eightHundred
-            Centre.Y = BullY - eightHundred
-            g.DrawEllipse(pAux, Centre.X, Centre.Y, eightHundred * 2, eightHundred * 2)
+            Centre.X = BullX - twentyNMradio
+            Centre.Y = BullY - twentyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, twentyNMradio * 2, twentyNMradio * 2)
+            Centre.X = BullX - fortyNMradio
+            Centre.Y = BullY - fortyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, fortyNMradio * 2, fortyNMradio * 2)
+            Centre.X = BullX - fiftyNMradio
+            Centre.Y = BullY - fiftyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, fiftyNMradio * 2, fiftyNMradio * 2)
+            Centre.X = BullX - seventyNMradio
+            Centre.Y = BullY - seventyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, seventyNMradio * 2, seventyNMradio * 2)
+            Centre.X = BullX - eightyNMradio
+            Centre.Y = BullY - eightyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, eightyNMradio * 2, eightyNMradio * 2)
+            Centre.X = BullX - oneHundredNMradio
+            Centre.Y = BullY - oneHundredNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, oneHundredNMradio * 2, oneHundredNMradio * 2)
+            Centre.X = BullX - oneHundredTenNMradio
+            Centre.Y = BullY - oneHundredTenNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, oneHundredTenNMradio * 2, oneHundredTenNMradio * 2)
+            Centre.X = BullX - oneThirtyNMradio
+            Centre.Y = BullY - oneThirtyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, oneThirtyNMradio * 2, oneThirtyNMradio * 2)
+            Centre.X = BullX - oneFortyNMradio
+            Centre.Y = BullY - oneFortyNMradio
+            g.DrawEllipse(pAux, Centre.X, Centre.Y, oneFortyNMradio * 2, oneFortyNMradio * 2)
         End If
 
         Dim Centre10 As Drawing.Point
-        Centre10.X = BullX - fortyFiveNMradio
-        Centre10.Y = BullY - fortyFiveNMradio
-        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, fortyFiveNMradio * 2, fortyFiveNMradio * 2)
+        Centre10.X = BullX - thirtyNMradio
+        Centre10.Y = BullY - thirtyNMradio
+        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, thirtyNMradio * 2, thirtyNMradio * 2)
+        Centre10.X = BullX - sixtyNMradio
+        Centre10.Y = BullY - sixtyNMradio
+        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, sixtyNMradio * 2, sixtyNMradio * 2)
+        Centre10.X = BullX - ninetyNMradio
+        Centre10.Y = BullY - ninetyNMradio
+        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, ninetyNMradio * 2, ninetyNMradio * 2)
         Centre10.X = BullX - oneTwentyNMradio
         Centre10.Y = BullY - oneTwentyNMradio
         g.DrawEllipse(pMain, Centre10.X, Centre10.Y, oneTwentyNMradio * 2, oneTwentyNMradio * 2)
-        Centre10.X = BullX - twoFourty
-        Centre10.Y = BullY - twoFourty
-        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, twoFourty * 2, twoFourty * 2)
-        Centre10.X = BullX - fourEighty
-        Centre10.Y = BullY - fourEighty
-        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, fourEighty * 2, fourEighty * 2)
-        Centre10.X = BullX - thousand
-        Centre10.Y = BullY - thousand
-        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, thousand * 2, thousand * 2)
+        Centre10.X = BullX - oneFiftyNMradio
+        Centre10.Y = BullY - oneFiftyNMradio
+        g.DrawEllipse(pMain, Centre10.X, Centre10.Y, oneFiftyNMradio * 2, oneFiftyNMradio * 2)
 
 
         Dim onePixel, twoPixel As Drawing.Point
@@ -307,39 +307,39 @@ Partial Public Class fclsMain
 
         ' The outer points lie on the 180 NM radius at each 10-degree step. The 30- and 60-degree
         ' values feed the solid spokes, and the rest feed the dashed ones.
-        outer10 = CType(Abs(Cos(10.0F * P.DTR) * twoThousand), Integer)
-        Qouter10 = CType(Abs(Sin(10.0F * P.DTR) * twoThousand), Integer)
+        outer10 = CType(Abs(Cos(10.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter10 = CType(Abs(Sin(10.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer20 = CType(Abs(Cos(20.0F * P.DTR) * twoThousand), Integer)
-        Qouter20 = CType(Abs(Sin(20.0F * P.DTR) * twoThousand), Integer)
+        outer20 = CType(Abs(Cos(20.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter20 = CType(Abs(Sin(20.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer30 = CType(Abs(Cos(30.0F * P.DTR) * twoThousand), Integer)
-        Qouter30 = CType(Abs(Sin(30.0F * P.DTR) * twoThousand), Integer)
+        outer30 = CType(Abs(Cos(30.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter30 = CType(Abs(Sin(30.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer40 = CType(Abs(Cos(40.0F * P.DTR) * twoThousand), Integer)
-        Qouter40 = CType(Abs(Sin(40.0F * P.DTR) * twoThousand), Integer)
+        outer40 = CType(Abs(Cos(40.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter40 = CType(Abs(Sin(40.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer50 = CType(Abs(Cos(50.0F * P.DTR) * twoThousand), Integer)
-        Qouter50 = CType(Abs(Sin(50.0F * P.DTR) * twoThousand), Integer)
+        outer50 = CType(Abs(Cos(50.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter50 = CType(Abs(Sin(50.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer60 = CType(Abs(Cos(60.0F * P.DTR) * twoThousand), Integer)
-        Qouter60 = CType(Abs(Sin(60.0F * P.DTR) * twoThousand), Integer)
+        outer60 = CType(Abs(Cos(60.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter60 = CType(Abs(Sin(60.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer70 = CType(Abs(Cos(70.0F * P.DTR) * twoThousand), Integer)
-        Qouter70 = CType(Abs(Sin(70.0F * P.DTR) * twoThousand), Integer)
+        outer70 = CType(Abs(Cos(70.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter70 = CType(Abs(Sin(70.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        outer80 = CType(Abs(Cos(80.0F * P.DTR) * twoThousand), Integer)
-        Qouter80 = CType(Abs(Sin(80.0F * P.DTR) * twoThousand), Integer)
+        outer80 = CType(Abs(Cos(80.0F * P.DTR) * oneEightyNMradio), Integer)
+        Qouter80 = CType(Abs(Sin(80.0F * P.DTR) * oneEightyNMradio), Integer)
 
-        qfortyfive = CType(Abs(Sin(45.0F * P.DTR) * twoThousand), Integer)
+        qfortyfive = CType(Abs(Sin(45.0F * P.DTR) * oneEightyNMradio), Integer)
 
         onePixel.X = BullX
-        onePixel.Y = BullY - twoThousand
+        onePixel.Y = BullY - oneEightyNMradio
         twoPixel.X = BullX
-        twoPixel.Y = BullY + twoThousand
-        threePixel.X = BullX - twoThousand
+        twoPixel.Y = BullY + oneEightyNMradio
+        threePixel.X = BullX - oneEightyNMradio
         threePixel.Y = BullY
-        fourPixel.X = BullX + twoThousand
+        fourPixel.X = BullX + oneEightyNMradio
         fourPixel.Y = BullY
 
         sixPixel.X = BullX + Qout
@@ -540,30 +540,30 @@ Partial Public Class fclsMain
         End If
         ' DrawString places the top-left corner of the text at the given point. Each label
         ' therefore starts where its ring crosses an axis, and the labels repeat on all four axes.
-        g.DrawString("30nm", fn, sb, BullX, BullY - fortyFiveNMradio)
-        g.DrawString("60nm", fn, sb, BullX, BullY - oneTwentyNMradio)
-        g.DrawString("90nm", fn, sb, BullX, BullY - twoFourty)
-        g.DrawString("120nm", fn, sb, BullX, BullY - fourEighty)
-        g.DrawString("150nm", fn, sb, BullX, BullY - thousand)
+        g.DrawString("30nm", fn, sb, BullX, BullY - thirtyNMradio)
+        g.DrawString("60nm", fn, sb, BullX, BullY - sixtyNMradio)
+        g.DrawString("90nm", fn, sb, BullX, BullY - ninetyNMradio)
+        g.DrawString("120nm", fn, sb, BullX, BullY - oneTwentyNMradio)
+        g.DrawString("150nm", fn, sb, BullX, BullY - oneFiftyNMradio)
 
 
-        g.DrawString("30nm", fn, sb, BullX, BullY + fortyFiveNMradio)
-        g.DrawString("60nm", fn, sb, BullX, BullY + oneTwentyNMradio)
-        g.DrawString("90nm", fn, sb, BullX, BullY + twoFourty)
-        g.DrawString("120nm", fn, sb, BullX, BullY + fourEighty)
-        g.DrawString("150nm", fn, sb, BullX, BullY + thousand)
+        g.DrawString("30nm", fn, sb, BullX, BullY + thirtyNMradio)
+        g.DrawString("60nm", fn, sb, BullX, BullY + sixtyNMradio)
+        g.DrawString("90nm", fn, sb, BullX, BullY + ninetyNMradio)
+        g.DrawString("120nm", fn, sb, BullX, BullY + oneTwentyNMradio)
+        g.DrawString("150nm", fn, sb, BullX, BullY + oneFiftyNMradio)
 
-        g.DrawString("30nm", fn, sb, BullX + fortyFiveNMradio, BullY)
-        g.DrawString("60nm", fn, sb, BullX + oneTwentyNMradio, BullY)
-        g.DrawString("90nm", fn, sb, BullX + twoFourty, BullY)
-        g.DrawString("120nm", fn, sb, BullX + fourEighty, BullY)
-        g.DrawString("150nm", fn, sb, BullX + thousand, BullY)
+        g.DrawString("30nm", fn, sb, BullX + thirtyNMradio, BullY)
+        g.DrawString("60nm", fn, sb, BullX + sixtyNMradio, BullY)
+        g.DrawString("90nm", fn, sb, BullX + ninetyNMradio, BullY)
+        g.DrawString("120nm", fn, sb, BullX + oneTwentyNMradio, BullY)
+        g.DrawString("150nm", fn, sb, BullX + oneFiftyNMradio, BullY)
 
-        g.DrawString("30nm", fn, sb, BullX - fortyFiveNMradio, BullY)
-        g.DrawString("60nm", fn, sb, BullX - oneTwentyNMradio, BullY)
-        g.DrawString("90nm", fn, sb, BullX - twoFourty, BullY)
-        g.DrawString("120nm", fn, sb, BullX - fourEighty, BullY)
-        g.DrawString("150nm", fn, sb, BullX - thousand, BullY)
+        g.DrawString("30nm", fn, sb, BullX - thirtyNMradio, BullY)
+        g.DrawString("60nm", fn, sb, BullX - sixtyNMradio, BullY)
+        g.DrawString("90nm", fn, sb, BullX - ninetyNMradio, BullY)
+        g.DrawString("120nm", fn, sb, BullX - oneTwentyNMradio, BullY)
+        g.DrawString("150nm", fn, sb, BullX - oneFiftyNMradio, BullY)
 
         fnBold.Dispose()
         fn.Dispose()
