@@ -316,7 +316,7 @@ Partial Public Class fclsMain
       Dim fltCalcX As Single = CSng(MousePos.X / dblScaleFactor)
       Dim fltCalcY As Single = CSng(MousePos.Y / dblScaleFactor)
 
-      Dim intReverseY, intScaledX, intScaledY As Single
+      Dim intReverseY, intScaledX, PixelsPerMapUnit As Single
       Dim intImageRes As Integer
       Dim intMapReverser As Integer
       Dim intMapDimentions As Integer
@@ -354,13 +354,13 @@ Partial Public Class fclsMain
       intMapReverser = intMapDimentions
 
       ' This is image pixels per map unit. A 4096-pixel image on a 1024 map gives 4.
-      intScaledY = CSng(intImageRes / intMapDimentions)
+      PixelsPerMapUnit = CSng(intImageRes / intMapDimentions)
 
       ' The mouse position is divided by the zoom to reach image pixels, then by the ratio to
       ' reach map units. For example, mouse X 400 at zoom 2 is 200 image pixels, and with
       ' MapPoint.X 0 and a ratio of 4 that is 50.
-      intScaledX = CSng((MapPoint.X + fltCalcX) / intScaledY)
-      intReverseY = CSng((MapPoint.Y + fltCalcY) / intScaledY)
+      intScaledX = CSng((MapPoint.X + fltCalcX) / PixelsPerMapUnit)
+      intReverseY = CSng((MapPoint.Y + fltCalcY) / PixelsPerMapUnit)
 
       CurPos.X = intScaledX
       ' Screen Y grows downward while map Y grows northward, so the value is flipped against the
