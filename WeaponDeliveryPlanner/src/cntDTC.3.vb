@@ -7,7 +7,7 @@ Partial Public Class cntDTC
     ''' </summary>
     Private Sub btnChange_17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_17.Click
         ' Starts as False, so the labels and tables stay as they are unless ChangeSTPT sets it.
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 17
         Schritt.North = lblSTPT_N_17.Text
@@ -18,8 +18,8 @@ Partial Public Class cntDTC
         Schritt.Action = L.ActionInteger(lblAction17.Text)
         ' FalconX and FalconY are not taken from any label. The values stored in the tables below
         ' come only from what ChangeSTPT leaves in Schritt.
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_17.Text = Schritt.North
             lblSTPT_E_17.Text = Schritt.East
             lblElv_17.Text = CStr(Schritt.FalconZ)
@@ -54,15 +54,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 18 and table row 17.
     ''' </summary>
     Private Sub btnChange_18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_18.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 18
         Schritt.North = lblSTPT_N_18.Text
         Schritt.East = lblSTPT_E_18.Text
         Schritt.FalconZ = CSng(lblElv_18.Text)
         Schritt.Action = L.ActionInteger(lblAction18.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_18.Text = Schritt.North
             lblSTPT_E_18.Text = Schritt.East
             lblElv_18.Text = CStr(Schritt.FalconZ)
@@ -89,15 +89,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 19 and table row 18.
     ''' </summary>
     Private Sub btnChange_19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_19.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 19
         Schritt.North = lblSTPT_N_19.Text
         Schritt.East = lblSTPT_E_19.Text
         Schritt.FalconZ = CSng(lblElv_19.Text)
         Schritt.Action = L.ActionInteger(lblAction19.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_19.Text = Schritt.North
             lblSTPT_E_19.Text = Schritt.East
             lblElv_19.Text = CStr(Schritt.FalconZ)
@@ -124,15 +124,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 20 and table row 19.
     ''' </summary>
     Private Sub btnChange_20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_20.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 20
         Schritt.North = lblSTPT_N_20.Text
         Schritt.East = lblSTPT_E_20.Text
         Schritt.FalconZ = CSng(lblElv_20.Text)
         Schritt.Action = L.ActionInteger(lblAction20.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_20.Text = Schritt.North
             lblSTPT_E_20.Text = Schritt.East
             lblElv_20.Text = CStr(Schritt.FalconZ)
@@ -159,15 +159,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 21 and table row 20.
     ''' </summary>
     Private Sub btnChange_21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_21.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 21
         Schritt.North = lblSTPT_N_21.Text
         Schritt.East = lblSTPT_E_21.Text
         Schritt.FalconZ = CSng(lblElv_21.Text)
         Schritt.Action = L.ActionInteger(lblAction21.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_21.Text = Schritt.North
             lblSTPT_E_21.Text = Schritt.East
             lblElv_21.Text = CStr(Schritt.FalconZ)
@@ -194,15 +194,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 22 and table row 21.
     ''' </summary>
     Private Sub btnChange_22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_22.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 22
         Schritt.North = lblSTPT_N_22.Text
         Schritt.East = lblSTPT_E_22.Text
         Schritt.FalconZ = CSng(lblElv_22.Text)
         Schritt.Action = L.ActionInteger(lblAction22.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_22.Text = Schritt.North
             lblSTPT_E_22.Text = Schritt.East
             lblElv_22.Text = CStr(Schritt.FalconZ)
@@ -229,15 +229,15 @@ Partial Public Class cntDTC
     ''' Same steps as steerpoint 17, for steerpoint 23 and table row 22.
     ''' </summary>
     Private Sub btnChange_23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_23.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 23
         Schritt.North = lblSTPT_N_23.Text
         Schritt.East = lblSTPT_E_23.Text
         Schritt.FalconZ = CSng(lblElv_23.Text)
         Schritt.Action = L.ActionInteger(lblAction23.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_23.Text = Schritt.North
             lblSTPT_E_23.Text = Schritt.East
             lblElv_23.Text = CStr(Schritt.FalconZ)
@@ -265,15 +265,15 @@ Partial Public Class cntDTC
     ''' writes.
     ''' </summary>
     Private Sub btnChange_24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange_24.Click
-        Dim Cht As Boolean
+        Dim blnChange As Boolean
         Dim Schritt As New fclsMain.Camp_STPT
         Schritt.Nr = 24
         Schritt.North = lblSTPT_N_24.Text
         Schritt.East = lblSTPT_E_24.Text
         Schritt.FalconZ = CSng(lblElv_24.Text)
         Schritt.Action = L.ActionInteger(lblAction24.Text)
-        ChangeSTPT(Schritt, Cht)
-        If Cht Then
+        ChangeSTPT(Schritt, blnChange)
+        If blnChange Then
             lblSTPT_N_24.Text = Schritt.North
             lblSTPT_E_24.Text = Schritt.East
             lblElv_24.Text = CStr(Schritt.FalconZ)

@@ -13,16 +13,16 @@ Partial Public Class cntDTC
     Private Sub btnChangeLine49_Click(sender As Object, e As EventArgs) Handles btnChangeLine49.Click
         ' A VB Boolean starts False, so the labels and tables stay untouched unless ChangeLine
         ' sets this to True.
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 49
         ' The label texts currently shown are the starting values handed to ChangeLine.
         Localtbl_CampLine.North = lblLine_N_19.Text
         Localtbl_CampLine.East = lblLine_E_19.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_19.Text = Localtbl_CampLine.North
             lblLine_E_19.Text = Localtbl_CampLine.East
 
@@ -46,7 +46,7 @@ Partial Public Class cntDTC
         ' Runs whether or not ChangeLine reported a change; the save-flag update below runs only on
         ' a change.
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -58,15 +58,15 @@ Partial Public Class cntDTC
     End Sub
 
     Private Sub btnChangeLine50_Click(sender As Object, e As EventArgs) Handles btnChangeLine50.Click
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 50
         Localtbl_CampLine.North = lblLine_N_20.Text
         Localtbl_CampLine.East = lblLine_E_20.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_20.Text = Localtbl_CampLine.North
             lblLine_E_20.Text = Localtbl_CampLine.East
 
@@ -84,7 +84,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -96,15 +96,15 @@ Partial Public Class cntDTC
     End Sub
 
     Private Sub btnChangeLine51_Click(sender As Object, e As EventArgs) Handles btnChangeLine51.Click
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 51
         Localtbl_CampLine.North = lblLine_N_21.Text
         Localtbl_CampLine.East = lblLine_E_21.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_21.Text = Localtbl_CampLine.North
             lblLine_E_21.Text = Localtbl_CampLine.East
 
@@ -122,7 +122,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -134,15 +134,15 @@ Partial Public Class cntDTC
     End Sub
 
     Private Sub btnChangeLine52_Click(sender As Object, e As EventArgs) Handles btnChangeLine52.Click
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 52
         Localtbl_CampLine.North = lblLine_N_22.Text
         Localtbl_CampLine.East = lblLine_E_22.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_22.Text = Localtbl_CampLine.North
             lblLine_E_22.Text = Localtbl_CampLine.East
 
@@ -160,7 +160,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -172,15 +172,15 @@ Partial Public Class cntDTC
     End Sub
 
     Private Sub btnChangeLine53_Click(sender As Object, e As EventArgs) Handles btnChangeLine53.Click
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 53
         Localtbl_CampLine.North = lblLine_N_23.Text
         Localtbl_CampLine.East = lblLine_E_23.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_23.Text = Localtbl_CampLine.North
             lblLine_E_23.Text = Localtbl_CampLine.East
 
@@ -198,7 +198,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
@@ -210,15 +210,15 @@ Partial Public Class cntDTC
     End Sub
 
     Private Sub btnChangeLine54_Click(sender As Object, e As EventArgs) Handles btnChangeLine54.Click
-        Dim y As Boolean
+        Dim blnDialogOK As Boolean
         Dim Localtbl_CampLine As New fclsMain.Camp_Line
         Localtbl_CampLine.Nr = 54
         Localtbl_CampLine.North = lblLine_N_24.Text
         Localtbl_CampLine.East = lblLine_E_24.Text
 
-        ChangeLine(Localtbl_CampLine, y)
+        ChangeLine(Localtbl_CampLine, blnDialogOK)
 
-        If y Then
+        If blnDialogOK Then
             lblLine_N_24.Text = Localtbl_CampLine.North
             lblLine_E_24.Text = Localtbl_CampLine.East
 
@@ -236,7 +236,7 @@ Partial Public Class cntDTC
 
         End If
         LabelVisCheckLine()
-        If Not y Then Exit Sub
+        If Not blnDialogOK Then Exit Sub
 
         'Save status
         If blnCamp_TE Then
