@@ -13,7 +13,7 @@ Partial Public Class clsLoadDTC
         If File.Exists(fName) Then
             Dim _tmpSrc As String
             Dim _STPT_X, _STPT_Y As String
-            Dim _STPT_Code As String
+            Dim _STPT_Z As String
             Dim _Action As String
             Dim _Name As String
             Dim _STPT_COORD_X, _STPT_COORD_Y As Single
@@ -44,7 +44,7 @@ Partial Public Class clsLoadDTC
             For i = 0 To 23
                 _STPT_X = "0.000000"
                 _STPT_Y = "0.000000"
-                _STPT_Code = "0.000000"
+                _STPT_Z = "0.000000"
                 _Action = "-1"
                 _Name = "Not set"
                 _tmpSrc = "target_" & i
@@ -58,7 +58,7 @@ Partial Public Class clsLoadDTC
                         _tmpRead = SH.CutFirstWordCsv(_tmpRead)
                         _STPT_Y = SH.FirstWordCsv(_tmpRead)
                         _tmpRead = SH.CutFirstWordCsv(_tmpRead)
-                        _STPT_Code = SH.FirstWordCsv(_tmpRead)
+                        _STPT_Z = SH.FirstWordCsv(_tmpRead)
                         _tmpRead = SH.CutFirstWordCsv(_tmpRead)
                         _Action = SH.FirstWordCsv(_tmpRead)
                         _tmpRead = SH.CutFirstWordCsv(_tmpRead)
@@ -66,7 +66,7 @@ Partial Public Class clsLoadDTC
                     Catch ex As Exception
                         _STPT_X = "0.000000"
                         _STPT_Y = "0.000000"
-                        _STPT_Code = "0.000000"
+                        _STPT_Z = "0.000000"
                         _Action = "-1"
                         _Name = "Not set"
                     End Try
@@ -84,8 +84,8 @@ Partial Public Class clsLoadDTC
                 Else
                     My.Forms.fclsMain.tblMissionSTPT(i).FalconX = 0
                 End If
-                If IsNumeric(_STPT_Code) Then
-                    My.Forms.fclsMain.tblMissionSTPT(i).FalconZ = _STPT_Code
+                If IsNumeric(_STPT_Z) Then
+                    My.Forms.fclsMain.tblMissionSTPT(i).FalconZ = _STPT_Z
                 Else
                     My.Forms.fclsMain.tblMissionSTPT(i).FalconZ = 0
                 End If
