@@ -398,51 +398,51 @@ Partial Public Class clsLoadDTC
 
         '---get callsign HUD---
         Dim keyT, tempT As String
-        Dim SpamScale As String = ""
-        Dim SpamBright As String = ""
-        Dim SpamFPM As String = ""
-        Dim SpamDED As String = ""
-        Dim SpamVelo As String = ""
-        Dim SpamAlt As String = ""
-        Dim SpamSymWheelPos As String = ""
+        Dim HudScale As String = ""
+        Dim HudBright As String = ""
+        Dim HudFPM As String = ""
+        Dim HudDED As String = ""
+        Dim HudVelo As String = ""
+        Dim HudAlt As String = ""
+        Dim HudSymWheelPos As String = ""
 
         ' With no file, neither the checkbox nor the HUD settings change.
         If File.Exists(fName) Then
 
             keyT = "Scales"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamScale = tempT
+            If tempT <> "" Then HudScale = tempT
 
             keyT = "Brightness"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamBright = tempT
+            If tempT <> "" Then HudBright = tempT
 
             keyT = "FPM"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamFPM = tempT
+            If tempT <> "" Then HudFPM = tempT
 
             keyT = "DED"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamDED = tempT
+            If tempT <> "" Then HudDED = tempT
 
             keyT = "Velocity"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamVelo = tempT
+            If tempT <> "" Then HudVelo = tempT
 
             keyT = "Alt"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamAlt = tempT
+            If tempT <> "" Then HudAlt = tempT
 
             keyT = "SymWheelPos"
             tempT = objIni.INIRead(fName, "Hud", keyT)
-            If tempT <> "" Then SpamSymWheelPos = tempT
+            If tempT <> "" Then HudSymWheelPos = tempT
 
             ' SymWheelPos is not part of this test, so a file with only that key leaves the HUD
             ' section unchecked. A present but non-numeric value still checks the box, while its
             ' setting falls back to the default below.
-            If SpamScale <> "" Or SpamBright <> "" Or _
-            SpamFPM <> "" Or SpamDED <> "" Or SpamVelo <> "" Or _
-            SpamAlt <> "" Then
+            If HudScale <> "" Or HudBright <> "" Or _
+            HudFPM <> "" Or HudDED <> "" Or HudVelo <> "" Or _
+            HudAlt <> "" Then
                 fclsMain.cntDTC.chbHudIncl.CheckState = CheckState.Checked
             Else
                 fclsMain.cntDTC.chbHudIncl.CheckState = CheckState.Unchecked
@@ -450,38 +450,38 @@ Partial Public Class clsLoadDTC
 
             ' When a value is missing or not numeric, Scales, Brightness, Velocity and Alt take 1,
             ' FPM and DED take 0, and SymWheelPos takes 1000.
-            If IsNumeric(SpamScale) Then
-                fclsMain.CampHud.Scales = CInt(SpamScale)
+            If IsNumeric(HudScale) Then
+                fclsMain.CampHud.Scales = CInt(HudScale)
             Else : fclsMain.CampHud.Scales = 1
             End If
 
-            If IsNumeric(SpamBright) Then
-                fclsMain.CampHud.Brightness = CInt(SpamBright)
+            If IsNumeric(HudBright) Then
+                fclsMain.CampHud.Brightness = CInt(HudBright)
             Else : fclsMain.CampHud.Brightness = 1
             End If
 
-            If IsNumeric(SpamFPM) Then
-                fclsMain.CampHud.FPM = CInt(SpamFPM)
+            If IsNumeric(HudFPM) Then
+                fclsMain.CampHud.FPM = CInt(HudFPM)
             Else : fclsMain.CampHud.FPM = 0
             End If
 
-            If IsNumeric(SpamDED) Then
-                fclsMain.CampHud.DED = CInt(SpamDED)
+            If IsNumeric(HudDED) Then
+                fclsMain.CampHud.DED = CInt(HudDED)
             Else : fclsMain.CampHud.DED = 0
             End If
 
-            If IsNumeric(SpamVelo) Then
-                fclsMain.CampHud.Velocity = CInt(SpamVelo)
+            If IsNumeric(HudVelo) Then
+                fclsMain.CampHud.Velocity = CInt(HudVelo)
             Else : fclsMain.CampHud.Velocity = 1
             End If
 
-            If IsNumeric(SpamAlt) Then
-                fclsMain.CampHud.Alt = CInt(SpamAlt)
+            If IsNumeric(HudAlt) Then
+                fclsMain.CampHud.Alt = CInt(HudAlt)
             Else : fclsMain.CampHud.Alt = 1
             End If
 
-            If IsNumeric(SpamSymWheelPos) Then
-                fclsMain.CampHud.SymWheelPos = CInt(SpamSymWheelPos)
+            If IsNumeric(HudSymWheelPos) Then
+                fclsMain.CampHud.SymWheelPos = CInt(HudSymWheelPos)
             Else : fclsMain.CampHud.SymWheelPos = 1000
             End If
 
