@@ -258,10 +258,10 @@ Partial Public Class cntDTC
     Private Sub LoadRadio(ByVal fName As String)
         'Check wether there is a [Radio] header in the file
         CheckRadioHeader(fName)
-        Dim svRadio As clsLoadDTC
-        svRadio = New clsLoadDTC
-        svRadio.GetCallsignRadio(fName)
-        svRadio.GetCallsignComm(fName) 'has to be called before FillRadioData
+        Dim objLoad As clsLoadDTC
+        objLoad = New clsLoadDTC
+        objLoad.GetCallsignRadio(fName)
+        objLoad.GetCallsignComm(fName) 'has to be called before FillRadioData
         FillRadiodata()
     End Sub
 
