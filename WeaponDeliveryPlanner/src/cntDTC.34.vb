@@ -33,7 +33,7 @@ Partial Public Class cntDTC
             Dim classRecord As Integer
             Dim carrierUnitPtr As Integer
             Dim magV As Single
-            Dim rwsV As Single
+            Dim rwyCourse As Single
             Dim AptPos As PointF
 
             If ID = -1 Then
@@ -246,45 +246,45 @@ Partial Public Class cntDTC
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(3).nr, String)
                     ' Dividing by 100 turns the stored value into MHz, e.g. 10890 becomes 108.9.
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq / 100, Single)
-                    rwsV = fclsMain.AirportTable(AptRow).runway(3).coarse
+                    rwyCourse = fclsMain.AirportTable(AptRow).runway(3).coarse
                     ' Runway courses are true headings. Subtracting the variation gives the
                     ' magnetic ILS course, e.g. 140 true with 5 variation gives 135, rounded to a
                     ' whole degree.
                     If fclsMain.blnGotMagVar = True Then
-                        rwsV -= magV
+                        rwyCourse -= magV
                     End If
-                    rwsV = WrapCourse(rwsV)
-                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
+                    rwyCourse = WrapCourse(rwyCourse)
+                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
                 If rwy23 <> "" AndAlso rwy23 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(2).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(2).ilsFreq / 100, Single)
-                    rwsV = fclsMain.AirportTable(AptRow).runway(2).coarse
+                    rwyCourse = fclsMain.AirportTable(AptRow).runway(2).coarse
                     If fclsMain.blnGotMagVar = True Then
-                        rwsV -= magV
+                        rwyCourse -= magV
                     End If
-                    rwsV = WrapCourse(rwsV)
-                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
+                    rwyCourse = WrapCourse(rwyCourse)
+                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
                 If rwy32 <> "" AndAlso rwy32 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(1).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(1).ilsFreq / 100, Single)
-                    rwsV = fclsMain.AirportTable(AptRow).runway(1).coarse
+                    rwyCourse = fclsMain.AirportTable(AptRow).runway(1).coarse
                     If fclsMain.blnGotMagVar = True Then
-                        rwsV -= magV
+                        rwyCourse -= magV
                     End If
-                    rwsV = WrapCourse(rwsV)
-                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
+                    rwyCourse = WrapCourse(rwyCourse)
+                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
                 If (rwy14 <> "" AndAlso rwy14 <> "0") OrElse fclsMain.cntDataCard.tblApt(0).RWY = "" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(0).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(0).ilsFreq / 100, Single)
-                    rwsV = fclsMain.AirportTable(AptRow).runway(0).coarse
+                    rwyCourse = fclsMain.AirportTable(AptRow).runway(0).coarse
                     If fclsMain.blnGotMagVar = True Then
-                        rwsV -= magV
+                        rwyCourse -= magV
                     End If
-                    rwsV = WrapCourse(rwsV)
-                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
+                    rwyCourse = WrapCourse(rwyCourse)
+                    fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
             Else
                 For r As Integer = 0 To 3
@@ -293,12 +293,12 @@ Partial Public Class cntDTC
                     If Rwy = L.FixName(fclsMain.AirportTable(AptRow).runway(r).nr) Then
                         fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(r).nr, String)
                         fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(r).ilsFreq / 100, Single)
-                        rwsV = fclsMain.AirportTable(AptRow).runway(r).coarse
+                        rwyCourse = fclsMain.AirportTable(AptRow).runway(r).coarse
                         If fclsMain.blnGotMagVar = True Then
-                            rwsV -= magV
+                            rwyCourse -= magV
                         End If
-                        rwsV = WrapCourse(rwsV)
-                        fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwsV, String)
+                        rwyCourse = WrapCourse(rwyCourse)
+                        fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                         Exit For
                     End If
                 Next

@@ -29,7 +29,7 @@ Partial Public Class cntDTC
         Dim intObjRecordNr As Integer
         Dim intTcnToChange As Integer
         Dim intCampId As Integer = -1
-        Dim Blue As Single
+        Dim sglCourse As Single
         Dim sglX As Single
         Dim sglY As Single
         Dim sglObjX As Single
@@ -258,39 +258,39 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(3).nr)
                 ' The frequency string is divided numerically, so "10950" becomes 109.5.
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(3).ilsFreq / 100
-                Blue = fclsMain.AirportTable(intAirportRow).runway(3).coarse
+                sglCourse = fclsMain.AirportTable(intAirportRow).runway(3).coarse
                 ' The stored course is true, so magnetic variation is subtracted. For example, 270
                 ' with a variation of 5 gives 265 after rounding.
-                If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(WrapCourse(Blue))
-                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
+                If fclsMain.blnGotMagVar Then sglCourse = sglCourse - sglMagVar
+                sglCourse = CSng(WrapCourse(sglCourse))
+                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
             If lTemp3 <> "" AndAlso lTemp3 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(2).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq / 100
-                Blue = fclsMain.AirportTable(intAirportRow).runway(2).coarse
-                If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(WrapCourse(Blue))
-                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
+                sglCourse = fclsMain.AirportTable(intAirportRow).runway(2).coarse
+                If fclsMain.blnGotMagVar Then sglCourse = sglCourse - sglMagVar
+                sglCourse = CSng(WrapCourse(sglCourse))
+                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
             If lTemp2 <> "" AndAlso lTemp2 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(1).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq / 100
-                Blue = fclsMain.AirportTable(intAirportRow).runway(1).coarse
-                If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(WrapCourse(Blue))
-                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
+                sglCourse = fclsMain.AirportTable(intAirportRow).runway(1).coarse
+                If fclsMain.blnGotMagVar Then sglCourse = sglCourse - sglMagVar
+                sglCourse = CSng(WrapCourse(sglCourse))
+                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
             If (lTemp <> "" AndAlso lTemp <> "0") OrElse fclsMain.cntDataCard.tblApt(2).RWY = "" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(0).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq / 100
-                Blue = fclsMain.AirportTable(intAirportRow).runway(0).coarse
-                If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                Blue = CSng(WrapCourse(Blue))
-                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
+                sglCourse = fclsMain.AirportTable(intAirportRow).runway(0).coarse
+                If fclsMain.blnGotMagVar Then sglCourse = sglCourse - sglMagVar
+                sglCourse = CSng(WrapCourse(sglCourse))
+                fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
         Else
@@ -300,10 +300,10 @@ Partial Public Class cntDTC
                 If Rwy = L.FixName(New String(fclsMain.AirportTable(intAirportRow).runway(i).nr)) Then
                     fclsMain.cntDataCard.tblApt(2).RWY = L.FixName(New String(fclsMain.AirportTable(intAirportRow).runway(i).nr))
                     fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(i).ilsFreq / 100
-                    Blue = fclsMain.AirportTable(intAirportRow).runway(i).coarse
-                    If fclsMain.blnGotMagVar Then Blue = Blue - sglMagVar
-                    Blue = CSng(WrapCourse(Blue))
-                    fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(Blue)
+                    sglCourse = fclsMain.AirportTable(intAirportRow).runway(i).coarse
+                    If fclsMain.blnGotMagVar Then sglCourse = sglCourse - sglMagVar
+                    sglCourse = CSng(WrapCourse(sglCourse))
+                    fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
                     Exit For
                 End If
             Next
