@@ -7,7 +7,7 @@ Partial Public Class cntDTC
     ''' picks a runway by its ILS frequency, and any other value selects that runway number.
     ''' </summary>
     Public Sub Arrival(ByVal ID As Integer, ByVal Rwy As String)
-        Dim AptRow, carrierRow, StptNr, ObjNr, tcnDegr As Integer
+        Dim AptRow, carrierRow, classRecord, ObjNr, tcnDistance As Integer
         Dim carrToBeUsed, carrTcnNumber As Integer
         Dim x, y, carrierX, carrierY, dist As Single
         Dim AirbaseCampId As Integer = -1
@@ -23,11 +23,11 @@ Partial Public Class cntDTC
                 If fclsMain.IsCarrierObjective(ObjNr) Then 'got carrier?
                     ' Carrier entity types are offset by 100, and the result can still be -1,
                     ' which the next test rejects.
-                    StptNr = fclsMain.ObjectiveTable(ObjNr).entityType - 100
-                    'got a correct Stpt nr? (sometimes is -1)
+                    classRecord = fclsMain.ObjectiveTable(ObjNr).entityType - 100
+                    'got a correct class record? (sometimes is -1)
                     'yes... code -  A carrier
-                    If StptNr <= fclsMain.classTableEntries.Length And StptNr <> -1 Then
-                        carrierRow = fclsMain.GetCarrierNr(StptNr)
+                    If classRecord <= fclsMain.classTableEntries.Length And classRecord <> -1 Then
+                        carrierRow = fclsMain.GetCarrierNr(classRecord)
                         'set name and position, since they are a Carrier
                         fclsMain.cntDataCard.tblApt(1).Name = fclsMain.GetCarrierType(carrierRow)
                         ' Unit positions have their axes swapped relative to the card, so the
@@ -125,11 +125,11 @@ Partial Public Class cntDTC
 
         If ApTcnNumber <> -1 Then 'Use this info only if we got this AP ID in the TCN info file
 
-            tcnDegr = fclsMain.arrStatIls(ApTcnNumber).TCN_Range
+            tcnDistance = fclsMain.arrStatIls(ApTcnNumber).TCN_Range
             ' A range of zero or less means the field has no TACAN of its own. TCN and TCN_Rng
             ' are cleared first so the previous field's channel does not stay on the card when
             ' nothing close is found.
-            If tcnDegr <= 0 Then
+            If tcnDistance <= 0 Then
                 'Use closest Tcn with it and LAT Long
                 fclsMain.cntDataCard.tblApt(1).TCN = ""
                 fclsMain.cntDataCard.tblApt(1).TCN_Rng = ""
@@ -157,7 +157,7 @@ Partial Public Class cntDTC
             Else
                 'Tcn table has a given TCN for this ObjID, use it.
                 fclsMain.cntDataCard.tblApt(1).TCN = CStr(fclsMain.arrStatIls(ApTcnNumber).TCN_Channel) & " " & fclsMain.arrStatIls(ApTcnNumber).TCN_Band
-                fclsMain.cntDataCard.tblApt(1).TCN_Rng = CStr(tcnDegr)
+                fclsMain.cntDataCard.tblApt(1).TCN_Rng = CStr(tcnDistance)
             End If
             ' Frequencies are stored scaled by 1000, so 251000 becomes 251.
             fclsMain.cntDataCard.tblApt(1).UHF = fclsMain.arrStatIls(ApTcnNumber).UHF / 1000
@@ -170,8 +170,8 @@ Partial Public Class cntDTC
         Else
             'If, for any reason, we do not have TCN table to work from, use prior info given
             'Search the Waypoint radios channels for the TCN in question. Note this info is given in Channel only!
-            tcnDegr = fclsMain.AirportTable(AptRow).tcnRange
-            If tcnDegr <= 0 Then
+            tcnDistance = fclsMain.AirportTable(AptRow).tcnRange
+            If tcnDistance <= 0 Then
                 'Use closest Tcn with it and LAT Long
                 fclsMain.cntDataCard.tblApt(1).TCN = ""
                 fclsMain.cntDataCard.tblApt(1).TCN_Rng = ""
@@ -198,7 +198,7 @@ Partial Public Class cntDTC
             Else
                 'Airport table has a given TCN for this ObjID, use it.
                 fclsMain.cntDataCard.tblApt(1).TCN = CStr(fclsMain.AirportTable(AptRow).tcnChnl) & " " & New String(fclsMain.AirportTable(AptRow).tcnBand)
-                fclsMain.cntDataCard.tblApt(1).TCN_Rng = CStr(tcnDegr)
+                fclsMain.cntDataCard.tblApt(1).TCN_Rng = CStr(tcnDistance)
             End If
             fclsMain.cntDataCard.tblApt(1).UHF = fclsMain.AirportTable(AptRow).uhf / 1000
             fclsMain.cntDataCard.tblApt(1).VHF = fclsMain.AirportTable(AptRow).vhf / 1000
