@@ -224,13 +224,13 @@ Partial Public Class cntDTC
                     If intTOIls <> -1 Then
                         lblTCN_Val.Text = fclsMain.arrStatIls(intTOIls).TCN_Channel & _
                         " " & fclsMain.arrStatIls(intTOIls).TCN_Band & "*"
-                        lblTCN_RNG_Val.Text = CInt(fclsMain.arrStatIls(intTOIls).TCN_Range)
+                        lblTCN_RNG_Val.Text = fclsMain.arrStatIls(intTOIls).TCN_Range
                     End If
                 End If
 
             Else
                 lblTCN_Val.Text = fclsMain.arrStatIls(intStatIlsRow).TCN_Channel & " " & fclsMain.arrStatIls(intStatIlsRow).TCN_Band
-                lblTCN_RNG_Val.Text = CInt(fclsMain.arrStatIls(intStatIlsRow).TCN_Range)
+                lblTCN_RNG_Val.Text = fclsMain.arrStatIls(intStatIlsRow).TCN_Range
             End If
 
         End If
