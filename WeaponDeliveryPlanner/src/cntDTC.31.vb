@@ -38,7 +38,7 @@ Partial Public Class cntDTC
         Dim ObjRow As Integer = fclsMain.GetObjNrFromCampId(fclsMain.AirportTable(AptRow).campId)
 
         Dim AptName As String
-        Dim CFortName As String
+        Dim CountryName As String
 
         Dim RWYcrsInDb As Single
         Dim RWYcrs As Single
@@ -653,10 +653,10 @@ Partial Public Class cntDTC
         ' intCountryRow and strChartDir are written to shared state on fclsMain, not only to this
         ' panel.
         fclsMain.intCountryRow = fclsMain.GetCountryRow(fclsMain.AirportTable(AptRow).countryId)
-        CFortName = fclsMain.GetCountryName(fclsMain.intCountryRow)
+        CountryName = fclsMain.GetCountryName(fclsMain.intCountryRow)
         ' The chart folder uses the country name and the displayed airport name, giving
         ' "\Charts\<country>\<airport>\".
-        fclsMain.strChartDir = "\Charts\" & CFortName & "\" & lblAPT_VAL.Text & "\"
+        fclsMain.strChartDir = "\Charts\" & CountryName & "\" & lblAPT_VAL.Text & "\"
 
 
         Dim AptFound As Boolean = False
