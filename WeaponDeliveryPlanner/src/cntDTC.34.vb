@@ -224,10 +224,10 @@ Partial Public Class cntDTC
 
             End If
 
-            Dim rwy14 As String = CType(fclsMain.AirportTable(AptRow).runway(0).ilsFreq, String)
-            Dim rwy32 As String = CType(fclsMain.AirportTable(AptRow).runway(1).ilsFreq, String)
-            Dim rwy23 As String = CType(fclsMain.AirportTable(AptRow).runway(2).ilsFreq, String)
-            Dim rwy41 As String = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq, String)
+            Dim rwy1 As String = CType(fclsMain.AirportTable(AptRow).runway(0).ilsFreq, String)
+            Dim rwy2 As String = CType(fclsMain.AirportTable(AptRow).runway(1).ilsFreq, String)
+            Dim rwy3 As String = CType(fclsMain.AirportTable(AptRow).runway(2).ilsFreq, String)
+            Dim rwy4 As String = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq, String)
 
             If fclsMain.blnGotMagVar = True Then
                 ' Magnetic variation is sampled at the computed departure position, which for a
@@ -242,7 +242,7 @@ Partial Public Class cntDTC
             ' frequency wins; runway(0) is taken too when no runway has one.
             If Rwy = "0" Then
                 fclsMain.cntDataCard.tblApt(0).RWY = ""
-                If rwy41 <> "" AndAlso rwy41 <> "0" Then
+                If rwy4 <> "" AndAlso rwy4 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(3).nr, String)
                     ' Dividing by 100 turns the stored value into MHz, e.g. 10890 becomes 108.9.
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq / 100, Single)
@@ -256,7 +256,7 @@ Partial Public Class cntDTC
                     rwyCourse = WrapCourse(rwyCourse)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
-                If rwy23 <> "" AndAlso rwy23 <> "0" Then
+                If rwy3 <> "" AndAlso rwy3 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(2).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(2).ilsFreq / 100, Single)
                     rwyCourse = fclsMain.AirportTable(AptRow).runway(2).coarse
@@ -266,7 +266,7 @@ Partial Public Class cntDTC
                     rwyCourse = WrapCourse(rwyCourse)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
-                If rwy32 <> "" AndAlso rwy32 <> "0" Then
+                If rwy2 <> "" AndAlso rwy2 <> "0" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(1).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(1).ilsFreq / 100, Single)
                     rwyCourse = fclsMain.AirportTable(AptRow).runway(1).coarse
@@ -276,7 +276,7 @@ Partial Public Class cntDTC
                     rwyCourse = WrapCourse(rwyCourse)
                     fclsMain.cntDataCard.tblApt(0).ILS_Crs = CType(rwyCourse, String)
                 End If
-                If (rwy14 <> "" AndAlso rwy14 <> "0") OrElse fclsMain.cntDataCard.tblApt(0).RWY = "" Then
+                If (rwy1 <> "" AndAlso rwy1 <> "0") OrElse fclsMain.cntDataCard.tblApt(0).RWY = "" Then
                     fclsMain.cntDataCard.tblApt(0).RWY = CType(fclsMain.AirportTable(AptRow).runway(0).nr, String)
                     fclsMain.cntDataCard.tblApt(0).ILS = CType(fclsMain.AirportTable(AptRow).runway(0).ilsFreq / 100, Single)
                     rwyCourse = fclsMain.AirportTable(AptRow).runway(0).coarse

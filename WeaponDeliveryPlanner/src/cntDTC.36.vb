@@ -34,10 +34,10 @@ Partial Public Class cntDTC
         Dim sglY As Single
         Dim sglObjX As Single
         Dim sglObjY As Single
-        Dim lTemp As String
-        Dim lTemp2 As String
-        Dim lTemp3 As String
-        Dim lTemp4 As String
+        Dim rwy1 As String
+        Dim rwy2 As String
+        Dim rwy3 As String
+        Dim rwy4 As String
         Dim strPos As String
         Dim strNorth As String
         Dim strEast As String
@@ -238,10 +238,10 @@ Partial Public Class cntDTC
         End If
 
 
-        lTemp = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq
-        lTemp2 = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq
-        lTemp3 = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq
-        lTemp4 = fclsMain.AirportTable(intAirportRow).runway(3).ilsFreq
+        rwy1 = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq
+        rwy2 = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq
+        rwy3 = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq
+        rwy4 = fclsMain.AirportTable(intAirportRow).runway(3).ilsFreq
 
         If fclsMain.blnGotMagVar Then
             ApPos.X = sglX
@@ -254,7 +254,7 @@ Partial Public Class cntDTC
         ' Reordering these blocks changes which runway is shown.
         If Rwy = "0" Then
             fclsMain.cntDataCard.tblApt(2).RWY = ""
-            If lTemp4 <> "" AndAlso lTemp4 <> "0" Then
+            If rwy4 <> "" AndAlso rwy4 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(3).nr)
                 ' The frequency string is divided numerically, so "10950" becomes 109.5.
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(3).ilsFreq / 100
@@ -266,7 +266,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
-            If lTemp3 <> "" AndAlso lTemp3 <> "0" Then
+            If rwy3 <> "" AndAlso rwy3 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(2).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(2).ilsFreq / 100
                 sglCourse = fclsMain.AirportTable(intAirportRow).runway(2).coarse
@@ -275,7 +275,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
-            If lTemp2 <> "" AndAlso lTemp2 <> "0" Then
+            If rwy2 <> "" AndAlso rwy2 <> "0" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(1).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(1).ilsFreq / 100
                 sglCourse = fclsMain.AirportTable(intAirportRow).runway(1).coarse
@@ -284,7 +284,7 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).ILS_Crs = CStr(sglCourse)
             End If
 
-            If (lTemp <> "" AndAlso lTemp <> "0") OrElse fclsMain.cntDataCard.tblApt(2).RWY = "" Then
+            If (rwy1 <> "" AndAlso rwy1 <> "0") OrElse fclsMain.cntDataCard.tblApt(2).RWY = "" Then
                 fclsMain.cntDataCard.tblApt(2).RWY = CStr(fclsMain.AirportTable(intAirportRow).runway(0).nr)
                 fclsMain.cntDataCard.tblApt(2).ILS = fclsMain.AirportTable(intAirportRow).runway(0).ilsFreq / 100
                 sglCourse = fclsMain.AirportTable(intAirportRow).runway(0).coarse
