@@ -66,8 +66,6 @@ Partial Public Class cntDTC
         Dim RwyDimsY As Single
         Dim XMainSwitches As Single
         Dim YMainSwitches As Single
-        Dim RwyMSwXCoord As Single
-        Dim RwyMSwYCoord As Single
 
         Dim XDiff As Single
         Dim YDiff As Single
@@ -154,10 +152,8 @@ Partial Public Class cntDTC
             playerBaseX = ((fclsMain.ObjectiveTable(ObjNr).x + 0.5F) * P.KM_TO_FT)
             playerBaseY = ((fclsMain.ObjectiveTable(ObjNr).y + 0.5F) * P.KM_TO_FT)
         End If
-        RwyMSwXCoord = playerBaseX + RunwayCenter.X
-        RwyMSwYCoord = playerBaseY + RunwayCenter.Y
-        RunwayCenter.X = RwyMSwXCoord
-        RunwayCenter.Y = RwyMSwYCoord
+        RunwayCenter.X = playerBaseX + RunwayCenter.X
+        RunwayCenter.Y = playerBaseY + RunwayCenter.Y
 
         fclsMain.AirportTable(Row).runway(RwyNr).centerX = RunwayCenter.X
         fclsMain.AirportTable(Row).runway(RwyNr).centerY = RunwayCenter.Y
