@@ -678,7 +678,7 @@ Partial Public Class cntTOSS
 
         ' The attack bearing is the reciprocal of the heading: 90 gives 270, 0 gives -180 and then
         ' 180, 360 gives 180, and 180 gives 0.
-        intAttackBearingDeg = CInt(intAttackHeadingDeg - 180)
+        intAttackBearingDeg = intAttackHeadingDeg - 180
         If intAttackBearingDeg < 0 Then intAttackBearingDeg += 360
 
         ApproachHed()

@@ -444,38 +444,38 @@ Partial Public Class cntHADB
     End Sub
 
     Public Sub ChangeDiveAngle()
-        lblDiveAngleVal.Text = CInt(trbDiveAngle.Value)
+        lblDiveAngleVal.Text = trbDiveAngle.Value
         intDiveAngleDeg = trbDiveAngle.Value
         TrackBarReleaseHeight()
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangeReleaseSpd()
-        lblRelCasVal.Text = CInt(trbReleaseSpd.Value * 10)
+        lblRelCasVal.Text = trbReleaseSpd.Value * 10
         intCAS = trbReleaseSpd.Value * 10
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangeReleaseHeight()
-        lblReleaseHeightVal.Text = CInt(trbReleaseHeight.Value * 100)
+        lblReleaseHeightVal.Text = trbReleaseHeight.Value * 100
         intReleaseHeight = trbReleaseHeight.Value * 100
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangeTrackingTime()
-        lblTrackingTimeVal.Text = CInt(trbTrackingTime.Value)
+        lblTrackingTimeVal.Text = trbTrackingTime.Value
         intTrackingTime = trbTrackingTime.Value
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangeIngressSpeed()
-        lblIngrCasVal.Text = CInt(trbIngrSpd.Value * 10)
+        lblIngrCasVal.Text = trbIngrSpd.Value * 10
         intIngressCAS = trbIngrSpd.Value * 10
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangePullingG()
-        lblGVal.Text = CInt(trbG.Value)
+        lblGVal.Text = trbG.Value
         intPullingGs = trbG.Value
         ProgramFlow(False)
     End Sub
@@ -493,7 +493,7 @@ Partial Public Class cntHADB
     End Sub
 
     Public Sub ChangeVrpToPup()
-        lblVrpToPupVal.Text = CInt(trbVrpToPup.Value)
+        lblVrpToPupVal.Text = trbVrpToPup.Value
         intVRPtoVRPPUPnm = trbVrpToPup.Value
         ' The nm value is converted to feet and rounded to a whole number.
         intVRPtoVRPPUPfeet = CInt(intVRPtoVRPPUPnm * dblNMtoFeet)
@@ -501,13 +501,13 @@ Partial Public Class cntHADB
     End Sub
 
     Public Sub ChangeAngleOff()
-        lblAngleOffVal.Text = CInt(trbAngleOff.Value)
+        lblAngleOffVal.Text = trbAngleOff.Value
         intAngleOff = trbAngleOff.Value
         ProgramFlow(False)
     End Sub
 
     Public Sub ChangeHeading()
-        lblAttackHdgVal.Text = CInt(trbHeading.Value)
+        lblAttackHdgVal.Text = trbHeading.Value
         intAttackHeadingDeg = trbHeading.Value
         ' The bearing is the reciprocal of the attack heading, wrapped into 0..359. Heading 90
         ' gives 270, heading 0 gives -180 + 360 = 180, and heading 360 gives 180.

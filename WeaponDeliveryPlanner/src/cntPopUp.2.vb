@@ -384,7 +384,7 @@ Partial Public Class cntPopUp
     End Sub
     Public Sub ChangeIngressHeight()
         lblIngressHeightVal.Text = CStr(trbIngressHeight.Value * 100)
-        intIngressAlt = CInt(trbIngressHeight.Value * 100)
+        intIngressAlt = trbIngressHeight.Value * 100
         ' The label shows the height above the target, but the field also adds TargetElv. For
         ' example, slider 5 with TargetElv 300 shows "500" and stores 800. The field only changes
         ' when this routine runs again.
@@ -393,31 +393,31 @@ Partial Public Class cntPopUp
     End Sub
     Public Sub ChangeDiveAngle()
         lblDiveAngleVal.Text = CStr(trbDiveAngle.Value)
-        intDiveAngleDeg = CInt(trbDiveAngle.Value)
+        intDiveAngleDeg = trbDiveAngle.Value
         TrackBarReleaseHeight()
         ProgramFlow(False)
     End Sub
     Public Sub ChangeSpeed()
         ' Only values ending in 0 or 5 are left as they are. Any other value is raised by exactly
         ' one, so 451 becomes 452, not 455.
-        Dim Speed As Integer = CInt(trbSpeed.Value) Mod 10
+        Dim Speed As Integer = trbSpeed.Value Mod 10
         If (Speed <> 5) And (Speed <> 0) Then
             trbSpeed.Value += 1
         End If
-        intCAS = CInt(trbSpeed.Value)
+        intCAS = trbSpeed.Value
         lblCasVal.Text = CStr(trbSpeed.Value)
         ProgramFlow(False)
     End Sub
     Public Sub ChangeReleaseHeight()
         lblReleaseHeightVal.Text = CStr(trbReleaseHeight.Value * 100)
-        intReleaseHeight = CInt(trbReleaseHeight.Value * 100)
+        intReleaseHeight = trbReleaseHeight.Value * 100
 
         TrackingTimeBox()
         ProgramFlow(False)
     End Sub
     Public Sub ChangeTrackingTime()
         lblTrackingTimeVal.Text = CStr(trbTrackingTime.Value)
-        intTrackingTime = CInt(trbTrackingTime.Value)
+        intTrackingTime = trbTrackingTime.Value
         ProgramFlow(False)
     End Sub
     Public Sub ChangeG()

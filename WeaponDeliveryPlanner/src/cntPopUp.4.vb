@@ -294,7 +294,7 @@ Partial Public Class cntPopUp
         End If
 
         'Type 2 VRP Pull Up Point (PUP) bearing
-        Dim dblVRP_PUPbrg As Single = CType(dblVRPhdg - 180, Single)
+        Dim dblVRP_PUPbrg As Single = dblVRPhdg - 180
         ' adjust angle if negative
         If dblVRP_PUPbrg < 0 Then
             ' The PUP bearing is the reciprocal of the VRP heading, wrapped once into 0 to below
@@ -362,7 +362,7 @@ Partial Public Class cntPopUp
             dblVRPbrg_PUP = CType(dblPullHeading - dblPUP_VRP_PUPToExtraAngleDeg, Single)
 
             ' adjust angle if negative
-            dblVRPhdg_PUP = CType(dblVRPbrg_PUP - 180, Single)
+            dblVRPhdg_PUP = dblVRPbrg_PUP - 180
             If dblVRPhdg_PUP < 0 Then
                 dblVRPhdg_PUP = dblVRPhdg_PUP + 360
             ElseIf dblVRPhdg_PUP >= 360 Then
@@ -372,7 +372,7 @@ Partial Public Class cntPopUp
             dblVRPbrg_PUP = CType(dblPullHeading + dblPUP_VRP_PUPToExtraAngleDeg, Single)
 
             ' adjust angle if negative
-            dblVRPhdg_PUP = CType(dblVRPbrg_PUP - 180, Single)
+            dblVRPhdg_PUP = dblVRPbrg_PUP - 180
             If dblVRPhdg_PUP < 0 Then
                 dblVRPhdg_PUP = dblVRPhdg_PUP + 360
             ElseIf dblVRPhdg_PUP >= 360 Then

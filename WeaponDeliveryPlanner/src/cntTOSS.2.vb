@@ -758,7 +758,7 @@ Partial Public Class cntTOSS
         dblPullrad = (Math.PI / 180) * intPulldeg
         intPullX = CInt(Cos(dblPullrad) * intTurnRadius)
         intPullZ = CInt(Sin(dblPullrad) * intTurnRadius)
-        intPosReleaseHeight = CInt(intIngressHeight + intPullZ)
+        intPosReleaseHeight = intIngressHeight + intPullZ
         intRoundPRH = Convert.ToInt32(Math.Round(New Decimal(intPosReleaseHeight)))
     End Sub
 
@@ -813,7 +813,7 @@ Partial Public Class cntTOSS
             intHorzTrackDist = 0
         End If
 
-        intMAP = CInt(intBombRange + intPullX + intHorzTrackDist)
+        intMAP = intBombRange + intPullX + intHorzTrackDist
         '*******************************************************************************************
         ''These next set of individual values are for the profile labels and diplay.
         intVRPPUPToTgt = intMAP
