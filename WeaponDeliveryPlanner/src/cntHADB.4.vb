@@ -191,7 +191,7 @@ Partial Public Class cntHADB
         'Find the difference to use when calculating the bearing of VRP-PUP
         dblDiffrad = Math.Tan(intTurnRadius / intVRPPUPToTgt)
 
-        dblTurnRad = Math.PI / 180 * intAngleOff
+        dblTurnRad = C.DTR * intAngleOff
 
         Dim intTemp As Double
         intTemp = Math.Sin(dblTurnRad)
@@ -238,7 +238,7 @@ Partial Public Class cntHADB
 
         ' Create an angle on the angle-off angle
         Dim dblTrackWheeldeg As Double = 90 - intAngleOff
-        Dim dblTrackWheelrad As Double = Math.PI / 180 * dblTrackWheeldeg
+        Dim dblTrackWheelrad As Double = C.DTR * dblTrackWheeldeg
 
         Dim dblTempdeg As Double = 180 - (180 - intAngleOff) - dblDiffDeg
 

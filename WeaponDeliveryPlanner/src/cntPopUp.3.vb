@@ -785,7 +785,7 @@ Partial Public Class cntPopUp
 
             intattToExtraDist_real = intPupToPDP + intAttToTgtTurnDist
 
-            dblAtttoExtra = (Math.PI / 180) * (180 - dblAngleOffDeg)
+            dblAtttoExtra = C.DTR * (180 - dblAngleOffDeg)
 
             Dim dblIntAttoTgtDistM As Integer
             Dim intTurnDistM As Integer

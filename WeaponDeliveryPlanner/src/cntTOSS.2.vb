@@ -755,7 +755,7 @@ Partial Public Class cntTOSS
     ''' </summary>
     Private Sub PullUp()
         intPulldeg = (intReleaseAngleDeg + intDiveAngleDeg)
-        dblPullrad = (Math.PI / 180) * intPulldeg
+        dblPullrad = DTR * intPulldeg
         intPullX = CInt(Cos(dblPullrad) * intTurnRadius)
         intPullZ = CInt(Sin(dblPullrad) * intTurnRadius)
         intPosReleaseHeight = intIngressHeight + intPullZ
@@ -927,7 +927,7 @@ Partial Public Class cntTOSS
 
         intOA1ToTgt = CInt(Sqrt(((intAdjacent) ^ 2) + ((intTurnRadius) ^ 2))) 'Get the hypotensues value to get the length of the OA2 to the TP.
 
-        dblTurnRad = (Math.PI / 180) * intAngleOff 'Convert the degrees to radians
+        dblTurnRad = DTR * intAngleOff 'Convert the degrees to radians
         dblCorr = Sin(dblTurnRad) 'Get the sin of that radian value
         dblDiffrad = dblCorr * dblDiffrad 'multiply the correct degree radian against the x axis (CorrX)
 
