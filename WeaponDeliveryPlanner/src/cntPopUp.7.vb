@@ -146,10 +146,10 @@ Partial Public Class cntPopUp
         ' Overlay drawing follows the crop when clamping or pullback moved it away from the target.
         g.TranslateTransform((Y_loc - intOrig_Img_Left * fclsMain.FeetPerPixel) * decZoomFactor, ((fclsMain.CampH - X_loc) - intOrig_Img_Top * fclsMain.FeetPerPixel) * decZoomFactor)
 
-        Dim greenPen As New Pen(Color.Red)
+        Dim redPen As New Pen(Color.Red)
         Dim yellowPen As New Pen(Color.Yellow)
         Dim whitePen As New Pen(Color.White)
-        greenPen.DashStyle = Drawing2D.DashStyle.DashDot
+        redPen.DashStyle = Drawing2D.DashStyle.DashDot
         yellowPen.DashStyle = Drawing2D.DashStyle.DashDot
         whitePen.DashStyle = Drawing2D.DashStyle.Dot
 
@@ -367,7 +367,7 @@ Partial Public Class cntPopUp
         ' is displayed.
         picSatView.Image = bitImage
         g.Dispose()
-        greenPen.Dispose()
+        redPen.Dispose()
         yellowPen.Dispose()
         whitePen.Dispose()
         GreyPen.Dispose()
