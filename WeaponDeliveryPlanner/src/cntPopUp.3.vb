@@ -988,12 +988,12 @@ Partial Public Class cntPopUp
 
         Dim blnLookingRight As Boolean = True
 
-        Dim strHeading As String
-        Dim strRange As String
-        Dim strHeadingOffset As Single
+        Dim strOA1brg As String
+        Dim strOA1hdg As String
+        Dim sngOA1hdg As Single
         Dim intPullDownToExtraDist As Integer
         Dim dblOffsetAngleDeg As Single
-        Dim strElev As String
+        Dim strOA1rng As String
         Dim strPullDownElev As String
 
 
@@ -1039,15 +1039,15 @@ Partial Public Class cntPopUp
 
                     Case Is < 90
 
-                        strHeadingOffset = dblExtraHedDeg - dblOffsetAngleDeg
+                        sngOA1hdg = dblExtraHedDeg - dblOffsetAngleDeg
 
                     Case 90
 
-                        strHeadingOffset = dblExtraHedDeg - dblOffsetAngleDeg
+                        sngOA1hdg = dblExtraHedDeg - dblOffsetAngleDeg
 
                     Case Is > 90.0#
 
-                        strHeadingOffset = dblExtraHedDeg - dblOffsetAngleDeg
+                        sngOA1hdg = dblExtraHedDeg - dblOffsetAngleDeg
 
                 End Select
 
@@ -1057,31 +1057,31 @@ Partial Public Class cntPopUp
 
                 Case Is < 90
 
-                    strHeadingOffset = dblExtraHedDeg + dblOffsetAngleDeg
+                    sngOA1hdg = dblExtraHedDeg + dblOffsetAngleDeg
 
                 Case 90
 
-                    strHeadingOffset = dblExtraHedDeg + dblOffsetAngleDeg
+                    sngOA1hdg = dblExtraHedDeg + dblOffsetAngleDeg
 
                 Case Is > 90
 
-                    strHeadingOffset = dblExtraHedDeg + dblOffsetAngleDeg
+                    sngOA1hdg = dblExtraHedDeg + dblOffsetAngleDeg
 
             End Select
         End If
 
 
-        Select Case strHeadingOffset
+        Select Case sngOA1hdg
             Case Is < 0
-                strHeadingOffset = strHeadingOffset + 360
+                sngOA1hdg = sngOA1hdg + 360
             Case Is >= 360
-                strHeadingOffset = strHeadingOffset - 360
+                sngOA1hdg = sngOA1hdg - 360
         End Select
 
         'BRAA, find heading to target when the pilot is looking at target
         'so add 180 to the heading when looking at the target
         'OA1 - When the pilot is looking at the target
-        dblOA1toTGTbrg = strHeadingOffset + 180
+        dblOA1toTGTbrg = sngOA1hdg + 180
 
         Select Case dblOA1toTGTbrg
 
@@ -1099,16 +1099,16 @@ Partial Public Class cntPopUp
 
         intPDPtoTargetDist = Math.Sqrt(intExtraToTgt ^ 2 + intPDPtoExtraDist ^ 2)
 
-        strHeading = Format(dblOA1toTGTbrg, "##0.0")
-        strRange = Format(strHeadingOffset, "##0.0")
-        strElev = CStr(intPDPtoTargetDist)
+        strOA1brg = Format(dblOA1toTGTbrg, "##0.0")
+        strOA1hdg = Format(sngOA1hdg, "##0.0")
+        strOA1rng = CStr(intPDPtoTargetDist)
         strPullDownElev = CStr(intPullDownAlt)
 
         ' The OA1 outputs take the target bearing, the heading offset, the PDP-to-target distance
         ' and the pulldown altitude, in that order.
-        strVRP_OA1brg = strHeading
-        strVRP_OA1hdg = strRange
-        strVRP_OA1rng = strElev
+        strVRP_OA1brg = strOA1brg
+        strVRP_OA1hdg = strOA1hdg
+        strVRP_OA1rng = strOA1rng
         strVRP_OA1elv = strPullDownElev
 
         Dim strPullHeading1 As String = ""
@@ -1126,8 +1126,8 @@ Partial Public Class cntPopUp
 
         ElseIf chbOA2.CheckState = CheckState.Unchecked Then
 
-            strPullRng1 = strElev
-            strPullHeading1 = strHeading
+            strPullRng1 = strOA1rng
+            strPullHeading1 = strOA1brg
             strPullElev = CStr(intIngressAlt)
 
         End If
