@@ -229,32 +229,32 @@ Partial Public Class cntTOSS
             y7 = (dblTGT_Efeet) + Sin(VRP_OA2_rad) * (intVIP_OA2)
 
             'VIP Range and bearing from the Target (VIP to Tgt)
-            Dim VIPrngnmX, VIPrngnmY As Double
+            Dim VIPrangeX, VIPrangeY As Double
             Dim dblVIPnm, dblVIPHeadingDeg, dblVIPBearingDeg As Double
 
-            VIPrngnmX = dblJTac_Nfeet - dblTGT_Nfeet 'Note: in feet
-            VIPrngnmY = dblJTac_Efeet - dblTGT_Efeet 'Note: in feet
+            VIPrangeX = dblJTac_Nfeet - dblTGT_Nfeet 'Note: in feet
+            VIPrangeY = dblJTac_Efeet - dblTGT_Efeet 'Note: in feet
             ' The range is rounded to whole feet before the nautical mile value is taken from it.
             ' Example: offsets of 3000 and 4000 ft give 5000 ft.
-            strVIPrng = CInt(Sqrt((VIPrngnmX) ^ 2 + (VIPrngnmY) ^ 2)) 'Range in feet
+            strVIPrng = CInt(Sqrt((VIPrangeX) ^ 2 + (VIPrangeY) ^ 2)) 'Range in feet
             dblVIPnm = CDbl(strVIPrng) / NM_TO_FT 'Range in nm
 
 
             'If x and Y values aren't zero, then tg the bearing of the JTAC to PUP angel.
             'If they are  zero then simply give the JTAC to PUP angle as 180
-            If ((VIPrngnmX <> 0) And (VIPrngnmY <> 0)) Then
-                If (VIPrngnmY >= 0) Then
-                    If (VIPrngnmX >= 0) Then
+            If ((VIPrangeX <> 0) And (VIPrangeY <> 0)) Then
+                If (VIPrangeY >= 0) Then
+                    If (VIPrangeX >= 0) Then
                         ' Example: 3000 ft north and 3000 ft east give a heading of 45.
-                        dblVIPHeadingDeg = Atan(VIPrngnmY / VIPrngnmX) * RTD
+                        dblVIPHeadingDeg = Atan(VIPrangeY / VIPrangeX) * RTD
                     Else
-                        dblVIPHeadingDeg = 90 + Atan(Abs(VIPrngnmX) / VIPrngnmY) * RTD
+                        dblVIPHeadingDeg = 90 + Atan(Abs(VIPrangeX) / VIPrangeY) * RTD
                     End If
                 Else
-                    If (VIPrngnmX >= 0) Then
-                        dblVIPHeadingDeg = 270 + Atan(VIPrngnmX / VIPrngnmY) * RTD
+                    If (VIPrangeX >= 0) Then
+                        dblVIPHeadingDeg = 270 + Atan(VIPrangeX / VIPrangeY) * RTD
                     Else
-                        dblVIPHeadingDeg = 180 + Atan(Abs(VIPrngnmY) / Abs(VIPrngnmX)) * RTD
+                        dblVIPHeadingDeg = 180 + Atan(Abs(VIPrangeY) / Abs(VIPrangeX)) * RTD
                     End If
                 End If
             Else
