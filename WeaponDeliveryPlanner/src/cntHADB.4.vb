@@ -400,8 +400,8 @@ Partial Public Class cntHADB
             ' The result is in milliradians. A 3000 ft height over a 3000 ft range gives 0.785
             ' rad; minus a 30 degree dive (0.524 rad) that leaves 262, which gives NO. If the
             ' conversion fails, the empty Catch leaves the label showing the previous result.
-            Dim deg As Integer = (Math.Atan(intReleaseHeight / intBombRange) - dblDiveAngleRad) * 1000
-            If deg >= 260 Then
+            Dim intSightDepression As Integer = (Math.Atan(intReleaseHeight / intBombRange) - dblDiveAngleRad) * 1000
+            If intSightDepression >= 260 Then
                 lblTargetHUDval.Text = "NO"
                 lblTargetHUDval.BackColor = Color.Red
             Else
