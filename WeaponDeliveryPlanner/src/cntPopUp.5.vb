@@ -327,27 +327,27 @@ Partial Public Class cntPopUp
         TargetElv = fclsMain.GetTerrainHeight(decOrig_TGT.Y, decOrig_TGT.X)
         ChangeIngressHeight()
 
-        Dim sng As Double
+        Dim dblZ As Double
         If IsNumeric(decOrig_TGT.Z) = True Then
-            sng = decOrig_TGT.Z
+            dblZ = decOrig_TGT.Z
         Else
-            sng = 0.0
+            dblZ = 0.0
         End If
 
         ' The elevation is shown as an unsigned whole number. For example, Z = -1234.6 gives
         ' "1235". Math.Round rounds halves to even, so 2.5 gives 2.
-        strTGTdeg_NE(2) = Math.Abs(System.Math.Round(sng, 0))
+        strTGTdeg_NE(2) = Math.Abs(System.Math.Round(dblZ, 0))
 
         strIP_STPT_deg = objC.FeetToCoordsBoth(decOrig_IP.Y, decOrig_IP.X)
         strIPdeg_NE(0) = objC.GetNorthDeg(strIP_STPT_deg)
         strIPdeg_NE(1) = objC.GetEastDeg(strIP_STPT_deg)
 
         If IsNumeric(decOrig_IP.Z) = True Then
-            sng = decOrig_IP.Z
+            dblZ = decOrig_IP.Z
         Else
-            sng = 0.0
+            dblZ = 0.0
         End If
-        strIPdeg_NE(2) = Math.Abs(System.Math.Round(sng, 0))
+        strIPdeg_NE(2) = Math.Abs(System.Math.Round(dblZ, 0))
 
         lblTGT_N.Text = strTGTdeg_NE(0)
         lblTGT_E.Text = strTGTdeg_NE(1)
