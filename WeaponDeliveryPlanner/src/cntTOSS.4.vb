@@ -393,44 +393,45 @@ Partial Public Class cntTOSS
 
         Dim numChangeN As Double = CDbl(EndN) - CDbl(BeginN)
         Dim numChangeE As Double = CDbl(EndE) - CDbl(BeginE)
-        Dim blnN As Boolean
-        Dim blnE As Boolean
+        Dim blnNegN As Boolean
+        Dim blnNegE As Boolean
 
         If numChangeN > 0 Then
-            blnN = False
-        Else : blnN = True
+            blnNegN = False
+        Else : blnNegN = True
         End If
         If numChangeE > 0 Then
-            blnE = False
-        Else : blnE = True
+            blnNegE = False
+        Else : blnNegE = True
         End If
 
         Dim radBrg As Double
         Dim numBrg As Double
 
-        ' blnN and blnE are True when the change is zero or negative. South-west adds 180 degrees,
-        ' south-east 90 and north-west 270, giving the range 0 to 2 pi. For example, dN = -1 and
-        ' dE = 1 gives 90 + 45 = 135 degrees. Due north (dE = 0, dN > 0) falls in the north-west
-        ' branch and returns 2 pi rather than 0. Identical points give Atan(0/0), which is NaN.
-        If blnN = True Then
-            If blnE = True Then
+        ' blnNegN and blnNegE are True when the change is zero or negative. South-west adds 180
+        ' degrees, south-east 90 and north-west 270, giving the range 0 to 2 pi. For example, dN =
+        ' -1 and dE = 1 gives 90 + 45 = 135 degrees. Due north (dE = 0, dN > 0) falls in the
+        ' north-west branch and returns 2 pi rather than 0. Identical points give Atan(0/0), which
+        ' is NaN.
+        If blnNegN = True Then
+            If blnNegE = True Then
                 radBrg = Math.Atan(Math.Abs((numChangeE)) / Math.Abs((numChangeN)))
                 numBrg = radBrg * C.RTD
                 numBrg = 180 + numBrg
                 radBrg = numBrg * C.DTR
-            ElseIf blnE = False Then
+            ElseIf blnNegE = False Then
                 radBrg = Math.Atan(Math.Abs(numChangeN / numChangeE))
                 numBrg = radBrg * C.RTD
                 numBrg = 90 + numBrg
                 radBrg = numBrg * C.DTR
             End If
-        ElseIf blnN = False Then
-            If blnE = True Then
+        ElseIf blnNegN = False Then
+            If blnNegE = True Then
                 radBrg = Math.Atan(Math.Abs((numChangeN / numChangeE)))
                 numBrg = radBrg * C.RTD
                 numBrg = 270 + numBrg
                 radBrg = numBrg * C.DTR
-            ElseIf blnE = False Then
+            ElseIf blnNegE = False Then
                 ' North-east quadrant: Atan(dE/dN) is already the compass angle, so no offset is
                 ' added. For example, dN = 1 and dE = 1 gives pi/4.
                 radBrg = Math.Atan(Math.Abs((numChangeE / numChangeN)))
