@@ -130,7 +130,7 @@ Partial Public Class cntTOSS
         Dim p2 As Pen
         Dim p3 As Pen
 
-        Dim puRect As System.Drawing.Point
+        Dim ptOA2 As System.Drawing.Point
         Dim gREFpntMAP As Point
 
         Dim i As Int32
@@ -145,8 +145,8 @@ Partial Public Class cntTOSS
         Dim delta_Ntext As Int32
 
         Dim ptCoor As Point
-        Dim ptRad As Point
-        Dim ptRecStart As Point
+        Dim ptVRP As Point
+        Dim ptPUP As Point
         Dim ptInit As Point
 
         Dim IPRng, VRPRng As Integer
@@ -165,7 +165,7 @@ Partial Public Class cntTOSS
 
         Dim radPXls As Integer
 
-        Dim ptRecStartR As System.Drawing.Point
+        Dim ptOA1 As System.Drawing.Point
 
         Dim Radius As Integer
 
@@ -195,31 +195,31 @@ Partial Public Class cntTOSS
         ptInit.X = CInt(decOrig_IP.X)
         ptInit.Y = CInt(decOrig_IP.Y)
 
-        ptRad.X = CInt(dblVRP.X)
-        ptRad.Y = CInt(dblVRP.Y)
+        ptVRP.X = CInt(dblVRP.X)
+        ptVRP.Y = CInt(dblVRP.Y)
 
-        ptRecStart.X = CInt(dblPUP.X)
-        ptRecStart.Y = CInt(dblPUP.Y)
+        ptPUP.X = CInt(dblPUP.X)
+        ptPUP.Y = CInt(dblPUP.Y)
 
-        ptRecStartR.X = CInt(dblOA1.X)
-        ptRecStartR.Y = CInt(dblOA1.Y)
+        ptOA1.X = CInt(dblOA1.X)
+        ptOA1.Y = CInt(dblOA1.Y)
 
-        puRect.X = CInt(dblOA2.X)
-        puRect.Y = CInt(dblOA2.Y)
+        ptOA2.X = CInt(dblOA2.X)
+        ptOA2.Y = CInt(dblOA2.Y)
 
         If ptCoor.X <> 0 Then gREFpntMAP = ScalePointToMap(mtop, mleft, ptCoor.Y, ptCoor.X, mZoom)
 
         Dim ptInitMap As Point
-        Dim ptRadMap As Point
-        Dim ptRecStartMap As Point
-        Dim ptRecStartRMap As Point
-        Dim ptRecStartRMap180 As Point
+        Dim ptVRPMap As Point
+        Dim ptPUPMap As Point
+        Dim ptOA1Map As Point
+        Dim ptOA2Map As Point
 
         ptInitMap = ScalePointToMap(mtop, mleft, ptInit.Y, ptInit.X, mZoom)
-        ptRadMap = ScalePointToMap(mtop, mleft, ptRad.Y, ptRad.X, mZoom)
-        ptRecStartMap = ScalePointToMap(mtop, mleft, ptRecStart.Y, ptRecStart.X, mZoom)
-        ptRecStartRMap = ScalePointToMap(mtop, mleft, ptRecStartR.Y, ptRecStartR.X, mZoom)
-        ptRecStartRMap180 = ScalePointToMap(mtop, mleft, puRect.Y, puRect.X, mZoom)
+        ptVRPMap = ScalePointToMap(mtop, mleft, ptVRP.Y, ptVRP.X, mZoom)
+        ptPUPMap = ScalePointToMap(mtop, mleft, ptPUP.Y, ptPUP.X, mZoom)
+        ptOA1Map = ScalePointToMap(mtop, mleft, ptOA1.Y, ptOA1.X, mZoom)
+        ptOA2Map = ScalePointToMap(mtop, mleft, ptOA2.Y, ptOA2.X, mZoom)
 
         'bestimmen des im TOSS fensters angezeigten kartenauschnittes
         'der TOSS Fenster zeigt immer +/- 2,5 NM von TGT
@@ -433,40 +433,40 @@ Partial Public Class cntTOSS
             lblVRP.Text = ""
 
             ' Draw the Lines
-            g.DrawLine(ppt_pen, ptInitMap.X, ptInitMap.Y, ptRecStartRMap.X, ptRecStartRMap.Y)
-            g.DrawLine(ppt_pen, ptRecStartRMap.X, ptRecStartRMap.Y, ptRecStartRMap180.X, ptRecStartRMap180.Y)
-            g.DrawLine(ppt_pen, ptRecStartRMap180.X, ptRecStartRMap180.Y, ptRecStartMap.X, ptRecStartMap.Y)
-            g.DrawLine(ppt_pen, ptRecStartMap.X, ptRecStartMap.Y, gREFpntMAP.X, gREFpntMAP.Y)
+            g.DrawLine(ppt_pen, ptInitMap.X, ptInitMap.Y, ptOA1Map.X, ptOA1Map.Y)
+            g.DrawLine(ppt_pen, ptOA1Map.X, ptOA1Map.Y, ptOA2Map.X, ptOA2Map.Y)
+            g.DrawLine(ppt_pen, ptOA2Map.X, ptOA2Map.Y, ptPUPMap.X, ptPUPMap.Y)
+            g.DrawLine(ppt_pen, ptPUPMap.X, ptPUPMap.Y, gREFpntMAP.X, gREFpntMAP.Y)
 
             'Draw Points
             g.DrawRectangle(Pens.LightBlue, halfSize - 7, halfSize - 7, 14, 14)
             g.DrawRectangle(Pens.Red, halfSize - 9, halfSize - 9, 18, 18)
             g.DrawEllipse(Pens.DodgerBlue, ptInitMap.X - 10, ptInitMap.Y - 10, 20, 20)
-            g.DrawEllipse(Pens.Magenta, ptRecStartMap.X - 10, ptRecStartMap.Y - 10, 20, 20)
+            g.DrawEllipse(Pens.Magenta, ptPUPMap.X - 10, ptPUPMap.Y - 10, 20, 20)
 
             ' VRP Angles
-            g.DrawPie(Pens.Lime, ptRecStartRMap.X - 22, ptRecStartRMap.Y - 38, 45, 45, 67, 45)
-            g.DrawPie(Pens.Lime, ptRecStartRMap180.X - 22, ptRecStartRMap180.Y - 38, 45, 45, 67, 45)
+            g.DrawPie(Pens.Lime, ptOA1Map.X - 22, ptOA1Map.Y - 38, 45, 45, 67, 45)
+            g.DrawPie(Pens.Lime, ptOA2Map.X - 22, ptOA2Map.Y - 38, 45, 45, 67, 45)
 
         ElseIf Not blnRef Then
 
             lblVRP.Text = "VRP"
             lblVRP.ForeColor = Color.DodgerBlue
 
-            g.DrawLine(ppt_pen, ptRadMap.X, ptRadMap.Y, ptRecStartRMap.X, ptRecStartRMap.Y)
-            g.DrawLine(ppt_pen, ptRecStartRMap.X, ptRecStartRMap.Y, ptRecStartRMap180.X, ptRecStartRMap180.Y)
-            g.DrawLine(ppt_pen, ptRecStartRMap180.X, ptRecStartRMap180.Y, ptRecStartMap.X, ptRecStartMap.Y)
-            g.DrawLine(ppt_pen, ptRecStartMap.X, ptRecStartMap.Y, gREFpntMAP.X, gREFpntMAP.Y)
+            g.DrawLine(ppt_pen, ptVRPMap.X, ptVRPMap.Y, ptOA1Map.X, ptOA1Map.Y)
+            g.DrawLine(ppt_pen, ptOA1Map.X, ptOA1Map.Y, ptOA2Map.X, ptOA2Map.Y)
+            g.DrawLine(ppt_pen, ptOA2Map.X, ptOA2Map.Y, ptPUPMap.X, ptPUPMap.Y)
+            g.DrawLine(ppt_pen, ptPUPMap.X, ptPUPMap.Y, gREFpntMAP.X, gREFpntMAP.Y)
 
             'Draw Points
             g.DrawRectangle(Pens.LightBlue, halfSize - 7, halfSize - 7, 14, 14)
             g.DrawRectangle(Pens.Red, halfSize - 9, halfSize - 9, 18, 18)
-            g.DrawEllipse(Pens.DodgerBlue, ptRadMap.X - 10, ptRadMap.Y - 10, 20, 20)
-            g.DrawEllipse(Pens.Magenta, ptRecStartMap.X - 10, ptRecStartMap.Y - 10, 20, 20)
+            g.DrawEllipse(Pens.DodgerBlue, ptVRPMap.X - 10, ptVRPMap.Y - 10, 20, 20)
+            g.DrawEllipse(Pens.Magenta, ptPUPMap.X - 10, ptPUPMap.Y - 10, 20, 20)
 
             ' VRP Angles
-            g.DrawPie(Pens.Lime, ptRecStartRMap.X - 22, ptRecStartRMap.Y - 38, 45, 45, 67, 45)
-            g.DrawPie(Pens.Lime, ptRecStartRMap180.X - 22, ptRecStartRMap180.Y - 38, 45, 45, 67, 45)
+            g.DrawPie(Pens.Lime, ptOA1Map.X - 22, ptOA1Map.Y - 38, 45, 45, 67, 45)
+            g.DrawPie(Pens.Lime, ptOA2Map.X - 22, ptOA2Map.Y - 38, 45, 45, 67, 45)
 
         End If
 
