@@ -142,7 +142,7 @@ Partial Public Class cntTOSS
         Dim an As Int32
         Dim an_new As Int32
 
-        Dim delta_Ntext As Int32
+        Dim intWPNextAction As Int32
 
         Dim ptCoor As Point
         Dim ptVRP As Point
@@ -156,8 +156,8 @@ Partial Public Class cntTOSS
         Dim ppt_pen As Pen
         Dim ppt_pos As Point
         Dim ppt_start As Point
-        Dim dummyX As Integer
-        Dim dummyY As Integer
+        Dim PPTX As Integer
+        Dim PPTY As Integer
 
         Dim font As Font
 
@@ -295,13 +295,13 @@ Partial Public Class cntTOSS
                 FalY = CInt(fclsMain.tblCampSTPT(an).FalconY)
                 an_new = fclsMain.tblCampSTPT(an).Action
                 'SET ACTION-NUMBER FOR NEXT STPT (NEEDED TO FIND IP)
-                delta_Ntext = fclsMain.tblCampSTPT(an + 1).Action
+                intWPNextAction = fclsMain.tblCampSTPT(an + 1).Action
             Else
                 FalX = CInt(fclsMain.tblMissionSTPT(an).FalconX)
                 FalY = CInt(fclsMain.tblMissionSTPT(an).FalconY)
                 an_new = fclsMain.tblMissionSTPT(an).Action
                 'SET ACTION-NUMBER FOR NEXT STPT (NEEDED TO FIND IP)
-                delta_Ntext = fclsMain.tblMissionSTPT(an + 1).Action
+                intWPNextAction = fclsMain.tblMissionSTPT(an + 1).Action
             End If
 
             If FalX = 0 And FalY = 0 Then Exit Do
@@ -314,7 +314,7 @@ Partial Public Class cntTOSS
             Else
                 'FOR ALL OTHER STPTs
                 If blnIP = False Then
-                    If delta_Ntext = 14 Or delta_Ntext = 15 Or delta_Ntext = 17 Or delta_Ntext = 18 Then
+                    If intWPNextAction = 14 Or intWPNextAction = 15 Or intWPNextAction = 17 Or intWPNextAction = 18 Then
                         g.DrawRectangle(ppt_pen, pxy.X - 8, pxy.Y - 8, 16, 16)
                         blnIP = True
                     Else
@@ -364,15 +364,15 @@ Partial Public Class cntTOSS
         Do Until an = 15
 
             If blnCampTE Then
-                dummyX = CInt(fclsMain.tblCampPPT(an).FalconX)
-                dummyY = CInt(fclsMain.tblCampPPT(an).FalconY)
+                PPTX = CInt(fclsMain.tblCampPPT(an).FalconX)
+                PPTY = CInt(fclsMain.tblCampPPT(an).FalconY)
             Else
-                dummyX = CInt(fclsMain.tblMissionPPT(an).FalconX)
-                dummyY = CInt(fclsMain.tblMissionPPT(an).FalconY)
+                PPTX = CInt(fclsMain.tblMissionPPT(an).FalconX)
+                PPTY = CInt(fclsMain.tblMissionPPT(an).FalconY)
             End If
 
-            If Not (dummyX = 0 And dummyY = 0) Then
-                ppt_pos = ScalePointToMap(mtop, mleft, dummyY, dummyX, mZoom)
+            If Not (PPTX = 0 And PPTY = 0) Then
+                ppt_pos = ScalePointToMap(mtop, mleft, PPTY, PPTX, mZoom)
                 'PLAN + SPAR RANGE
 
                 If blnCampTE Then
