@@ -544,26 +544,26 @@ the1:
         'MAIN STPT
         Dim StpX As Integer
         Dim StpY As Integer
-        Dim dblType As Integer
-        Dim dblTypenext As Integer
-        Dim dblTypeprev As Integer
+        Dim intWPMissionAction As Integer
+        Dim intWPNextAction As Integer
+        Dim intWPPrevAction As Integer
         ' Walks the steerpoints from index 1 and reads one entry ahead, so index 24 is read as the
         ' next action. The loop stops at the first entry with both coordinates zero. Labels are
         ' drawn one-based.
         While i <> 24
 
-            dblTypeprev = dblType
+            intWPPrevAction = intWPMissionAction
             Dim sEnd As New Point
             If blnCampTE Then
                 StpX = fclsMain.tblCampSTPT(i).FalconX
                 StpY = fclsMain.tblCampSTPT(i).FalconY
-                dblType = fclsMain.tblCampSTPT(i).Action
-                dblTypenext = fclsMain.tblCampSTPT(i + 1).Action
+                intWPMissionAction = fclsMain.tblCampSTPT(i).Action
+                intWPNextAction = fclsMain.tblCampSTPT(i + 1).Action
             Else
                 StpX = fclsMain.tblMissionSTPT(i).FalconX
                 StpY = fclsMain.tblMissionSTPT(i).FalconY
-                dblType = fclsMain.tblMissionSTPT(i).Action
-                dblTypenext = fclsMain.tblMissionSTPT(i + 1).Action
+                intWPMissionAction = fclsMain.tblMissionSTPT(i).Action
+                intWPNextAction = fclsMain.tblMissionSTPT(i + 1).Action
             End If
             If StpX = 0 And StpY = 0 Then
                 Exit While
@@ -576,7 +576,7 @@ the1:
             ElseIf Not blnIP Then
                 ' A steerpoint whose next action is 14, 15, 17 or 18 is drawn as a square. blnIP
                 ' then stays set, so only the first such point gets a square.
-                If dblTypenext = 14 Or dblTypenext = 15 Or dblTypenext = 17 Or dblTypenext = 18 Then
+                If intWPNextAction = 14 Or intWPNextAction = 15 Or intWPNextAction = 17 Or intWPNextAction = 18 Then
                     g.DrawRectangle(MarkerPenSTPT, sEnd.X - 8, sEnd.Y - 8, 16, 16)
                     blnIP = True
                 Else
@@ -588,13 +588,13 @@ the1:
             Dim f As Font
             f = New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 10, FontStyle.Regular)
             If fclsMain.chbWhiteMap.CheckState = CheckState.Checked Then
-                If dblType = 7 Then
+                If intWPMissionAction = 7 Then
                     g.DrawString(i + 1, f, Brushes.Black, sEnd.X - 10, sEnd.Y + 8)
                 Else
                     g.DrawString(i + 1, f, Brushes.Black, sEnd.X + 5, sEnd.Y + 5)
                 End If
             Else
-                If dblType = 7 Then
+                If intWPMissionAction = 7 Then
                     g.DrawString(i + 1, f, Brushes.White, sEnd.X - 10, sEnd.Y + 8)
                 Else
                     g.DrawString(i + 1, f, Brushes.White, sEnd.X + 5, sEnd.Y + 5)
@@ -606,7 +606,7 @@ the1:
             ' previous point are nonzero. This skips the first point, whose sStart is still (0,0).
             If Not sStart.X = 0 And Not sStart.Y = 0 Then
                 ' No segment is drawn between two consecutive action-7 points.
-                If Not (dblType = 7 And dblTypeprev = 7) Then
+                If Not (intWPMissionAction = 7 And intWPPrevAction = 7) Then
                     g.DrawLine(MarkerPenSTPT, sStart.X, sStart.Y, sEnd.X, sEnd.Y)
                 End If
             End If
