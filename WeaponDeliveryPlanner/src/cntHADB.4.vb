@@ -193,10 +193,7 @@ Partial Public Class cntHADB
 
         dblTurnRad = C.DTR * intAngleOff
 
-        Dim intTemp As Double
-        intTemp = Math.Sin(dblTurnRad)
-
-        dblDiffrad = intTemp * dblDiffrad
+        dblDiffrad = Math.Sin(dblTurnRad) * dblDiffrad
 
         dblDiffDeg = Math.Abs(dblDiffrad * 180 / Math.PI)
 

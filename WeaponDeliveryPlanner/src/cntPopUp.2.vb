@@ -531,12 +531,10 @@ Partial Public Class cntPopUp
     ''' This only redraws the map. The plan is not recomputed.
     ''' </summary>
     Private Sub chbShowPPT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbShowPPT.Click
-        Dim blnMove As Boolean = False
-        Draw(blnMove)
+        Draw(False)
     End Sub
     Private Sub chbShowPPTNr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbShowPPTNr.Click
-        Dim blnMove As Boolean = False
-        Draw(blnMove)
+        Draw(False)
     End Sub
 
     Public Sub SetVersion(ByVal Version As Boolean)
@@ -594,8 +592,7 @@ Partial Public Class cntPopUp
             End If
             SaveNavOffsets()
             DTC()
-            Dim blnMove As Boolean = False
-            Draw(blnMove)
+            Draw(False)
             GC.Collect()
         End If
     End Sub
@@ -620,8 +617,7 @@ Partial Public Class cntPopUp
                         pnlProfile.Visible = True
                         pnlDEDData.Visible = False
                         trbHeading.Select()
-                        Dim blnMove As Boolean = False
-                        Draw(blnMove)
+                        Draw(False)
                     Case Else
                 End Select
             Case Is = "Profile"
