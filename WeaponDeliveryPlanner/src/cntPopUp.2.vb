@@ -602,14 +602,14 @@ Partial Public Class cntPopUp
     ''' Selections changes nothing. Any other value of strSelections shows the Selections panel.
     ''' </summary>
     Private Sub Selections()
-        Dim blnTemp As Boolean = True
+        Dim blnLeftClick As Boolean = True
         Me.Cursor = Cursors.WaitCursor
         Select Case strSelections
             Case Is = "Selections"
                 Select Case blnMouseClick
-                    ' This case matches when blnMouseClick equals blnTemp (True), meaning a left
-                    ' click.
-                    Case blnTemp
+                    ' This case matches when blnMouseClick equals blnLeftClick (True), meaning a
+                    ' left click.
+                    Case blnLeftClick
                         pnlSelections_Up.Visible = False
                         pnlSelections_Middle.Visible = True
                         pnlSelections_Down.Visible = False
@@ -622,7 +622,7 @@ Partial Public Class cntPopUp
                 End Select
             Case Is = "Profile"
                 Select Case blnMouseClick
-                    Case Is = blnTemp
+                    Case Is = blnLeftClick
                         pnlSelections_Up.Visible = False
                         pnlSelections_Middle.Visible = False
                         pnlSelections_Down.Visible = True
@@ -641,7 +641,7 @@ Partial Public Class cntPopUp
                 End Select
             Case Is = "DED Data"
                 Select Case blnMouseClick
-                    Case Is = blnTemp
+                    Case Is = blnLeftClick
                     Case Else
                         pnlSelections_Up.Visible = False
                         pnlSelections_Middle.Visible = True
