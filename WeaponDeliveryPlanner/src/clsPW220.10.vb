@@ -11,7 +11,7 @@ Partial Public Class clsPW220
     ''' an altitude below 0 or above 50000 ft, or a weight that rounds below 18000 lb.
     ''' </summary>
     Public Function ABFuelIndex(ByVal GrossWeight As Integer, ByVal CruiseAlt As Integer) As Double
-        'Fuel Index Algorithm V1 PR#1103 contains Table 6 data (Page 300 of original NATOPS document)
+        'Fuel Index Algorithm: Table 6 data (Page 300 of original NATOPS document)
 
         Dim TempFuelIndex As Double 'Interpolated Fuel Consumption (pounds/nautical mile)
         ' Fraction of the way through the current 5000 ft altitude band, always strictly between 0
