@@ -161,15 +161,15 @@ Partial Public Class cntDataCard
                     ' Only class entries whose classInfo_(3) equals 1 are listed.
                     If FclsMain.classTableEntries(Vehicle).vuClassData.classInfo_(3) = 1 Then
                         VehName = FclsMain.GetBatVehName(Vehicle)
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         ' This is a linear check for a duplicate, so each vehicle name appears
                         ' once however many units share it.
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             ' The array grows by one slot per new name, and ReDim Preserve copies
                             ' the array each time.
                             If vNameL.Length = 0 Then
@@ -221,13 +221,13 @@ Partial Public Class cntDataCard
                     ' Only entries whose classInfo_(3) equals 8 are listed.
                     If cinf = 8 Then
 
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             If vNameL.Length = 0 Then
                                 ReDim Preserve vNameL(0)
                             Else
@@ -271,13 +271,13 @@ Partial Public Class cntDataCard
                     ' Only entries whose classInfo_(3) equals 9 are listed.
                     If cinf = 9 Then
 
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             If vNameL.Length = 0 Then
                                 ReDim Preserve vNameL(0)
                             Else
@@ -321,13 +321,13 @@ Partial Public Class cntDataCard
                     ' Only entries whose classInfo_(3) is 3 or 6 are listed.
                     If cinf = 3 Or cinf = 6 Then
 
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             If vNameL.Length = 0 Then
                                 ReDim Preserve vNameL(0)
                             Else
@@ -372,13 +372,13 @@ Partial Public Class cntDataCard
                     ' Only entries whose classInfo_(3) is 5, 7, 10, 11 or 13 are listed.
                     If cinf = 5 Or cinf = 7 Or cinf = 10 Or cinf = 11 Or cinf = 13 Or cinf = 13 Then
 
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             If vNameL.Length = 0 Then
                                 ReDim Preserve vNameL(0)
                             Else
@@ -422,13 +422,13 @@ Partial Public Class cntDataCard
 
                     ' Only entries whose classInfo_(3) is 4, 12 or 14 are listed.
                     If cinf = 4 Or cinf = 12 Or cinf = 14 Then
-                        Dim bExistL As Boolean = True
+                        Dim bNewName As Boolean = True
                         For k = 0 To vNameL.Length - 1
                             If vNameL(k) = VehName Then
-                                bExistL = False
+                                bNewName = False
                             End If
                         Next
-                        If bExistL = True Then
+                        If bNewName = True Then
                             If vNameL.Length = 0 Then
                                 ReDim Preserve vNameL(0)
                             Else
