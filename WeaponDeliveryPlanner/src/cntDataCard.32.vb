@@ -425,18 +425,18 @@ Partial Public Class cntDataCard
         Dim dy As Integer
         Dim vx As Double
         Dim vy As Double
-        Dim Mad As Integer
+        Dim MapScale As Integer
 
         If fclsMain.blnLargeThr = True Then
-            Mad = 1
+            MapScale = 1
         Else
-            Mad = 2
+            MapScale = 2
         End If
 
         ' Converts the flight plan centre from feet to map units and flips Y against GameWorldH.
-        ' Mad doubles the scale when the theatre is not the large one.
-        MC.X = (LocalC.X * Mad) / Phyc.KM_TO_FT
-        MC.Y = fclsMain.GameWorldH - (LocalC.Y * Mad) / Phyc.KM_TO_FT
+        ' MapScale doubles the scale when the theatre is not the large one.
+        MC.X = (LocalC.X * MapScale) / Phyc.KM_TO_FT
+        MC.Y = fclsMain.GameWorldH - (LocalC.Y * MapScale) / Phyc.KM_TO_FT
 
         'Use real Global Center
         P1 = fclsMain.FindFlightPoints(fclsMain.SelFlightNr, True)
