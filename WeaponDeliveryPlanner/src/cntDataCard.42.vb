@@ -460,7 +460,7 @@ Partial Public Class cntDataCard
         txtBrfIntel9.Text = ""
 
         'Enemy Ground Threats
-        Intel = GndThreads(fclsMain.SelTeam)
+        Intel = GndThreats(fclsMain.SelTeam)
         If Intel <> "" Then
             txtBrfIntel1.Text = "Ground threats: " + Intel
         Else
@@ -468,7 +468,7 @@ Partial Public Class cntDataCard
         End If
 
         'Enemy Air Threats
-        Intel = AirThreads(fclsMain.SelTeam)
+        Intel = AirThreats(fclsMain.SelTeam)
         Dim result() As String = Split(Intel, ",")
         ' More than seven comma-separated air threats are split over two lines. With 8 items,
         ' items 0 to 3 go on the first line and 4 to 7 on the second, each followed by a comma and
@@ -502,7 +502,7 @@ Partial Public Class cntDataCard
 
 
         'Enemy Air Threats (by type)
-        Dim FftrBmb As String = AirFighterBomberThreads(fclsMain.SelTeam)
+        Dim FftrBmb As String = AirFighterBomberThreats(fclsMain.SelTeam)
         ' Each later category takes the first empty box, but its last choice is fixed and
         ' overwrites that box when all earlier ones are full: fighter bombers go no further than
         ' box 4, bombers box 5, support box 6, helicopters box 7. Boxes 8 and 9 are never filled
@@ -518,7 +518,7 @@ Partial Public Class cntDataCard
                 txtBrfIntel4.Text = "Fighter Bomber: " + FftrBmb
             End If
         End If
-        Dim Bmbr As String = AirBomberThreads(fclsMain.SelTeam)
+        Dim Bmbr As String = AirBomberThreats(fclsMain.SelTeam)
         If Not Bmbr = "" Then
             If txtBrfIntel1.Text = "" Then
                 txtBrfIntel1.Text = "Bombers: " + Bmbr
@@ -532,7 +532,7 @@ Partial Public Class cntDataCard
                 txtBrfIntel5.Text = "Bombers: " + Bmbr
             End If
         End If
-        Dim Suprt As String = AirSupportThreads(fclsMain.SelTeam)
+        Dim Suprt As String = AirSupportThreats(fclsMain.SelTeam)
         If Not Suprt = "" Then
             If txtBrfIntel1.Text = "" Then
                 txtBrfIntel1.Text = "Support: " + Suprt
@@ -549,7 +549,7 @@ Partial Public Class cntDataCard
             End If
         End If
 
-        Dim Heli As String = AirHeloThreads(fclsMain.SelTeam)
+        Dim Heli As String = AirHeloThreats(fclsMain.SelTeam)
         If Not Heli = "" Then
             If txtBrfIntel1.Text = "" Then
                 txtBrfIntel1.Text = "Heli: " + Heli

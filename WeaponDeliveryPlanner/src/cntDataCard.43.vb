@@ -138,7 +138,7 @@ Partial Public Class cntDataCard
         Return i
     End Function
 
-    Private Function GndThreads(ByVal Team As Integer) As String
+    Private Function GndThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim VehName As String, Vehicle As Integer
@@ -199,7 +199,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function AirThreads(ByVal Team As Integer) As String
+    Private Function AirThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim Vehicle As Integer
@@ -253,7 +253,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function AirFighterBomberThreads(ByVal Team As Integer) As String
+    Private Function AirFighterBomberThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim Vehicle As Integer
@@ -303,7 +303,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function AirBomberThreads(ByVal Team As Integer) As String
+    Private Function AirBomberThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim Vehicle As Integer
@@ -353,7 +353,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function AirSupportThreads(ByVal Team As Integer) As String
+    Private Function AirSupportThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim Vehicle As Integer
@@ -404,7 +404,7 @@ Partial Public Class cntDataCard
         Return Str
     End Function
 
-    Private Function AirHeloThreads(ByVal Team As Integer) As String
+    Private Function AirHeloThreats(ByVal Team As Integer) As String
         Dim Str As String = ""
         Dim s As String
         Dim Vehicle As Integer
