@@ -52,9 +52,9 @@ Partial Public Class cntDataCard
         Dim Base As Single = Math.Abs(tblWeather(WT).CumulusLayer)
         If Base = 0 Then
             Select Case WT
-                Case 0 : Base = 8000
-                Case 1 : Base = 5000
-                Case 2 : Base = 2500
+                Case eWthr.eCLR_CAVOK : Base = 8000
+                Case eWthr.eSCT : Base = 5000
+                Case eWthr.eBKN : Base = 2500
                 Case Else : Base = 1000
             End Select
         End If
@@ -100,7 +100,7 @@ Partial Public Class cntDataCard
     Private Function CreateCloud(ByVal WT As Integer, ByVal CloudHeight As Integer, ByVal Cell As Point) As String
         Dim Density As Integer = fclsMain.CumulusDensity(Cell.X, Cell.Y)
         Dim Cover As String
-        If WT <= 1 Then Return "CAVOK "
+        If WT <= fclsMain.CONDITIONS.SUNNY Then Return "CAVOK "
         If Density <= 2 Then
             Cover = "FEW"
         ElseIf Density <= 6 Then
@@ -145,7 +145,7 @@ Partial Public Class cntDataCard
 
     Private Function Precipitation(ByVal WT As Integer, ByVal Temp As Integer, ByVal Cell As Point) As String
         If fclsMain.HasShowerCumulus(Cell.X, Cell.Y) <> 0 Then Return "SH" & RainOrSnow(Temp) & " "
-        If WT >= 4 Then Return RainOrSnow(Temp) & " "
+        If WT >= fclsMain.CONDITIONS.INCLEMENT Then Return RainOrSnow(Temp) & " "
         Return ""
     End Function
 
@@ -176,9 +176,9 @@ Partial Public Class cntDataCard
     ''' </summary>
     Public Function GetDPOld(ByVal WT As Integer, ByVal Temp As Integer) As Integer
         Select Case WT
-            Case 0 : Return Temp - 8
-            Case 1 : Return Temp - 5
-            Case 2 : Return Temp - 3
+            Case eWthr.eCLR_CAVOK : Return Temp - 8
+            Case eWthr.eSCT : Return Temp - 5
+            Case eWthr.eBKN : Return Temp - 3
             Case Else : Return Temp - 1
         End Select
     End Function
@@ -202,7 +202,7 @@ Partial Public Class cntDataCard
             Dim ShiftTime As Long = BasicWeather.ShiftTime(i)
             If ShiftTime > Time And ShiftTime <= CLng(Time) + 2 * L.CampaignHours Then
                 Dim NewWT As Integer = CInt(BasicWeather.ShiftType(i)) - 1
-                If NewWT >= 0 And NewWT <= 3 And NewWT <> TrendWT Then
+                If NewWT >= eWthr.eCLR_CAVOK And NewWT <= eWthr.eOVC And NewWT <> TrendWT Then
                     TrendWT = NewWT
                     Return "BECMG " & TafTime(CUInt(ShiftTime)) & "/" & TafTime(CUInt(ShiftTime + L.CampaignHours)) & " " & CreateCloudOld(NewWT, GetCumulusHeightOld(NewWT, Pt))
                 End If
