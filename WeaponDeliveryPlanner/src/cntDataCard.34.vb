@@ -377,7 +377,7 @@ Partial Public Class cntDataCard
         ' Example: 60762 ft over 120000 ms is 120 s, and 10 nm / 120 s * 3600 gives 300 kt.
         Time = EndTime - StartTime
         '16.06.2007 rounding struggles
-        Time = CUInt(Time / 1000)
+        Time = CUInt(Time / L.CampaignSeconds)
         If Time = 0 Then
             Knots = 999
         Else
