@@ -273,10 +273,10 @@ Partial Public Class cntDataCard
             Exit Function
         End If
 
-        Dim test As String = L.FixName(fclsMain.VehicleDataEntries(vhlNr).Name)
+        Dim VehName As String = L.FixName(fclsMain.VehicleDataEntries(vhlNr).Name)
         Dim x As String = "F-16"
 
-        If InStr(test, x) <> 0 Then
+        If InStr(VehName, x) <> 0 Then
             IsF16 = True
         Else
             IsF16 = False
