@@ -344,7 +344,7 @@ Partial Public Class cntDataCard
                     For intSTPT As Integer = 1 To intLastSTPT
                         ' Only Action 7 waypoints count. Any whose TargetID.num_ matches waypoint
                         ' 0 refer back to the departure airport and are passed over.
-                        If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(intSTPT).Action = 7 Then
+                        If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(intSTPT).Action = BMSUtils.WPAction.RTB Then
                             If tgtId.num_ = fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(intSTPT).TargetID.num_ Then
                                 Dim stptId As BMSUtils.F4Structs.VU_ID
                                 stptId = fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(intSTPT).TargetID

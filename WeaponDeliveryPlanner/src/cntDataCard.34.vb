@@ -137,7 +137,7 @@ Partial Public Class cntDataCard
                     Else
                         rSpeed = 999
                     End If
-                    If Me.FlightPlan(i).Action = 7 Then
+                    If Me.FlightPlan(i).Action = WPAction.RTB Then
                         Alt = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i - 1).GridZ * 10 / 2
                     Else
                         Alt = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).GridZ * 10

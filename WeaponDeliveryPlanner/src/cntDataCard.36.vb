@@ -61,7 +61,7 @@ Partial Public Class cntDataCard
         ' fixed bound 23 needs at least 24 waypoints unless a match comes earlier. With no match,
         ' Arr stays 0 and the departure waypoint is looked up.
         For i As Integer = 1 To 23
-            If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(i).Action = 7 Then
+            If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(i).Action = WPAction.RTB Then
                 Arr = i
                 fclsMain.SelFlightArrStpt = i
                 Exit For
@@ -108,7 +108,7 @@ Partial Public Class cntDataCard
         ' arrival, there is no separate alternate. ArrAirport must run first so that
         ' SelFlightArrStpt is current.
         For i As Integer = fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints.Length - 1 To 0 Step -1
-            If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(i).Action = 7 Then
+            If fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(i).Action = WPAction.RTB Then
                 Alt = i
                 fclsMain.SelFlightAltnStpt = Alt
                 Exit For
