@@ -22,7 +22,7 @@ Partial Public Class cntDataCard
         Dim i As Integer
         Dim MSet As String = ""
         Dim TId As F4Structs.VU_ID
-        Dim Ct As Integer
+        Dim TgtBld As Integer
         Select Case FclsMain.FlightTable(FltNr).Mission
             Case 0
             Case 1
@@ -61,13 +61,13 @@ Partial Public Class cntDataCard
                         Case 18, 14, 17
                             TId.num_ = FclsMain.FlightTable(FclsMain.SelFlightNr).waypoints(i).TargetID.num_
                             TId.creator_ = FclsMain.FlightTable(FclsMain.SelFlightNr).waypoints(i).TargetID.creator_
-                            Ct = FclsMain.FlightTable(FclsMain.SelFlightNr).waypoints(i).TargetBuilding
+                            TgtBld = FclsMain.FlightTable(FclsMain.SelFlightNr).waypoints(i).TargetBuilding
                             Exit For
                     End Select
                 Next
 
 
-                Dim TName As String = GetTgtBuilding(TId, Ct)
+                Dim TName As String = GetTgtBuilding(TId, TgtBld)
                 MSet = "Destroy " & TName & " or other facilities as target site"
 
             Case 19
