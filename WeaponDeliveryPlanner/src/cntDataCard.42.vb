@@ -58,7 +58,7 @@ Partial Public Class cntDataCard
         Dim Sec As Integer
         Dim SecText As String
         Dim Timer As String = ""
-        Dim TimeToMinutes As Integer
+        Dim SecondsElapsed As Integer
         Dim i As Integer = 2
 
         ' Fixes number formatting and parsing on this thread to a dot separator, so CStr and CInt
@@ -72,20 +72,20 @@ Partial Public Class cntDataCard
 
         Do
             Minutes = TimeOfDay.Minute : Sec = TimeOfDay.Second
-            TimeToMinutes = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
+            SecondsElapsed = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
             ' The difference is taken within the hour, so passing the hour does not end the
             ' minute.
-            Do Until TimeToMinutes >= 60 Or TimeToMinutes < 0
+            Do Until SecondsElapsed >= 60 Or SecondsElapsed < 0
                 Minutes = TimeOfDay.Minute : Sec = TimeOfDay.Second
-                TimeToMinutes = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
+                SecondsElapsed = (Minutes * 60 + Sec - StartTime + 3600) Mod 3600
                 ' From 51 seconds elapsed the remainder has one digit, so a leading 0 keeps the
                 ' seconds in the last two places: at 55 seconds elapsed SecText is 05 and the
                 ' report is 205.
-                If TimeToMinutes >= 51 Then   '                REM This works
-                    SecText = "0" & CStr(60 - TimeToMinutes)
+                If SecondsElapsed >= 51 Then   '                REM This works
+                    SecText = "0" & CStr(60 - SecondsElapsed)
                 Else
                     ' At 5 seconds elapsed SecText is 54, reported as 254 while i is 2.
-                    SecText = Format(59 - TimeToMinutes, "00")
+                    SecText = Format(59 - SecondsElapsed, "00")
                 End If
                 Timer = i & SecText
                 ' ReportProgress carries the packed value, not a percentage.
@@ -224,11 +224,11 @@ Partial Public Class cntDataCard
         Dim Int As Integer
         Dim Dec As Integer
         Dim Sec As String
-        Dim NumericUpDownValue As Integer
+        Dim PackedTime As Integer
 
-        NumericUpDownValue = e.ProgressPercentage
+        PackedTime = e.ProgressPercentage
 
-        Number = NumericUpDownValue / 100
+        Number = PackedTime / 100
         Int = Math.Floor(Number)
         Dec = GetDecimal(Number)
 
