@@ -60,14 +60,14 @@ Partial Public Class cntDataCard
                             ' GetObjNr returns -1 when no object matches, and the target panel is
                             ' then left as it was.
                             If ObjNr <> -1 Then
-                                Dim STPT As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).DesignatedTargetBuilding(SelPilotSeat)
-                                Me.FillPriTarget(True, ObjNr, STPT)
+                                Dim TgtBld As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).DesignatedTargetBuilding(SelPilotSeat)
+                                Me.FillPriTarget(True, ObjNr, TgtBld)
                             End If
                         Else
                             ObjNr = fclsMain.GetObjNr(CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetID)
                             If ObjNr <> -1 Then
-                                Dim STPT As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetBuilding
-                                Me.FillPriTarget(True, ObjNr, STPT)
+                                Dim TgtBld As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetBuilding
+                                Me.FillPriTarget(True, ObjNr, TgtBld)
                             End If
                         End If
                     ElseIf Me.SecStrikeStpt = -1 Then
@@ -76,14 +76,14 @@ Partial Public Class cntDataCard
                         If fclsMain.intFileVer >= 104 Then
                             ObjNr = fclsMain.GetObjNr(CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).DesignatedTargetID(SelPilotSeat))
                             If ObjNr <> -1 Then
-                                Dim STPT As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).DesignatedTargetBuilding(SelPilotSeat)
-                                Me.FillSecTarget(True, ObjNr, STPT)
+                                Dim TgtBld As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).DesignatedTargetBuilding(SelPilotSeat)
+                                Me.FillSecTarget(True, ObjNr, TgtBld)
                             End If
                         Else
                             ObjNr = fclsMain.GetObjNr(CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetID)
                             If ObjNr <> -1 Then
-                                Dim STPT As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetBuilding
-                                Me.FillSecTarget(True, ObjNr, STPT)
+                                Dim TgtBld As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(i).TargetBuilding
+                                Me.FillSecTarget(True, ObjNr, TgtBld)
                             End If
                         End If
                     ElseIf Me.TerStrikeStpt = -1 Then
