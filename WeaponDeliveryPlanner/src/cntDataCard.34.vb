@@ -19,7 +19,7 @@ Partial Public Class cntDataCard
         Dim Alt As Integer
         Dim ObjNr As Integer
         Dim Dist As Single
-        Dim Lat As String
+        Dim Coords As String
         Dim North As String
         Dim East As String
         Dim IsDepart As Boolean = False
@@ -210,9 +210,9 @@ Partial Public Class cntDataCard
                     fclsMain.tblCampSTPT(i).HalfWayY = CDec(fclsMain.tblCampSTPT(i).FalconY - dif)
                 End If
                 'LATITUDE / LONGITUDE
-                Lat = objC.FeetToCoordsBoth(fclsMain.tblCampSTPT(i).FalconY, fclsMain.tblCampSTPT(i).FalconX)
-                North = objC.GetNorthDeg(Lat)
-                East = objC.GetEastDeg(Lat)
+                Coords = objC.FeetToCoordsBoth(fclsMain.tblCampSTPT(i).FalconY, fclsMain.tblCampSTPT(i).FalconX)
+                North = objC.GetNorthDeg(Coords)
+                East = objC.GetEastDeg(Coords)
                 fclsMain.tblCampSTPT(i).North = North
                 fclsMain.tblCampSTPT(i).East = East
                 fclsMain.tblMissionSTPT(i).North = North
@@ -221,28 +221,28 @@ Partial Public Class cntDataCard
                 Me.FlightPlan(i).Longtitude = East
             Next i
             'FUEL
-            Dim TotalFuel As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).numWaypoints - 1
+            Dim Wpt As Integer = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).numWaypoints - 1
             Dim tmpFuel As Integer = Me.AltnFuel
             ' Fuel is summed backwards from the last waypoint, so each waypoint shows the fuel
             ' needed from there to the end plus AltnFuel. FlightPlan(i).Distance is the leg into
             ' waypoint i, so it is added after that waypoint's value is stored. Example: AltnFuel
             ' 1500 and a last leg of 10 nm at 3000 give 1500 at the last waypoint and 1700 at the
             ' one before.
-            Do Until TotalFuel = -1
+            Do Until Wpt = -1
                 ' A waypoint with Action 4 restarts the sum from AltnFuel, so legs after it do not
                 ' count toward earlier waypoints.
-                If CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(TotalFuel).Action = 4 Then tmpFuel = Me.AltnFuel
-                Me.FlightPlan(TotalFuel).Fuel = tmpFuel
+                If CType(fclsMain.FlightTable(fclsMain.SelFlightNr), Unit).waypoints(Wpt).Action = 4 Then tmpFuel = Me.AltnFuel
+                Me.FlightPlan(Wpt).Fuel = tmpFuel
                 ' Burn per nautical mile drops with altitude: 20 up to 5000, 15 up to 25000, 10
                 ' above.
-                If Me.FlightPlan(TotalFuel).Alt <= 5000 Then
-                    tmpFuel += 20 * Me.FlightPlan(TotalFuel).Distance
-                ElseIf Me.FlightPlan(TotalFuel).Alt > 5000 And Me.FlightPlan(TotalFuel).Alt <= 25000 Then
-                    tmpFuel += 15 * Me.FlightPlan(TotalFuel).Distance
-                ElseIf Me.FlightPlan(TotalFuel).Alt > 25000 Then
-                    tmpFuel += 10 * Me.FlightPlan(TotalFuel).Distance
+                If Me.FlightPlan(Wpt).Alt <= 5000 Then
+                    tmpFuel += 20 * Me.FlightPlan(Wpt).Distance
+                ElseIf Me.FlightPlan(Wpt).Alt > 5000 And Me.FlightPlan(Wpt).Alt <= 25000 Then
+                    tmpFuel += 15 * Me.FlightPlan(Wpt).Distance
+                ElseIf Me.FlightPlan(Wpt).Alt > 25000 Then
+                    tmpFuel += 10 * Me.FlightPlan(Wpt).Distance
                 End If
-                TotalFuel -= 1
+                Wpt -= 1
             Loop
             ' Reached only when the whole plan was built without an exception.
             fclsMain.cntPopUp.strDTC = "Both"
