@@ -73,11 +73,11 @@ Partial Public Class cntDataCard
         Dim callsignToFlight() As Integer = Nothing
         Dim callsignArray(100, 1) As UInteger
         Dim flightCounter As Integer
-        Dim startTimes As UInteger
+        Dim earliestStart As UInteger
         Dim nextStart As UInteger
-        Dim minStart As UInteger
+        Dim storedStart As UInteger
         Dim hpadding As Integer
-        Dim fltCounter As Integer
+        Dim rowY As Integer
         Dim fltIndex As Integer
         Dim str As String
         Dim str2 As String
@@ -183,7 +183,7 @@ Partial Public Class cntDataCard
         For x As Integer = 0 To (flightCounter - 1)
             ' Rows already taken were set to INFINITE_TIME, so starting here means they can never
             ' win the strict less-than test.
-            startTimes = CUInt(MyCampLib.INFINITE_TIME)
+            earliestStart = CUInt(MyCampLib.INFINITE_TIME)
             ' This bound reaches one row past the filled ones. That row still holds departure 0,
             ' and VB bounds are inclusive, so row 100 exists even when 100 flights were stored.
             ' The nonzero test keeps it out of the minimum.
@@ -193,8 +193,8 @@ Partial Public Class cntDataCard
 
                 If nextStart <> 0 Then
                     'get earliest start time
-                    If nextStart < startTimes Then
-                        startTimes = nextStart
+                    If nextStart < earliestStart Then
+                        earliestStart = nextStart
                     End If
                 End If
             Next
@@ -205,10 +205,10 @@ Partial Public Class cntDataCard
             ' 0, 2.
             For y As Integer = 0 To (flightCounter - 1)
                 fltIndex = CInt(callsignArray(y, 0))
-                minStart = callsignArray(y, 1)
+                storedStart = callsignArray(y, 1)
                 nextStart = fclsMain.FlightTable(fltIndex).waypoints(0).Depart
                 'get max start time
-                If startTimes = nextStart And minStart <> MyCampLib.INFINITE_TIME Then
+                If earliestStart = nextStart And storedStart <> MyCampLib.INFINITE_TIME Then
                     'add flight to callsignToFlight array
                     ReDim Preserve callsignToFlight(callsignToFlight.Length)
                     callsignToFlight(callsignToFlight.Length - 1) = fltIndex
@@ -218,42 +218,42 @@ Partial Public Class cntDataCard
             Next
         Next
 
-        ' fltCounter is the running y position; the heading sits one font height below the top.
-        fltCounter = font1.Height
+        ' rowY is the running y position; the heading sits one font height below the top.
+        rowY = font1.Height
         hpadding = 1 * font1.Size
 
         str = "Departures from " & TackanName
-        fbmp.DrawString(str, fontHead, BlackBrush, hpadding, fltCounter)
-        fltCounter = fltCounter + font1.Height * 2
+        fbmp.DrawString(str, fontHead, BlackBrush, hpadding, rowY)
+        rowY = rowY + font1.Height * 2
 
         If callsignToFlight.Length > 0 Then
 
             str7 = "Dep Time"
             hpadding = 1 * font1.Size
-            fbmp.DrawString(str7, font2, BlackBrush, hpadding, fltCounter)
+            fbmp.DrawString(str7, font2, BlackBrush, hpadding, rowY)
 
             str2 = "Aircraft"
             ' Column starts are multiples of the 12 point font size: 12, 108, 252, 360, 420 and
             ' 480 pixels. Keep the row offsets below in step with these header offsets.
             hpadding = hpadding + 8 * font1.Size
-            fbmp.DrawString(str2, font2, BlackBrush, hpadding, fltCounter)
+            fbmp.DrawString(str2, font2, BlackBrush, hpadding, rowY)
 
             str8 = "Callsign"
             hpadding = hpadding + 12 * font1.Size
-            fbmp.DrawString(str8, font2, BlackBrush, hpadding, fltCounter)
+            fbmp.DrawString(str8, font2, BlackBrush, hpadding, rowY)
 
             str9 = "Squad"
             hpadding = hpadding + 9 * font1.Size
-            fbmp.DrawString(str9, font2, BlackBrush, hpadding, fltCounter)
+            fbmp.DrawString(str9, font2, BlackBrush, hpadding, rowY)
 
             str5 = "Pack"
             hpadding = hpadding + 5 * font1.Size
-            fbmp.DrawString(str5, font2, BlackBrush, hpadding, fltCounter)
+            fbmp.DrawString(str5, font2, BlackBrush, hpadding, rowY)
 
             str6 = "Mission"
             hpadding = hpadding + 5 * font1.Size
-            fbmp.DrawString(str6, font2, BlackBrush, hpadding, fltCounter)
-            fltCounter = fltCounter + font1.Height * 2
+            fbmp.DrawString(str6, font2, BlackBrush, hpadding, rowY)
+            rowY = rowY + font1.Height * 2
 
             For x As Integer = 0 To callsignToFlight.Length - 1
                 fltIndex = callsignToFlight(x)
@@ -294,37 +294,37 @@ Partial Public Class cntDataCard
                 If str4.Length > 15 Then str4 = Mid(str4, 1, 15)
 
                 hpadding = 1 * font1.Size
-                fbmp.DrawString(str3, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str3, font1, BlackBrush, hpadding, rowY)
                 hpadding = hpadding + 8 * font1.Size
-                fbmp.DrawString(str4, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str4, font1, BlackBrush, hpadding, rowY)
                 hpadding = hpadding + 12 * font1.Size
-                fbmp.DrawString(str8, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str8, font1, BlackBrush, hpadding, rowY)
                 hpadding = hpadding + 9 * font1.Size
-                fbmp.DrawString(str9, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str9, font1, BlackBrush, hpadding, rowY)
                 hpadding = hpadding + 5 * font1.Size
-                fbmp.DrawString(str5, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str5, font1, BlackBrush, hpadding, rowY)
                 hpadding = hpadding + 5 * font1.Size
                 str = str6
-                fbmp.DrawString(str, font1, BlackBrush, hpadding, fltCounter)
+                fbmp.DrawString(str, font1, BlackBrush, hpadding, rowY)
                 ' The selected flight moves down one font height, gets a rule across the card,
                 ' then moves down half a height. Every row still advances 1.5 heights, so the rows
                 ' below stay evenly spaced.
                 If fltIndex = fclsMain.SelFlightNr Then
-                    fltCounter = fltCounter + font1.Height * 1.0F
+                    rowY = rowY + font1.Height * 1.0F
                     hpadding = 1.5F * font1.Size
                     ' With font size 12 the rule runs from x 18 to x 582, leaving an equal 18
                     ' pixel margin on each side of the 600 wide bitmap.
-                    fbmp.DrawLine(Pens.Black, hpadding, fltCounter, hpadding + bmpAll.Width - hpadding * 2, fltCounter)
-                    fltCounter = fltCounter + font1.Height * 0.5F
+                    fbmp.DrawLine(Pens.Black, hpadding, rowY, hpadding + bmpAll.Width - hpadding * 2, rowY)
+                    rowY = rowY + font1.Height * 0.5F
                 Else
-                    fltCounter = fltCounter + font1.Height * 1.5F
+                    rowY = rowY + font1.Height * 1.5F
                 End If
             Next
         Else
 
             str = "Currently no flights planned from " & TackanName
-            fbmp.DrawString(str, font1, BlackBrush, hpadding, fltCounter)
-            fltCounter = fltCounter + font1.Height * 2
+            fbmp.DrawString(str, font1, BlackBrush, hpadding, rowY)
+            rowY = rowY + font1.Height * 2
         End If
 
         fbmp.Dispose()
