@@ -290,7 +290,7 @@ Partial Public Class cntDataCard
     ''' later runway index wins.
     ''' </summary>
     Private Function PreferedRwy(ByVal WindDir As Single) As String
-        Dim aptrwy As Integer
+        Dim AptRow As Integer
         Dim Rwy1 As Integer
         Dim Rwy2 As Integer
         Dim Rwy3 As Integer
@@ -301,12 +301,12 @@ Partial Public Class cntDataCard
         Dim value4 As Single
         Dim result As Integer
 
-        aptrwy = fclsMain.GetAirportRow(fclsMain.intSelApt)
+        AptRow = fclsMain.GetAirportRow(fclsMain.intSelApt)
 
-        Rwy1 = fclsMain.AirportTable(aptrwy).runway(0).coarse
-        Rwy2 = fclsMain.AirportTable(aptrwy).runway(1).coarse
-        Rwy3 = fclsMain.AirportTable(aptrwy).runway(2).coarse
-        Rwy4 = fclsMain.AirportTable(aptrwy).runway(3).coarse
+        Rwy1 = fclsMain.AirportTable(AptRow).runway(0).coarse
+        Rwy2 = fclsMain.AirportTable(AptRow).runway(1).coarse
+        Rwy3 = fclsMain.AirportTable(AptRow).runway(2).coarse
+        Rwy4 = fclsMain.AirportTable(AptRow).runway(3).coarse
 
         ' With wind in 270–360, courses below 90 are compared across north: wind 300 and course 30
         ' score 360 - 300 + 30 = 90, not 270.
