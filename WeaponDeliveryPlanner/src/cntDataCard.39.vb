@@ -15,7 +15,7 @@ Partial Public Class cntDataCard
     ''' </summary>
     Private Sub FillFltPlan()
 
-        Dim i As Byte
+        Dim WpCount As Byte
         Dim theRwyStart As Point
         Dim theRwyEnd As Point
 
@@ -35,7 +35,7 @@ Partial Public Class cntDataCard
 
         ' The waypoint count must fit a Byte (0 to 255). CByte throws an OverflowException outside
         ' that range, and this line lies outside the Try above.
-        i = CByte(fclsMain.FlightTable(fclsMain.SelFlightNr).numWaypoints)
+        WpCount = CByte(fclsMain.FlightTable(fclsMain.SelFlightNr).numWaypoints)
 
         '...Stpt 1
         If numRouteStpt1.Value >= 1 Then
@@ -48,7 +48,7 @@ Partial Public Class cntDataCard
 
             ' A row number past the route still shows its name, so the user can see which
             ' steerpoint was chosen, but FlightPlan is not indexed.
-            If numRouteStpt1.Value > i Then
+            If numRouteStpt1.Value > WpCount Then
                 lblCommFunc1.Text = ""
                 lblCommName1.Text = "STPT " & numRouteStpt1.Value
                 lblCommLat1.Text = ""
@@ -96,7 +96,7 @@ Partial Public Class cntDataCard
         If numRouteStpt2.Value >= 1 Then
             ' Same rules as row 1. The origin still comes from row 1's block, even when only this
             ' row changes.
-            If numRouteStpt2.Value > i Then
+            If numRouteStpt2.Value > WpCount Then
                 lblCommFunc2.Text = ""
                 lblCommName2.Text = "STPT " & numRouteStpt2.Value
                 lblCommLat2.Text = ""
@@ -130,7 +130,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 3
         If numRouteStpt3.Value >= 1 Then
-            If numRouteStpt3.Value > i Then
+            If numRouteStpt3.Value > WpCount Then
                 lblCommFunc3.Text = ""
                 lblCommName3.Text = "STPT " & numRouteStpt3.Value
                 lblCommLat3.Text = ""
@@ -164,7 +164,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 4
         If numRouteStpt4.Value >= 1 Then
-            If numRouteStpt4.Value > i Then
+            If numRouteStpt4.Value > WpCount Then
                 lblCommFunc4.Text = ""
                 lblCommName4.Text = "STPT " & numRouteStpt4.Value
                 lblCommLat4.Text = ""
@@ -198,7 +198,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 5
         If numRouteStpt5.Value >= 1 Then
-            If numRouteStpt5.Value > i Then
+            If numRouteStpt5.Value > WpCount Then
                 lblCommFunc5.Text = ""
                 lblCommName5.Text = "STPT " & numRouteStpt5.Value
                 lblCommLat5.Text = ""
@@ -232,7 +232,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 6
         If numRouteStpt6.Value >= 1 Then
-            If numRouteStpt6.Value > i Then
+            If numRouteStpt6.Value > WpCount Then
                 lblCommFunc6.Text = ""
                 lblCommName6.Text = "STPT " & numRouteStpt6.Value
                 lblCommLat6.Text = ""
@@ -266,7 +266,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 7
         If numRouteStpt7.Value >= 1 Then
-            If numRouteStpt7.Value > i Then
+            If numRouteStpt7.Value > WpCount Then
                 lblCommFunc7.Text = ""
                 lblCommName7.Text = "STPT " & numRouteStpt7.Value
                 lblCommLat7.Text = ""
@@ -300,7 +300,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 8
         If numRouteStpt8.Value >= 1 Then
-            If numRouteStpt8.Value > i Then
+            If numRouteStpt8.Value > WpCount Then
                 lblCommFunc8.Text = ""
                 lblCommName8.Text = "STPT " & numRouteStpt8.Value
                 lblCommLat8.Text = ""
@@ -334,7 +334,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 9
         If numRouteStpt9.Value >= 1 Then
-            If numRouteStpt9.Value > i Then
+            If numRouteStpt9.Value > WpCount Then
                 lblCommFunc9.Text = ""
                 lblCommName9.Text = "STPT " & numRouteStpt9.Value
                 lblCommLat9.Text = ""
