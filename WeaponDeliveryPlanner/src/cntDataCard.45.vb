@@ -27,8 +27,8 @@ Partial Public Class cntDataCard
     End Function
 
     Private Function GetBlank(ByVal Nr As Integer) As Bitmap
-        Dim fntCourier As New Font("Arial", 32, FontStyle.Bold)
-        Dim sbrCourier As New SolidBrush(Color.Gray)
+        Dim fntArial As New Font("Arial", 32, FontStyle.Bold)
+        Dim sbrGray As New SolidBrush(Color.Gray)
         Dim x As Integer
         Dim y As Integer
         Dim bmpBlank As New Bitmap(1024, 2048)
@@ -37,22 +37,22 @@ Partial Public Class cntDataCard
         x = 390
         ' The first line starts three font heights above the vertical centre of the 2048-pixel
         ' page. With a font height of 50, y is 1024 - 150 = 874.
-        y = CInt(bmpBlank.Height / 2 - 3 * fntCourier.Height)
-        g.DrawString("Intentionally", fntCourier, sbrCourier, x, y)
+        y = CInt(bmpBlank.Height / 2 - 3 * fntArial.Height)
+        g.DrawString("Intentionally", fntArial, sbrGray, x, y)
         x = 460
-        y = y + (fntCourier.Height + 10)
-        g.DrawString("Left", fntCourier, sbrCourier, x, y)
+        y = y + (fntArial.Height + 10)
+        g.DrawString("Left", fntArial, sbrGray, x, y)
         x = 450
-        y = y + fntCourier.Height + 10
-        g.DrawString("Blank", fntCourier, sbrCourier, x, y)
+        y = y + fntArial.Height + 10
+        g.DrawString("Blank", fntArial, sbrGray, x, y)
         x = 450
         ' The page number gets an extra font height of gap, so it stands apart from the three
         ' words above it.
-        y = y + 2 * fntCourier.Height + 10
-        g.DrawString("Page " & Nr, fntCourier, sbrCourier, x, y)
+        y = y + 2 * fntArial.Height + 10
+        g.DrawString("Page " & Nr, fntArial, sbrGray, x, y)
         g.Dispose()
-        sbrCourier.Dispose()
-        fntCourier.Dispose()
+        sbrGray.Dispose()
+        fntArial.Dispose()
         Return bmpBlank
     End Function
 
