@@ -381,12 +381,12 @@ Partial Public Class cntDataCard
 
         Dim ClassID As Integer
         Dim WdIndex As Integer
-        Dim NewWeight As Integer
+        Dim IntFuel As Integer
         Dim WCount As Integer
-        Dim FInt As Integer = 0
-        Dim FExt As Integer = 0
+        Dim ExtFuel As Integer = 0
+        Dim TakeoffFuel As Integer = 0
 
-        NewWeight = fclsMain.cntPerformance.intIntFuel
+        IntFuel = fclsMain.cntPerformance.intIntFuel
 
         If fclsMain.FlightTable.Length > 0 Then
             For i As Integer = 0 To fclsMain.FlightTable(fclsMain.SelFlightNr).loadout(0).WeaponID.Length - 1
@@ -397,16 +397,16 @@ Partial Public Class cntDataCard
                 ' Only items whose classInfo_(2) is 4 add their Strength times their count to the external fuel.
                 ' Only loadout(0) is read.
                 If fclsMain.classTableEntries(WdIndex).vuClassData.classInfo_(2) = 4 Then
-                    FInt = FInt + (fclsMain.WeaponDataEntries(ClassID).Strength * WCount)
+                    ExtFuel = ExtFuel + (fclsMain.WeaponDataEntries(ClassID).Strength * WCount)
                 End If
             Next
         End If
 
         ' Example: internal fuel 7000 and two matching items of Strength 2000 give takeoff fuel
         ' 11000 and external fuel 4000.
-        FExt = NewWeight + FInt
-        fclsMain.cntPerformance.intTakeoffFuel = FExt
-        fclsMain.cntPerformance.intExtFuel = FInt
+        TakeoffFuel = IntFuel + ExtFuel
+        fclsMain.cntPerformance.intTakeoffFuel = TakeoffFuel
+        fclsMain.cntPerformance.intExtFuel = ExtFuel
 
         FillFuel()
     End Sub
