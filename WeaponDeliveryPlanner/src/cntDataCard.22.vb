@@ -521,9 +521,9 @@ Partial Public Class cntDataCard
                     lngY = lngBaseY + fclsMain.FeatureEntryDataTable(iFeature).Offset.y
                     ' FeetToCoordsBoth takes the north value first and the east value second, so Y
                     ' is passed before X.
-                    Dim strBullEye As String = objC.FeetToCoordsBoth(lngY, lngX)
-                    Dim strLAT As String = objC.GetNorthDeg(strBullEye)
-                    Dim strLON As String = objC.GetEastDeg(strBullEye)
+                    Dim strCoords As String = objC.FeetToCoordsBoth(lngY, lngX)
+                    Dim strLAT As String = objC.GetNorthDeg(strCoords)
+                    Dim strLON As String = objC.GetEastDeg(strCoords)
                     ' The steerpoints are moved before the display is filled, so both use the same
                     ' building.
                     SetTargetSTPTs(PriStrikeStpt, lngX, lngY, strLAT, strLON)
