@@ -449,15 +449,15 @@ Partial Public Class cntDataCard
         Me.Cursor = Cursors.WaitCursor
         Dim Picture1 As Integer, Picture2 As Integer
 
-        Dim DepSchedule As Integer = cboDepRWY.SelectedIndex
-        Dim ArrSchedule As Integer = cboArrRWY.SelectedIndex
-        Dim AltnSchedule As Integer = cboAltnRWY.SelectedIndex
+        Dim DepRwyNr As Integer = cboDepRWY.SelectedIndex
+        Dim ArrRwyNr As Integer = cboArrRWY.SelectedIndex
+        Dim AltnRwyNr As Integer = cboAltnRWY.SelectedIndex
 
-        ' Only schedule indexes 0-3 are passed on, and larger ones fall back to 0. A missing
+        ' Only runway indexes 0-3 are passed on, and larger ones fall back to 0. A missing
         ' selection (-1) is passed through unchanged.
-        If DepSchedule > 3 Then DepSchedule = 0
-        If ArrSchedule > 3 Then ArrSchedule = 0
-        If AltnSchedule > 3 Then AltnSchedule = 0
+        If DepRwyNr > 3 Then DepRwyNr = 0
+        If ArrRwyNr > 3 Then ArrRwyNr = 0
+        If AltnRwyNr > 3 Then AltnRwyNr = 0
 
         Dim Size As Drawing.Size
 
@@ -548,15 +548,15 @@ Partial Public Class cntDataCard
                 Case 11 'TargetList Right
                     Bit = GetTargetListRight()
                 Case 12 'Parking Chart1
-                    Bit = GetParkingChart(0, x + 1, DepSchedule)
+                    Bit = GetParkingChart(0, x + 1, DepRwyNr)
                 Case 13 'Ground Chart 1
                     Bit = GetGroundChart(0, x + 1)
                 Case 14 'Parking Chart2
-                    Bit = GetParkingChart(1, x + 1, ArrSchedule)
+                    Bit = GetParkingChart(1, x + 1, ArrRwyNr)
                 Case 15 'Ground Chart 2
                     Bit = GetGroundChart(1, x + 1)
                 Case 16 'Parking Chart3
-                    Bit = GetParkingChart(2, x + 1, AltnSchedule)
+                    Bit = GetParkingChart(2, x + 1, AltnRwyNr)
                 Case 17 'Ground Chart 3
                     Bit = GetGroundChart(2, x + 1)
                 Case 18 'AirportSchedule
@@ -600,15 +600,15 @@ Partial Public Class cntDataCard
                 Case 11 'TargetList Right
                     Bit2 = GetTargetListRight()
                 Case 12 'Parking Chart1
-                    Bit2 = GetParkingChart(0, x + 1, DepSchedule)
+                    Bit2 = GetParkingChart(0, x + 1, DepRwyNr)
                 Case 13 'Ground Chart 1
                     Bit2 = GetGroundChart(0, x + 1)
                 Case 14 'Parking Chart2
-                    Bit2 = GetParkingChart(1, x + 1, ArrSchedule)
+                    Bit2 = GetParkingChart(1, x + 1, ArrRwyNr)
                 Case 15 'Ground Chart 2
                     Bit2 = GetGroundChart(1, x + 1)
                 Case 16 'Parking Chart3
-                    Bit2 = GetParkingChart(2, x + 1, AltnSchedule)
+                    Bit2 = GetParkingChart(2, x + 1, AltnRwyNr)
                 Case 17 'Ground Chart 3
                     Bit2 = GetGroundChart(2, x + 1)
                 Case 18 'AirportSchedule
