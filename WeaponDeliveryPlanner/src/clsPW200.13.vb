@@ -10,9 +10,9 @@ Partial Public Class clsPW200
     ''' </summary>
     Public Function ABClimbTime(ByVal ClimbIndex As Double, ByVal DragIndex As Double, ByVal ISA_Dev As Integer) As Double
 
-        ' Holds how far ClimbIndex sits above the climb grid point just below it, so it is at
-        ' least 0 and less than 0.5. Only the exact drag level branches set it, and it is used as
-        ' the weight toward the next slot as it stands.
+        ' Holds how far ClimbIndex sits above the climb grid point just below it, as a share of
+        ' the 0.5 step, so it is at least 0 and less than 1. Only the exact drag level branches set
+        ' it, and it is used as the weight toward the next slot.
         Dim lDragCorrFac As Double
         ' Starts at 0, as every Double local does, and stays 0 when no branch matches; that 0 is
         ' what out-of-range input returns.
@@ -262,163 +262,163 @@ Partial Public Class clsPW200
             ' because it either equals a grid point or lies strictly between two, so no Double
             ' falls through a gap.
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_0(0)
-            ' Below 0.5 the weight is ClimbIndex itself, since the lower grid point is 0.
+            ' Below 0.5 the weight is ClimbIndex / 0.5, since the lower grid point is 0.
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
                 ' Moves from slot 0 toward slot 1 by lDragCorrFac. For ClimbIndex 0.3: 0 - (0 -
-                ' 0.3) * 0.3 = 0.09.
+                ' 0.3) * 0.6 = 0.18.
                 lExcessPower = lExcessPower_At_0(0) - (lExcessPower_At_0(0) - lExcessPower_At_0(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_0(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
                 lExcessPower = lExcessPower_At_0(1) - (lExcessPower_At_0(1) - lExcessPower_At_0(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_0(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
-                ' For ClimbIndex 1.2 the weight is 0.2: 0.6 - (0.6 - 0.95) * 0.2 = 0.67.
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
+                ' For ClimbIndex 1.2 the weight is 0.4: 0.6 - (0.6 - 0.95) * 0.4 = 0.74.
                 lExcessPower = lExcessPower_At_0(2) - (lExcessPower_At_0(2) - lExcessPower_At_0(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_0(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
                 lExcessPower = lExcessPower_At_0(3) - (lExcessPower_At_0(3) - lExcessPower_At_0(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_0(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_0(4) - (lExcessPower_At_0(4) - lExcessPower_At_0(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_0(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
-                ' For ClimbIndex 2.9 the weight is 0.4: 1.55 - (1.55 - 1.8) * 0.4 = 1.65.
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
+                ' For ClimbIndex 2.9 the weight is 0.8: 1.55 - (1.55 - 1.8) * 0.8 = 1.75.
                 lExcessPower = lExcessPower_At_0(5) - (lExcessPower_At_0(5) - lExcessPower_At_0(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_0(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_0(6) - (lExcessPower_At_0(6) - lExcessPower_At_0(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_0(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_0(7) - (lExcessPower_At_0(7) - lExcessPower_At_0(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_0(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
-                ' For ClimbIndex 4.2 the weight is 0.2: 2.3 - (2.3 - 2.5) * 0.2 = 2.34.
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
+                ' For ClimbIndex 4.2 the weight is 0.4: 2.3 - (2.3 - 2.5) * 0.4 = 2.38.
                 lExcessPower = lExcessPower_At_0(8) - (lExcessPower_At_0(8) - lExcessPower_At_0(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_0(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_0(9) - (lExcessPower_At_0(9) - lExcessPower_At_0(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_0(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_0(10) - (lExcessPower_At_0(10) - lExcessPower_At_0(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_0(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
                 lExcessPower = lExcessPower_At_0(11) - (lExcessPower_At_0(11) - lExcessPower_At_0(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_0(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_0(12) - (lExcessPower_At_0(12) - lExcessPower_At_0(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_0(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_0(13) - (lExcessPower_At_0(13) - lExcessPower_At_0(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_0(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
-                ' For ClimbIndex 7.4 the weight is 0.4: 3.5 - (3.5 - 3.68) * 0.4 = 3.572.
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
+                ' For ClimbIndex 7.4 the weight is 0.8: 3.5 - (3.5 - 3.68) * 0.8 = 3.644.
                 lExcessPower = lExcessPower_At_0(14) - (lExcessPower_At_0(14) - lExcessPower_At_0(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_0(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_0(15) - (lExcessPower_At_0(15) - lExcessPower_At_0(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_0(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_0(16) - (lExcessPower_At_0(16) - lExcessPower_At_0(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_0(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_0(17) - (lExcessPower_At_0(17) - lExcessPower_At_0(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_0(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_0(18) - (lExcessPower_At_0(18) - lExcessPower_At_0(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_0(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
-                ' For ClimbIndex 9.6 the weight is 0.1: 4.4 - (4.4 - 4.6) * 0.1 = 4.42.
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
+                ' For ClimbIndex 9.6 the weight is 0.2: 4.4 - (4.4 - 4.6) * 0.2 = 4.44.
                 lExcessPower = lExcessPower_At_0(19) - (lExcessPower_At_0(19) - lExcessPower_At_0(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_0(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_0(20) - (lExcessPower_At_0(20) - lExcessPower_At_0(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_0(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_0(21) - (lExcessPower_At_0(21) - lExcessPower_At_0(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_0(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_0(22) - (lExcessPower_At_0(22) - lExcessPower_At_0(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_0(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_0(23) - (lExcessPower_At_0(23) - lExcessPower_At_0(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_0(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
-                ' For ClimbIndex 12.1 the weight is 0.1: 5.3 - (5.3 - 5.43) * 0.1 = 5.313.
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
+                ' For ClimbIndex 12.1 the weight is 0.2: 5.3 - (5.3 - 5.43) * 0.2 = 5.326.
                 lExcessPower = lExcessPower_At_0(24) - (lExcessPower_At_0(24) - lExcessPower_At_0(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_0(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_0(25) - (lExcessPower_At_0(25) - lExcessPower_At_0(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_0(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_0(26) - (lExcessPower_At_0(26) - lExcessPower_At_0(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_0(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_0(27) - (lExcessPower_At_0(27) - lExcessPower_At_0(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_0(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_0(28) - (lExcessPower_At_0(28) - lExcessPower_At_0(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_0(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
-                ' For ClimbIndex 14.9 the weight is 0.4: 6 - (6 - 6.1) * 0.4 = 6.04.
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
+                ' For ClimbIndex 14.9 the weight is 0.8: 6 - (6 - 6.1) * 0.8 = 6.08.
                 lExcessPower = lExcessPower_At_0(29) - (lExcessPower_At_0(29) - lExcessPower_At_0(30)) * lDragCorrFac
             End If
             ' ClimbIndex 15 reads slot 30, the last slot. Anything above 15 matches no check and
@@ -499,156 +499,156 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 50 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_50(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
                 lExcessPower = lExcessPower_At_50(0) - (lExcessPower_At_50(0) - lExcessPower_At_50(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_50(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
-                ' For ClimbIndex 0.7 the weight is 0.2: 0.3 - (0.3 - 0.6) * 0.2 = 0.36.
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
+                ' For ClimbIndex 0.7 the weight is 0.4: 0.3 - (0.3 - 0.6) * 0.4 = 0.42.
                 lExcessPower = lExcessPower_At_50(1) - (lExcessPower_At_50(1) - lExcessPower_At_50(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_50(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
                 lExcessPower = lExcessPower_At_50(2) - (lExcessPower_At_50(2) - lExcessPower_At_50(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_50(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
                 lExcessPower = lExcessPower_At_50(3) - (lExcessPower_At_50(3) - lExcessPower_At_50(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_50(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_50(4) - (lExcessPower_At_50(4) - lExcessPower_At_50(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_50(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_50(5) - (lExcessPower_At_50(5) - lExcessPower_At_50(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_50(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_50(6) - (lExcessPower_At_50(6) - lExcessPower_At_50(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_50(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_50(7) - (lExcessPower_At_50(7) - lExcessPower_At_50(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_50(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_50(8) - (lExcessPower_At_50(8) - lExcessPower_At_50(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_50(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_50(9) - (lExcessPower_At_50(9) - lExcessPower_At_50(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_50(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_50(10) - (lExcessPower_At_50(10) - lExcessPower_At_50(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_50(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
-                ' For ClimbIndex 5.8 the weight is 0.3: 3.36 - (3.36 - 3.65) * 0.3 = 3.447.
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
+                ' For ClimbIndex 5.8 the weight is 0.6: 3.36 - (3.36 - 3.65) * 0.6 = 3.534.
                 lExcessPower = lExcessPower_At_50(11) - (lExcessPower_At_50(11) - lExcessPower_At_50(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_50(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_50(12) - (lExcessPower_At_50(12) - lExcessPower_At_50(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_50(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_50(13) - (lExcessPower_At_50(13) - lExcessPower_At_50(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_50(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
                 lExcessPower = lExcessPower_At_50(14) - (lExcessPower_At_50(14) - lExcessPower_At_50(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_50(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_50(15) - (lExcessPower_At_50(15) - lExcessPower_At_50(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_50(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_50(16) - (lExcessPower_At_50(16) - lExcessPower_At_50(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_50(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_50(17) - (lExcessPower_At_50(17) - lExcessPower_At_50(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_50(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
-                ' For ClimbIndex 9.2 the weight is 0.2: 5.45 - (5.45 - 5.95) * 0.2 = 5.55.
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
+                ' For ClimbIndex 9.2 the weight is 0.4: 5.45 - (5.45 - 5.95) * 0.4 = 5.65.
                 lExcessPower = lExcessPower_At_50(18) - (lExcessPower_At_50(18) - lExcessPower_At_50(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_50(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_50(19) - (lExcessPower_At_50(19) - lExcessPower_At_50(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_50(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_50(20) - (lExcessPower_At_50(20) - lExcessPower_At_50(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_50(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_50(21) - (lExcessPower_At_50(21) - lExcessPower_At_50(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_50(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_50(22) - (lExcessPower_At_50(22) - lExcessPower_At_50(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_50(23)
             ' Slots 23 and 24 both hold 7.95, so the result here is 7.95 whatever the weight.
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_50(23) - (lExcessPower_At_50(23) - lExcessPower_At_50(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_50(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_50(24) - (lExcessPower_At_50(24) - lExcessPower_At_50(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_50(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_50(25) - (lExcessPower_At_50(25) - lExcessPower_At_50(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_50(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_50(26) - (lExcessPower_At_50(26) - lExcessPower_At_50(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_50(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_50(27) - (lExcessPower_At_50(27) - lExcessPower_At_50(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_50(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_50(28) - (lExcessPower_At_50(28) - lExcessPower_At_50(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_50(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_50(29) - (lExcessPower_At_50(29) - lExcessPower_At_50(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_50(30)
@@ -719,156 +719,156 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 100 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_100(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
                 lExcessPower = lExcessPower_At_100(0) - (lExcessPower_At_100(0) - lExcessPower_At_100(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_100(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
-                ' For ClimbIndex 0.9 the weight is 0.4: 0.3 - (0.3 - 0.6) * 0.4 = 0.42.
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
+                ' For ClimbIndex 0.9 the weight is 0.8: 0.3 - (0.3 - 0.6) * 0.8 = 0.54.
                 lExcessPower = lExcessPower_At_100(1) - (lExcessPower_At_100(1) - lExcessPower_At_100(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_100(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
                 lExcessPower = lExcessPower_At_100(2) - (lExcessPower_At_100(2) - lExcessPower_At_100(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_100(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
                 lExcessPower = lExcessPower_At_100(3) - (lExcessPower_At_100(3) - lExcessPower_At_100(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_100(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_100(4) - (lExcessPower_At_100(4) - lExcessPower_At_100(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_100(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_100(5) - (lExcessPower_At_100(5) - lExcessPower_At_100(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_100(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_100(6) - (lExcessPower_At_100(6) - lExcessPower_At_100(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_100(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_100(7) - (lExcessPower_At_100(7) - lExcessPower_At_100(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_100(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_100(8) - (lExcessPower_At_100(8) - lExcessPower_At_100(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_100(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_100(9) - (lExcessPower_At_100(9) - lExcessPower_At_100(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_100(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_100(10) - (lExcessPower_At_100(10) - lExcessPower_At_100(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_100(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
                 lExcessPower = lExcessPower_At_100(11) - (lExcessPower_At_100(11) - lExcessPower_At_100(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_100(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
-                ' For ClimbIndex 6.3 the weight is 0.3: 4.1 - (4.1 - 4.5) * 0.3 = 4.22.
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
+                ' For ClimbIndex 6.3 the weight is 0.6: 4.1 - (4.1 - 4.5) * 0.6 = 4.34.
                 lExcessPower = lExcessPower_At_100(12) - (lExcessPower_At_100(12) - lExcessPower_At_100(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_100(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_100(13) - (lExcessPower_At_100(13) - lExcessPower_At_100(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_100(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
-                ' For ClimbIndex 7.25 the weight is 0.25: 4.9 - (4.9 - 5.33) * 0.25 = 5.0075.
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
+                ' For ClimbIndex 7.25 the weight is 0.5: 4.9 - (4.9 - 5.33) * 0.5 = 5.115.
                 lExcessPower = lExcessPower_At_100(14) - (lExcessPower_At_100(14) - lExcessPower_At_100(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_100(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_100(15) - (lExcessPower_At_100(15) - lExcessPower_At_100(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_100(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_100(16) - (lExcessPower_At_100(16) - lExcessPower_At_100(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_100(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_100(17) - (lExcessPower_At_100(17) - lExcessPower_At_100(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_100(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_100(18) - (lExcessPower_At_100(18) - lExcessPower_At_100(19)) * lDragCorrFac
             End If
             ' From ClimbIndex 9.5 this table holds 7.5 through slot 26.
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_100(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_100(19) - (lExcessPower_At_100(19) - lExcessPower_At_100(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_100(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_100(20) - (lExcessPower_At_100(20) - lExcessPower_At_100(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_100(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_100(21) - (lExcessPower_At_100(21) - lExcessPower_At_100(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_100(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_100(22) - (lExcessPower_At_100(22) - lExcessPower_At_100(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_100(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_100(23) - (lExcessPower_At_100(23) - lExcessPower_At_100(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_100(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_100(24) - (lExcessPower_At_100(24) - lExcessPower_At_100(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_100(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_100(25) - (lExcessPower_At_100(25) - lExcessPower_At_100(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_100(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_100(26) - (lExcessPower_At_100(26) - lExcessPower_At_100(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_100(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_100(27) - (lExcessPower_At_100(27) - lExcessPower_At_100(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_100(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_100(28) - (lExcessPower_At_100(28) - lExcessPower_At_100(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_100(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_100(29) - (lExcessPower_At_100(29) - lExcessPower_At_100(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_100(30)
@@ -936,157 +936,157 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 150 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_150(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
-                ' For ClimbIndex 0.2 the weight is 0.2: 0 - (0 - 0.4) * 0.2 = 0.08.
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
+                ' For ClimbIndex 0.2 the weight is 0.4: 0 - (0 - 0.4) * 0.4 = 0.16.
                 lExcessPower = lExcessPower_At_150(0) - (lExcessPower_At_150(0) - lExcessPower_At_150(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_150(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
                 lExcessPower = lExcessPower_At_150(1) - (lExcessPower_At_150(1) - lExcessPower_At_150(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_150(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
                 lExcessPower = lExcessPower_At_150(2) - (lExcessPower_At_150(2) - lExcessPower_At_150(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_150(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
-                ' For ClimbIndex 1.9 the weight is 0.4: 1.24 - (1.24 - 1.68) * 0.4 = 1.416.
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
+                ' For ClimbIndex 1.9 the weight is 0.8: 1.24 - (1.24 - 1.68) * 0.8 = 1.592.
                 lExcessPower = lExcessPower_At_150(3) - (lExcessPower_At_150(3) - lExcessPower_At_150(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_150(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_150(4) - (lExcessPower_At_150(4) - lExcessPower_At_150(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_150(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_150(5) - (lExcessPower_At_150(5) - lExcessPower_At_150(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_150(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_150(6) - (lExcessPower_At_150(6) - lExcessPower_At_150(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_150(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_150(7) - (lExcessPower_At_150(7) - lExcessPower_At_150(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_150(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_150(8) - (lExcessPower_At_150(8) - lExcessPower_At_150(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_150(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_150(9) - (lExcessPower_At_150(9) - lExcessPower_At_150(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_150(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
-                ' For ClimbIndex 5.4 the weight is 0.4: 4.35 - (4.35 - 4.99) * 0.4 = 4.606.
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
+                ' For ClimbIndex 5.4 the weight is 0.8: 4.35 - (4.35 - 4.99) * 0.8 = 4.862.
                 lExcessPower = lExcessPower_At_150(10) - (lExcessPower_At_150(10) - lExcessPower_At_150(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_150(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
-                ' For ClimbIndex 5.9 the weight is 0.4: 4.99 - (4.99 - 6.05) * 0.4 = 5.414.
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
+                ' For ClimbIndex 5.9 the weight is 0.8: 4.99 - (4.99 - 6.05) * 0.8 = 5.838.
                 lExcessPower = lExcessPower_At_150(11) - (lExcessPower_At_150(11) - lExcessPower_At_150(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_150(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_150(12) - (lExcessPower_At_150(12) - lExcessPower_At_150(13)) * lDragCorrFac
             End If
             ' From ClimbIndex 6.5 this table holds 7.11 through slot 26.
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_150(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_150(13) - (lExcessPower_At_150(13) - lExcessPower_At_150(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_150(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
                 lExcessPower = lExcessPower_At_150(14) - (lExcessPower_At_150(14) - lExcessPower_At_150(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_150(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_150(15) - (lExcessPower_At_150(15) - lExcessPower_At_150(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_150(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_150(16) - (lExcessPower_At_150(16) - lExcessPower_At_150(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_150(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_150(17) - (lExcessPower_At_150(17) - lExcessPower_At_150(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_150(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_150(18) - (lExcessPower_At_150(18) - lExcessPower_At_150(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_150(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_150(19) - (lExcessPower_At_150(19) - lExcessPower_At_150(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_150(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_150(20) - (lExcessPower_At_150(20) - lExcessPower_At_150(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_150(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_150(21) - (lExcessPower_At_150(21) - lExcessPower_At_150(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_150(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_150(22) - (lExcessPower_At_150(22) - lExcessPower_At_150(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_150(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_150(23) - (lExcessPower_At_150(23) - lExcessPower_At_150(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_150(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_150(24) - (lExcessPower_At_150(24) - lExcessPower_At_150(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_150(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_150(25) - (lExcessPower_At_150(25) - lExcessPower_At_150(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_150(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_150(26) - (lExcessPower_At_150(26) - lExcessPower_At_150(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_150(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_150(27) - (lExcessPower_At_150(27) - lExcessPower_At_150(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_150(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_150(28) - (lExcessPower_At_150(28) - lExcessPower_At_150(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_150(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_150(29) - (lExcessPower_At_150(29) - lExcessPower_At_150(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_150(30)
@@ -1153,156 +1153,156 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 200 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_200(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
                 lExcessPower = lExcessPower_At_200(0) - (lExcessPower_At_200(0) - lExcessPower_At_200(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_200(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
                 lExcessPower = lExcessPower_At_200(1) - (lExcessPower_At_200(1) - lExcessPower_At_200(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_200(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
-                ' For ClimbIndex 1.2 the weight is 0.2: 1 - (1 - 1.48) * 0.2 = 1.096.
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
+                ' For ClimbIndex 1.2 the weight is 0.4: 1 - (1 - 1.48) * 0.4 = 1.192.
                 lExcessPower = lExcessPower_At_200(2) - (lExcessPower_At_200(2) - lExcessPower_At_200(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_200(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
                 lExcessPower = lExcessPower_At_200(3) - (lExcessPower_At_200(3) - lExcessPower_At_200(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_200(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_200(4) - (lExcessPower_At_200(4) - lExcessPower_At_200(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_200(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_200(5) - (lExcessPower_At_200(5) - lExcessPower_At_200(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_200(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
-                ' For ClimbIndex 3.3 the weight is 0.3: 2.95 - (2.95 - 3.43) * 0.3 = 3.094.
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
+                ' For ClimbIndex 3.3 the weight is 0.6: 2.95 - (2.95 - 3.43) * 0.6 = 3.238.
                 lExcessPower = lExcessPower_At_200(6) - (lExcessPower_At_200(6) - lExcessPower_At_200(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_200(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_200(7) - (lExcessPower_At_200(7) - lExcessPower_At_200(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_200(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_200(8) - (lExcessPower_At_200(8) - lExcessPower_At_200(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_200(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_200(9) - (lExcessPower_At_200(9) - lExcessPower_At_200(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_200(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_200(10) - (lExcessPower_At_200(10) - lExcessPower_At_200(11)) * lDragCorrFac
             End If
             ' ClimbIndex 5.5 reads 6.2, the last slot before this table reaches its plateau of 8.
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_200(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
-                ' For ClimbIndex 5.7 the weight is 0.2: 6.2 - (6.2 - 8) * 0.2 = 6.56.
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
+                ' For ClimbIndex 5.7 the weight is 0.4: 6.2 - (6.2 - 8) * 0.4 = 6.92.
                 lExcessPower = lExcessPower_At_200(11) - (lExcessPower_At_200(11) - lExcessPower_At_200(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_200(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_200(12) - (lExcessPower_At_200(12) - lExcessPower_At_200(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_200(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_200(13) - (lExcessPower_At_200(13) - lExcessPower_At_200(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_200(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
                 lExcessPower = lExcessPower_At_200(14) - (lExcessPower_At_200(14) - lExcessPower_At_200(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_200(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_200(15) - (lExcessPower_At_200(15) - lExcessPower_At_200(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_200(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_200(16) - (lExcessPower_At_200(16) - lExcessPower_At_200(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_200(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_200(17) - (lExcessPower_At_200(17) - lExcessPower_At_200(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_200(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_200(18) - (lExcessPower_At_200(18) - lExcessPower_At_200(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_200(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_200(19) - (lExcessPower_At_200(19) - lExcessPower_At_200(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_200(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_200(20) - (lExcessPower_At_200(20) - lExcessPower_At_200(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_200(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_200(21) - (lExcessPower_At_200(21) - lExcessPower_At_200(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_200(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_200(22) - (lExcessPower_At_200(22) - lExcessPower_At_200(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_200(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_200(23) - (lExcessPower_At_200(23) - lExcessPower_At_200(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_200(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_200(24) - (lExcessPower_At_200(24) - lExcessPower_At_200(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_200(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_200(25) - (lExcessPower_At_200(25) - lExcessPower_At_200(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_200(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_200(26) - (lExcessPower_At_200(26) - lExcessPower_At_200(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_200(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_200(27) - (lExcessPower_At_200(27) - lExcessPower_At_200(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_200(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_200(28) - (lExcessPower_At_200(28) - lExcessPower_At_200(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_200(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_200(29) - (lExcessPower_At_200(29) - lExcessPower_At_200(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_200(30)
@@ -1372,156 +1372,156 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 300 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_300(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
                 lExcessPower = lExcessPower_At_300(0) - (lExcessPower_At_300(0) - lExcessPower_At_300(1)) * lDragCorrFac
             End If
             ' ClimbIndex 0.5 reads 0.63 from slot 1.
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_300(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
                 lExcessPower = lExcessPower_At_300(1) - (lExcessPower_At_300(1) - lExcessPower_At_300(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_300(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
                 lExcessPower = lExcessPower_At_300(2) - (lExcessPower_At_300(2) - lExcessPower_At_300(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_300(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
-                ' For ClimbIndex 1.8 the weight is 0.3: 1.88 - (1.88 - 2.5) * 0.3 = 2.066.
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
+                ' For ClimbIndex 1.8 the weight is 0.6: 1.88 - (1.88 - 2.5) * 0.6 = 2.252.
                 lExcessPower = lExcessPower_At_300(3) - (lExcessPower_At_300(3) - lExcessPower_At_300(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_300(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_300(4) - (lExcessPower_At_300(4) - lExcessPower_At_300(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_300(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_300(5) - (lExcessPower_At_300(5) - lExcessPower_At_300(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_300(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_300(6) - (lExcessPower_At_300(6) - lExcessPower_At_300(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_300(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
                 lExcessPower = lExcessPower_At_300(7) - (lExcessPower_At_300(7) - lExcessPower_At_300(8)) * lDragCorrFac
             End If
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_300(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_300(8) - (lExcessPower_At_300(8) - lExcessPower_At_300(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_300(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
-                ' For ClimbIndex 4.6 the weight is 0.1: 6 - (6 - 7.1) * 0.1 = 6.11.
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
+                ' For ClimbIndex 4.6 the weight is 0.2: 6 - (6 - 7.1) * 0.2 = 6.22.
                 lExcessPower = lExcessPower_At_300(9) - (lExcessPower_At_300(9) - lExcessPower_At_300(10)) * lDragCorrFac
             End If
             ' From ClimbIndex 5 this table holds 7.1 through slot 26.
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_300(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_300(10) - (lExcessPower_At_300(10) - lExcessPower_At_300(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_300(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
                 lExcessPower = lExcessPower_At_300(11) - (lExcessPower_At_300(11) - lExcessPower_At_300(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_300(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_300(12) - (lExcessPower_At_300(12) - lExcessPower_At_300(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_300(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_300(13) - (lExcessPower_At_300(13) - lExcessPower_At_300(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_300(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
                 lExcessPower = lExcessPower_At_300(14) - (lExcessPower_At_300(14) - lExcessPower_At_300(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_300(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_300(15) - (lExcessPower_At_300(15) - lExcessPower_At_300(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_300(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_300(16) - (lExcessPower_At_300(16) - lExcessPower_At_300(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_300(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_300(17) - (lExcessPower_At_300(17) - lExcessPower_At_300(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_300(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_300(18) - (lExcessPower_At_300(18) - lExcessPower_At_300(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_300(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_300(19) - (lExcessPower_At_300(19) - lExcessPower_At_300(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_300(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_300(20) - (lExcessPower_At_300(20) - lExcessPower_At_300(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_300(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_300(21) - (lExcessPower_At_300(21) - lExcessPower_At_300(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_300(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_300(22) - (lExcessPower_At_300(22) - lExcessPower_At_300(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_300(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_300(23) - (lExcessPower_At_300(23) - lExcessPower_At_300(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_300(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_300(24) - (lExcessPower_At_300(24) - lExcessPower_At_300(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_300(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_300(25) - (lExcessPower_At_300(25) - lExcessPower_At_300(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_300(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_300(26) - (lExcessPower_At_300(26) - lExcessPower_At_300(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_300(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_300(27) - (lExcessPower_At_300(27) - lExcessPower_At_300(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_300(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_300(28) - (lExcessPower_At_300(28) - lExcessPower_At_300(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_300(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_300(29) - (lExcessPower_At_300(29) - lExcessPower_At_300(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_300(30)
@@ -1589,156 +1589,156 @@ Partial Public Class clsPW200
         ElseIf DragIndex = 400 Then
             If ClimbIndex = 0 Then lExcessPower = lExcessPower_At_400(0)
             If ClimbIndex > 0 And ClimbIndex < 0.5 Then
-                lDragCorrFac = ClimbIndex - 0
-                ' For ClimbIndex 0.4 the weight is 0.4: 0 - (0 - 0.75) * 0.4 = 0.3.
+                lDragCorrFac = (ClimbIndex - 0) / 0.5
+                ' For ClimbIndex 0.4 the weight is 0.8: 0 - (0 - 0.75) * 0.8 = 0.6.
                 lExcessPower = lExcessPower_At_400(0) - (lExcessPower_At_400(0) - lExcessPower_At_400(1)) * lDragCorrFac
             End If
             If ClimbIndex = 0.5 Then lExcessPower = lExcessPower_At_400(1)
             If ClimbIndex > 0.5 And ClimbIndex < 1 Then
-                lDragCorrFac = ClimbIndex - 0.5
+                lDragCorrFac = (ClimbIndex - 0.5) / 0.5
                 lExcessPower = lExcessPower_At_400(1) - (lExcessPower_At_400(1) - lExcessPower_At_400(2)) * lDragCorrFac
             End If
             If ClimbIndex = 1 Then lExcessPower = lExcessPower_At_400(2)
             If ClimbIndex > 1 And ClimbIndex < 1.5 Then
-                lDragCorrFac = ClimbIndex - 1
-                ' For ClimbIndex 1.1 the weight is 0.1: 1.5 - (1.5 - 2.25) * 0.1 = 1.575.
+                lDragCorrFac = (ClimbIndex - 1) / 0.5
+                ' For ClimbIndex 1.1 the weight is 0.2: 1.5 - (1.5 - 2.25) * 0.2 = 1.65.
                 lExcessPower = lExcessPower_At_400(2) - (lExcessPower_At_400(2) - lExcessPower_At_400(3)) * lDragCorrFac
             End If
             If ClimbIndex = 1.5 Then lExcessPower = lExcessPower_At_400(3)
             If ClimbIndex > 1.5 And ClimbIndex < 2 Then
-                lDragCorrFac = ClimbIndex - 1.5
+                lDragCorrFac = (ClimbIndex - 1.5) / 0.5
                 lExcessPower = lExcessPower_At_400(3) - (lExcessPower_At_400(3) - lExcessPower_At_400(4)) * lDragCorrFac
             End If
             If ClimbIndex = 2 Then lExcessPower = lExcessPower_At_400(4)
             If ClimbIndex > 2 And ClimbIndex < 2.5 Then
-                lDragCorrFac = ClimbIndex - 2
+                lDragCorrFac = (ClimbIndex - 2) / 0.5
                 lExcessPower = lExcessPower_At_400(4) - (lExcessPower_At_400(4) - lExcessPower_At_400(5)) * lDragCorrFac
             End If
             If ClimbIndex = 2.5 Then lExcessPower = lExcessPower_At_400(5)
             If ClimbIndex > 2.5 And ClimbIndex < 3 Then
-                lDragCorrFac = ClimbIndex - 2.5
+                lDragCorrFac = (ClimbIndex - 2.5) / 0.5
                 lExcessPower = lExcessPower_At_400(5) - (lExcessPower_At_400(5) - lExcessPower_At_400(6)) * lDragCorrFac
             End If
             If ClimbIndex = 3 Then lExcessPower = lExcessPower_At_400(6)
             If ClimbIndex > 3 And ClimbIndex < 3.5 Then
-                lDragCorrFac = ClimbIndex - 3
+                lDragCorrFac = (ClimbIndex - 3) / 0.5
                 lExcessPower = lExcessPower_At_400(6) - (lExcessPower_At_400(6) - lExcessPower_At_400(7)) * lDragCorrFac
             End If
             If ClimbIndex = 3.5 Then lExcessPower = lExcessPower_At_400(7)
             If ClimbIndex > 3.5 And ClimbIndex < 4 Then
-                lDragCorrFac = ClimbIndex - 3.5
-                ' For ClimbIndex 3.7 the weight is 0.2: 5.55 - (5.55 - 7.1) * 0.2 = 5.86.
+                lDragCorrFac = (ClimbIndex - 3.5) / 0.5
+                ' For ClimbIndex 3.7 the weight is 0.4: 5.55 - (5.55 - 7.1) * 0.4 = 6.17.
                 lExcessPower = lExcessPower_At_400(7) - (lExcessPower_At_400(7) - lExcessPower_At_400(8)) * lDragCorrFac
             End If
             ' From ClimbIndex 4 this table holds 7.1 through slot 26.
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_400(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
-                lDragCorrFac = ClimbIndex - 4
+                lDragCorrFac = (ClimbIndex - 4) / 0.5
                 lExcessPower = lExcessPower_At_400(8) - (lExcessPower_At_400(8) - lExcessPower_At_400(9)) * lDragCorrFac
             End If
             If ClimbIndex = 4.5 Then lExcessPower = lExcessPower_At_400(9)
             If ClimbIndex > 4.5 And ClimbIndex < 5 Then
-                lDragCorrFac = ClimbIndex - 4.5
+                lDragCorrFac = (ClimbIndex - 4.5) / 0.5
                 lExcessPower = lExcessPower_At_400(9) - (lExcessPower_At_400(9) - lExcessPower_At_400(10)) * lDragCorrFac
             End If
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_400(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
-                lDragCorrFac = ClimbIndex - 5
+                lDragCorrFac = (ClimbIndex - 5) / 0.5
                 lExcessPower = lExcessPower_At_400(10) - (lExcessPower_At_400(10) - lExcessPower_At_400(11)) * lDragCorrFac
             End If
             If ClimbIndex = 5.5 Then lExcessPower = lExcessPower_At_400(11)
             If ClimbIndex > 5.5 And ClimbIndex < 6 Then
-                lDragCorrFac = ClimbIndex - 5.5
+                lDragCorrFac = (ClimbIndex - 5.5) / 0.5
                 lExcessPower = lExcessPower_At_400(11) - (lExcessPower_At_400(11) - lExcessPower_At_400(12)) * lDragCorrFac
             End If
             If ClimbIndex = 6 Then lExcessPower = lExcessPower_At_400(12)
             If ClimbIndex > 6 And ClimbIndex < 6.5 Then
-                lDragCorrFac = ClimbIndex - 6
+                lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_400(12) - (lExcessPower_At_400(12) - lExcessPower_At_400(13)) * lDragCorrFac
             End If
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_400(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
-                lDragCorrFac = ClimbIndex - 6.5
+                lDragCorrFac = (ClimbIndex - 6.5) / 0.5
                 lExcessPower = lExcessPower_At_400(13) - (lExcessPower_At_400(13) - lExcessPower_At_400(14)) * lDragCorrFac
             End If
             If ClimbIndex = 7 Then lExcessPower = lExcessPower_At_400(14)
             If ClimbIndex > 7 And ClimbIndex < 7.5 Then
-                lDragCorrFac = ClimbIndex - 7
+                lDragCorrFac = (ClimbIndex - 7) / 0.5
                 lExcessPower = lExcessPower_At_400(14) - (lExcessPower_At_400(14) - lExcessPower_At_400(15)) * lDragCorrFac
             End If
             If ClimbIndex = 7.5 Then lExcessPower = lExcessPower_At_400(15)
             If ClimbIndex > 7.5 And ClimbIndex < 8 Then
-                lDragCorrFac = ClimbIndex - 7.5
+                lDragCorrFac = (ClimbIndex - 7.5) / 0.5
                 lExcessPower = lExcessPower_At_400(15) - (lExcessPower_At_400(15) - lExcessPower_At_400(16)) * lDragCorrFac
             End If
             If ClimbIndex = 8 Then lExcessPower = lExcessPower_At_400(16)
             If ClimbIndex > 8 And ClimbIndex < 8.5 Then
-                lDragCorrFac = ClimbIndex - 8
+                lDragCorrFac = (ClimbIndex - 8) / 0.5
                 lExcessPower = lExcessPower_At_400(16) - (lExcessPower_At_400(16) - lExcessPower_At_400(17)) * lDragCorrFac
             End If
             If ClimbIndex = 8.5 Then lExcessPower = lExcessPower_At_400(17)
             If ClimbIndex > 8.5 And ClimbIndex < 9 Then
-                lDragCorrFac = ClimbIndex - 8.5
+                lDragCorrFac = (ClimbIndex - 8.5) / 0.5
                 lExcessPower = lExcessPower_At_400(17) - (lExcessPower_At_400(17) - lExcessPower_At_400(18)) * lDragCorrFac
             End If
             If ClimbIndex = 9 Then lExcessPower = lExcessPower_At_400(18)
             If ClimbIndex > 9 And ClimbIndex < 9.5 Then
-                lDragCorrFac = ClimbIndex - 9
+                lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_400(18) - (lExcessPower_At_400(18) - lExcessPower_At_400(19)) * lDragCorrFac
             End If
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_400(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
-                lDragCorrFac = ClimbIndex - 9.5
+                lDragCorrFac = (ClimbIndex - 9.5) / 0.5
                 lExcessPower = lExcessPower_At_400(19) - (lExcessPower_At_400(19) - lExcessPower_At_400(20)) * lDragCorrFac
             End If
             If ClimbIndex = 10 Then lExcessPower = lExcessPower_At_400(20)
             If ClimbIndex > 10 And ClimbIndex < 10.5 Then
-                lDragCorrFac = ClimbIndex - 10
+                lDragCorrFac = (ClimbIndex - 10) / 0.5
                 lExcessPower = lExcessPower_At_400(20) - (lExcessPower_At_400(20) - lExcessPower_At_400(21)) * lDragCorrFac
             End If
             If ClimbIndex = 10.5 Then lExcessPower = lExcessPower_At_400(21)
             If ClimbIndex > 10.5 And ClimbIndex < 11 Then
-                lDragCorrFac = ClimbIndex - 10.5
+                lDragCorrFac = (ClimbIndex - 10.5) / 0.5
                 lExcessPower = lExcessPower_At_400(21) - (lExcessPower_At_400(21) - lExcessPower_At_400(22)) * lDragCorrFac
             End If
             If ClimbIndex = 11 Then lExcessPower = lExcessPower_At_400(22)
             If ClimbIndex > 11 And ClimbIndex < 11.5 Then
-                lDragCorrFac = ClimbIndex - 11
+                lDragCorrFac = (ClimbIndex - 11) / 0.5
                 lExcessPower = lExcessPower_At_400(22) - (lExcessPower_At_400(22) - lExcessPower_At_400(23)) * lDragCorrFac
             End If
             If ClimbIndex = 11.5 Then lExcessPower = lExcessPower_At_400(23)
             If ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                lDragCorrFac = ClimbIndex - 11.5
+                lDragCorrFac = (ClimbIndex - 11.5) / 0.5
                 lExcessPower = lExcessPower_At_400(23) - (lExcessPower_At_400(23) - lExcessPower_At_400(24)) * lDragCorrFac
             End If
             If ClimbIndex = 12 Then lExcessPower = lExcessPower_At_400(24)
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then
-                lDragCorrFac = ClimbIndex - 12
+                lDragCorrFac = (ClimbIndex - 12) / 0.5
                 lExcessPower = lExcessPower_At_400(24) - (lExcessPower_At_400(24) - lExcessPower_At_400(25)) * lDragCorrFac
             End If
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_400(25)
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then
-                lDragCorrFac = ClimbIndex - 12.5
+                lDragCorrFac = (ClimbIndex - 12.5) / 0.5
                 lExcessPower = lExcessPower_At_400(25) - (lExcessPower_At_400(25) - lExcessPower_At_400(26)) * lDragCorrFac
             End If
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_400(26)
             If ClimbIndex > 13 And ClimbIndex < 13.5 Then
-                lDragCorrFac = ClimbIndex - 13
+                lDragCorrFac = (ClimbIndex - 13) / 0.5
                 lExcessPower = lExcessPower_At_400(26) - (lExcessPower_At_400(26) - lExcessPower_At_400(27)) * lDragCorrFac
             End If
             If ClimbIndex = 13.5 Then lExcessPower = lExcessPower_At_400(27)
             If ClimbIndex > 13.5 And ClimbIndex < 14 Then
-                lDragCorrFac = ClimbIndex - 13.5
+                lDragCorrFac = (ClimbIndex - 13.5) / 0.5
                 lExcessPower = lExcessPower_At_400(27) - (lExcessPower_At_400(27) - lExcessPower_At_400(28)) * lDragCorrFac
             End If
             If ClimbIndex = 14 Then lExcessPower = lExcessPower_At_400(28)
             If ClimbIndex > 14 And ClimbIndex < 14.5 Then
-                lDragCorrFac = ClimbIndex - 14
+                lDragCorrFac = (ClimbIndex - 14) / 0.5
                 lExcessPower = lExcessPower_At_400(28) - (lExcessPower_At_400(28) - lExcessPower_At_400(29)) * lDragCorrFac
             End If
             If ClimbIndex = 14.5 Then lExcessPower = lExcessPower_At_400(29)
             If ClimbIndex > 14.5 And ClimbIndex < 15 Then
-                lDragCorrFac = ClimbIndex - 14.5
+                lDragCorrFac = (ClimbIndex - 14.5) / 0.5
                 lExcessPower = lExcessPower_At_400(29) - (lExcessPower_At_400(29) - lExcessPower_At_400(30)) * lDragCorrFac
             End If
             If ClimbIndex = 15 Then lExcessPower = lExcessPower_At_400(30)

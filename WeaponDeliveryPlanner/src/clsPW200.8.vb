@@ -11,7 +11,7 @@ Partial Public Class clsPW200
     Public Function SolderaClimbTime(ByVal ClimbIndex As Double, ByVal DragIndex As Double, ByVal ISA_Dev As Integer) As Double
 
         ' r is the result and keeps the Double default of 0 whenever no branch below matches. rr
-        ' is the ClimbIndex offset used by the single-curve branches. rrr is the fraction of the
+        ' is the ClimbIndex fraction used by the single-curve branches. rrr is the fraction of the
         ' way from the lower drag curve to the upper one.
         Dim r, rr, rrr As Double
 
@@ -257,155 +257,155 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = c(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                ' rr is ClimbIndex minus the grid point below it. The next line moves r from c(0)
-                ' toward c(1) by rr times their difference. Every single-curve branch repeats this
-                ' pattern with its own lower grid point and table.
-                rr = (ClimbIndex - A0)
+                ' rr is ClimbIndex minus the grid point below it, over the 0.5 step. The next line
+                ' moves r from c(0) toward c(1) by rr times their difference. Every single-curve
+                ' branch repeats this pattern with its own lower grid point and table.
+                rr = (ClimbIndex - A0) / 0.5
                 r = c(0) - (c(0) - c(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = c(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = c(1) - (c(1) - c(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = c(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = c(2) - (c(2) - c(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = c(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = c(3) - (c(3) - c(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = c(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = c(4) - (c(4) - c(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = c(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = c(5) - (c(5) - c(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = c(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = c(6) - (c(6) - c(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = c(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = c(7) - (c(7) - c(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = c(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = c(8) - (c(8) - c(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = c(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = c(9) - (c(9) - c(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = c(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = c(10) - (c(10) - c(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = c(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = c(11) - (c(11) - c(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = c(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = c(12) - (c(12) - c(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = c(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = c(13) - (c(13) - c(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = c(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = c(14) - (c(14) - c(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = c(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = c(15) - (c(15) - c(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = c(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = c(16) - (c(16) - c(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = c(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = c(17) - (c(17) - c(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = c(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = c(18) - (c(18) - c(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = c(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = c(19) - (c(19) - c(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = c(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = c(20) - (c(20) - c(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = c(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = c(21) - (c(21) - c(22)) * rr
             ElseIf ClimbIndex = 11.0 Then
                 r = c(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11.0)
+                rr = (ClimbIndex - 11.0) / 0.5
                 r = c(22) - (c(22) - c(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = c(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = c(23) - (c(23) - c(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = c(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = c(24) - (c(24) - c(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = c(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = c(25) - (c(25) - c(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = c(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = c(26) - (c(26) - c(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = c(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = c(27) - (c(27) - c(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = c(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = c(28) - (c(28) - c(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = c(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = c(29) - (c(29) - c(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = c(30)
@@ -540,152 +540,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct50(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct50(0) - (ct50(0) - ct50(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct50(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct50(1) - (ct50(1) - ct50(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct50(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct50(2) - (ct50(2) - ct50(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct50(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct50(3) - (ct50(3) - ct50(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct50(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct50(4) - (ct50(4) - ct50(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct50(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct50(5) - (ct50(5) - ct50(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct50(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct50(6) - (ct50(6) - ct50(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct50(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct50(7) - (ct50(7) - ct50(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct50(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct50(8) - (ct50(8) - ct50(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct50(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct50(9) - (ct50(9) - ct50(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct50(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct50(10) - (ct50(10) - ct50(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct50(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct50(11) - (ct50(11) - ct50(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct50(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct50(12) - (ct50(12) - ct50(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct50(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct50(13) - (ct50(13) - ct50(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct50(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct50(14) - (ct50(14) - ct50(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct50(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct50(15) - (ct50(15) - ct50(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct50(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct50(16) - (ct50(16) - ct50(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct50(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct50(17) - (ct50(17) - ct50(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct50(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct50(18) - (ct50(18) - ct50(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct50(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct50(19) - (ct50(19) - ct50(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct50(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct50(20) - (ct50(20) - ct50(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct50(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct50(21) - (ct50(21) - ct50(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct50(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct50(22) - (ct50(22) - ct50(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct50(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct50(23) - (ct50(23) - ct50(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct50(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct50(24) - (ct50(24) - ct50(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct50(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct50(25) - (ct50(25) - ct50(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct50(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct50(26) - (ct50(26) - ct50(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct50(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct50(27) - (ct50(27) - ct50(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct50(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct50(28) - (ct50(28) - ct50(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct50(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct50(29) - (ct50(29) - ct50(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct50(30)
@@ -808,152 +808,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct100(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct100(0) - (ct100(0) - ct100(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct100(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct100(1) - (ct100(1) - ct100(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct100(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct100(2) - (ct100(2) - ct100(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct100(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct100(3) - (ct100(3) - ct100(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct100(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct100(4) - (ct100(4) - ct100(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct100(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct100(5) - (ct100(5) - ct100(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct100(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct100(6) - (ct100(6) - ct100(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct100(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct100(7) - (ct100(7) - ct100(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct100(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct100(8) - (ct100(8) - ct100(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct100(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct100(9) - (ct100(9) - ct100(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct100(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct100(10) - (ct100(10) - ct100(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct100(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct100(11) - (ct100(11) - ct100(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct100(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct100(12) - (ct100(12) - ct100(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct100(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct100(13) - (ct100(13) - ct100(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct100(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct100(14) - (ct100(14) - ct100(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct100(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct100(15) - (ct100(15) - ct100(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct100(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct100(16) - (ct100(16) - ct100(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct100(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct100(17) - (ct100(17) - ct100(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct100(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct100(18) - (ct100(18) - ct100(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct100(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct100(19) - (ct100(19) - ct100(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct100(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct100(20) - (ct100(20) - ct100(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct100(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct100(21) - (ct100(21) - ct100(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct100(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct100(22) - (ct100(22) - ct100(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct100(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct100(23) - (ct100(23) - ct100(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct100(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct100(24) - (ct100(24) - ct100(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct100(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct100(25) - (ct100(25) - ct100(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct100(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct100(26) - (ct100(26) - ct100(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct100(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct100(27) - (ct100(27) - ct100(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct100(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct100(28) - (ct100(28) - ct100(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct100(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct100(29) - (ct100(29) - ct100(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct100(30)
@@ -1075,152 +1075,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct150(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct150(0) - (ct150(0) - ct150(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct150(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct150(1) - (ct150(1) - ct150(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct150(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct150(2) - (ct150(2) - ct150(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct150(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct150(3) - (ct150(3) - ct150(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct150(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct150(4) - (ct150(4) - ct150(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct150(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct150(5) - (ct150(5) - ct150(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct150(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct150(6) - (ct150(6) - ct150(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct150(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct150(7) - (ct150(7) - ct150(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct150(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct150(8) - (ct150(8) - ct150(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct150(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct150(9) - (ct150(9) - ct150(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct150(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct150(10) - (ct150(10) - ct150(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct150(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct150(11) - (ct150(11) - ct150(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct150(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct150(12) - (ct150(12) - ct150(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct150(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct150(13) - (ct150(13) - ct150(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct150(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct150(14) - (ct150(14) - ct150(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct150(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct150(15) - (ct150(15) - ct150(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct150(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct150(16) - (ct150(16) - ct150(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct150(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct150(17) - (ct150(17) - ct150(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct150(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct150(18) - (ct150(18) - ct150(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct150(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct150(19) - (ct150(19) - ct150(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct150(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct150(20) - (ct150(20) - ct150(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct150(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct150(21) - (ct150(21) - ct150(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct150(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct150(22) - (ct150(22) - ct150(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct150(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct150(23) - (ct150(23) - ct150(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct150(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct150(24) - (ct150(24) - ct150(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct150(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct150(25) - (ct150(25) - ct150(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct150(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct150(26) - (ct150(26) - ct150(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct150(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct150(27) - (ct150(27) - ct150(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct150(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct150(28) - (ct150(28) - ct150(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct150(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct150(29) - (ct150(29) - ct150(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct150(30)
@@ -1342,152 +1342,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct200(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct200(0) - (ct200(0) - ct200(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct200(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct200(1) - (ct200(1) - ct200(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct200(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct200(2) - (ct200(2) - ct200(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct200(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct200(3) - (ct200(3) - ct200(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct200(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct200(4) - (ct200(4) - ct200(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct200(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct200(5) - (ct200(5) - ct200(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct200(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct200(6) - (ct200(6) - ct200(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct200(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct200(7) - (ct200(7) - ct200(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct200(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct200(8) - (ct200(8) - ct200(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct200(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct200(9) - (ct200(9) - ct200(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct200(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct200(10) - (ct200(10) - ct200(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct200(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct200(11) - (ct200(11) - ct200(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct200(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct200(12) - (ct200(12) - ct200(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct200(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct200(13) - (ct200(13) - ct200(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct200(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct200(14) - (ct200(14) - ct200(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct200(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct200(15) - (ct200(15) - ct200(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct200(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct200(16) - (ct200(16) - ct200(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct200(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct200(17) - (ct200(17) - ct200(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct200(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct200(18) - (ct200(18) - ct200(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct200(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct200(19) - (ct200(19) - ct200(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct200(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct200(20) - (ct200(20) - ct200(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct200(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct200(21) - (ct200(21) - ct200(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct200(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct200(22) - (ct200(22) - ct200(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct200(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct200(23) - (ct200(23) - ct200(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct200(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct200(24) - (ct200(24) - ct200(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct200(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct200(25) - (ct200(25) - ct200(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct200(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct200(26) - (ct200(26) - ct200(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct200(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct200(27) - (ct200(27) - ct200(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct200(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct200(28) - (ct200(28) - ct200(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct200(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct200(29) - (ct200(29) - ct200(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct200(30)
@@ -1610,152 +1610,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct300(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct300(0) - (ct300(0) - ct300(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct300(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct300(1) - (ct300(1) - ct300(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct300(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct300(2) - (ct300(2) - ct300(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct300(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct300(3) - (ct300(3) - ct300(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct300(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct300(4) - (ct300(4) - ct300(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct300(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct300(5) - (ct300(5) - ct300(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct300(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct300(6) - (ct300(6) - ct300(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct300(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct300(7) - (ct300(7) - ct300(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct300(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct300(8) - (ct300(8) - ct300(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct300(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct300(9) - (ct300(9) - ct300(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct300(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct300(10) - (ct300(10) - ct300(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct300(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct300(11) - (ct300(11) - ct300(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct300(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct300(12) - (ct300(12) - ct300(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct300(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct300(13) - (ct300(13) - ct300(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct300(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct300(14) - (ct300(14) - ct300(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct300(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct300(15) - (ct300(15) - ct300(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct300(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct300(16) - (ct300(16) - ct300(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct300(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct300(17) - (ct300(17) - ct300(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct300(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct300(18) - (ct300(18) - ct300(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct300(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct300(19) - (ct300(19) - ct300(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct300(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct300(20) - (ct300(20) - ct300(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct300(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct300(21) - (ct300(21) - ct300(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct300(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct300(22) - (ct300(22) - ct300(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct300(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct300(23) - (ct300(23) - ct300(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct300(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct300(24) - (ct300(24) - ct300(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct300(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct300(25) - (ct300(25) - ct300(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct300(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct300(26) - (ct300(26) - ct300(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct300(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct300(27) - (ct300(27) - ct300(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct300(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct300(28) - (ct300(28) - ct300(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct300(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct300(29) - (ct300(29) - ct300(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct300(30)
@@ -1878,152 +1878,152 @@ Partial Public Class clsPW200
             If ClimbIndex = A0 Then
                 r = ct400(0)
             ElseIf ClimbIndex > A0 And ClimbIndex < 0.5 Then
-                rr = (ClimbIndex - 0)
+                rr = (ClimbIndex - 0) / 0.5
                 r = ct400(0) - (ct400(0) - ct400(1)) * rr
             ElseIf ClimbIndex = 0.5 Then
                 r = ct400(1)
             ElseIf ClimbIndex > 0.5 And ClimbIndex < 1.0 Then
-                rr = (ClimbIndex - 0.5)
+                rr = (ClimbIndex - 0.5) / 0.5
                 r = ct400(1) - (ct400(1) - ct400(2)) * rr
             ElseIf ClimbIndex = 1.0 Then
                 r = ct400(2)
             ElseIf ClimbIndex > 1.0 And ClimbIndex < 1.5 Then
-                rr = (ClimbIndex - 1.0)
+                rr = (ClimbIndex - 1.0) / 0.5
                 r = ct400(2) - (ct400(2) - ct400(3)) * rr
             ElseIf ClimbIndex = 1.5 Then
                 r = ct400(3)
             ElseIf ClimbIndex > 1.5 And ClimbIndex < 2.0 Then
-                rr = (ClimbIndex - 1.5)
+                rr = (ClimbIndex - 1.5) / 0.5
                 r = ct400(3) - (ct400(3) - ct400(4)) * rr
             ElseIf ClimbIndex = 2.0 Then
                 r = ct400(4)
             ElseIf ClimbIndex > 2.0 And ClimbIndex < 2.5 Then
-                rr = (ClimbIndex - 2.0)
+                rr = (ClimbIndex - 2.0) / 0.5
                 r = ct400(4) - (ct400(4) - ct400(5)) * rr
             ElseIf ClimbIndex = 2.5 Then
                 r = ct400(5)
             ElseIf ClimbIndex > 2.5 And ClimbIndex < 3.0 Then
-                rr = (ClimbIndex - 2.5)
+                rr = (ClimbIndex - 2.5) / 0.5
                 r = ct400(5) - (ct400(5) - ct400(6)) * rr
             ElseIf ClimbIndex = 3.0 Then
                 r = ct400(6)
             ElseIf ClimbIndex > 3.0 And ClimbIndex < 3.5 Then
-                rr = (ClimbIndex - 3.0)
+                rr = (ClimbIndex - 3.0) / 0.5
                 r = ct400(6) - (ct400(6) - ct400(7)) * rr
             ElseIf ClimbIndex = 3.5 Then
                 r = ct400(7)
             ElseIf ClimbIndex > 3.5 And ClimbIndex < 4.0 Then
-                rr = (ClimbIndex - 3.5)
+                rr = (ClimbIndex - 3.5) / 0.5
                 r = ct400(7) - (ct400(7) - ct400(8)) * rr
             ElseIf ClimbIndex = 4.0 Then
                 r = ct400(8)
             ElseIf ClimbIndex > 4.0 And ClimbIndex < 4.5 Then
-                rr = (ClimbIndex - 4.0)
+                rr = (ClimbIndex - 4.0) / 0.5
                 r = ct400(8) - (ct400(8) - ct400(9)) * rr
             ElseIf ClimbIndex = 4.5 Then
                 r = ct400(9)
             ElseIf ClimbIndex > 4.5 And ClimbIndex < 5.0 Then
-                rr = (ClimbIndex - 4.5)
+                rr = (ClimbIndex - 4.5) / 0.5
                 r = ct400(9) - (ct400(9) - ct400(10)) * rr
             ElseIf ClimbIndex = 5.0 Then
                 r = ct400(10)
             ElseIf ClimbIndex > 5.0 And ClimbIndex < 5.5 Then
-                rr = (ClimbIndex - 5.0)
+                rr = (ClimbIndex - 5.0) / 0.5
                 r = ct400(10) - (ct400(10) - ct400(11)) * rr
             ElseIf ClimbIndex = 5.5 Then
                 r = ct400(11)
             ElseIf ClimbIndex > 5.5 And ClimbIndex < 6.0 Then
-                rr = (ClimbIndex - 5.5)
+                rr = (ClimbIndex - 5.5) / 0.5
                 r = ct400(11) - (ct400(11) - ct400(12)) * rr
             ElseIf ClimbIndex = 6.0 Then
                 r = ct400(12)
             ElseIf ClimbIndex > 6.0 And ClimbIndex < 6.5 Then
-                rr = (ClimbIndex - 6.0)
+                rr = (ClimbIndex - 6.0) / 0.5
                 r = ct400(12) - (ct400(12) - ct400(13)) * rr
             ElseIf ClimbIndex = 6.5 Then
                 r = ct400(13)
             ElseIf ClimbIndex > 6.5 And ClimbIndex < 7.0 Then
-                rr = (ClimbIndex - 6.5)
+                rr = (ClimbIndex - 6.5) / 0.5
                 r = ct400(13) - (ct400(13) - ct400(14)) * rr
             ElseIf ClimbIndex = 7.0 Then
                 r = ct400(14)
             ElseIf ClimbIndex > 7.0 And ClimbIndex < 7.5 Then
-                rr = (ClimbIndex - 7.0)
+                rr = (ClimbIndex - 7.0) / 0.5
                 r = ct400(14) - (ct400(14) - ct400(15)) * rr
             ElseIf ClimbIndex = 7.5 Then
                 r = ct400(15)
             ElseIf ClimbIndex > 7.5 And ClimbIndex < 8.0 Then
-                rr = (ClimbIndex - 7.5)
+                rr = (ClimbIndex - 7.5) / 0.5
                 r = ct400(15) - (ct400(15) - ct400(16)) * rr
             ElseIf ClimbIndex = 8.0 Then
                 r = ct400(16)
             ElseIf ClimbIndex > 8.0 And ClimbIndex < 8.5 Then
-                rr = (ClimbIndex - 8.0)
+                rr = (ClimbIndex - 8.0) / 0.5
                 r = ct400(16) - (ct400(16) - ct400(17)) * rr
             ElseIf ClimbIndex = 8.5 Then
                 r = ct400(17)
             ElseIf ClimbIndex > 8.5 And ClimbIndex < 9.0 Then
-                rr = (ClimbIndex - 8.5)
+                rr = (ClimbIndex - 8.5) / 0.5
                 r = ct400(17) - (ct400(17) - ct400(18)) * rr
             ElseIf ClimbIndex = 9.0 Then
                 r = ct400(18)
             ElseIf ClimbIndex > 9.0 And ClimbIndex < 9.5 Then
-                rr = (ClimbIndex - 9.0)
+                rr = (ClimbIndex - 9.0) / 0.5
                 r = ct400(18) - (ct400(18) - ct400(19)) * rr
             ElseIf ClimbIndex = 9.5 Then
                 r = ct400(19)
             ElseIf ClimbIndex > 9.5 And ClimbIndex < 10.0 Then
-                rr = (ClimbIndex - 9.5)
+                rr = (ClimbIndex - 9.5) / 0.5
                 r = ct400(19) - (ct400(19) - ct400(20)) * rr
             ElseIf ClimbIndex = 10.0 Then
                 r = ct400(20)
             ElseIf ClimbIndex > 10.0 And ClimbIndex < 10.5 Then
-                rr = (ClimbIndex - 10.0)
+                rr = (ClimbIndex - 10.0) / 0.5
                 r = ct400(20) - (ct400(20) - ct400(21)) * rr
             ElseIf ClimbIndex = 10.5 Then
                 r = ct400(21)
             ElseIf ClimbIndex > 10.5 And ClimbIndex < 11.0 Then
-                rr = (ClimbIndex - 10.5)
+                rr = (ClimbIndex - 10.5) / 0.5
                 r = ct400(21) - (ct400(21) - ct400(22)) * rr
             ElseIf ClimbIndex = 11 Then
                 r = ct400(22)
             ElseIf ClimbIndex > 11.0 And ClimbIndex < 11.5 Then
-                rr = (ClimbIndex - 11)
+                rr = (ClimbIndex - 11) / 0.5
                 r = ct400(22) - (ct400(22) - ct400(23)) * rr
             ElseIf ClimbIndex = 11.5 Then
                 r = ct400(23)
             ElseIf ClimbIndex > 11.5 And ClimbIndex < 12 Then
-                rr = (ClimbIndex - 11.5)
+                rr = (ClimbIndex - 11.5) / 0.5
                 r = ct400(23) - (ct400(23) - ct400(24)) * rr
             ElseIf ClimbIndex = 12.0 Then
                 r = ct400(24)
             ElseIf ClimbIndex > 12.0 And ClimbIndex < 12.5 Then
-                rr = (ClimbIndex - 12.0)
+                rr = (ClimbIndex - 12.0) / 0.5
                 r = ct400(24) - (ct400(24) - ct400(25)) * rr
             ElseIf ClimbIndex = 12.5 Then
                 r = ct400(25)
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
-                rr = (ClimbIndex - 12.5)
+                rr = (ClimbIndex - 12.5) / 0.5
                 r = ct400(25) - (ct400(25) - ct400(26)) * rr
             ElseIf ClimbIndex = 13.0 Then
                 r = ct400(26)
             ElseIf ClimbIndex > 13.0 And ClimbIndex < 13.5 Then
-                rr = (ClimbIndex - 13.0)
+                rr = (ClimbIndex - 13.0) / 0.5
                 r = ct400(26) - (ct400(26) - ct400(27)) * rr
             ElseIf ClimbIndex = 13.5 Then
                 r = ct400(27)
             ElseIf ClimbIndex > 13.5 And ClimbIndex < 14.0 Then
-                rr = (ClimbIndex - 13.5)
+                rr = (ClimbIndex - 13.5) / 0.5
                 r = ct400(27) - (ct400(27) - ct400(28)) * rr
             ElseIf ClimbIndex = 14.0 Then
                 r = ct400(28)
             ElseIf ClimbIndex > 14.0 And ClimbIndex < 14.5 Then
-                rr = (ClimbIndex - 14.0)
+                rr = (ClimbIndex - 14.0) / 0.5
                 r = ct400(28) - (ct400(28) - ct400(29)) * rr
             ElseIf ClimbIndex = 14.5 Then
                 r = ct400(29)
             ElseIf ClimbIndex > 14.5 And ClimbIndex < 15.0 Then
-                rr = (ClimbIndex - 14.5)
+                rr = (ClimbIndex - 14.5) / 0.5
                 r = ct400(29) - (ct400(29) - ct400(30)) * rr
             ElseIf ClimbIndex = 15.0 Then
                 r = ct400(30)

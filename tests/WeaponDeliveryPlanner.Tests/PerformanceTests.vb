@@ -245,6 +245,33 @@ Public Class PerformanceTests
         Assert.EndsWith(" / " & CStr(Math.Round(Table.ABClimbTime(1.3, 0, ISADev), 1)) & " min", Perf.lblClimbTime_Val.Text)
     End Sub
 
+    ''' <summary>
+    ''' A clean jet (drag index 0, a column of the climb tables) climbing to 25000 ft: its climb
+    ''' indices (2.715 SOLDERA, 0.9 AB) fall between the tables' half steps, and each climb time
+    ''' lies on the straight line between the times at the half steps either side.
+    ''' </summary>
+    <Fact>
+    Public Sub CleanJetClimbTimeLiesBetweenTheHalfSteps()
+        SetAirport(9000)
+        SetAircraft(200, 19900, 48000)
+        Perf.txtCruiseAlt.Text = "25000"
+        Perf.ProgramFlow()
+        Dim Table As New clsPW200
+        Dim ISADev As Integer = New clsMeteo().IsaDev(500, 15)
+        Dim Mil As Double = OnLine(Function(i) Table.SolderaClimbTime(i, 0, ISADev), Table.SolderaClimbIndex(19900 + 7162, 25000))
+        Dim AB As Double = OnLine(Function(i) Table.ABClimbTime(i, 0, ISADev), Table.ABClimbIndex(19900 + 7162, 25000))
+        Assert.Equal(CStr(Math.Round(Mil, 1)) & " / " & CStr(Math.Round(AB, 1)) & " min", Perf.lblClimbTime_Val.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The straight line through a table's values at the half steps of the climb index either side
+    ''' of Index.
+    ''' </summary>
+    Private Function OnLine(ByVal Lookup As Func(Of Double, Double), ByVal Index As Double) As Double
+        Dim Low As Double = Math.Floor(Index * 2) / 2
+        Return Lookup(Low) + (Lookup(Low + 0.5) - Lookup(Low)) * (Index - Low) / 0.5
+    End Function
+
     <Fact>
     Public Sub OverweightOnlyAboveMaxWeight()
         SetAirport(9000)
