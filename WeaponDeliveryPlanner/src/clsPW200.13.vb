@@ -33,8 +33,8 @@ Partial Public Class clsPW200
         Dim lInterpolationFraction As Double
 
         ' Array.SetValue takes the value first and the index second, so SetValue(0.3, 1) stores
-        ' 0.3 in slot 1, which is ClimbIndex 0.5. This is the only table filled in all 31 slots,
-        ' rising to 6.1 at ClimbIndex 15. Every table holds 0 in slot 0.
+        ' 0.3 in slot 1, which is ClimbIndex 0.5. This is the only table that rises through all 31
+        ' slots, to 6.1 at ClimbIndex 15. Every table holds 0 in slot 0.
         lExcessPower_At_0.SetValue(0, 0)
         lExcessPower_At_0.SetValue(0.3, 1)
         lExcessPower_At_0.SetValue(0.6, 2)
@@ -67,10 +67,10 @@ Partial Public Class clsPW200
         lExcessPower_At_0.SetValue(6, 29)
         lExcessPower_At_0.SetValue(6.1, 30)
 
-        ' This table and the five after it are filled only through slot 26 (ClimbIndex 13); slots
-        ' 27 to 30 keep the 0.0 a new Double array starts with. Here the values reach 7.95 at slot
-        ' 23 (ClimbIndex 11.5) and stay there through slot 26, so any lookup from ClimbIndex 11.5
-        ' to 13 at this level gives 7.95.
+        ' This table and the five after it are filled through slot 30 (ClimbIndex 15), each
+        ' holding its top value from where it levels off. Here the values reach 7.95 at slot 23
+        ' (ClimbIndex 11.5) and stay there through slot 30, so any lookup from ClimbIndex 11.5 to
+        ' 15 at this level gives 7.95.
         lExcessPower_At_50.SetValue(0, 0)
         lExcessPower_At_50.SetValue(0.3, 1)
         lExcessPower_At_50.SetValue(0.6, 2)
@@ -98,8 +98,12 @@ Partial Public Class clsPW200
         lExcessPower_At_50.SetValue(7.95, 24)
         lExcessPower_At_50.SetValue(7.95, 25)
         lExcessPower_At_50.SetValue(7.95, 26)
+        lExcessPower_At_50.SetValue(7.95, 27)
+        lExcessPower_At_50.SetValue(7.95, 28)
+        lExcessPower_At_50.SetValue(7.95, 29)
+        lExcessPower_At_50.SetValue(7.95, 30)
 
-        ' Rises to 7.5 at slot 19 (ClimbIndex 9.5) and holds 7.5 through slot 26. Slots 1 and 2
+        ' Rises to 7.5 at slot 19 (ClimbIndex 9.5) and holds 7.5 through slot 30. Slots 1 and 2
         ' match the drag 0 and drag 50 tables (0.3 and 0.6), so blends at ClimbIndex 0.5 and 1
         ' anywhere from drag 0 to 100 give those same values.
         lExcessPower_At_100.SetValue(0, 0)
@@ -129,8 +133,12 @@ Partial Public Class clsPW200
         lExcessPower_At_100.SetValue(7.5, 24)
         lExcessPower_At_100.SetValue(7.5, 25)
         lExcessPower_At_100.SetValue(7.5, 26)
+        lExcessPower_At_100.SetValue(7.5, 27)
+        lExcessPower_At_100.SetValue(7.5, 28)
+        lExcessPower_At_100.SetValue(7.5, 29)
+        lExcessPower_At_100.SetValue(7.5, 30)
 
-        ' Rises to 7.11 at slot 13 (ClimbIndex 6.5) and holds it through slot 26. This plateau is
+        ' Rises to 7.11 at slot 13 (ClimbIndex 6.5) and holds it through slot 30. This plateau is
         ' below the 7.5 plateau of the drag 100 table, so at high ClimbIndex the blend between 100
         ' and 150 falls as DragIndex grows.
         lExcessPower_At_150.SetValue(0, 0)
@@ -160,8 +168,12 @@ Partial Public Class clsPW200
         lExcessPower_At_150.SetValue(7.11, 24)
         lExcessPower_At_150.SetValue(7.11, 25)
         lExcessPower_At_150.SetValue(7.11, 26)
+        lExcessPower_At_150.SetValue(7.11, 27)
+        lExcessPower_At_150.SetValue(7.11, 28)
+        lExcessPower_At_150.SetValue(7.11, 29)
+        lExcessPower_At_150.SetValue(7.11, 30)
 
-        ' Rises to 8 at slot 12 (ClimbIndex 6) and holds it through slot 26. That is the highest
+        ' Rises to 8 at slot 12 (ClimbIndex 6) and holds it through slot 30. That is the highest
         ' plateau of any table, so between 150 and 300 the blended value at high ClimbIndex peaks
         ' at exactly 200.
         lExcessPower_At_200.SetValue(0, 0)
@@ -191,8 +203,12 @@ Partial Public Class clsPW200
         lExcessPower_At_200.SetValue(8, 24)
         lExcessPower_At_200.SetValue(8, 25)
         lExcessPower_At_200.SetValue(8, 26)
+        lExcessPower_At_200.SetValue(8, 27)
+        lExcessPower_At_200.SetValue(8, 28)
+        lExcessPower_At_200.SetValue(8, 29)
+        lExcessPower_At_200.SetValue(8, 30)
 
-        ' Rises to 7.1 at slot 10 (ClimbIndex 5) and holds it through slot 26.
+        ' Rises to 7.1 at slot 10 (ClimbIndex 5) and holds it through slot 30.
         lExcessPower_At_300.SetValue(0, 0)
         lExcessPower_At_300.SetValue(0.63, 1)
         lExcessPower_At_300.SetValue(1.25, 2)
@@ -220,8 +236,12 @@ Partial Public Class clsPW200
         lExcessPower_At_300.SetValue(7.1, 24)
         lExcessPower_At_300.SetValue(7.1, 25)
         lExcessPower_At_300.SetValue(7.1, 26)
+        lExcessPower_At_300.SetValue(7.1, 27)
+        lExcessPower_At_300.SetValue(7.1, 28)
+        lExcessPower_At_300.SetValue(7.1, 29)
+        lExcessPower_At_300.SetValue(7.1, 30)
 
-        ' Rises to 7.1 at slot 8 (ClimbIndex 4) and holds it through slot 26. This matches the
+        ' Rises to 7.1 at slot 8 (ClimbIndex 4) and holds it through slot 30. This matches the
         ' drag 300 plateau, so from ClimbIndex 5 upward every DragIndex from 300 to 400 gives 7.1.
         lExcessPower_At_400.SetValue(0, 0)
         lExcessPower_At_400.SetValue(0.75, 1)
@@ -250,6 +270,10 @@ Partial Public Class clsPW200
         lExcessPower_At_400.SetValue(7.1, 24)
         lExcessPower_At_400.SetValue(7.1, 25)
         lExcessPower_At_400.SetValue(7.1, 26)
+        lExcessPower_At_400.SetValue(7.1, 27)
+        lExcessPower_At_400.SetValue(7.1, 28)
+        lExcessPower_At_400.SetValue(7.1, 29)
+        lExcessPower_At_400.SetValue(7.1, 30)
 
         ' The ElseIf chain picks exactly one branch: either an exact drag level or the open band
         ' between two neighbouring levels. Bands are 50 wide up to 200 and 100 wide from 200 to
@@ -491,8 +515,8 @@ Partial Public Class clsPW200
             If ClimbIndex > 12 And ClimbIndex < 12.5 Then lExcessPower = Interpolate(12, 0.5, ClimbIndex, lExcessPower_At_0(24), lExcessPower_At_50(24), lExcessPower_At_0(25), lExcessPower_At_50(25), lInterpolationFraction)
             If ClimbIndex = 12.5 Then lExcessPower = lExcessPower_At_0(25) + (lExcessPower_At_50(25) - lExcessPower_At_0(25)) * lInterpolationFraction
             If ClimbIndex > 12.5 And ClimbIndex < 13 Then lExcessPower = Interpolate(12.5, 0.5, ClimbIndex, lExcessPower_At_0(25), lExcessPower_At_50(25), lExcessPower_At_0(26), lExcessPower_At_50(26), lInterpolationFraction)
-            ' The blending bands stop at ClimbIndex 13, which is slot 26, the last slot filled in
-            ' the drag 50 table. A ClimbIndex above 13 with a DragIndex strictly between two
+            ' The blending bands stop at ClimbIndex 13, which is slot 26 of the drag 50 table. A
+            ' ClimbIndex above 13 with a DragIndex strictly between two
             ' levels matches no check and returns 0. ClimbIndex 13 with DragIndex 25 gives 5.55 +
             ' (7.95 - 5.55) * 0.5 = 6.75.
             If ClimbIndex = 13 Then lExcessPower = lExcessPower_At_0(26) + (lExcessPower_At_50(26) - lExcessPower_At_0(26)) * lInterpolationFraction
@@ -815,7 +839,7 @@ Partial Public Class clsPW200
                 lDragCorrFac = (ClimbIndex - 9) / 0.5
                 lExcessPower = lExcessPower_At_100(18) - (lExcessPower_At_100(18) - lExcessPower_At_100(19)) * lDragCorrFac
             End If
-            ' From ClimbIndex 9.5 this table holds 7.5 through slot 26.
+            ' From ClimbIndex 9.5 this table holds 7.5 through slot 30.
             If ClimbIndex = 9.5 Then lExcessPower = lExcessPower_At_100(19)
             If ClimbIndex > 9.5 And ClimbIndex < 10 Then
                 lDragCorrFac = (ClimbIndex - 9.5) / 0.5
@@ -1003,7 +1027,7 @@ Partial Public Class clsPW200
                 lDragCorrFac = (ClimbIndex - 6) / 0.5
                 lExcessPower = lExcessPower_At_150(12) - (lExcessPower_At_150(12) - lExcessPower_At_150(13)) * lDragCorrFac
             End If
-            ' From ClimbIndex 6.5 this table holds 7.11 through slot 26.
+            ' From ClimbIndex 6.5 this table holds 7.11 through slot 30.
             If ClimbIndex = 6.5 Then lExcessPower = lExcessPower_At_150(13)
             If ClimbIndex > 6.5 And ClimbIndex < 7 Then
                 lDragCorrFac = (ClimbIndex - 6.5) / 0.5
@@ -1423,7 +1447,7 @@ Partial Public Class clsPW200
                 ' For ClimbIndex 4.6 the weight is 0.2: 6 - (6 - 7.1) * 0.2 = 6.22.
                 lExcessPower = lExcessPower_At_300(9) - (lExcessPower_At_300(9) - lExcessPower_At_300(10)) * lDragCorrFac
             End If
-            ' From ClimbIndex 5 this table holds 7.1 through slot 26.
+            ' From ClimbIndex 5 this table holds 7.1 through slot 30.
             If ClimbIndex = 5 Then lExcessPower = lExcessPower_At_300(10)
             If ClimbIndex > 5 And ClimbIndex < 5.5 Then
                 lDragCorrFac = (ClimbIndex - 5) / 0.5
@@ -1630,7 +1654,7 @@ Partial Public Class clsPW200
                 ' For ClimbIndex 3.7 the weight is 0.4: 5.55 - (5.55 - 7.1) * 0.4 = 6.17.
                 lExcessPower = lExcessPower_At_400(7) - (lExcessPower_At_400(7) - lExcessPower_At_400(8)) * lDragCorrFac
             End If
-            ' From ClimbIndex 4 this table holds 7.1 through slot 26.
+            ' From ClimbIndex 4 this table holds 7.1 through slot 30.
             If ClimbIndex = 4 Then lExcessPower = lExcessPower_At_400(8)
             If ClimbIndex > 4 And ClimbIndex < 4.5 Then
                 lDragCorrFac = (ClimbIndex - 4) / 0.5

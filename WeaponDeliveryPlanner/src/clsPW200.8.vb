@@ -65,8 +65,8 @@ Partial Public Class clsPW200
         c(29) = 11.75
         c(30) = 11.75
 
-        ' Drag 50 curve. Only indices 0 to 26 are assigned, so 27 to 30 keep the array default of
-        ' 0. From index 21 (ClimbIndex 10.5) the value holds at 19.91.
+        ' Drag 50 curve, assigned through index 30. From index 21 (ClimbIndex 10.5) the value holds
+        ' at 19.91.
         ct50(0) = 0
         ct50(1) = 0.48
         ct50(2) = 0.97
@@ -94,8 +94,12 @@ Partial Public Class clsPW200
         ct50(24) = 19.91
         ct50(25) = 19.91
         ct50(26) = 19.91
+        ct50(27) = 19.91
+        ct50(28) = 19.91
+        ct50(29) = 19.91
+        ct50(30) = 19.91
 
-        ' Drag 100 curve, assigned through index 26. From index 17 (ClimbIndex 8.5) the value
+        ' Drag 100 curve, assigned through index 30. From index 17 (ClimbIndex 8.5) the value
         ' holds at 19.0.
         ct100(0) = 0
         ct100(1) = 0.55
@@ -124,8 +128,12 @@ Partial Public Class clsPW200
         ct100(24) = 19.0
         ct100(25) = 19.0
         ct100(26) = 19.0
+        ct100(27) = 19.0
+        ct100(28) = 19.0
+        ct100(29) = 19.0
+        ct100(30) = 19.0
 
-        ' Drag 150 curve, assigned through index 26. From index 14 (ClimbIndex 7.0) the value
+        ' Drag 150 curve, assigned through index 30. From index 14 (ClimbIndex 7.0) the value
         ' holds at 18.2.
         ct150(0) = 0
         ct150(1) = 0.65
@@ -154,8 +162,12 @@ Partial Public Class clsPW200
         ct150(24) = 18.2
         ct150(25) = 18.2
         ct150(26) = 18.2
+        ct150(27) = 18.2
+        ct150(28) = 18.2
+        ct150(29) = 18.2
+        ct150(30) = 18.2
 
-        ' Drag 200 curve, assigned through index 26. From index 12 (ClimbIndex 6.0) the value
+        ' Drag 200 curve, assigned through index 30. From index 12 (ClimbIndex 6.0) the value
         ' holds at 18.5.
         ct200(0) = 0
         ct200(1) = 0.75
@@ -184,8 +196,12 @@ Partial Public Class clsPW200
         ct200(24) = 18.5
         ct200(25) = 18.5
         ct200(26) = 18.5
+        ct200(27) = 18.5
+        ct200(28) = 18.5
+        ct200(29) = 18.5
+        ct200(30) = 18.5
 
-        ' Drag 300 curve, assigned through index 26.
+        ' Drag 300 curve, assigned through index 30.
         ct300(0) = 0
         ct300(1) = 0.85
         ct300(2) = 1.7
@@ -213,8 +229,12 @@ Partial Public Class clsPW200
         ct300(24) = 13.5
         ct300(25) = 13.5
         ct300(26) = 13.5
+        ct300(27) = 13.5
+        ct300(28) = 13.5
+        ct300(29) = 13.5
+        ct300(30) = 13.5
 
-        ' Drag 400 curve, assigned through index 26. From index 8 (ClimbIndex 4.0) the value holds
+        ' Drag 400 curve, assigned through index 30. From index 8 (ClimbIndex 4.0) the value holds
         ' at 17.
         ct400(0) = 0
         ct400(1) = 0.95
@@ -243,6 +263,10 @@ Partial Public Class clsPW200
         ct400(24) = 17
         ct400(25) = 17
         ct400(26) = 17
+        ct400(27) = 17
+        ct400(28) = 17
+        ct400(29) = 17
+        ct400(30) = 17
 
 
         ' The DragIndex chain alternates between an exact-breakpoint branch and an open band
@@ -529,8 +553,8 @@ Partial Public Class clsPW200
             ElseIf ClimbIndex > 12.5 And ClimbIndex < 13.0 Then
                 r = Interpolate(12.5, 0.5, ClimbIndex, c(25), ct50(25), c(26), ct50(26), rrr)
             ElseIf ClimbIndex = 13.0 Then
-                ' Every band branch ends at ClimbIndex 13.0, which is index 26, the last index
-                ' assigned in the drag 50 to 400 tables. Inside a band, a ClimbIndex above 13.0
+                ' Every band branch ends at ClimbIndex 13.0, which is index 26 of the tables.
+                ' Inside a band, a ClimbIndex above 13.0
                 ' matches nothing and r stays 0.
                 r = c(26) + (ct50(26) - c(26)) * rrr
             End If

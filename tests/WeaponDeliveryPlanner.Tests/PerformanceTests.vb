@@ -264,6 +264,25 @@ Public Class PerformanceTests
     End Sub
 
     ''' <summary>
+    ''' A jet of drag index 50 (a column of the climb tables) climbing to 50000 ft, where its
+    ''' SOLDERA climb index is 14: the drag 50 climb time has levelled off by climb index 13 and
+    ''' holds that value; so does the AB climb time above 13.
+    ''' </summary>
+    <Fact>
+    Public Sub ClimbTimeHoldsItsTopValueAboveClimbIndex13()
+        SetAirport(9000)
+        SetAircraft(200, 19900, 48000)
+        Perf.intDrag = 50
+        Perf.txtCruiseAlt.Text = "50000"
+        Perf.ProgramFlow()
+        Dim Table As New clsPW200
+        Dim ISADev As Integer = New clsMeteo().IsaDev(500, 15)
+        Assert.Equal(14.0, Table.SolderaClimbIndex(19900 + 7162, 50000))
+        Assert.StartsWith(CStr(Math.Round(Table.SolderaClimbTime(13, 50, ISADev), 1)) & " / ", Perf.lblClimbTime_Val.Text)
+        Assert.Equal(Table.ABClimbTime(13, 50, ISADev), Table.ABClimbTime(14, 50, ISADev))
+    End Sub
+
+    ''' <summary>
     ''' The straight line through a table's values at the half steps of the climb index either side
     ''' of Index.
     ''' </summary>
