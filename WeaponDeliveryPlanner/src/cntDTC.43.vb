@@ -158,6 +158,8 @@ Partial Public Class cntDTC
         clsDTCSave.SaveCallsign_Weapons(fName)
         clsDTCSave.SaveCallsign_HARM(fName)
         clsDTCSave.SaveCallsign_Laser(fName)
+        clsDTCSave.SaveCallsign_SnsrPwr(fName)
+        clsDTCSave.SaveCallsign_IntLight(fName)
     End Sub
 
     Private Sub LoadSystems(fName As String)

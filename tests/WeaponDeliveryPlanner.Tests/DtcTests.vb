@@ -442,4 +442,22 @@ Public Class DtcTests
         Assert.Equal(0.0F, Osan.ILS)
     End Sub
 
+    <Fact>
+    Public Sub SystemsFileKeepsRadarAltimeterAndDedBrightness()
+        Dim f As String = CallsignFile()
+        Dtc.chbSnsrPowerIncl.Checked = True
+        Dtc.chbIntLghtIncl.Checked = True
+        Dtc.cboRalt.Text = "ON"
+        Dtc.cboDedBrt.Text = "DIM"
+        CallPrivate("SaveSystems", f)
+        Dtc.cboRalt.Text = "OFF"
+        Dtc.cboDedBrt.Text = "OFF"
+
+        CallPrivate("LoadSystems", f)
+
+        Assert.Equal("ON", Dtc.cboRalt.Text)
+        Assert.Equal("DIM", Dtc.cboDedBrt.Text)
+        Assert.True(Dtc.chbSnsrPowerIncl.Checked)
+    End Sub
+
 End Class
