@@ -408,7 +408,7 @@ DoNone:
                 fclsMain.tblCampSTPT(intLoop1).FalconY = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridY * P.KM_TO_FT
                 fclsMain.tblCampSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ
 
-                Temp = objC.FeetToCoordsBoth(fclsMain.tblCampSTPT(intLoop1).FalconX, fclsMain.tblCampSTPT(intLoop1).FalconY)
+                Temp = objC.FeetToCoordsBoth(fclsMain.tblCampSTPT(intLoop1).FalconY, fclsMain.tblCampSTPT(intLoop1).FalconX)
 
                 fclsMain.tblCampSTPT(intLoop1).North = objC.GetNorthDeg(Temp)
                 fclsMain.tblCampSTPT(intLoop1).East = objC.GetEastDeg(Temp)
@@ -427,7 +427,7 @@ DoNone:
                 fclsMain.tblMissionSTPT(intLoop1).FalconY = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridY * P.KM_TO_FT
                 fclsMain.tblMissionSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ
 
-                Temp = objC.FeetToCoordsBoth(fclsMain.tblMissionSTPT(intLoop1).FalconX, fclsMain.tblMissionSTPT(intLoop1).FalconY)
+                Temp = objC.FeetToCoordsBoth(fclsMain.tblMissionSTPT(intLoop1).FalconY, fclsMain.tblMissionSTPT(intLoop1).FalconX)
 
                 fclsMain.tblMissionSTPT(intLoop1).North = objC.GetNorthDeg(Temp)
                 fclsMain.tblMissionSTPT(intLoop1).East = objC.GetEastDeg(Temp)

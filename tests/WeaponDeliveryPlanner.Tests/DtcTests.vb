@@ -460,4 +460,30 @@ Public Class DtcTests
         Assert.True(Dtc.chbSnsrPowerIncl.Checked)
     End Sub
 
+    ''' <summary>
+    ''' Rebuild STPT List for a flight whose first waypoint lies at grid 100 km east, 300 km north:
+    ''' the rebuilt North and East stay the same when the steerpoints are saved and loaded back.
+    ''' </summary>
+    <Fact>
+    Public Sub RebuiltSteerpointKeepsItsCoordinatesThroughTheFile()
+        Dim Kept() As Object = {Main.FlightTable, Main.SelFlightNr}
+        Dim Flt As New BMSUtils.Flight
+        Flt.waypoints = {New BMSUtils.Waypoint With {.GridX = 100, .GridY = 300}}
+        Main.FlightTable = {Flt}
+        Main.SelFlightNr = 0
+        Dim f As String = CallsignFile()
+        Dtc.SetCoordData()
+
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Dtc.btnRebuildStptList, {EventArgs.Empty})
+        Main.FlightTable = Kept(0) : Main.SelFlightNr = Kept(1)
+        Dim North As String = Main.tblCampSTPT(0).North
+        Dim East As String = Main.tblCampSTPT(0).East
+        Call New clsSaveDTC().SaveCallsign_STPT(f)
+        Call New clsLoadDTC().GetCallsignSTPT(f)
+
+        Assert.NotEqual("00,00.000", North)
+        Assert.Equal(North, Main.tblCampSTPT(0).North)
+        Assert.Equal(East, Main.tblCampSTPT(0).East)
+    End Sub
+
 End Class
