@@ -11,8 +11,8 @@ Partial Public Class cntDTC
 
     ''' <summary>
     ''' Fills the departure entry tblApt(0) from either the selected flight's carrier (ID -1) or the
-    ''' airport with this ID. It sets name, position, elevation, TACAN, radio frequencies and ILS
-    ''' runway with magnetic course.
+    ''' airport with this ID. It sets name and position, and for an airport also elevation, TACAN,
+    ''' radio frequencies and ILS runway with magnetic course.
     ''' </summary>
     Sub Departure(ID As Integer, Rwy As String)
         Dim intAirportRow As Integer = -1
@@ -37,6 +37,9 @@ Partial Public Class cntDTC
             Dim AptPos As PointF
 
             If ID = -1 Then
+                ' A carrier or no flight has no airport row (GetAirportRow would give row 0), so
+                ' the slot keeps only the name and position set here.
+                fclsMain.cntDataCard.tblApt(0) = Nothing
                 If fclsMain.SelFlightNr <> -1 Then
                     ' ID -1 means departure from the carrier that the selected flight's first
                     ' waypoint targets.
@@ -68,6 +71,8 @@ Partial Public Class cntDTC
                     fclsMain.cntDataCard.tblApt(0).X = 0.0
                     fclsMain.cntDataCard.tblApt(0).Y = 0.0
                 End If
+                fclsMain.cntDataCard.FillAptLabels()
+                Exit Sub
             Else
                 fclsMain.intSelApt = ID
                 AptRow = fclsMain.GetAirportRow(fclsMain.intSelApt)
@@ -230,8 +235,7 @@ Partial Public Class cntDTC
             Dim rwy4 As String = CType(fclsMain.AirportTable(AptRow).runway(3).ilsFreq, String)
 
             If fclsMain.blnGotMagVar = True Then
-                ' Magnetic variation is sampled at the computed departure position, which for a
-                ' carrier is the unit's position.
+                ' Magnetic variation is sampled at the computed departure position.
                 AptPos.X = AirportX
                 AptPos.Y = AirportY
                 magV = fclsMain.GetMagVar(AptPos)

@@ -17,6 +17,9 @@ Partial Public Class cntDTC
         'got flight arrival data?
 
         If ID = -1 Then 'no, use flight data
+            ' A carrier or no flight has no airport row (GetAirportRow would give row 0), so the
+            ' slot keeps only the name and position set here.
+            fclsMain.cntDataCard.tblApt(1) = Nothing
             If fclsMain.SelFlightNr <> -1 Then 'got arrival wpt?
                 'get arrival waypoints landing carrier
                 ObjNr = fclsMain.GetCarrierObjNr(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(fclsMain.SelFlightArrStpt).TargetID)
@@ -45,6 +48,8 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(1).Y = 0
 
             End If
+            fclsMain.cntDataCard.FillAptLabels()
+            Exit Sub
         Else 'use airport row
             AptRow = fclsMain.GetAirportRow(ID)
             AirbaseCampId = fclsMain.AirportTable(AptRow).campId

@@ -52,6 +52,9 @@ Partial Public Class cntDTC
         Dim sPptToChange As fclsMain.Camp_PPT
 
         If ID = -1 Then
+            ' A carrier or no flight has no airport row (GetAirportRow would give row 0), so the
+            ' slot keeps only the name and position set here.
+            fclsMain.cntDataCard.tblApt(2) = Nothing
             ' With no flight selected, the carrier slot is cleared instead.
             If fclsMain.SelFlightNr <> -1 Then
                 intObjRecordNr = fclsMain.GetCarrierObjNr(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(fclsMain.SelFlightAltnStpt).TargetID)
@@ -72,6 +75,8 @@ Partial Public Class cntDTC
                 fclsMain.cntDataCard.tblApt(2).X = 0
                 fclsMain.cntDataCard.tblApt(2).Y = 0
             End If
+            fclsMain.cntDataCard.FillAptLabels()
+            Exit Sub
 
         Else
             intAirportRow = fclsMain.GetAirportRow(ID)

@@ -486,4 +486,31 @@ Public Class DtcTests
         Assert.Equal(East, Main.tblCampSTPT(0).East)
     End Sub
 
+    ''' <summary>
+    ''' With no flight selected (ID -1), departure, arrival and alternate get nothing of the
+    ''' first airport in the table (elevation 500 ft, TACAN 12X, runway 09).
+    ''' </summary>
+    <Fact>
+    Public Sub NoFlightTakesNothingOfTheFirstAirport()
+        Dim Kept() As Object = {Main.AirportTable, Main.numAirports, Main.blnAirports, Main.SelFlightNr}
+        Dim Apt As New dbwdp.DatabaseStructs.Airport With {.id = 7, .z = 500, .uhf = 251000, .tcnChnl = 12, .tcnRange = 40, .tcnBand = "X".ToCharArray}
+        ReDim Apt.runway(3)
+        Apt.runway(0).nr = "09".ToCharArray
+        Main.AirportTable = {Apt}
+        Main.numAirports = 1
+        Main.blnAirports = True
+        Main.SelFlightNr = -1
+
+        Dtc.Departure(-1, "0")
+        Dtc.Arrival(-1, "0")
+        Dtc.Alternate(-1, "0")
+        Main.AirportTable = Kept(0) : Main.numAirports = Kept(1) : Main.blnAirports = Kept(2) : Main.SelFlightNr = Kept(3)
+
+        For i As Integer = 0 To 2
+            Assert.Equal(0.0F, Main.cntDataCard.tblApt(i).Elv)
+            Assert.Equal("", Main.cntDataCard.tblApt(i).TCN & Main.cntDataCard.tblApt(i).RWY)
+        Next
+        Assert.Equal("", Main.cntDataCard.lblAltnTCN.Text)
+    End Sub
+
 End Class
