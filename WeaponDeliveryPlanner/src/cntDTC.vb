@@ -403,10 +403,10 @@ DoNone:
             ' flight must not have more waypoints than the table has slots.
             For intLoop1 As Integer = 0 To CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints.Length - 1
                 ' Grid values are in kilometres and are scaled to feet. A GridX of 10 becomes 10 ×
-                ' KM_TO_FT. GridZ is copied unscaled.
+                ' KM_TO_FT. GridZ is in tens of feet, as on the data card.
                 fclsMain.tblCampSTPT(intLoop1).FalconX = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridX * P.KM_TO_FT
                 fclsMain.tblCampSTPT(intLoop1).FalconY = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridY * P.KM_TO_FT
-                fclsMain.tblCampSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ
+                fclsMain.tblCampSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ * 10
 
                 Temp = objC.FeetToCoordsBoth(fclsMain.tblCampSTPT(intLoop1).FalconY, fclsMain.tblCampSTPT(intLoop1).FalconX)
 
@@ -425,7 +425,7 @@ DoNone:
             For intLoop1 As Integer = 0 To CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints.Length - 1
                 fclsMain.tblMissionSTPT(intLoop1).FalconX = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridX * P.KM_TO_FT
                 fclsMain.tblMissionSTPT(intLoop1).FalconY = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridY * P.KM_TO_FT
-                fclsMain.tblMissionSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ
+                fclsMain.tblMissionSTPT(intLoop1).FalconZ = CType(fclsMain.FlightTable(fclsMain.SelFlightNr), BMSUtils.Unit).waypoints(intLoop1).GridZ * 10
 
                 Temp = objC.FeetToCoordsBoth(fclsMain.tblMissionSTPT(intLoop1).FalconY, fclsMain.tblMissionSTPT(intLoop1).FalconX)
 

@@ -461,14 +461,15 @@ Public Class DtcTests
     End Sub
 
     ''' <summary>
-    ''' Rebuild STPT List for a flight whose first waypoint lies at grid 100 km east, 300 km north:
-    ''' the rebuilt North and East stay the same when the steerpoints are saved and loaded back.
+    ''' Rebuild STPT List for a flight whose first waypoint lies at grid 100 km east, 300 km north,
+    ''' 15,000 ft: the rebuilt North and East stay the same when the steerpoints are saved and
+    ''' loaded back.
     ''' </summary>
     <Fact>
     Public Sub RebuiltSteerpointKeepsItsCoordinatesThroughTheFile()
         Dim Kept() As Object = {Main.FlightTable, Main.SelFlightNr}
         Dim Flt As New BMSUtils.Flight
-        Flt.waypoints = {New BMSUtils.Waypoint With {.GridX = 100, .GridY = 300}}
+        Flt.waypoints = {New BMSUtils.Waypoint With {.GridX = 100, .GridY = 300, .GridZ = 1500}}
         Main.FlightTable = {Flt}
         Main.SelFlightNr = 0
         Dim f As String = CallsignFile()
@@ -476,6 +477,7 @@ Public Class DtcTests
 
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Dtc.btnRebuildStptList, {EventArgs.Empty})
         Main.FlightTable = Kept(0) : Main.SelFlightNr = Kept(1)
+        Assert.Equal(15000.0F, Main.tblCampSTPT(0).FalconZ)
         Dim North As String = Main.tblCampSTPT(0).North
         Dim East As String = Main.tblCampSTPT(0).East
         Call New clsSaveDTC().SaveCallsign_STPT(f)
