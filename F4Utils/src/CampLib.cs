@@ -881,6 +881,9 @@ namespace F4Utils
 							case "Cloud":
 								rString = Conversion.Str(1);
 								break;
+							default:
+								rString = Conversion.Str(-1);
+								break;
 						}
 						break;
 					default:

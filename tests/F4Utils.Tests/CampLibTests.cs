@@ -112,6 +112,7 @@ namespace F4Utils.Tests
 			Assert.Equal("Airplane", L.TypeToString(2, 7, 1));
 			Assert.Equal("10", L.TypeToString(2, 7, 10));
 			Assert.Equal(-1, L.TypeToInteger(2, 7, "Zeppelin"));
+			Assert.Equal(-1, L.TypeToInteger(2, 9, "Fog"));
 		}
 
 		[Fact]
