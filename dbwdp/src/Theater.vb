@@ -214,9 +214,10 @@ Public Class Theater
 
             Dim tmpName() As Byte = Nothing
             Array.Resize(tmpName, 20)
-            ' name, NameIdx and Map must each hold at least 20 chars, or the indexing throws.
-            ' Arrays read from XML are trimmed but not padded, so they can be shorter. The text
-            ' is encoded with the system ANSI code page, as ReadTheater decodes it.
+            ' Arrays read from XML are trimmed but not padded, so name, NameIdx and Map are
+            ' padded with null chars to 20 here, which are written as zero bytes. The text is
+            ' encoded with the system ANSI code page, as ReadTheater decodes it.
+            If New String(TheaterTable(t).name).Length < 20 Then Array.Resize(TheaterTable(t).name, 20)
             Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).name)
             For i As Integer = 0 To 19
                 tmpName(i) = nameBytes(i)
@@ -225,6 +226,7 @@ Public Class Theater
 
             Dim NameIdx() As Byte = Nothing
             Array.Resize(NameIdx, 20)
+            If New String(TheaterTable(t).NameIdx).Length < 20 Then Array.Resize(TheaterTable(t).NameIdx, 20)
             Dim idxBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).NameIdx)
             For i As Integer = 0 To 19
                 NameIdx(i) = idxBytes(i)
@@ -233,6 +235,7 @@ Public Class Theater
 
             Dim M() As Byte = Nothing
             Array.Resize(M, 20)
+            If New String(TheaterTable(t).Map).Length < 20 Then Array.Resize(TheaterTable(t).Map, 20)
             Dim mapBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).Map)
             For i As Integer = 0 To 19
                 M(i) = mapBytes(i)
@@ -241,10 +244,9 @@ Public Class Theater
 
             Dim D() As Byte = Nothing
             Array.Resize(D, 60)
-            ' New String of a null array is empty, and VB treats an empty string as equal to
-            ' Nothing. So a null or empty Directory becomes 60 null chars, which are written as
-            ' zero bytes. A non-empty Directory must already be at least 60 chars long.
-            If New String(TheaterTable(t).Directory) = Nothing Then
+            ' New String of a null array is empty. So a null, empty or shorter Directory is
+            ' padded with null chars to 60, which are written as zero bytes.
+            If New String(TheaterTable(t).Directory).Length < 60 Then
                 Array.Resize(TheaterTable(t).Directory, 60)
             End If
             Dim dirBytes() As Byte = System.Text.Encoding.Default.GetBytes(TheaterTable(t).Directory)

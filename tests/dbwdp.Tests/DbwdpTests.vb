@@ -99,6 +99,10 @@ Public Class DbwdpTests
             Assert.Equal(131.0F, back(1).east)
         Next
         Assert.True(File.Exists(F("Theater.xml")))
+
+        ' Read from the XML file the text fields are trimmed, and they still save to the .dat file.
+        Assert.True(th.SavetheaterTable(th.LoadTheater(F("Theater.dat"), True), 7, 2, F("Theater.dat"), False))
+        Assert.Equal("terrain\Beta", Txt(th.LoadTheater(F("Theater.dat"), False)(1).Directory))
     End Sub
 
     <Fact>
