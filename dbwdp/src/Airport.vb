@@ -241,8 +241,10 @@ Public Class Airport
             Pos += 2
             Array.Copy(BitConverter.GetBytes(AirportTable(i).countryId), 0, bytes, Pos, 2)
             Pos += 2
-            ' Name and layout must hold at least 40 chars. Both are encoded with the system ANSI
-            ' code page, as ReadAirport decodes them.
+            ' ReDim Preserve pads a shorter name or layout, as read from the XML file, with Chr(0)
+            ' to 40 chars. Both are encoded with the system ANSI code page, as ReadAirport decodes
+            ' them.
+            ReDim Preserve AirportTable(i).name(39)
             Dim nameBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).name)
             For j As Integer = 0 To 39
                 nameBuf(j) = nameBytes(j)
@@ -288,6 +290,7 @@ Public Class Airport
             Pos += 2
             Array.Copy(BitConverter.GetBytes(AirportTable(i).tcnType), 0, bytes, Pos, 2)
             Pos += 2
+            ReDim Preserve AirportTable(i).layout(39)
             Dim layoutBytes() As Byte = Encoding.Default.GetBytes(AirportTable(i).layout)
             For j As Integer = 0 To 39
                 layoutBuf(j) = layoutBytes(j)

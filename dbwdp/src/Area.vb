@@ -255,10 +255,11 @@ Public Class Area
             System.Array.Copy(BitConverter.GetBytes(AreaTable(i).TheaterId), 0, FullFile, offset, 2)
             offset += 2
             'write area name (40)
+            If New String(AreaTable(i).name).Length < 40 Then Array.Resize(AreaTable(i).name, 40)
             Dim nameBytes() As Byte = System.Text.Encoding.Default.GetBytes(AreaTable(i).name)
             For j = 0 To 39
-                ' Each name must hold at least 40 chars, or a shorter array fails on indexing. It
-                ' is encoded with the system ANSI code page, as ReadArea decodes it.
+                ' A shorter name, as read from the XML file, is padded with null chars to 40
+                ' above. It is encoded with the system ANSI code page, as ReadArea decodes it.
                 nameBuf(j) = nameBytes(j)
             Next
             System.Array.Copy(nameBuf, 0, FullFile, offset, 40)

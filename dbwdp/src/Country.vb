@@ -153,8 +153,9 @@ Public Class Country
 
             Dim bite() As Byte = Nothing
             Array.Resize(bite, 20)
-            ' Each name must hold at least 20 chars. It is encoded with the system ANSI code
-            ' page, as ReadCountry decodes it.
+            ' A shorter name, as read from the XML file, is padded with null chars to 20 first.
+            ' It is encoded with the system ANSI code page, as ReadCountry decodes it.
+            If New String(CountryTable(i).name).Length < 20 Then Array.Resize(CountryTable(i).name, 20)
             Dim nameBytes() As Byte = Encoding.Default.GetBytes(CountryTable(i).name)
             For j = 0 To 19
                 bite(j) = nameBytes(j)

@@ -21,7 +21,7 @@ Public Class DbwdpTests
         Return Path.Combine(Dir, name)
     End Function
 
-    ' Fixed-width char field as the binary writers need it.
+    ' Fixed-width char field, as the binary readers give it.
     Private Shared Function Pad(s As String, n As Integer) As Char()
         Return s.PadRight(n, ChrW(0)).ToCharArray()
     End Function
@@ -117,6 +117,8 @@ Public Class DbwdpTests
             Assert.Equal("Blue", Txt(back(1).name))
             Assert.Equal(2S, back(1).theaterId)
         Next
+        Assert.True(co.SaveCountryTable(co.LoadCountry(F("Country.dat"), True), 2, F("Country.dat"), False))
+        Assert.Equal("Blue", Txt(co.LoadCountry(F("Country.dat"), False)(1).name))
     End Sub
 
     <Fact>
@@ -137,6 +139,8 @@ Public Class DbwdpTests
             Assert.Equal(10815, back.runway(0).ilsFreq)
             Assert.Equal(18, back.TL)
         Next
+        Assert.True(ap.SaveAirportTable(ap.LoadAirport(F("Airport.dat"), True), 1, F("Airport.dat"), False))
+        Assert.Equal("layout1", Txt(ap.LoadAirport(F("Airport.dat"), False)(0).layout))
         Assert.True(ap.LoadAirport(F("Airport.dat"), False)(0).runway(0).ThresholdInDb)
 
         ' The default airport that LoadAirport gives for a missing file has no runways.
@@ -158,6 +162,8 @@ Public Class DbwdpTests
             Assert.Equal(2.5F, back(1).Point2_Y)
             Assert.Equal(5.0F, back(1).Point5_Y)
         Next
+        Assert.True(ar.SaveAreaTable(ar.LoadArea(F("Area.dat"), True), 2, F("Area.dat"), False))
+        Assert.Equal("CAP East", Txt(ar.LoadArea(F("Area.dat"), False)(1).name))
     End Sub
 
     <Fact>
