@@ -317,6 +317,7 @@ Public Class Theater
 
         Dim Value As String
         Dim i As Integer
+        Dim ni As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat()
 
         Using xmlR As System.Xml.XmlReader = System.Xml.XmlReader.Create(TheaterFile)
             Do While (xmlR.Read())
@@ -383,15 +384,15 @@ Public Class Theater
                             theaters(i - 1).Directory = Mid(tmpStr, 1, 60).ToCharArray
                         End If
                     End If
-                    If name = "DefLat" AndAlso IsNumeric(Value) Then theaters(i - 1).defLat = CSng(Value)
-                    If name = "DefLong" AndAlso IsNumeric(Value) Then theaters(i - 1).defLong = CSng(Value)
+                    If name = "DefLat" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).defLat)
+                    If name = "DefLong" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).defLong)
                     If name = "ThrSize" AndAlso IsNumeric(Value) Then theaters(i - 1).ThrSize = CShort(Value)
-                    If name = "Height" AndAlso IsNumeric(Value) Then theaters(i - 1).height = CDbl(Value)
-                    If name = "Width" AndAlso IsNumeric(Value) Then theaters(i - 1).width = CDbl(Value)
-                    If name = "North" AndAlso IsNumeric(Value) Then theaters(i - 1).north = CSng(Value)
-                    If name = "South" AndAlso IsNumeric(Value) Then theaters(i - 1).south = CSng(Value)
-                    If name = "East" AndAlso IsNumeric(Value) Then theaters(i - 1).east = CSng(Value)
-                    If name = "West" AndAlso IsNumeric(Value) Then theaters(i - 1).west = CSng(Value)
+                    If name = "Height" Then Double.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).height)
+                    If name = "Width" Then Double.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).width)
+                    If name = "North" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).north)
+                    If name = "South" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).south)
+                    If name = "East" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).east)
+                    If name = "West" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theaters(i - 1).west)
                 End If
 
             Loop
@@ -464,21 +465,20 @@ Public Class Theater
                 xmlW.WriteElementString("Map", Map)
                 xmlW.WriteElementString("Location", Directory)
 
-                ' Numbers are formatted with the current culture, and the readers parse with
-                ' IsNumeric, CSng and CDbl under the current culture. A file therefore reads back
-                ' correctly only where the decimal separator matches the one used when it was
-                ' written.
-                xmlW.WriteElementString("DefLat", TheaterTable(i).defLat.ToString)
-                xmlW.WriteElementString("DefLong", TheaterTable(i).defLong.ToString)
+                ' Numbers are written in the en-US format of ni, with a point as the decimal
+                ' separator, and the readers parse them in the same format, so a file reads back
+                ' the same under any culture.
+                xmlW.WriteElementString("DefLat", TheaterTable(i).defLat.ToString(ni))
+                xmlW.WriteElementString("DefLong", TheaterTable(i).defLong.ToString(ni))
                 xmlW.WriteElementString("ThrSize", TheaterTable(i).ThrSize.ToString)
 
-                xmlW.WriteElementString("Height", TheaterTable(i).height.ToString)
-                xmlW.WriteElementString("Width", TheaterTable(i).width.ToString)
+                xmlW.WriteElementString("Height", TheaterTable(i).height.ToString(ni))
+                xmlW.WriteElementString("Width", TheaterTable(i).width.ToString(ni))
 
-                xmlW.WriteElementString("North", TheaterTable(i).north.ToString)
-                xmlW.WriteElementString("South", TheaterTable(i).south.ToString)
-                xmlW.WriteElementString("East", TheaterTable(i).east.ToString)
-                xmlW.WriteElementString("West", TheaterTable(i).west.ToString)
+                xmlW.WriteElementString("North", TheaterTable(i).north.ToString(ni))
+                xmlW.WriteElementString("South", TheaterTable(i).south.ToString(ni))
+                xmlW.WriteElementString("East", TheaterTable(i).east.ToString(ni))
+                xmlW.WriteElementString("West", TheaterTable(i).west.ToString(ni))
 
                 xmlW.WriteEndElement()
             Next i
@@ -503,6 +503,7 @@ Public Class Theater
     Public Function ReadTheaterXmlSplit(ByVal fName As String) As DatabaseStructs.Theater
         Dim theater As New DatabaseStructs.Theater
         Dim Value As String
+        Dim ni As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat()
         Using xmlR As System.Xml.XmlReader = System.Xml.XmlReader.Create(fName)
             Do While (xmlR.Read())
 
@@ -546,13 +547,13 @@ Public Class Theater
                             theater.Directory = Mid(tmpStr, 1, 60).ToCharArray
                         End If
                     End If
-                    If name = "DefLat" AndAlso IsNumeric(Value) Then theater.defLat = CSng(Value)
-                    If name = "DefLong" AndAlso IsNumeric(Value) Then theater.defLong = CSng(Value)
+                    If name = "DefLat" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.defLat)
+                    If name = "DefLong" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.defLong)
                     If name = "ThrSizeKm" AndAlso IsNumeric(Value) Then theater.ThrSize = CShort(Value)
-                    If name = "North" AndAlso IsNumeric(Value) Then theater.north = CSng(Value)
-                    If name = "South" AndAlso IsNumeric(Value) Then theater.south = CSng(Value)
-                    If name = "East" AndAlso IsNumeric(Value) Then theater.east = CSng(Value)
-                    If name = "West" AndAlso IsNumeric(Value) Then theater.west = CSng(Value)
+                    If name = "North" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.north)
+                    If name = "South" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.south)
+                    If name = "East" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.east)
+                    If name = "West" Then Single.TryParse(Value, Globalization.NumberStyles.Float, ni, theater.west)
                 End If
             Loop
         End Using
@@ -603,14 +604,14 @@ Public Class Theater
             xmlW.WriteElementString("NameIdx", NameIdx)
             xmlW.WriteElementString("Directory", Directory)
 
-            xmlW.WriteElementString("DefLat", TheaterTable.defLat.ToString)
-            xmlW.WriteElementString("DefLong", TheaterTable.defLong.ToString)
+            xmlW.WriteElementString("DefLat", TheaterTable.defLat.ToString(ni))
+            xmlW.WriteElementString("DefLong", TheaterTable.defLong.ToString(ni))
             xmlW.WriteElementString("ThrSizeKm", TheaterTable.ThrSize.ToString)
 
-            xmlW.WriteElementString("North", TheaterTable.north.ToString)
-            xmlW.WriteElementString("South", TheaterTable.south.ToString)
-            xmlW.WriteElementString("East", TheaterTable.east.ToString)
-            xmlW.WriteElementString("West", TheaterTable.west.ToString)
+            xmlW.WriteElementString("North", TheaterTable.north.ToString(ni))
+            xmlW.WriteElementString("South", TheaterTable.south.ToString(ni))
+            xmlW.WriteElementString("East", TheaterTable.east.ToString(ni))
+            xmlW.WriteElementString("West", TheaterTable.west.ToString(ni))
 
             xmlW.WriteEndElement()
 

@@ -103,6 +103,19 @@ Public Class DbwdpTests
         ' Read from the XML file the text fields are trimmed, and they still save to the .dat file.
         Assert.True(th.SavetheaterTable(th.LoadTheater(F("Theater.dat"), True), 7, 2, F("Theater.dat"), False))
         Assert.Equal("terrain\Beta", Txt(th.LoadTheater(F("Theater.dat"), False)(1).Directory))
+
+        ' Files written where the decimal separator is a comma read back the same where it is a point.
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Assert.True(th.SavetheaterTable(tbl, 7, 2, F("Theater.dat"), True))
+            Assert.True(th.SaveTheaterSplit(tbl, F("prog"), 1))
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Assert.Equal(127.25F, th.LoadTheater(F("Theater.dat"), True)(1).defLong)
+            Assert.Equal(37.5F, th.ReadTheaterXmlSplit(F("prog") & "\Database\Beta\Theater.xml").defLat)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
     End Sub
 
     <Fact>
