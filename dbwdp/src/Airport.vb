@@ -362,6 +362,7 @@ Public Class Airport
         Dim index As Integer
         ' This starts empty, so a file with no Airport elements returns a zero-length array.
         Dim Airports() As DatabaseStructs.Airport = New DatabaseStructs.Airport(-1) {}
+        Dim numformat As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 
 
         Using xReader As Xml.XmlReader = Xml.XmlReader.Create(AirportFile)
@@ -391,9 +392,9 @@ Public Class Airport
                     xReader.Read()
                     Dim Value As String = If(String.IsNullOrEmpty(xReader.Value) OrElse xReader.Value.Contains(Environment.NewLine), "", xReader.Value)
 
-                    ' Numbers are converted from the string with the current culture. The writers
-                    ' format them with the current culture's ToString, so a file written under a
-                    ' culture with a different decimal separator may not read back the same.
+                    ' Whole numbers are converted from the string with the current culture. The
+                    ' Single fields are parsed in the en-US format of numformat, in which the
+                    ' writers format them, so they read back the same under any culture.
                     If Element = "Id" AndAlso IsNumeric(Value) Then
                         Airports(index - 1).id = Value
                     End If
@@ -425,12 +426,12 @@ Public Class Airport
                         Airports(index - 1).type = Value
                     End If
 
-                    If Element = "x" AndAlso IsNumeric(Value) Then
-                        Airports(index - 1).x = Value
+                    If Element = "x" Then
+                        Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).x)
                     End If
 
-                    If Element = "y" AndAlso IsNumeric(Value) Then
-                        Airports(index - 1).y = Value
+                    If Element = "y" Then
+                        Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).y)
                     End If
 
                     If Element = "z" AndAlso IsNumeric(Value) Then
@@ -522,20 +523,20 @@ Public Class Airport
                                 End If
                             End If
 
-                            If Element = "Rwy_" & i & "_ThrX" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).thresholdX = Value
+                            If Element = "Rwy_" & i & "_ThrX" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).thresholdX)
                             End If
 
-                            If Element = "Rwy_" & i & "_ThrY" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).thresholdY = Value
+                            If Element = "Rwy_" & i & "_ThrY" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).thresholdY)
                             End If
 
-                            If Element = "Rwy_" & i & "_CntX" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).centerX = Value
+                            If Element = "Rwy_" & i & "_CntX" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).centerX)
                             End If
 
-                            If Element = "Rwy_" & i & "_CntY" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).centerY = Value
+                            If Element = "Rwy_" & i & "_CntY" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).centerY)
                             End If
 
                             If Element = "Rwy_" & i & "_Ils" AndAlso IsNumeric(Value) Then
@@ -547,8 +548,8 @@ Public Class Airport
                                 Airports(index - 1).runway(i).ilsFreq = Value
                             End If
 
-                            If Element = "Rwy_" & i & "_Crs" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).coarse = Value
+                            If Element = "Rwy_" & i & "_Crs" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).coarse)
                             End If
 
                             If Element = "Rwy_" & i & "_Toda" AndAlso IsNumeric(Value) Then
@@ -644,8 +645,8 @@ Public Class Airport
                     writer.WriteElementString("CampId", AirportTable(i).campId.ToString)
                     writer.WriteElementString("objType", AirportTable(i).objType.ToString)
                     writer.WriteElementString("type", AirportTable(i).type.ToString)
-                    writer.WriteElementString("x", AirportTable(i).x.ToString)
-                    writer.WriteElementString("y", AirportTable(i).y.ToString)
+                    writer.WriteElementString("x", AirportTable(i).x.ToString(numformat))
+                    writer.WriteElementString("y", AirportTable(i).y.ToString(numformat))
                     writer.WriteElementString("z", AirportTable(i).z.ToString)
                     writer.WriteElementString("uhf", AirportTable(i).uhf.ToString)
                     writer.WriteElementString("vhf", AirportTable(i).vhf.ToString)
@@ -668,12 +669,12 @@ Public Class Airport
                             nRun = Trim(nRun)
                             If nRun = Nothing Then nRun = " "
                             writer.WriteElementString("Rwy_" & j & "_Nr", nRun)
-                            writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString)
-                            writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString)
-                            writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString)
-                            writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString(numformat))
+                            writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString(numformat))
+                            writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString(numformat))
+                            writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString(numformat))
                             writer.WriteElementString("Rwy_" & j & "_Ils", AirportTable(i).runway(j).ilsFreq.ToString)
-                            writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString)
+                            writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString(numformat))
                             writer.WriteElementString("Rwy_" & j & "_Toda", AirportTable(i).runway(j).toda.ToString)
                             writer.WriteElementString("Rwy_" & j & "_Lda", AirportTable(i).runway(j).lda.ToString)
                             writer.WriteElementString("Rwy_" & j & "_Width", AirportTable(i).runway(j).width.ToString)
@@ -706,6 +707,7 @@ Public Class Airport
 
         Dim index As Integer
         Dim Airports() As DatabaseStructs.Airport = New DatabaseStructs.Airport(-1) {}
+        Dim numformat As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 
 
         Using xReader As Xml.XmlReader = Xml.XmlReader.Create(AirportFile)
@@ -758,12 +760,12 @@ Public Class Airport
                         Airports(index - 1).type = Value
                     End If
 
-                    If Element = "x" AndAlso IsNumeric(Value) Then
-                        Airports(index - 1).x = Value
+                    If Element = "x" Then
+                        Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).x)
                     End If
 
-                    If Element = "y" AndAlso IsNumeric(Value) Then
-                        Airports(index - 1).y = Value
+                    If Element = "y" Then
+                        Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).y)
                     End If
 
                     If Element = "z" AndAlso IsNumeric(Value) Then
@@ -849,20 +851,20 @@ Public Class Airport
                                 End If
                             End If
 
-                            If Element = "Rwy_" & i & "_ThrX" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).thresholdX = Value
+                            If Element = "Rwy_" & i & "_ThrX" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).thresholdX)
                             End If
 
-                            If Element = "Rwy_" & i & "_ThrY" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).thresholdY = Value
+                            If Element = "Rwy_" & i & "_ThrY" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).thresholdY)
                             End If
 
-                            If Element = "Rwy_" & i & "_CntX" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).centerX = Value
+                            If Element = "Rwy_" & i & "_CntX" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).centerX)
                             End If
 
-                            If Element = "Rwy_" & i & "_CntY" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).centerY = Value
+                            If Element = "Rwy_" & i & "_CntY" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).centerY)
                             End If
 
                             If Element = "Rwy_" & i & "_Ils" AndAlso IsNumeric(Value) Then
@@ -872,8 +874,8 @@ Public Class Airport
                                 Airports(index - 1).runway(i).ilsFreq = Value
                             End If
 
-                            If Element = "Rwy_" & i & "_Crs" AndAlso IsNumeric(Value) Then
-                                Airports(index - 1).runway(i).coarse = Value
+                            If Element = "Rwy_" & i & "_Crs" Then
+                                Single.TryParse(Value, Globalization.NumberStyles.Float, numformat, Airports(index - 1).runway(i).coarse)
                             End If
 
                             If Element = "Rwy_" & i & "_Toda" AndAlso IsNumeric(Value) Then
@@ -1024,8 +1026,8 @@ Public Class Airport
                 writer.WriteElementString("CampId", AirportTable(i).campId.ToString)
                 writer.WriteElementString("objType", AirportTable(i).objType.ToString)
                 writer.WriteElementString("type", AirportTable(i).type.ToString)
-                writer.WriteElementString("x", AirportTable(i).x.ToString)
-                writer.WriteElementString("y", AirportTable(i).y.ToString)
+                writer.WriteElementString("x", AirportTable(i).x.ToString(numformat))
+                writer.WriteElementString("y", AirportTable(i).y.ToString(numformat))
                 writer.WriteElementString("z", AirportTable(i).z.ToString)
                 writer.WriteElementString("uhf", AirportTable(i).uhf.ToString)
                 writer.WriteElementString("vhf", AirportTable(i).vhf.ToString)
@@ -1051,12 +1053,12 @@ Public Class Airport
                     ParkingChart = Trim(ParkingChart)
                     If ParkingChart = Nothing Then ParkingChart = " "
                     writer.WriteElementString("Rwy_" & j & "_Nr", nRun)
-                    writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString)
+                    writer.WriteElementString("Rwy_" & j & "_ThrX", AirportTable(i).runway(j).thresholdX.ToString(numformat))
+                    writer.WriteElementString("Rwy_" & j & "_ThrY", AirportTable(i).runway(j).thresholdY.ToString(numformat))
+                    writer.WriteElementString("Rwy_" & j & "_CntX", AirportTable(i).runway(j).centerX.ToString(numformat))
+                    writer.WriteElementString("Rwy_" & j & "_CntY", AirportTable(i).runway(j).centerY.ToString(numformat))
                     writer.WriteElementString("Rwy_" & j & "_Ils", AirportTable(i).runway(j).ilsFreq.ToString)
-                    writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString)
+                    writer.WriteElementString("Rwy_" & j & "_Crs", AirportTable(i).runway(j).coarse.ToString(numformat))
                     writer.WriteElementString("Rwy_" & j & "_Toda", AirportTable(i).runway(j).toda.ToString)
                     writer.WriteElementString("Rwy_" & j & "_Lda", AirportTable(i).runway(j).lda.ToString)
                     writer.WriteElementString("Rwy_" & j & "_Width", AirportTable(i).runway(j).width.ToString)

@@ -351,6 +351,7 @@ Public Class Area
         Dim counter As Integer
         Dim AreaTbl(-1) As DatabaseStructs.Area
         Dim strLine As String
+        Dim MyNumberFormat As Globalization.NumberFormatInfo = New Globalization.CultureInfo("en-US", False).NumberFormat
         Using reader As XmlReader = XmlReader.Create(AreaFile)
             Dim value As String
 
@@ -392,21 +393,21 @@ Public Class Area
                         End If
                     End If
 
-                    If element = "P1_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_X = CSng(value)
-                    If element = "P1_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_Y = CSng(value)
-                    If element = "P1_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_Z = CSng(value)
-                    If element = "P2_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_X = CSng(value)
-                    If element = "P2_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_Y = CSng(value)
-                    If element = "P2_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_Z = CSng(value)
-                    If element = "P3_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_X = CSng(value)
-                    If element = "P3_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_Y = CSng(value)
-                    If element = "P3_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_Z = CSng(value)
-                    If element = "P4_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_X = CSng(value)
-                    If element = "P4_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_Y = CSng(value)
-                    If element = "P4_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_Z = CSng(value)
-                    If element = "P5_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_X = CSng(value)
-                    If element = "P5_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_Y = CSng(value)
-                    If element = "P5_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_Z = CSng(value)
+                    If element = "P1_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_X)
+                    If element = "P1_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_Y)
+                    If element = "P1_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_Z)
+                    If element = "P2_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_X)
+                    If element = "P2_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_Y)
+                    If element = "P2_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_Z)
+                    If element = "P3_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_X)
+                    If element = "P3_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_Y)
+                    If element = "P3_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_Z)
+                    If element = "P4_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_X)
+                    If element = "P4_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_Y)
+                    If element = "P4_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_Z)
+                    If element = "P5_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_X)
+                    If element = "P5_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_Y)
+                    If element = "P5_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_Z)
 
                 End If
             End While
@@ -452,24 +453,24 @@ Public Class Area
                 writer.WriteElementString("Id", AreaTable(i).id.ToString)
                 writer.WriteElementString("TheaterId", AreaTable(i).TheaterId.ToString)
                 writer.WriteElementString("Name", strLine)
-                ' ToString formats with the current culture, and the readers parse back with
-                ' IsNumeric and CSng under the current culture, so a file only reads back cleanly
-                ' where the decimal separator is the same.
-                writer.WriteElementString("P1_x", AreaTable(i).Point1_X.ToString)
-                writer.WriteElementString("P1_y", AreaTable(i).Point1_Y.ToString)
-                writer.WriteElementString("P1_z", AreaTable(i).Point1_Z.ToString)
-                writer.WriteElementString("P2_x", AreaTable(i).Point2_X.ToString)
-                writer.WriteElementString("P2_y", AreaTable(i).Point2_Y.ToString)
-                writer.WriteElementString("P2_z", AreaTable(i).Point2_Z.ToString)
-                writer.WriteElementString("P3_x", AreaTable(i).Point3_X.ToString)
-                writer.WriteElementString("P3_y", AreaTable(i).Point3_Y.ToString)
-                writer.WriteElementString("P3_z", AreaTable(i).Point3_Z.ToString)
-                writer.WriteElementString("P4_x", AreaTable(i).Point4_X.ToString)
-                writer.WriteElementString("P4_y", AreaTable(i).Point4_Y.ToString)
-                writer.WriteElementString("P4_z", AreaTable(i).Point4_Z.ToString)
-                writer.WriteElementString("P5_x", AreaTable(i).Point5_X.ToString)
-                writer.WriteElementString("P5_y", AreaTable(i).Point5_Y.ToString)
-                writer.WriteElementString("P5_z", AreaTable(i).Point5_Z.ToString)
+                ' The points are written in the en-US format of MyNumberFormat, with a point as
+                ' the decimal separator, and the readers parse them in the same format, so a file
+                ' reads back the same under any culture.
+                writer.WriteElementString("P1_x", AreaTable(i).Point1_X.ToString(MyNumberFormat))
+                writer.WriteElementString("P1_y", AreaTable(i).Point1_Y.ToString(MyNumberFormat))
+                writer.WriteElementString("P1_z", AreaTable(i).Point1_Z.ToString(MyNumberFormat))
+                writer.WriteElementString("P2_x", AreaTable(i).Point2_X.ToString(MyNumberFormat))
+                writer.WriteElementString("P2_y", AreaTable(i).Point2_Y.ToString(MyNumberFormat))
+                writer.WriteElementString("P2_z", AreaTable(i).Point2_Z.ToString(MyNumberFormat))
+                writer.WriteElementString("P3_x", AreaTable(i).Point3_X.ToString(MyNumberFormat))
+                writer.WriteElementString("P3_y", AreaTable(i).Point3_Y.ToString(MyNumberFormat))
+                writer.WriteElementString("P3_z", AreaTable(i).Point3_Z.ToString(MyNumberFormat))
+                writer.WriteElementString("P4_x", AreaTable(i).Point4_X.ToString(MyNumberFormat))
+                writer.WriteElementString("P4_y", AreaTable(i).Point4_Y.ToString(MyNumberFormat))
+                writer.WriteElementString("P4_z", AreaTable(i).Point4_Z.ToString(MyNumberFormat))
+                writer.WriteElementString("P5_x", AreaTable(i).Point5_X.ToString(MyNumberFormat))
+                writer.WriteElementString("P5_y", AreaTable(i).Point5_Y.ToString(MyNumberFormat))
+                writer.WriteElementString("P5_z", AreaTable(i).Point5_Z.ToString(MyNumberFormat))
                 writer.WriteEndElement()
 
             Next
@@ -499,6 +500,7 @@ Public Class Area
         Dim counter As Integer
         Dim AreaTbl(-1) As DatabaseStructs.Area
         Dim strLine As String
+        Dim MyNumberFormat As Globalization.NumberFormatInfo = New Globalization.CultureInfo("en-US", False).NumberFormat
         Using reader As XmlReader = XmlReader.Create(AreaFile)
             Dim value As String
 
@@ -535,21 +537,21 @@ Public Class Area
                     ' When reading the data we simply ignore the TheaterId parameters, they are unimportant for further processing
                     ' They will be set correctly when saving to the database
 
-                    If element = "P1_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_X = CSng(value)
-                    If element = "P1_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_Y = CSng(value)
-                    If element = "P1_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point1_Z = CSng(value)
-                    If element = "P2_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_X = CSng(value)
-                    If element = "P2_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_Y = CSng(value)
-                    If element = "P2_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point2_Z = CSng(value)
-                    If element = "P3_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_X = CSng(value)
-                    If element = "P3_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_Y = CSng(value)
-                    If element = "P3_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point3_Z = CSng(value)
-                    If element = "P4_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_X = CSng(value)
-                    If element = "P4_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_Y = CSng(value)
-                    If element = "P4_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point4_Z = CSng(value)
-                    If element = "P5_x" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_X = CSng(value)
-                    If element = "P5_y" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_Y = CSng(value)
-                    If element = "P5_z" AndAlso IsNumeric(value) Then AreaTbl(counter - 1).Point5_Z = CSng(value)
+                    If element = "P1_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_X)
+                    If element = "P1_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_Y)
+                    If element = "P1_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point1_Z)
+                    If element = "P2_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_X)
+                    If element = "P2_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_Y)
+                    If element = "P2_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point2_Z)
+                    If element = "P3_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_X)
+                    If element = "P3_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_Y)
+                    If element = "P3_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point3_Z)
+                    If element = "P4_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_X)
+                    If element = "P4_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_Y)
+                    If element = "P4_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point4_Z)
+                    If element = "P5_x" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_X)
+                    If element = "P5_y" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_Y)
+                    If element = "P5_z" Then Single.TryParse(value, Globalization.NumberStyles.Float, MyNumberFormat, AreaTbl(counter - 1).Point5_Z)
 
                 End If
             End While
@@ -605,21 +607,21 @@ Public Class Area
                     ' with Id 1, 2, 3.
                     writer.WriteElementString("Id", TheaterAreaID.ToString)
                     writer.WriteElementString("Name", strLine)
-                    writer.WriteElementString("P1_x", AreaTable(i).Point1_X.ToString)
-                    writer.WriteElementString("P1_y", AreaTable(i).Point1_Y.ToString)
-                    writer.WriteElementString("P1_z", AreaTable(i).Point1_Z.ToString)
-                    writer.WriteElementString("P2_x", AreaTable(i).Point2_X.ToString)
-                    writer.WriteElementString("P2_y", AreaTable(i).Point2_Y.ToString)
-                    writer.WriteElementString("P2_z", AreaTable(i).Point2_Z.ToString)
-                    writer.WriteElementString("P3_x", AreaTable(i).Point3_X.ToString)
-                    writer.WriteElementString("P3_y", AreaTable(i).Point3_Y.ToString)
-                    writer.WriteElementString("P3_z", AreaTable(i).Point3_Z.ToString)
-                    writer.WriteElementString("P4_x", AreaTable(i).Point4_X.ToString)
-                    writer.WriteElementString("P4_y", AreaTable(i).Point4_Y.ToString)
-                    writer.WriteElementString("P4_z", AreaTable(i).Point4_Z.ToString)
-                    writer.WriteElementString("P5_x", AreaTable(i).Point5_X.ToString)
-                    writer.WriteElementString("P5_y", AreaTable(i).Point5_Y.ToString)
-                    writer.WriteElementString("P5_z", AreaTable(i).Point5_Z.ToString)
+                    writer.WriteElementString("P1_x", AreaTable(i).Point1_X.ToString(MyNumberFormat))
+                    writer.WriteElementString("P1_y", AreaTable(i).Point1_Y.ToString(MyNumberFormat))
+                    writer.WriteElementString("P1_z", AreaTable(i).Point1_Z.ToString(MyNumberFormat))
+                    writer.WriteElementString("P2_x", AreaTable(i).Point2_X.ToString(MyNumberFormat))
+                    writer.WriteElementString("P2_y", AreaTable(i).Point2_Y.ToString(MyNumberFormat))
+                    writer.WriteElementString("P2_z", AreaTable(i).Point2_Z.ToString(MyNumberFormat))
+                    writer.WriteElementString("P3_x", AreaTable(i).Point3_X.ToString(MyNumberFormat))
+                    writer.WriteElementString("P3_y", AreaTable(i).Point3_Y.ToString(MyNumberFormat))
+                    writer.WriteElementString("P3_z", AreaTable(i).Point3_Z.ToString(MyNumberFormat))
+                    writer.WriteElementString("P4_x", AreaTable(i).Point4_X.ToString(MyNumberFormat))
+                    writer.WriteElementString("P4_y", AreaTable(i).Point4_Y.ToString(MyNumberFormat))
+                    writer.WriteElementString("P4_z", AreaTable(i).Point4_Z.ToString(MyNumberFormat))
+                    writer.WriteElementString("P5_x", AreaTable(i).Point5_X.ToString(MyNumberFormat))
+                    writer.WriteElementString("P5_y", AreaTable(i).Point5_Y.ToString(MyNumberFormat))
+                    writer.WriteElementString("P5_z", AreaTable(i).Point5_Z.ToString(MyNumberFormat))
                     writer.WriteEndElement()
 
                     count += 1

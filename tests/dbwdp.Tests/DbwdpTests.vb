@@ -180,6 +180,23 @@ Public Class DbwdpTests
     End Sub
 
     <Fact>
+    Public Sub AirportsAndAreas_XmlWrittenWithACommaReadBackWhereThePointIsTheSeparator()
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Assert.True(New Airport().SaveAirportTable({MakeAirport(4, 7, "Osan AB")}, 1, F("Airport.dat"), True))
+            Assert.True(New Area().SaveAreaTable({MakeArea(1, 1, "Tanker North")}, 1, F("Area.dat"), True))
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Dim a = New Airport().LoadAirport(F("Airport.dat"), True)(0)
+            Assert.Equal(456.25F, a.y)
+            Assert.Equal(20.5F, a.runway(0).thresholdY)
+            Assert.Equal(2.5F, New Area().LoadArea(F("Area.dat"), True)(0).Point2_Y)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SplitSave_IsReadBackByXmlSplitReaders()
         Dim main = F("prog")
         Dim th = {MakeTheater(1, "Alpha"), MakeTheater(2, "Beta")}
