@@ -284,15 +284,16 @@ Public Class clsCoordinates
         ' Just leave it at zeroes. (means for caller do not reset)
 
         If strCoord = "" Then MessageBox.Show("Coordinates not in right format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : Return "0.000000, 0.000000"
-        ' Anything shorter than 19 characters cannot hold DD,MM.mmm/DDD,MM.mmm. The zero string
-        ' marks an unset point and returns zeros without a message.
-        If (strCoord.Length < 19) Then MessageBox.Show("Coordinates not in right format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : Return "0.000000, 0.000000"
+        ' Anything shorter than 19 characters, or without the '/', cannot hold
+        ' DD,MM.mmm/DDD,MM.mmm. The zero string marks an unset point and returns zeros without a
+        ' message.
+        If (strCoord.Length < 19) OrElse Not strCoord.Contains("/") Then MessageBox.Show("Coordinates not in right format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : Return "0.000000, 0.000000"
         If strCoord = "00,00.000/000,00.000" Then Return "0.000000, 0.000000"
 
         ' --- get block
         Kontrolle = Mid$(strCoord, 1, 1)
-        ' This scan stops only at '/', and the later scans stop only at ',', so the input must
-        ' contain both.
+        ' This scan stops only at '/', which the check above makes sure of, and the later scans
+        ' stop only at ',', so the input must contain that too.
         While Kontrolle <> "/"
             block = block + 1
             Counter = Counter + 1

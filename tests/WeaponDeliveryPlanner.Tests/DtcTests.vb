@@ -268,6 +268,22 @@ Public Class DtcTests
     End Sub
 
     <Fact>
+    Public Sub CoordinateWithoutSlashIsRefused()
+        ' A space where the '/' belongs; the message box it brings is closed here.
+        Dim Shown As New List(Of String)
+        Dim Conv = Threading.Tasks.Task.Run(Function() New clsCoordinates().CoordsToFeet("36,00.000 127,00.000", 33, 124))
+        Dim Until As Date = Now.AddSeconds(10)
+        Do Until Conv.Wait(100) OrElse Now > Until
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated Then Shown.Add(f.Text) : f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+            Next
+        Loop
+        Assert.True(Conv.IsCompleted)
+        Assert.Equal("0.000000, 0.000000", Conv.Result)
+        Assert.Contains("Error", Shown)
+    End Sub
+
+    <Fact>
     Public Sub UhfPresetFromTheFileIsShown()
         CallsignFile("[Radio]", "UHF_3=305500")
         Dtc.GetCampFile()
