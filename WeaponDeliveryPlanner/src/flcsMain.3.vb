@@ -172,7 +172,7 @@ Partial Public Class flcsMain
         INI.INIWrite(INIPath, "TOSS", "ReleaseAngle", CStr(cntTOSS.intReleaseAngleDeg))
         INI.INIWrite(INIPath, "TOSS", "ReleaseCAS", CStr(cntTOSS.intReleaseCAS))
         INI.INIWrite(INIPath, "TOSS", "ReleaseHeight", CStr(cntTOSS.intReleaseHeight))
-        INI.INIWrite(INIPath, "TOSS", "AngleOff", CStr(cntTOSS.intAttackHeadingDeg))
+        INI.INIWrite(INIPath, "TOSS", "AngleOff", CStr(cntTOSS.intAngleOff))
         INI.INIWrite(INIPath, "TOSS", "AttackHdg", CStr(cntTOSS.intAttackHeadingDeg))
         INI.INIWrite(INIPath, "TOSS", "Waypoint", CStr(cntTOSS.numWaypoint.Value))
 
