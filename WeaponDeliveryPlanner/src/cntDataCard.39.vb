@@ -37,15 +37,13 @@ Partial Public Class cntDataCard
         ' that range, and this line lies outside the Try above.
         WpCount = CByte(fclsMain.FlightTable(fclsMain.SelFlightNr).numWaypoints)
 
+        ' Heading and distance in every row are measured from waypoint 0, whatever row 1 is set
+        ' to. Fix truncates toward zero before CInt, so 1234.9 becomes 1234 and -3.7 becomes -3.
+        theRwyStart.X = CInt(Fix(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(0).GridX))
+        theRwyStart.Y = CInt(Fix(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(0).GridY))
+
         '...Stpt 1
         If numRouteStpt1.Value >= 1 Then
-            ' Heading and distance in every row are measured from waypoint 0, and this origin is
-            ' set only here. Row 1 must therefore be handled before the other rows. When row 1 is
-            ' set to 0, the later rows measure from Point (0,0). Fix truncates toward zero before
-            ' CInt, so 1234.9 becomes 1234 and -3.7 becomes -3.
-            theRwyStart.X = CInt(Fix(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(0).GridX))
-            theRwyStart.Y = CInt(Fix(fclsMain.FlightTable(fclsMain.SelFlightNr).waypoints(0).GridY))
-
             ' A row number past the route still shows its name, so the user can see which
             ' steerpoint was chosen, but FlightPlan is not indexed.
             If numRouteStpt1.Value > WpCount Then
@@ -94,8 +92,7 @@ Partial Public Class cntDataCard
         End If
         '...Stpt 2
         If numRouteStpt2.Value >= 1 Then
-            ' Same rules as row 1. The origin still comes from row 1's block, even when only this
-            ' row changes.
+            ' Same rules as row 1, from the same origin.
             If numRouteStpt2.Value > WpCount Then
                 lblCommFunc2.Text = ""
                 lblCommName2.Text = "STPT " & numRouteStpt2.Value

@@ -260,6 +260,24 @@ Public Class DataCardTests
     End Sub
 
     <Fact>
+    Public Sub SwingRowsMeasureFromWaypointZeroWhenRowOneIsBlank()
+        OpenMission(30)
+        ' Swing on, row 2 on steerpoint 3: its bearing and distance from waypoint 0.
+        Card.blnSwing = False
+        Card.numRouteStpt2.Value = 3
+        Card.SetSwing()
+        Dim Brg As String = Card.lblCommLat2.Text, Dist As String = Card.lblCommLon2.Text
+        ' Row 1 set to 0 blanks only row 1.
+        Card.numRouteStpt1.Value = 0
+        CallPrivate(Card, "FillFltPlan")
+        Assert.Equal("", Card.lblCommName1.Text)
+        Assert.Equal({Brg, Dist}, {Card.lblCommLat2.Text, Card.lblCommLon2.Text})
+        Card.numRouteStpt1.Value = 1
+        Card.numRouteStpt2.Value = 1
+        Card.SetSwing()
+    End Sub
+
+    <Fact>
     Public Sub AtisNamesTheRunwayTheWindBlowsDown()
         OpenMission(30)
         ' Kunsan with runways 30, 35, 12 and 17, and a 10 kt wind from 300 in every weather type.
