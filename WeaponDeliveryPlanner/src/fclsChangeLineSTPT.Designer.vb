@@ -132,7 +132,6 @@ Partial Class fclsChangeLineSTPT
         'btnApply
         '
         Me.btnApply.BackColor = System.Drawing.Color.Silver
-        Me.btnApply.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnApply.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.btnApply.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnApply.ForeColor = System.Drawing.Color.Black

@@ -163,6 +163,7 @@ Public Class fclsChangeLineSTPT
             ' set before load.
             m_STPT_N = mxtSTPT_N.Text
             m_STPT_E = mxtSTPT_E.Text
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
     End Sub

@@ -163,6 +163,7 @@ Public Class fclsChangeSTPT
         STPT_E = Me.mxtSTPT_E.Text
         STPT_Elv = Me.mxtSTPT_elv.Text
         STPT_Act = cboAction.SelectedItem
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 

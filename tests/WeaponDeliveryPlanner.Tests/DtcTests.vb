@@ -284,6 +284,41 @@ Public Class DtcTests
     End Sub
 
     <Fact>
+    Public Sub LinePointOutsideTheTheaterIsNotApplied()
+        Dim Kept As Double = Main.FALCON_ORIGIN_LAT
+        Main.FALCON_ORIGIN_LAT = 33
+        Dtc.blnCallsignSaved = True
+        Dim Shown As New List(Of String)
+        Dim Applied As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim Dlg As fclsChangeLineSTPT = Nothing
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                   If TypeOf f Is fclsChangeLineSTPT Then
+                                       Dlg = CType(f, fclsChangeLineSTPT)
+                                   ElseIf f.Modal Then
+                                       Shown.Add(f.Text)
+                                       f.Close()
+                                       Exit Sub
+                                   End If
+                               Next
+                               If Dlg Is Nothing Then Exit Sub
+                               ' Still open after the warning: Cancel.
+                               If Applied Then Shown.Add("open") : Dlg.btnCancel.PerformClick() : Exit Sub
+                               Applied = True
+                               ' North 10 lies south of the theater; Apply as Enter presses it.
+                               Dlg.mxtSTPT_N.Text = "10,00.000"
+                               Dlg.BeginInvoke(New MethodInvoker(AddressOf Dlg.btnApply.PerformClick))
+                           End Sub
+        t.Start()
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Dtc.btnChangeLine31, {EventArgs.Empty})
+        t.Dispose()
+        Main.FALCON_ORIGIN_LAT = Kept
+        Assert.Equal({"Caution", "open"}, Shown)
+        Assert.True(Dtc.blnCallsignSaved)
+    End Sub
+
+    <Fact>
     Public Sub UhfPresetFromTheFileIsShown()
         CallsignFile("[Radio]", "UHF_3=305500")
         Dtc.GetCampFile()
