@@ -1695,11 +1695,12 @@ Public Class fclsKneeboardMulti
             End If
         End If
         ' Pages are portrait; a landscape chart gets a quarter turn, counterclockwise on a left
-        ' page and clockwise on a right page.
+        ' page and clockwise on a right page. A chart that could not be built stays Nothing, which
+        ' SetLeftPic and SetRightPic pass over.
         If Left Then
-            If x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate270FlipNone)
+            If x IsNot Nothing AndAlso x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate270FlipNone)
         Else
-            If x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate90FlipNone)
+            If x IsNot Nothing AndAlso x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate90FlipNone)
         End If
         Return x
     End Function
@@ -1777,9 +1778,9 @@ Public Class fclsKneeboardMulti
         End If
         ' Same quarter-turn rule as the parking chart.
         If Left Then
-            If x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate270FlipNone)
+            If x IsNot Nothing AndAlso x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate270FlipNone)
         Else
-            If x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate90FlipNone)
+            If x IsNot Nothing AndAlso x.Width > x.Height Then x.RotateFlip(RotateFlipType.Rotate90FlipNone)
         End If
         Return x
     End Function

@@ -569,6 +569,33 @@ Public Class DataCardTests
         Preview.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub KneeboardGroundChartThatCannotBeBuiltLeavesThePreview()
+        OpenMission(30)
+        ' The multi-page kneeboard's version. Kunsan has no layout file, and the stand-in game's
+        ' objectives give the chart builder no parking data to draw.
+        Main.Build = 20777
+        Dim Seen As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim Kb As fclsKneeboardMulti = Application.OpenForms.OfType(Of fclsKneeboardMulti)().FirstOrDefault(Function(f) f.Visible)
+                               If Kb Is Nothing Then Exit Sub
+                               t.Stop()
+                               ' Left page 2 set to "Dep Ground Chart" in its combo.
+                               Try
+                                   Kb.cboLeft2.SelectedIndex = 13
+                                   Seen = Kb.lblShowingLeft.Text
+                               Catch ex As Exception
+                                   Seen = ex.GetType().Name
+                               End Try
+                               Kb.btnCancel.PerformClick()
+                           End Sub
+        t.Start()
+        CallPrivate(Card.btnKneeboard, "OnClick", EventArgs.Empty)
+        t.Dispose()
+        Assert.Equal("2: Dep Ground Chart", Seen)
+    End Sub
+
     ' ------------------------------------------------------------------ rules
 
     <Theory>
