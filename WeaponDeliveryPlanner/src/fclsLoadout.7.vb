@@ -442,7 +442,7 @@ RackFound:
         For sCol As Integer = 2 To ColumnQty - 3
             For sRow As Integer = 0 To RowsQty - 1
                 dgvLoadOut.Item(sCol, sRow).Selected = True
-                actualCellValue = dgvLoadOut.CurrentCell.Value
+                actualCellValue = dgvLoadOut.Item(sCol, sRow).Value
                 If actualCellValue = "X" Then
                     dgvLoadOut.Item(sCol, sRow).Style = wpnSum
                 Else

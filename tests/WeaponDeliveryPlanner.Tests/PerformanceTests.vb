@@ -161,6 +161,9 @@ Public Class PerformanceTests
         f.DoClose = True
         f.Visible = False
         f.Show()
+        ' The grid paints the filled hardpoint 3 cell as holding a count.
+        Dim Hpt3 As DataGridViewCell = f.dgvLoadOut.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) f.dgvLoadOut.Columns(c.ColumnIndex).HeaderText = "3")
+        Assert.Equal(Color.LightGreen, Hpt3.Style.BackColor)
         f.Close()
         f.Dispose()
 
