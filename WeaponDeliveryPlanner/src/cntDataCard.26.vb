@@ -8,6 +8,9 @@ Partial Public Class cntDataCard
         Dim oNewRwy3 As String
         Dim oNewRwy4 As String
 
+        ' ID -1 (a carrier or no airport) has no airport row, where GetAirportRow would give
+        ' row 0, so it gets no runways.
+        If ID = -1 Then cboArrRWY.Items.Clear() : Exit Sub
         iAirportRow = fclsMain.GetAirportRow(ID)
         oNewRwy1 = fclsMain.AirportTable(iAirportRow).runway(0).nr
         oNewRwy2 = fclsMain.AirportTable(iAirportRow).runway(1).nr
@@ -63,6 +66,9 @@ Partial Public Class cntDataCard
         Dim oNewRwy3 As String
         Dim oNewRwy4 As String
 
+        ' ID -1 (a carrier or no airport) has no airport row, where GetAirportRow would give
+        ' row 0, so it gets no runways.
+        If ID = -1 Then cboAltnRWY.Items.Clear() : Exit Sub
         iAirportRow = fclsMain.GetAirportRow(ID)
         oNewRwy1 = fclsMain.AirportTable(iAirportRow).runway(0).nr
         oNewRwy2 = fclsMain.AirportTable(iAirportRow).runway(1).nr

@@ -541,7 +541,8 @@ Public Class DtcTests
 
     ''' <summary>
     ''' With no flight selected (ID -1), departure, arrival and alternate get nothing of the
-    ''' first airport in the table (elevation 500 ft, TACAN 12X, runway 09).
+    ''' first airport in the table (elevation 500 ft, TACAN 12X, runway 09), nor do the runway
+    ''' lists that the card fills after them when it loads.
     ''' </summary>
     <Fact>
     Public Sub NoFlightTakesNothingOfTheFirstAirport()
@@ -556,7 +557,9 @@ Public Class DtcTests
 
         Dtc.Departure(-1, "0")
         Dtc.Arrival(-1, "0")
+        Main.cntDataCard.FillArrRWY(-1, "0")
         Dtc.Alternate(-1, "0")
+        Main.cntDataCard.FillAltnRWY(-1, "0")
         Main.AirportTable = Kept(0) : Main.numAirports = Kept(1) : Main.blnAirports = Kept(2) : Main.SelFlightNr = Kept(3)
 
         For i As Integer = 0 To 2
