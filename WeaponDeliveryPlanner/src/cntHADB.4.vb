@@ -189,7 +189,7 @@ Partial Public Class cntHADB
         dblVRPPUPnm = intVRPPUPToTgt / dblNMtoFeet
 
         'Find the difference to use when calculating the bearing of VRP-PUP
-        dblDiffrad = Math.Tan(intTurnRadius / intVRPPUPToTgt)
+        dblDiffrad = Math.Atan(intTurnRadius / intVRPPUPToTgt)
 
         dblTurnRad = C.DTR * intAngleOff
 

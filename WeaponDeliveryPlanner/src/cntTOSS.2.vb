@@ -905,8 +905,8 @@ Partial Public Class cntTOSS
     ''' <summary>
     ''' Builds the offset attack point from the OA2 leg and the turn radius. OA2 must run first,
     ''' since it sets intOA2ToTgt and intLineupToOA2. Example: adjacent 30000 ft and turn radius
-    ''' 4000 ft give a hypotenuse of about 30265 ft. With 30 degrees angle-off, Tan(4000 / 30000) =
-    ''' 0.1341 scaled by Sin(30°) = 0.5 gives 0.0671 rad, so about 3.8 degrees of bearing change.
+    ''' 4000 ft give a hypotenuse of about 30265 ft. With 30 degrees angle-off, Atan(4000 / 30000) =
+    ''' 0.1326 scaled by Sin(30°) = 0.5 gives 0.0663 rad, so about 3.8 degrees of bearing change.
     ''' Adding Cos(0.5) * 4000 = 3510 ft brings the range to about 33775 ft.
     ''' </summary>
     Private Sub OA1()
@@ -923,7 +923,7 @@ Partial Public Class cntTOSS
 
 
         intAdjacent = intOA2ToTgt + intLineupToOA2
-        dblDiffrad = Tan(intTurnRadius / intAdjacent) 'Divide the turn radius by the adjacent length and then take the tangent of that #.
+        dblDiffrad = Atan(intTurnRadius / intAdjacent) 'Divide the turn radius by the adjacent length and then take the arc tangent of that #.
 
         intOA1ToTgt = CInt(Sqrt(((intAdjacent) ^ 2) + ((intTurnRadius) ^ 2))) 'Get the hypotensues value to get the length of the OA2 to the TP.
 

@@ -255,6 +255,7 @@ Public Class PlannerTests
             T.trbG.Value = 4 : T.ChangePullingG()
             T.trbTurn.Value = 1 : T.ChangeTurn()
             T.trbAngleOff.Value = 30 : T.ChangeAngleOff()
+            T.trbHeading.Value = 90 : T.ChangeHeading()
             T.ProgramFlow(True)
 
             ' OA1 is the turn point: the OA2 range plus the 6000 ft line-up, squared with the turn
@@ -265,8 +266,33 @@ Public Class PlannerTests
             Dim OA1 As Integer = CInt(Math.Sqrt(Adj ^ 2 + R ^ 2))
             OA1 = CInt(OA1 + Math.Cos(Math.Sin(30 * DTR)) * R)
             Assert.Equal(CStr(OA1), T.lblOA1rng.Text)
+            ' Its bearing turns off the attack bearing (270) by the angle the radius subtends at
+            ' that leg, Atan(radius / leg), scaled by Sin(angle-off).
+            Assert.Equal((270 - Math.Sin(30 * DTR) * Math.Atan(R / Adj) / DTR).ToString("##0.0"), T.lblOA1brg.Text)
         Finally
             T.blnVersion = Version : T.blnRef = Ref
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HadbPullUpPointTurnsOffByTheAngleItsRadiusSubtends()
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        Dim Version As Boolean = H.blnVersion
+        H.blnVersion = True                         ' the BMS layout, the PUP's bearing from the target
+        Try
+            H.trbHeading.Value = 90 : H.ChangeHeading()
+            H.trbAngleOff.Value = 30 : H.ChangeAngleOff()
+            H.trbTurn.Value = 1 : H.ChangeTurn()
+            H.ProgramFlow(True)
+
+            ' The PUP lies a turn radius beyond the MAP; turning right takes Atan(radius / range),
+            ' scaled by Sin(angle-off), off the attack bearing (270).
+            Dim Rng As Integer = CInt(H.lblVRPPUPrng.Text)
+            Dim R As Integer = Rng - CInt(H.lblMAPVal.Text)
+            Assert.Equal((270 - Math.Sin(30 * DTR) * Math.Atan(R / Rng) / DTR).ToString("##0.0"), H.lblVRPPUPbrg.Text)
+        Finally
+            H.blnVersion = Version
         End Try
     End Sub
 
