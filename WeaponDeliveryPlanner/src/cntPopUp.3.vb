@@ -1197,13 +1197,13 @@ Partial Public Class cntPopUp
                 ' When none of the inner branches below match, dblApexbrgDeg keeps the value from
                 ' the previous run. Equal attack and OA1 bearings skip both outer branches the
                 ' same way.
-                If dblOA1toTGTbrg >= 340 Then
+                If dblOA1toTGTbrg - intAttackBrgDeg > 180 Then
                     'This is checked by lining up two compasses side by side.  
                     'The OA1 was 340 and the attack brg was 40 (the values were accurate)
-                    If intAttackBrgDeg < 0 Then
-                        'STATE: We know dblOA1toTGTbrg >= 340 && Attack brg is negative
+                    If intAttackBrgDeg >= 0 Then
+                        'STATE: We know OA1 lies over 180 past the attack brg, so the short way crosses north
 
-                        intTwix = 360 - dblPullBrg
+                        intTwix = 360 - dblOA1toTGTbrg
                         dblApexbrgDeg = intAttackBrgDeg - (Math.Abs(intTwix + intAttackBrgDeg) / 2)
 
                     End If

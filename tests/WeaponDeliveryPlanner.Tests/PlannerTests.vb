@@ -220,6 +220,26 @@ Public Class PlannerTests
         Assert.Equal(3, P.trbIngressHeight.Value)
     End Sub
 
+    ''' <summary>An OA1 bearing west of north with the attack bearing just east of it: the apex is
+    ''' drawn halfway between them across north.</summary>
+    <Theory>
+    <InlineData(10, 30, 180)>   ' attack bearing 0, OA1 about 356
+    <InlineData(45, 20, 190)>   ' attack bearing 10, OA1 about 334
+    Public Sub PopUpApexLiesBetweenAttackAndOA1AcrossNorth(ByVal Dive As Integer, ByVal G As Integer, ByVal Heading As Integer)
+        Dim P As cntPopUp = Main.cntPopUp
+        LoadOnce(P)
+        P.trbDiveAngle.Value = Dive : P.ChangeDiveAngle()
+        P.trbG.Value = G : P.ChangeG()
+        P.trbTurn.Value = 1 : P.ChangeTurn()
+        P.trbHeading.Value = 90 : P.ChangeHeading() : P.ProgramFlow(True)
+        P.trbHeading.Value = Heading : P.ChangeHeading() : P.ProgramFlow(True)
+
+        Dim F As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim OA1 As Double = CDbl(GetType(cntPopUp).GetField("dblOA1toTGTbrg", F).GetValue(P))
+        Assert.True(OA1 > 300)
+        Assert.Equal((Heading - 180 + OA1) / 2 + 180, CDbl(GetType(cntPopUp).GetField("dblApexbrgDeg", F).GetValue(P)), 3)
+    End Sub
+
     <Fact>
     Public Sub HadbTurnLeftAddsAndRightSubtractsTheAngleOff()
         Dim H As cntHADB = Main.cntHADB
