@@ -114,8 +114,8 @@ Partial Public Class cntTOSS
 
             ' The feet string must contain a comma, because this loop has no other exit.
             ' Comma_Index ends as the count of characters before the first comma. Example:
-            ' "1234.5, 678.9" gives 6, so north is Mid(1, 6) = "1234.5" and east starts at
-            ' position 8, just past the comma.
+            ' "1234.5, 678.9" gives 6, so east is Mid(1, 6) = "1234.5" and north starts at
+            ' position 8, just past the comma (the converters give east first).
             Current_Character = Mid(strTGT_feet, 1, 1)
             Do Until Current_Character = ","
                 Comma_Index = Comma_Index + 1
@@ -124,10 +124,10 @@ Partial Public Class cntTOSS
             Loop
 
             'Below breaks up the correct text for the feet values.
-            dblTGT_Nfeet = CDbl(Mid(strTGT_feet, 1, Comma_Index)) ' North Feet
+            dblTGT_Efeet = CDbl(Mid(strTGT_feet, 1, Comma_Index)) ' East Feet
             ' Mid clamps a length that runs past the end, so Len of the whole string simply takes
             ' the rest. The leading space after the comma is accepted by CDbl.
-            dblTGT_Efeet = CDbl(Mid(strTGT_feet, Comma_Index + 2, Len(strTGT_feet))) 'East Feet
+            dblTGT_Nfeet = CDbl(Mid(strTGT_feet, Comma_Index + 2, Len(strTGT_feet))) 'North Feet
 
             '********************************************************************************************
             'converting strjtaccoords into X and Y ft coords of the lable
@@ -142,8 +142,8 @@ Partial Public Class cntTOSS
             Loop
 
             'Below breaks up the correct text for the feet values.
-            dblJTac_Nfeet = CDbl(Mid(strIP_feet, 1, Comma_Index)) ' North Feet
-            dblJTac_Efeet = CDbl(Mid(strIP_feet, Comma_Index + 2, Len(strIP_feet))) 'East Feet
+            dblJTac_Efeet = CDbl(Mid(strIP_feet, 1, Comma_Index)) ' East Feet
+            dblJTac_Nfeet = CDbl(Mid(strIP_feet, Comma_Index + 2, Len(strIP_feet))) 'North Feet
 
             '********************************************************************
             'Code to handle the elevations for the coordinats.
@@ -252,7 +252,7 @@ Partial Public Class cntTOSS
                     End If
                 Else
                     If (VIPrangeX >= 0) Then
-                        dblVIPHeadingDeg = 270 + Atan(VIPrangeX / VIPrangeY) * RTD
+                        dblVIPHeadingDeg = 270 + Atan(Abs(VIPrangeX / VIPrangeY)) * RTD
                     Else
                         dblVIPHeadingDeg = 180 + Atan(Abs(VIPrangeY) / Abs(VIPrangeX)) * RTD
                     End If

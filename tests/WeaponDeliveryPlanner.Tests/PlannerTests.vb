@@ -316,6 +316,34 @@ Public Class PlannerTests
         End Try
     End Sub
 
+    ''' <summary>The VIP row's bearing is the course from the IP (steerpoint 3) to the target
+    ''' (steerpoint 4), both read from the campaign steerpoints (FalconY north, FalconX east).</summary>
+    <Theory>
+    <InlineData(30000, -30000, 135)>    ' IP north-west of the target
+    <InlineData(-17320, 30000, 300)>    ' IP east-south-east of the target
+    Public Sub TossVipBearingIsTheCourseFromTheIpToTheTarget(ByVal North As Integer, ByVal East As Integer, ByVal Course As Double)
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        Dim Version As Boolean = T.blnVersion, Ref As Boolean = T.blnRef
+        Dim Precision As Boolean = Main.cntDataCard.Precision
+        Dim IP As fclsMain.Camp_STPT = Main.tblCampSTPT(2), Tgt As fclsMain.Camp_STPT = Main.tblCampSTPT(3)
+        Try
+            T.blnVersion = False                    ' the campaign steerpoints
+            Main.cntDataCard.Precision = True
+            Main.tblCampSTPT(3).FalconX = 1000000 : Main.tblCampSTPT(3).FalconY = 1000000
+            Main.tblCampSTPT(2).FalconX = 1000000 + East : Main.tblCampSTPT(2).FalconY = 1000000 + North
+            T.SetCoordData()
+            T.numWaypoint.Value = 4 : T.Get_Coords()
+            Click(T.pnlRef_Down)                    ' VIP reference
+            T.ProgramFlow(True)
+            Assert.InRange(CDbl(T.lblVIPbrg.Text), Course - 0.5, Course + 0.5)
+        Finally
+            T.blnVersion = Version : T.blnRef = Ref
+            Main.cntDataCard.Precision = Precision
+            Main.tblCampSTPT(2) = IP : Main.tblCampSTPT(3) = Tgt
+        End Try
+    End Sub
+
     <Fact>
     Public Sub HadbZoomSliderSetsTheZoom()
         Dim H As cntHADB = Main.cntHADB
