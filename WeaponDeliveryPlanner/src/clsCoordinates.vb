@@ -116,10 +116,12 @@ Public Class clsCoordinates
             simXY = simX & "," & simY
             Return Format$(simXY, "")
         Else
-            Dim latitude As String
-            Dim longitude As String
-            latitude = lat & "/" & lon
-            Return CoordsToFeet(latitude, FALCON_ORIGIN_LAT, FALCON_ORIGIN_LONG)
+            Dim latitude As String = ""
+            Dim longitude As String = ""
+            ' CoordsToFeet reads "DD,MM.mmm/DDD,MM.mmm", so the decimal degrees are written that way
+            ' first.
+            CoordinatesToDegMin(lat, lon, latitude, longitude)
+            Return CoordsToFeet(latitude & "/" & longitude, FALCON_ORIGIN_LAT, FALCON_ORIGIN_LONG)
         End If
     End Function
 
@@ -293,7 +295,7 @@ Public Class clsCoordinates
         ' --- get block
         Kontrolle = Mid$(strCoord, 1, 1)
         ' This scan stops only at '/', which the check above makes sure of, and the later scans
-        ' stop only at ',', so the input must contain that too.
+        ' stop only at ',', which the check before them makes sure of.
         While Kontrolle <> "/"
             block = block + 1
             Counter = Counter + 1
@@ -308,17 +310,21 @@ Public Class clsCoordinates
         Dim lNorth As Integer = DegMinNorthCoord.Length
         Dim lEast As Integer = DegMinEastCoord.Length
 
-        ' A leading non-digit on the north part, such as a degree sign or hemisphere letter, is
+        ' A leading non-digit on either part, such as a degree sign or hemisphere letter, is
         ' stripped.
         If Not IsNumeric(CChar(Mid$(DegMinNorthCoord, 1, 1))) Then
             DegMinNorthCoord = Mid$(DegMinNorthCoord, 2, lNorth)
             DegMinNorthCoord = Trim$(DegMinNorthCoord)
         End If
         Dim FirstPos As Char = CChar(Mid$(DegMinEastCoord, 1, 1))
-        If Not IsNumeric(DegMinEastCoord) Then
+        If Not IsNumeric(FirstPos) Then
             DegMinEastCoord = Mid$(DegMinEastCoord, 2, lEast)
             DegMinEastCoord = Trim$(DegMinEastCoord)
         End If
+
+        ' The scans below look for the ',' from the second character on. A part without one, such
+        ' as decimal degrees, is refused like a text without the '/'.
+        If InStr(2, DegMinNorthCoord, ",") = 0 OrElse InStr(2, DegMinEastCoord, ",") = 0 Then MessageBox.Show("Coordinates not in right format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : Return "0.000000, 0.000000"
 
         '--- get degree northing
         block = 0

@@ -267,20 +267,58 @@ Public Class DtcTests
         Assert.Null(Main.tblCampPPT(1).East)
     End Sub
 
-    <Fact>
-    Public Sub CoordinateWithoutSlashIsRefused()
-        ' A space where the '/' belongs; the message box it brings is closed here.
-        Dim Shown As New List(Of String)
-        Dim Conv = Threading.Tasks.Task.Run(Function() New clsCoordinates().CoordsToFeet("36,00.000 127,00.000", 33, 124))
+    ''' <summary>
+    ''' Runs Conv on another thread for at most 10 s, closing the message boxes it brings; their
+    ''' titles go to Shown.
+    ''' </summary>
+    Private Function Converted(ByVal Conv As Func(Of String), ByVal Shown As List(Of String)) As Threading.Tasks.Task(Of String)
+        Dim Job = Threading.Tasks.Task.Run(Conv)
         Dim Until As Date = Now.AddSeconds(10)
-        Do Until Conv.Wait(100) OrElse Now > Until
+        Do Until Job.Wait(100) OrElse Now > Until
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                 If f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated Then Shown.Add(f.Text) : f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
             Next
         Loop
+        Return Job
+    End Function
+
+    <Fact>
+    Public Sub CoordinateWithoutSlashOrCommaIsRefused()
+        ' A space where the '/' belongs, then decimal degrees, which have no ',' in either part.
+        For Each Text As String In {"36,00.000 127,00.000", "36.500000/127.250000"}
+            Dim Shown As New List(Of String)
+            Dim Conv = Converted(Function() New clsCoordinates().CoordsToFeet(Text, 33, 124), Shown)
+            Assert.True(Conv.IsCompleted)
+            Assert.Equal("0.000000, 0.000000", Conv.Result)
+            Assert.Contains("Error", Shown)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DecimalDegreesGiveTheFeetOfTheirDegreesAndMinutes()
+        ' The old terrain: 36.5 and 127.25 degrees are 36,30.000 and 127,15.000.
+        Dim C As New clsCoordinates With {.FALCON_ORIGIN_LAT = 33, .FALCON_ORIGIN_LONG = 124}
+        Dim Shown As New List(Of String)
+        Dim Conv = Converted(Function() C.CoordsToFeetBoth(36.5F, 127.25F, 33, 124), Shown)
         Assert.True(Conv.IsCompleted)
-        Assert.Equal("0.000000, 0.000000", Conv.Result)
-        Assert.Contains("Error", Shown)
+        Assert.Empty(Shown)
+        Assert.Equal(C.CoordsToFeet("36,30.000/127,15.000", 33, 124), Conv.Result)
+    End Sub
+
+    <Fact>
+    Public Sub EastDegreesKeepTheirFirstDigitWhereCommaIsNoGroupMark()
+        ' Swiss German groups digits with an apostrophe, so "127,15.000" as a whole is no number
+        ' there, though its degrees and minutes are.
+        Dim C As New clsCoordinates With {.FALCON_ORIGIN_LAT = 33, .FALCON_ORIGIN_LONG = 124}
+        Dim Kept As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Dim US As String = C.CoordsToFeet("36,30.000/127,15.000", 33, 124)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-CH")
+            Assert.Equal(US, C.CoordsToFeet("36,30.000/127,15.000", 33, 124))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Kept
+        End Try
     End Sub
 
     <Fact>
