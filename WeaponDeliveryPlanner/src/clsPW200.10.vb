@@ -1987,10 +1987,10 @@ Partial Public Class clsPW200
             ' The correction runs after the lookup, on the already rounded whole number, and the
             ' result is rounded again. ABFuelUsed / 100 is floating division, so small figures
             ' keep their share; integer division would turn the correction for any figure under
-            ' 100 into 0. With ISA_Dev negative, 0.5 * ISA_Dev is negative, and subtracting it
-            ' raises the figure by 0.5% per degree: 1000 at ISA_Dev -10 gives 1000 - (10 * -5) =
-            ' 1050.
-            ABFuelUsed = ABFuelUsed - ((ABFuelUsed / 100) * (0.5 * ISA_Dev))
+            ' 100 into 0. With ISA_Dev negative, 0.5 * ISA_Dev is negative, and adding it
+            ' lowers the figure by 0.5% per degree: 1000 at ISA_Dev -10 gives 1000 + (10 * -5) =
+            ' 950.
+            ABFuelUsed = ABFuelUsed + ((ABFuelUsed / 100) * (0.5 * ISA_Dev))
         ElseIf ISA_Dev > 0 Then
             ' Above standard the figure rises by 2.5% per degree: 1000 at ISA_Dev 4 gives 1000 +
             ' (10 * 10) = 1100. An ISA_Dev of 0 skips both branches and leaves the table figure as

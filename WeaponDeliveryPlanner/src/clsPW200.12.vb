@@ -2205,7 +2205,7 @@ Partial Public Class clsPW200
             ' Assigning the Double result back to the Integer ABTime rounds it to the nearest
             ' whole number, with halves going to the even neighbour. The correction therefore
             ' works on a value that was already rounded once during the table lookup.
-            ABTime = ABTime - ABTime / 100 * Fraction
+            ABTime = ABTime + ABTime / 100 * Fraction
 
         ElseIf ISA_Dev > 0 Then
             ' Above standard, the rate is two and a half percentage points per degree. For

@@ -1770,9 +1770,9 @@ Partial Public Class clsPW200
 
         ' Apply Deviation From ISA
         If ISA_Dev < 0 Then
-            ' ISA_Dev is negative here, so subtracting a negative share raises the value by 0.5
-            ' percent per unit. A value of 4.0 with ISA_Dev -10 gives 4.0 - 0.04 * (-5) = 4.2.
-            lExcessPower = lExcessPower - lExcessPower / 100 * (0.5 * ISA_Dev)
+            ' ISA_Dev is negative here, so adding its share lowers the value by 0.5 percent per
+            ' unit. A value of 4.0 with ISA_Dev -10 gives 4.0 + 0.04 * (-5) = 3.8.
+            lExcessPower = lExcessPower + lExcessPower / 100 * (0.5 * ISA_Dev)
         ElseIf ISA_Dev > 0 Then
             ' Raises the value by 2.5 percent per unit, five times the cold rate. A value of 4.0
             ' with ISA_Dev 10 gives 4.0 + 0.04 * 25 = 5.0, and ISA_Dev 40 doubles it. ISA_Dev 0

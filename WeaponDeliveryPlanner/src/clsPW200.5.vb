@@ -2217,7 +2217,7 @@ Partial Public Class clsPW200
 
         'Adjust for ISA Deviation
         If ISA_Dev < 0 Then 'If ISA deviation is negative, subtract 0.4% per deg C
-            FuelUsed = FuelUsed - ((FuelUsed / 100) * (0.4 * ISA_Dev))
+            FuelUsed = FuelUsed + ((FuelUsed / 100) * (0.4 * ISA_Dev))
         ElseIf ISA_Dev > 0 Then 'if ISA deviation is positive, add 2.5% per deg C
             ' This adds 2.5 percent per degree above standard. FuelUsed 1000 with ISA_Dev 4 gives
             ' 1000 + (10 * 10) = 1100. The Double result is narrowed back to Integer, rounding

@@ -4213,17 +4213,16 @@ Partial Public Class clsPW200
 
         'STEP 3 - ADJUST THE CLIMB DISTANCE FOR TEMPERATURE DEVIATION
 
-        'EACH DEGREE BELOW ISA ADDS 0.4% OF THE DISTANCE, EACH DEGREE ABOVE ISA ADDS 2.5%
+        'EACH DEGREE BELOW ISA TAKES OFF 0.4% OF THE DISTANCE, EACH DEGREE ABOVE ISA ADDS 2.5%
 
         If ISA_Dev < 0 Then
 
-            ' ISA_Dev is negative here, so subtracting 0.4 * ISA_Dev percent adds to the distance.
-            ' For a non-negative table distance, both branches can only raise it, and a distance
-            ' of 0 stays 0. The / operator divides as Double, so a small distance is not cut to 0
-            ' before the percentage is applied. The correction works on the already rounded table
-            ' result, so a second rounding follows. A distance of 100 at 10 degrees below ISA
-            ' gives 100 - 1 * (0.4 * -10) = 104.
-            Returned_Value = Returned_Value - (Returned_Value / 100 * (0.4 * (ISA_Dev)))
+            ' ISA_Dev is negative here, so adding 0.4 * ISA_Dev percent takes from the distance.
+            ' A distance of 0 stays 0. The / operator divides as Double, so a small distance is
+            ' not cut to 0 before the percentage is applied. The correction works on the already
+            ' rounded table result, so a second rounding follows. A distance of 100 at 10 degrees
+            ' below ISA gives 100 + 1 * (0.4 * -10) = 96.
+            Returned_Value = Returned_Value + (Returned_Value / 100 * (0.4 * (ISA_Dev)))
 
         ElseIf ISA_Dev > 0 Then
 

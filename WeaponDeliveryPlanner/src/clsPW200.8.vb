@@ -2057,7 +2057,7 @@ Partial Public Class clsPW200
 
         'Korrektur Temp.Abweichung
         If ISA_Dev < 0 Then
-            r = r - ((r / 100.0) * (0.4 * ISA_Dev))
+            r = r + ((r / 100.0) * (0.4 * ISA_Dev))
         ElseIf ISA_Dev > 0 Then
             ' An ISA_Dev of 0 matches neither branch and leaves r as looked up. Above zero, r
             ' grows by 2.5 percent per unit of ISA_Dev. For example, r = 4.2 with ISA_Dev = 10

@@ -286,6 +286,29 @@ Public Class PerformanceTests
     End Sub
 
     ''' <summary>
+    ''' A cold day (20 °C below standard at the 500 ft airport) shortens the climb to 40000 ft, as
+    ''' the PW220 tables have it: each SOLDERA and AB figure of distance, time and fuel lies below
+    ''' the standard day's.
+    ''' </summary>
+    <Fact>
+    Public Sub ColdDayShortensTheClimb()
+        SetAirport(9000)
+        SetAircraft(200, 19900, 48000)
+        Perf.txtCruiseAlt.Text = "40000"
+        Dim Climb = Function(Temp As String) As Double()
+                        Perf.txtTemp.Text = Temp
+                        Perf.ProgramFlow()
+                        Dim Words As String() = String.Join(" ", Perf.lblClimbDist_Val.Text, Perf.lblClimbTime_Val.Text, Perf.lblClimbFuel_Val.Text).Split(" "c)
+                        Return {Val(Words(0)), Val(Words(2)), Val(Words(4)), Val(Words(6)), Val(Words(8)), Val(Words(10))}
+                    End Function
+        Dim Standard As Double() = Climb("14")
+        Dim Cold As Double() = Climb("-6")
+        For i As Integer = 0 To 5
+            Assert.True(Cold(i) < Standard(i))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The straight line through a table's values at the half steps of the climb index either side
     ''' of Index.
     ''' </summary>
