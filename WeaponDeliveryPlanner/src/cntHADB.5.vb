@@ -508,6 +508,7 @@ the1:
         ' The crop rectangle must lie inside bitThrMap, because Bitmap.Clone throws otherwise.
         B1 = fclsMain.bitThrMap.Clone(ThreshRect, oFormat)
         B2 = New Bitmap(B1, picSatView.Width, picSatView.Height)
+        B1.Dispose()
 
         Dim g As Graphics
         g = Graphics.FromImage(B2)
@@ -549,7 +550,8 @@ the1:
         Dim intWPPrevAction As Integer
         ' Walks the steerpoints from index 1 and reads one entry ahead, so index 24 is read as the
         ' next action. The loop stops at the first entry with both coordinates zero. Labels are
-        ' drawn one-based.
+        ' drawn one-based. blnIP is cleared first, so every draw marks the IP again.
+        blnIP = False
         While i <> 24
 
             intWPPrevAction = intWPMissionAction
@@ -636,7 +638,7 @@ the1:
             If Not (StpX1 = 0 And StpY1 = 0) Then
 
                 Dim pptEnd As New Point
-                pptEnd = ScalePointToMap(TGTnorth, TGTwest, StpX1, StpY1, pp)
+                pptEnd = ScalePointToMap(TGTnorth, TGTwest, StpY1, StpX1, pp)
 
                 Dim NewRad As Double
                 If blnCampTE Then
@@ -711,7 +713,10 @@ the1:
         '*************** FINAL IMAGE STUFF *******************
         '*****************************************************
 
+        ' The picture shown before is replaced and released; callers copy or dispose what Draw returns.
+        Dim OldImage As Image = picSatView.Image
         picSatView.Image = B2
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
         g.Dispose()
         Me.Cursor = Cursors.Arrow

@@ -206,6 +206,51 @@ Public Class PlannerTests
         Assert.NotNull(DrawOnTheaterMap(Function() T.Draw(True)))
     End Sub
 
+    ''' <summary>A view 50000 ft across of campaign steerpoints 2 to 4: the target (4, action 15) at
+    ''' 1,000,000 ft north and east, the IP (3) 20000 ft north and 10000 ft east of it, and a threat
+    ''' 10000 ft south and 20000 ft west. Drawn twice; gives the second picture's colours at the IP
+    ''' square's top-left corner and at the threat's centre.</summary>
+    Private Function IpAndThreatColours(ByVal View As UserControl, ByVal GetCoords As Action, ByVal Draw As Func(Of Bitmap)) As Color()
+        Dim Stpt() As fclsMain.Camp_STPT = CType(Main.tblCampSTPT.Clone, fclsMain.Camp_STPT())
+        Dim Ppt As fclsMain.Camp_PPT = Main.tblCampPPT(0), Precision As Boolean = Main.cntDataCard.Precision
+        Dim Zoom As FieldInfo = View.GetType().GetField("intZoomFactor", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim OldZoom As Object = Zoom.GetValue(View)
+        Try
+            Main.cntDataCard.Precision = True
+            Main.tblCampSTPT(1) = New fclsMain.Camp_STPT With {.FalconX = 1020000, .FalconY = 1020000}
+            Main.tblCampSTPT(2) = New fclsMain.Camp_STPT With {.FalconX = 1010000, .FalconY = 1020000}
+            Main.tblCampSTPT(3) = New fclsMain.Camp_STPT With {.FalconX = 1000000, .FalconY = 1000000, .Action = 15}
+            Main.tblCampSTPT(4) = New fclsMain.Camp_STPT
+            Main.tblCampPPT(0) = New fclsMain.Camp_PPT With {.FalconX = 980000, .FalconY = 990000, .FalconRNG = 2000, .Code = "SA"}
+            GetCoords()
+            Zoom.SetValue(View, 50000)
+            DrawOnTheaterMap(Draw)
+            Dim B As Bitmap = DrawOnTheaterMap(Draw)
+            Dim Half As Integer = CInt(B.Width / 2), PP As Double = B.Width / 50000
+            Return {B.GetPixel(CInt(Half + 10000 * PP) - 8, CInt(Half - 20000 * PP) - 8), B.GetPixel(CInt(Half - 20000 * PP), CInt(Half + 10000 * PP))}
+        Finally
+            Array.Copy(Stpt, Main.tblCampSTPT, Stpt.Length) : Main.tblCampPPT(0) = Ppt : Main.cntDataCard.Precision = Precision
+            Zoom.SetValue(View, OldZoom)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub PlannerViewsKeepTheIpSquareAndPutThreatsWhereTheyLie()
+        Dim Pen As Integer = If(Main.chbWhiteMap.CheckState = CheckState.Checked, Color.Black, Color.White).ToArgb
+        Dim H As cntHADB = Main.cntHADB
+        LoadOnce(H)
+        Dim Version As Boolean = H.blnVersion
+        H.blnVersion = False                        ' the campaign steerpoints
+        H.numWaypoint.Value = 4
+        Try
+            Dim C As Color() = IpAndThreatColours(H, AddressOf H.Get_Coords, Function() H.Draw(True))
+            Assert.Equal(Pen, C(0).ToArgb)
+            Assert.Equal(Color.Red.ToArgb, C(1).ToArgb)
+        Finally
+            H.blnVersion = Version
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PopUpIngressHeightSavedAsSetAboveTheTarget()
         Dim P As cntPopUp = Main.cntPopUp
