@@ -281,7 +281,8 @@ Partial Public Class cntTOSS
 
         ppt_pen = New Pen(PenColor, 1)
 
-        'LOOP FOR REDRAWING THE STPT ON THE MAP
+        'LOOP FOR REDRAWING THE STPT ON THE MAP (blnIP cleared, so every draw marks the IP again)
+        blnIP = False
         Do Until an = 24
             'SET POS COORDINATES FOR LAST SHOWN STPT
             pxx = pxy
@@ -470,7 +471,10 @@ Partial Public Class cntTOSS
 
         End If
 
+        ' The picture shown before is replaced and released; callers copy or dispose what Draw returns.
+        Dim OldImage As Image = picSatView.Image
         picSatView.Image = f
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
         g.Dispose()
         p1.Dispose()

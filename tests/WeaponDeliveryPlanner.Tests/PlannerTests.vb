@@ -249,6 +249,19 @@ Public Class PlannerTests
         Finally
             H.blnVersion = Version
         End Try
+
+        Dim T As cntTOSS = Main.cntTOSS
+        LoadOnce(T)
+        Version = T.blnVersion
+        T.blnVersion = False
+        T.numWaypoint.Value = 4
+        Try
+            Dim C As Color() = IpAndThreatColours(T, AddressOf T.Get_Coords, Function() T.Draw(True))
+            Assert.Equal(Pen, C(0).ToArgb)
+            Assert.Equal(Color.Red.ToArgb, C(1).ToArgb)
+        Finally
+            T.blnVersion = Version
+        End Try
     End Sub
 
     <Fact>
