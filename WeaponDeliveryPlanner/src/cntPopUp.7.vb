@@ -364,8 +364,10 @@ Partial Public Class cntPopUp
         End If
 
         ' The returned bitmap is the one shown in picSatView; callers must not dispose it while it
-        ' is displayed.
+        ' is displayed. The picture shown before is replaced and released.
+        Dim OldImage As Image = picSatView.Image
         picSatView.Image = bitImage
+        If OldImage IsNot Nothing Then OldImage.Dispose()
         g.Dispose()
         redPen.Dispose()
         yellowPen.Dispose()
