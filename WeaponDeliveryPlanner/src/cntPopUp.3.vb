@@ -661,7 +661,7 @@ Partial Public Class cntPopUp
 
                             dblPullGs = 29
 
-                        Case Is >= 4000
+                        Case Is > 3000
 
                             dblPullGs = 29
 

@@ -100,6 +100,25 @@ Public Class PlannerTests
     End Sub
 
     <Fact>
+    Public Sub PopUpPullUpTurnCountsAtEveryReleaseHeight()
+        Dim P As cntPopUp = Main.cntPopUp
+        LoadOnce(P)
+        P.trbDiveAngle.Value = 25 : P.ChangeDiveAngle()
+        P.trbReleaseHeight.Value = 35 : P.ChangeReleaseHeight()
+        P.trbG.Value = 30 : P.ChangeG()
+        P.ProgramFlow(True)
+
+        ' PUP to PDP: the turn through the pull-up angle (29 degrees for a 25 degree dive at any
+        ' release height), half a second's flight and the climb to the pull-down altitude.
+        Dim F As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim Field As Func(Of String, Integer) = Function(N) CInt(GetType(cntPopUp).GetField(N, F).GetValue(P))
+        Dim Climb As Integer = CInt(P.lblClimbAngleVal.Text)
+        Dim PullDownAlt As Integer = CInt(P.lblPulldownAltVal.Text) + Climb * 50
+        Assert.Equal(CInt(Math.Atan(29 * DTR) * Field("intTurnRadius")) + CInt(Field("intTAS") * clsPhyconst.NM_TO_FT / 3600 * 0.5) +
+                     CInt(Math.Tan(Climb * DTR) * (PullDownAlt - P.intIngressAlt)), Field("intPupToPDP"))
+    End Sub
+
+    <Fact>
     Public Sub TossSolutionCountsTheClimbFromPullUpToReleaseHeight()
         Dim T As cntTOSS = Main.cntTOSS
         LoadOnce(T)
