@@ -455,6 +455,7 @@ Partial Public Class fclsMain
             FeatureDataEntries = fcdTable.LoadFCD(DefaultObjectdir, objectdir & "FALCON4.fcd", blnTest)
             FeatureEntryDataTable = fedTable.LoadFED(DefaultObjectdir, objectdir & "FALCON4.fed", blnTest, g_nObjectiveDataReadMode)
             ObjectDataEntries = ocdTable.LoadOCD(DefaultObjectdir, objectdir & "FALCON4.ocd", blnTest, g_nObjectiveDataReadMode)
+            SquadronStoresDataTable = ssdTable.LoadSSD(DefaultObjectdir, objectdir & "FALCON4.ssd", blnTest)
             SimWeaponDataEntries = swdTable.LoadSWD(DefaultObjectdir, objectdir & "FALCON4.swd", blnTest)
             UnitDataEntries = ucdTable.LoadUCD(DefaultObjectdir, objectdir & "FALCON4.ucd", blnTest)
             VehicleDataEntries = vcdTable.LoadVCD(DefaultObjectdir, objectdir & "FALCON4.vcd", blnTest)
@@ -516,7 +517,7 @@ Partial Public Class fclsMain
         If Not (UnitDataEntries Is Nothing) Then blnUCD = True
         If Not (VehicleDataEntries Is Nothing) Then blnVCD = True
 
-        If Not blnCT And Not blnUCD And Not blnVCD Then
+        If blnCT And blnUCD And blnVCD Then
             blnFalconFound = True
             blnFalconDb = True
             mnuOpenMission.Enabled = True

@@ -136,6 +136,8 @@ Public Class MainFormTests
         Assert.Equal("Korea", CStr(Main.tscTheater.SelectedItem))
         Assert.True(Main.Visible)
         Assert.True(Main.cntDataCard.Visible)
+        ' The install's class, unit and vehicle tables loaded: its database is in use.
+        Assert.True(Main.blnFalconDb)
         ' Nothing on the start path was missing or failed.
         Assert.Empty(LoadMessages)
     End Sub
@@ -222,6 +224,32 @@ Public Class MainFormTests
         Main.chbWhiteMap.Checked = False
         Main.DataCardPath = Cards
         Main.WriteSetup()
+    End Sub
+
+    <Fact>
+    Public Sub OlderInstall_BinaryTables_TakeTheSquadronStoresOverride()
+        ' A 4.33 install's objects folder: binary tables (the stand-in's hold XML text) and an
+        ' SSD override of entry 0.
+        Dim Objects As String = Path.Combine(Path.GetTempPath(), "wdp-objects-" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(Path.Combine(Objects, "SSD"))
+        File.Copy(Path.Combine(GameInstall(), "Data", "TerrData", "objects", "FALCON4_SSD.xml"), Path.Combine(Objects, "FALCON4.ssd"), True)
+        File.WriteAllText(Path.Combine(Objects, "SSD", "SSD_0.xml"), "<SSD><Index>0</Index><Stores>1 2 3</Stores></SSD>")
+        Dim SaveDir As String = Main.objectdir, SaveMinor As Integer = Main.MinorPart
+        Dim Xml As FieldInfo = GetType(fclsMain).GetField("g_bUseXmlDatabase", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Try
+            Main.objectdir = Objects
+            Main.MinorPart = 33
+            Xml.SetValue(Main, False)
+            GetType(fclsMain).GetField("blnReadFromXml", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Main, False)
+            Main.LoadDatabase()
+            Assert.Equal(New Byte() {1, 2, 3}, Main.SquadronStoresDataTable(0).Stores)
+        Finally
+            Main.objectdir = SaveDir
+            Main.MinorPart = SaveMinor
+            Xml.SetValue(Main, True)
+            Main.LoadDatabase()
+            Directory.Delete(Objects, True)
+        End Try
     End Sub
 
     <Fact>
