@@ -259,7 +259,7 @@ Partial Public Class fclsMain
                 strNames = Mid(strNames, i + 1, j)
                 j = strNames.Length
                 i = 1
-                Do Until i = j
+                Do Until i >= j
                     If CChar(Mid(strNames, i, 1)) = "," Then Exit Do
                     i += 1
                 Loop
@@ -267,7 +267,7 @@ Partial Public Class fclsMain
                 strNames = Mid(strNames, i + 1, j)
                 j = strNames.Length
                 i = 1
-                Do Until i = j
+                Do Until i >= j
                     If CChar(Mid(strNames, i, 1)) = "," Then Exit Do
                     i += 1
                 Loop
@@ -275,7 +275,7 @@ Partial Public Class fclsMain
                 strNames = Mid(strNames, i + 1, j)
                 j = strNames.Length
                 i = 1
-                Do Until i = j
+                Do Until i >= j
                     If CChar(Mid(strNames, i, 1)) = "," Then Exit Do
                     i += 1
                 Loop

@@ -215,7 +215,7 @@ Partial Public Class flcsMain
             strLen = strNames.Length
             intPos = 1
 
-            Do While intPos <> strLen
+            Do While intPos < strLen
                 strChar = Mid(strNames, intPos, 1)
                 If strChar = "," Then
                     Exit Do
@@ -228,7 +228,7 @@ Partial Public Class flcsMain
             strLen = strNames.Length
             intPos = 1
 
-            Do While intPos <> strLen
+            Do While intPos < strLen
                 strChar = Mid(strNames, intPos, 1)
                 If strChar = "," Then
                     Exit Do
@@ -241,7 +241,7 @@ Partial Public Class flcsMain
             strLen = strNames.Length
             intPos = 1
 
-            Do While intPos <> strLen
+            Do While intPos < strLen
                 strChar = Mid(strNames, intPos, 1)
                 If strChar = "," Then
                     Exit Do

@@ -227,6 +227,15 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub SetupNames_WithFewerThanFourNumbers_EndTheCallsignRead()
+        Call New clsIni().INIWrite(Path.Combine(AppDir, "Setup.ini"), "Main", "Names", "1,2")
+        CallPrivate("Setup")
+        Dim Read As Task = Task.Run(Sub() CallPrivate("ReadPilotCalligns"))
+        Assert.True(Read.Wait(10000), "the callsign read does not end")
+        Main.WriteSetup()
+    End Sub
+
+    <Fact>
     Public Sub OlderInstall_BinaryTables_TakeTheSquadronStoresOverride()
         ' A 4.33 install's objects folder: binary tables (the stand-in's hold XML text) and an
         ' SSD override of entry 0.
