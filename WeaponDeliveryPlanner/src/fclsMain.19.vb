@@ -481,16 +481,16 @@ Partial Public Class fclsMain
     ''' that a texture was written. False covers any failure to start, such as a missing converter.
     ''' </summary>
     Public Function GetDDSTexture(DdsFile As String) As Boolean
-        Dim strDecoderFile As String = ProgramPath & "\DdsToBmp.exe"
+        Dim strDecoderFile As String = IO.Path.Combine(ProgramPath, "DdsToBmp.exe")
         Dim strCommand As String
 
         Dim strFileName As String = IO.Path.GetFileNameWithoutExtension(DdsFile)
-        Dim strFileDir As String = DdsFile.Replace(strFileName, "")
+        Dim strFileDir As String = IO.Path.GetDirectoryName(DdsFile)
         strFileDir = strFileDir.Substring(0, 1) & strFileDir.Substring(1).Replace("\\", "\")
         ' Spaces become %20 so each path stays a single token in the unquoted argument string.
         strFileDir = strFileDir.Replace(" ", "%20")
         ' CampaignTable(0) must exist. Output always goes under the first campaign's theater name.
-        Dim strOutDir As String = ProgramPath & "\Textures\" & CampaignTable(0).TheaterName & "\"
+        Dim strOutDir As String = IO.Path.Combine(ProgramPath, "Textures", CampaignTable(0).TheaterName) & "\"
         Dim strOutDirNoSpace As String = strOutDir
 
         strOutDir = strOutDir.Replace(" ", "%20")
@@ -500,7 +500,8 @@ Partial Public Class fclsMain
         ' form would create a folder with a different name.
         CheckForDir(strOutDirNoSpace)
 
-        ' No folder ends in "\" before the next switch: Mono reads "\ " as an escaped space (DdsToBmp adds the "\").
+        ' Mono reads each "\" in the argument string as an escape, so the folders above are built by
+        ' Path, with the system separator, and none ends in "\" before the next switch (DdsToBmp adds the "\").
         strCommand = "-texdir " & strFileDir.TrimEnd("\"c) & " -outputdir " & strOutDir.TrimEnd("\"c) & " -filename " & strFileName
         Dim _ProgramStart As New System.Diagnostics.ProcessStartInfo
         _ProgramStart.FileName = strDecoderFile

@@ -236,6 +236,25 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub DdsTexture_InAFolderNamedLikeIt_IsConvertedIntoTheTheatersTextures()
+        Dim Tiles As String = Path.Combine(Path.GetTempPath(), "wdp-" & Process.GetCurrentProcess().Id, "tiles")
+        Directory.CreateDirectory(Tiles)
+        ' A8R8G8B8 .dds of one pixel: 128-byte header, then BGRA.
+        Using w As New BinaryWriter(File.Create(Path.Combine(Tiles, "tile.dds")))
+            w.Write(&H20534444) : w.Write(124) : w.Write(&H100F) : w.Write(1) : w.Write(1)
+            w.Write(4) : w.Write(0) : w.Write(1) : w.Write(New Byte(43) {})
+            w.Write(32) : w.Write(&H41) : w.Write(0) : w.Write(32)
+            w.Write(&HFF0000) : w.Write(&HFF00) : w.Write(&HFF) : w.Write(&HFF000000UI)
+            w.Write(&H1000) : w.Write(New Byte(15) {}) : w.Write(New Byte() {0, 0, 255, 255})
+        End Using
+        Dim Bmp As String = Path.Combine(AppDir, "Textures", "Korea", "tile.bmp")
+        File.Delete(Bmp)
+        WithTheTe(Sub() Assert.True(Main.GetDDSTexture(Path.Combine(Tiles, "tile"))))
+        Assert.True(File.Exists(Bmp))
+        Directory.Delete(Path.GetDirectoryName(Tiles), True)
+    End Sub
+
+    <Fact>
     Public Sub OlderInstall_BinaryTables_TakeTheSquadronStoresOverride()
         ' A 4.33 install's objects folder: binary tables (the stand-in's hold XML text) and an
         ' SSD override of entry 0.
