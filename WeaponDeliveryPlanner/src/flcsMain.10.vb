@@ -134,8 +134,12 @@ Partial Public Class flcsMain
                 data(1949) = HoCy(1)
 
                 ' The new compressed block is written back at the same offset, replacing the old
-                ' one, and the buffer keeps its original length.
+                ' one, and the buffer keeps its original length. A block longer than the old one
+                ' would run into the next entry, so the file is then left as it was.
                 cp = Lzss.Codec.Compress(data)
+                If cp.Length > cLen Then
+                    Return
+                End If
                 cLen = cp.Length
 
                 If Not IsInBuffer(byteBuf, CLng(offOld) + 8, cLen) Then
@@ -152,6 +156,8 @@ Partial Public Class flcsMain
                 Array.Copy(Lbuf, 0, byteBuf, offOld, 4)
                 Array.Copy(unLbuf, 0, byteBuf, offOld + 4, 4)
                 Array.Copy(cp, 0, byteBuf, offOld + 8, cLen)
+                ' The directory entry's length (header and data) follows the new block.
+                Array.Copy(BitConverter.GetBytes(cLen + 8), 0, byteBuf, offNew - 4, 4)
 
             End If
         Next
